@@ -1,0 +1,60 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' Cached source for the sister-concerns balance report. Every setting is fixed, since the setters
+''' discard their values.
+''' </summary>
+<System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCry_SisterconcernsBalance
+    Inherits Component
+                Implements CrystalDecisions.ReportSource.ICachedReport
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            ' False keeps database logon information from being shared between cached copies.
+            Return False
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+            ' A separate report instance is created on each call.
+            Dim rptDoc As Cry_SisterconcernsBalance = New Cry_SisterconcernsBalance
+            ' The site is passed on so the report sees the same container as this component.
+            rptDoc.Site = Me.Site
+            Return  rptDoc
+    End Function
+
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' The request is ignored and the key is always Nothing, so no custom key is supplied.
+        Dim key As String = Nothing
+
+        Return key
+    End Function
+End Class

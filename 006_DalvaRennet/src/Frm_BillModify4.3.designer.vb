@@ -1,0 +1,49 @@
+Partial Class Frm_BillModify4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBGSTFood As JalroDex.TBNUmber
+    Friend WithEvents LabelNettRent1 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents LabelLineAmt As System.Windows.Forms.Label
+    Friend WithEvents LabelModifiedamt As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TxnDT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Rent As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExtraBed As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Food As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Discount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SC As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CTRLNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OTHERCHGS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LRATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EXBEDGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FOODGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents LabelGSTGain As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents LabelGSTGainOverAll As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TOTALGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LabelOGST As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents LabelRentDiff As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn14 As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+End Class

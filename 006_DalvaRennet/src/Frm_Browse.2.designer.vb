@@ -1,0 +1,50 @@
+Partial Class Frm_Browse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+    Friend WithEvents DataGrid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RB_All As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_Room As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_GL As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_DDCh As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_CrCard As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_Cash As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents RB_CheckIn As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_Chkout As System.Windows.Forms.RadioButton
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ButtonRetrieve As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonSearch As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ButtonSearch1 As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Check7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDefault As System.Windows.Forms.Button
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DisplayBillToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceBillIDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMainBillRentOnlyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowBillToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TelephoneCallDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowBillIndividualTSM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemorandumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemorandumHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChannelBillSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class Frm_Browse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupInformationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccessLogForThisEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditHeadEntryNoGRNOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupServiceBillsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvanceDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpCallReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LuxuryTaxExceptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommissionMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CaptureWebCamPictureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowPictureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalCount As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CommissionPaymentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommissionReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeTheClientCmpanyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonCRCardList As System.Windows.Forms.Button
+    Friend WithEvents ButtonCompanyWise As System.Windows.Forms.Button
+    Friend WithEvents ButtonFoodPlanReport As System.Windows.Forms.Button
+    Friend WithEvents ButtonRevenue3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonBills2 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents CBDisplayImage As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents AddServiceBillsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceARegularRateBillsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceAFlexiRateBillingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceBBillingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TSMChangeMKTMGR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMNationality As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBMktMgr As System.Windows.Forms.ComboBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReservationDetailsForThisEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LuxuryTaxExcepmptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceTaxExcemptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelNett As System.Windows.Forms.Label
+End Class

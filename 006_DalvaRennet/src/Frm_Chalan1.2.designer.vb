@@ -1,0 +1,55 @@
+Partial Class Frm_Chalan1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents ButtonExit As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents LabelGuestName As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxRoom As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents ComboBoxRG As System.Windows.Forms.ComboBox
+    Friend WithEvents TB1Phone As JalroDex.TBNUmber
+    Friend WithEvents TB1City As JalroDex.TBNUmber
+    Friend WithEvents TB1Add3 As JalroDex.TBNUmber
+    Friend WithEvents TB1Add2 As JalroDex.TBNUmber
+    Friend WithEvents TB1Add1 As JalroDex.TBNUmber
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Tb2Name As JalroDex.TBNUmber
+    Friend WithEvents Tb2Phone As JalroDex.TBNUmber
+    Friend WithEvents Tb2City As JalroDex.TBNUmber
+    Friend WithEvents Tb2Add3 As JalroDex.TBNUmber
+    Friend WithEvents TB2Add2 As JalroDex.TBNUmber
+    Friend WithEvents Tb2Add1 As JalroDex.TBNUmber
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CBVehicleType As System.Windows.Forms.ComboBox
+    Friend WithEvents CBVehicleMake As System.Windows.Forms.ComboBox
+    Friend WithEvents TBMeterReading As JalroDex.TBNUmber
+    Friend WithEvents TBDriverName As JalroDex.TBNUmber
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TPCustomRate As System.Windows.Forms.TabPage
+    Friend WithEvents GB1TA As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBoxCustomTA As System.Windows.Forms.ComboBox
+    Friend WithEvents CB1NT As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TPFixed As System.Windows.Forms.TabPage
+    Friend WithEvents TBFixed1TARate As JalroDex.TBNUmber
+    Friend WithEvents TBFixed1GuestRate As JalroDex.TBNUmber
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TPTimed As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBTimed1DriverBataTA As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1RateperHourTA As JalroDex.TBNUmber
+End Class

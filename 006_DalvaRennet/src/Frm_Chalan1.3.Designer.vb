@@ -1,0 +1,56 @@
+Partial Class Frm_Chalan1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBTimed1RateperKMTA As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1AmountTA As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1MaxHrsTA As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1MaxKMTA As JalroDex.TBNUmber
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBTimed1DriverBataGuest As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1RateperHourGuest As JalroDex.TBNUmber
+    Friend WithEvents TBtimed1RateperKMGuest As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1AmountGuest As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1MaxHrsGuest As JalroDex.TBNUmber
+    Friend WithEvents TBTimed1MaxKMGuest As JalroDex.TBNUmber
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TPPerKM As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TB3BataTA As JalroDex.TBNUmber
+    Friend WithEvents TB3RateperKMTA As JalroDex.TBNUmber
+    Friend WithEvents TB3TAMin As JalroDex.TBNUmber
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TB3BataGuest As JalroDex.TBNUmber
+    Friend WithEvents TB3RateperKMGuest As JalroDex.TBNUmber
+    Friend WithEvents TB3GuestMin As JalroDex.TBNUmber
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TPPreDefined As System.Windows.Forms.TabPage
+    Friend WithEvents ComboBoxPreDefinedTA As System.Windows.Forms.ComboBox
+    Friend WithEvents CB2NOTA As System.Windows.Forms.CheckBox
+    Friend WithEvents TBAdditionalInfo As JalroDex.TBNUmber
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents CBPredefinedRates As System.Windows.Forms.ComboBox
+    Friend WithEvents TBChalanNo As JalroDex.TBNUmber
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents GB2TA As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBoxOutlet As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents TBTourDetails As JalroDex.TBNUmber
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+End Class

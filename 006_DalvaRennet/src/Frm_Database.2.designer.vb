@@ -1,0 +1,54 @@
+Partial Class Frm_Database
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonEdit As System.Windows.Forms.Button
+    Friend WithEvents ButtonSelect As System.Windows.Forms.Button
+    Friend WithEvents ButtonCancel As System.Windows.Forms.Button
+    Friend WithEvents ButtonQuit As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TBServer As JalroDex.TBNUmber
+    Friend WithEvents ButtonBack As System.Windows.Forms.Button
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents ButtonFBD As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TBPath As JalroDex.TBNUmber
+    Friend WithEvents TBDatabase2 As JalroDex.TBNUmber
+    Friend WithEvents TBDatabase1 As JalroDex.TBNUmber
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents FBD1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonBrowse As System.Windows.Forms.Button
+    Friend WithEvents ButtonEBack As System.Windows.Forms.Button
+    Friend WithEvents ButtonEWrite As System.Windows.Forms.Button
+    Friend WithEvents ButtonECancel As System.Windows.Forms.Button
+    Friend WithEvents ButtonEUpdate As System.Windows.Forms.Button
+    Friend WithEvents ButtonEEdit As System.Windows.Forms.Button
+    Friend WithEvents ButtonESave As System.Windows.Forms.Button
+    Friend WithEvents ButtonENew As System.Windows.Forms.Button
+    Friend WithEvents TBEPath As JalroDex.TBNUmber
+    Friend WithEvents TBEImageDatabase As JalroDex.TBNUmber
+    Friend WithEvents TBEDatabase As JalroDex.TBNUmber
+    Friend WithEvents TBEServer As JalroDex.TBNUmber
+    Friend WithEvents TBEID As JalroDex.TBNUmber
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents FBD As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents ButtonEDelete As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TBDBPassWord As JalroDex.TBNUmber
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TBDBUser As JalroDex.TBNUmber
+    Friend WithEvents TBEDBPassWord As JalroDex.TBNUmber
+    Friend WithEvents TBEDBUser As JalroDex.TBNUmber
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_FlexiRateBillingNEW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnGenerate As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboPaymentMode As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_Controls As System.Windows.Forms.Panel
+    Friend WithEvents CheckBoxDiscount As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWaiter As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxKOT As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PanelFinal As System.Windows.Forms.Panel
+    Friend WithEvents KOTLabel As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents ButtonCoupons As System.Windows.Forms.Button
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents LabelST As System.Windows.Forms.Label
+    Friend WithEvents Labelgst As System.Windows.Forms.Label
+    Friend WithEvents MEB_Pax As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents DiscountText As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents DiscountLabel As System.Windows.Forms.Label
+    Friend WithEvents WaiterLabel As System.Windows.Forms.Label
+    Friend WithEvents WaiterText As System.Windows.Forms.ComboBox
+    Friend WithEvents KotText As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Grid1 As JalroDex.MyDGV
+    Friend WithEvents PBList1 As JalroDex.PBTBList
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,51 @@
+Partial Class Frm_FlexiRateBillingNEW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents TBDiscount As JalroDex.TBNUmber
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LabelPackingChgs As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Labelcess2 As System.Windows.Forms.Label
+    Friend WithEvents Labelcessname2 As System.Windows.Forms.Label
+    Friend WithEvents Labelcess1 As System.Windows.Forms.Label
+    Friend WithEvents Labelcessname1 As System.Windows.Forms.Label
+    Friend WithEvents TBPCAmt As JalroDex.TBNUmber
+    Friend WithEvents TBPCP As JalroDex.TBNUmber
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TBGSTINsplit As JalroDex.TBNUmber
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TBGSTIN As JalroDex.TBNUmber
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents KitPayment1 As JalroDex.KITPayment
+    Friend WithEvents iname As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Rate As JalroDex.NumericDGVColumn
+    Friend WithEvents qty As JalroDex.NumericDGVColumn
+    Friend WithEvents Amount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tax As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents str2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents code As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents rate1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents amt1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents taxamt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents str1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents disc1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents st1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cess1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents sc1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cess2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents taxorgst As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NOTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,69 @@
+Imports JalroDex
+
+Partial Class Frm_KitchenNEW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As DataGridViewTextBoxColumn
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents DataGridViewTextBoxColumn12 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As DataGridViewTextBoxColumn
+    Friend WithEvents Button1 As Button
+    Friend WithEvents TBDiscount As TBNUmber
+    Friend WithEvents Label7 As Label
+    Friend WithEvents KOTText As TBNUmber
+    Friend WithEvents DiscountText As TBNUmber
+    Friend WithEvents TBGuestName As TBNUmber
+    Friend WithEvents LabelGuestName As Label
+    Friend WithEvents CBGuestName As CheckBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents ListBox1 As ListBox
+    Friend WithEvents LabelPackingChgs As Label
+    Friend WithEvents LabelPKGCHGSName As Label
+    Friend WithEvents Labelcess2 As Label
+    Friend WithEvents Labelcessname2 As Label
+    Friend WithEvents Labelcess1 As Label
+    Friend WithEvents Labelcessname1 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TBPCAmt As TBNUmber
+    Friend WithEvents TBPCP As TBNUmber
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents LabelWaiterBorder As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TBGSTIN As TBNUmber
+    Friend WithEvents TBSC As TBNUmber
+    Friend WithEvents Label14 As Label
+    Friend WithEvents DataGridViewTextBoxColumn15 As DataGridViewTextBoxColumn
+    Friend WithEvents TBGSTINsplit As TBNUmber
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Labelhelp As Label
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents Label32 As Label
+    Friend WithEvents LabelNDiscGST As Label
+    Friend WithEvents iname As DataGridViewTextBoxColumn
+    Friend WithEvents Rate As DataGridViewTextBoxColumn
+    Friend WithEvents qty As NumericDGVColumn
+    Friend WithEvents Amount As DataGridViewTextBoxColumn
+    Friend WithEvents tax As DataGridViewTextBoxColumn
+    Friend WithEvents str2 As DataGridViewTextBoxColumn
+    Friend WithEvents code As DataGridViewTextBoxColumn
+    Friend WithEvents rate1 As DataGridViewTextBoxColumn
+    Friend WithEvents amt1 As DataGridViewTextBoxColumn
+    Friend WithEvents taxamt As DataGridViewTextBoxColumn
+    Friend WithEvents str1 As DataGridViewTextBoxColumn
+    Friend WithEvents disc1 As DataGridViewTextBoxColumn
+    Friend WithEvents ST1 As DataGridViewTextBoxColumn
+    Friend WithEvents CESS1 As DataGridViewTextBoxColumn
+    Friend WithEvents SC1 As DataGridViewTextBoxColumn
+    Friend WithEvents cess2 As DataGridViewTextBoxColumn
+    Friend WithEvents taxorgst As DataGridViewTextBoxColumn
+    Friend WithEvents notax As DataGridViewTextBoxColumn
+End Class

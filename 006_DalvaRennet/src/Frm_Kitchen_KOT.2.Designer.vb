@@ -1,0 +1,56 @@
+Partial Class Frm_Kitchen_KOT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ComboServiceType As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckedListBox1 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TBTable As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TBRS As System.Windows.Forms.TabPage
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TBDDly As System.Windows.Forms.TabPage
+    Friend WithEvents LabelDDly2 As System.Windows.Forms.Label
+    Friend WithEvents LabelDDly1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ButtonRefresh As System.Windows.Forms.Button
+    Friend WithEvents ButtonEdit As System.Windows.Forms.Button
+    Friend WithEvents ButtonNew As System.Windows.Forms.Button
+    Friend WithEvents ComboBoxChannel As System.Windows.Forms.ComboBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents PanelFinal As System.Windows.Forms.Panel
+    Friend WithEvents KOTText As JalroDex.TBNUmber
+    Friend WithEvents WaiterLabel As System.Windows.Forms.Label
+    Friend WithEvents WaiterText As System.Windows.Forms.ComboBox
+    Friend WithEvents KOTLabel As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TXTSelection As JalroDex.TBNUmber
+    Friend WithEvents LstWords As System.Windows.Forms.ListBox
+    Friend WithEvents Labelst As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ButtonRefreshRooms As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents PbList2 As JalroDex.PBList
+    Friend WithEvents Grid1 As JalroDex.MyDGV
+    Friend WithEvents PBList1 As JalroDex.PBTBList
+End Class

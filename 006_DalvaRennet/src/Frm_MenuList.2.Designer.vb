@@ -1,0 +1,54 @@
+Partial Class Frm_MenuList
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TPEditItem As System.Windows.Forms.TabPage
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxItems As System.Windows.Forms.ComboBox
+    Friend WithEvents TPNewItem As System.Windows.Forms.TabPage
+    Friend WithEvents TPNewGroup As System.Windows.Forms.TabPage
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ComboBoxChannel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TBtax As JalroDex.TBNUmber
+    Friend WithEvents TBRate2 As JalroDex.TBNUmber
+    Friend WithEvents TBRate1 As JalroDex.TBNUmber
+    Friend WithEvents TBRate As JalroDex.TBNUmber
+    Friend WithEvents Grid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonUpdate1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonUpdate2 As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxFlexiRate As System.Windows.Forms.CheckBox
+    Friend WithEvents TBName As JalroDex.TBNUmber
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents CheckBoxUpdateAll As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TBName2 As JalroDex.TBNUmber
+    Friend WithEvents ButtonAdd As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TBPreference As JalroDex.TBNUmber
+    Friend WithEvents RGrid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckBoxAddAll As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxNewFlexiRate As System.Windows.Forms.CheckBox
+    Friend WithEvents TBNewTax As JalroDex.TBNUmber
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TBNewRate As JalroDex.TBNUmber
+    Friend WithEvents ButtonUpdate3 As System.Windows.Forms.Button
+    Friend WithEvents Preference As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteThisRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TBGroup As JalroDex.TBNUmber
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frm_Occupancy
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabOccofAnyDay As System.Windows.Forms.TabPage
+    Friend WithEvents TabVacantRooms As System.Windows.Forms.TabPage
+    Friend WithEvents TabOCCTable As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Details As System.Windows.Forms.TabPage
+    Friend WithEvents RichTextBox1 As RichTextBox
+    Friend WithEvents Tab_Photo As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteTheCheckInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents QuickCheckInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickCheckInCompletionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickCheckInTheReservedGuestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckInFromReservationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusMarkingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReservationDetailsForThisEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoBillingDetailsUpdateEditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvanceDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemorandumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChannelBillSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExtrasGroupRoomsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FreeFoodLimitModificationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EPBXMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeroDialingOpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeroDialingCloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents STDOpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents STDDialingCloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ISDOpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ISDDialingCloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpCallSettingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpCallCancellationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GenerateSafeLockKeyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditCardHoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

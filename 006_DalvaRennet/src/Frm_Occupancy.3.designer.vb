@@ -1,0 +1,57 @@
+Partial Class Frm_Occupancy
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GuestPhotoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendInternetAccessInfoSMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccessLogDetailsForThisAccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintResCardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditNameAddressToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditHeadsAndGRNOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditRentDiscountEtcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeInRentDuringTheStayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeTheCheckInDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncludeExcludeChangeGroupIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeExpectedCheckOutDateTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HoldCreditCardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListOfCreditCardHoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Grid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonRefreshGrid2 As System.Windows.Forms.Button
+    Friend WithEvents Grid3 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Grid4 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Grid5 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents TabOCCMatrix As System.Windows.Forms.TabPage
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ReceiveAdvanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvanceDetailsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuShift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditDefaultSplitBillSettingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMCheckout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,66 @@
+Partial Class Frm_POEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents LabelFormat As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TBTCS As JalroDex.TBNUmber
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TBEXCISE As JalroDex.TBNUmber
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TBSaleTax As JalroDex.TBNUmber
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TBIGST As JalroDex.TBNUmber
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TBSGST As JalroDex.TBNUmber
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TBTotalAmount As JalroDex.TBNUmber
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TBDiscount As JalroDex.TBNUmber
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TBOTherCharges As JalroDex.TBNUmber
+    Friend WithEvents TBCGST As JalroDex.TBNUmber
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TBAmount As JalroDex.TBNUmber
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Column8 As JalroDex.NumericDGVColumn
+    Friend WithEvents PBList1 As JalroDex.PBTBList
+    Friend WithEvents Column9 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column13 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column11 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column6 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column12 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Grid1 As JalroDex.MyDGV
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents hsn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As JalroDex.NumericDGVColumn
+    Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SGSTRATE As JalroDex.NumericDGVColumn
+    Friend WithEvents SGSTAMT As JalroDex.NumericDGVColumn
+    Friend WithEvents IGSTRATE As JalroDex.NumericDGVColumn
+
+End Class

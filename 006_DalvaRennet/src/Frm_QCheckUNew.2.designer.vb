@@ -1,0 +1,54 @@
+Partial Class Frm_QCheckUNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageGuestName As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageRentDiscount As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageFinish As System.Windows.Forms.TabPage
+    Friend WithEvents LabelRoomNo As System.Windows.Forms.Label
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageNewGuest As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageRegularGuest As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageCompanyGuest As System.Windows.Forms.TabPage
+    Friend WithEvents TbNumberNGAdd1 As JalroDex.TBNUmber
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberNGName As JalroDex.TBNUmber
+    Friend WithEvents ComboBoxNGAddress As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberNGEmail As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGFax As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGPhone As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGPIN As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGCity As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGAdd3 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGAdd2 As JalroDex.TBNUmber
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ButtonCGCompanyNameRefresh As System.Windows.Forms.Button
+    Friend WithEvents ComboBoxCGCompanyName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberCGEmail As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGFax As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGPhone As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGPin As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGCity As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGAdd3 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGAdd2 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberCGAdd1 As JalroDex.TBNUmber
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberCGName As JalroDex.TBNUmber
+    Friend WithEvents ComboBoxCGAddress As System.Windows.Forms.ComboBox
+End Class

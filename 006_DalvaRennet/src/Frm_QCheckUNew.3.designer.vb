@@ -1,0 +1,59 @@
+Partial Class Frm_QCheckUNew
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents LabelEmail As System.Windows.Forms.Label
+    Friend WithEvents LabelFax As System.Windows.Forms.Label
+    Friend WithEvents LabelPhone As System.Windows.Forms.Label
+    Friend WithEvents LabelPin As System.Windows.Forms.Label
+    Friend WithEvents LabelState As System.Windows.Forms.Label
+    Friend WithEvents LabelCity As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd3 As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd2 As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd1 As System.Windows.Forms.Label
+    Friend WithEvents LabelGuestName As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents ButtonRefreshNGComboboxGuestName As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxRGFields As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxRGGuestNames As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonNGNext1 As System.Windows.Forms.Button
+    Friend WithEvents Button2Next As System.Windows.Forms.Button
+    Friend WithEvents ListView1SplitOutlets As System.Windows.Forms.ListView
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerDepartureDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerArrivalDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2RegisterEntryNumber As JalroDex.TBNUmber
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2StayPeriodinDays As JalroDex.TBNUmber
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2Destination As JalroDex.TBNUmber
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2ArrivedFrom As JalroDex.TBNUmber
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2Discount As JalroDex.TBNUmber
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2SC As JalroDex.TBNUmber
+    Friend WithEvents Label2NettRent As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2Rent As JalroDex.TBNUmber
+    Friend WithEvents TbNumber2AddlFood As JalroDex.TBNUmber
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFoodPlan As System.Windows.Forms.ComboBox
+    Friend WithEvents TbNumber2Child As JalroDex.TBNUmber
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_QCheckUNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TbNumber2Female As JalroDex.TBNUmber
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TbNumber2Male As JalroDex.TBNUmber
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPagePassportDetails As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageCoOccupants As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageGroupDetails As System.Windows.Forms.TabPage
+    Friend WithEvents TbNumberAutoBillQuantity As JalroDex.TBNUmber
+    Friend WithEvents TbNumberAutoBillAmount As JalroDex.TBNUmber
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxAutoBillItem As System.Windows.Forms.ComboBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxAutoBill As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelReservationInstructions As System.Windows.Forms.Label
+    Friend WithEvents ButtonFinish As System.Windows.Forms.Button
+    Friend WithEvents TbNumberTravelAgentVoucher As JalroDex.TBNUmber
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberVehicleNumber As JalroDex.TBNUmber
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberIDProofNumber As JalroDex.TBNUmber
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxIDType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Grid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonPack As System.Windows.Forms.Button
+    Friend WithEvents TbNumberFoodCost As JalroDex.TBNUmber
+    Friend WithEvents TbNumberPackAmount As JalroDex.TBNUmber
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxIsPackage As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelPackPax As System.Windows.Forms.Label
+    Friend WithEvents LabelPackageDays As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ComboBoxRentType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxLT As System.Windows.Forms.ComboBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxNationality As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLT As System.Windows.Forms.CheckBox
+    Friend WithEvents NREXST As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents CBMGR As System.Windows.Forms.ComboBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frm_Reservation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboBoxCGAddress As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelEmail As System.Windows.Forms.Label
+    Friend WithEvents LabelFax As System.Windows.Forms.Label
+    Friend WithEvents LabelPhone As System.Windows.Forms.Label
+    Friend WithEvents LabelPin As System.Windows.Forms.Label
+    Friend WithEvents LabelState As System.Windows.Forms.Label
+    Friend WithEvents LabelCity As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd3 As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd2 As System.Windows.Forms.Label
+    Friend WithEvents LabelAdd1 As System.Windows.Forms.Label
+    Friend WithEvents LabelGuestName As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents ButtonRefreshNGComboboxGuestName As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxRGFields As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxRGGuestNames As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TbNumberPickUpFlightno As JalroDex.TBNUmber
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPickup As System.Windows.Forms.ComboBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberPickUp As JalroDex.TBNUmber
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxPickUp As System.Windows.Forms.CheckBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberBookedBy As JalroDex.TBNUmber
+    Friend WithEvents ComboBoxHours As System.Windows.Forms.ComboBox
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberDays As JalroDex.TBNUmber
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DGV21 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button2Next As System.Windows.Forms.Button
+    Friend WithEvents LabelWarning As System.Windows.Forms.Label
+    Friend WithEvents TbNumberFood As JalroDex.TBNUmber
+    Friend WithEvents TbNumberSC As JalroDex.TBNUmber
+    Friend WithEvents TbNumberDiscount As JalroDex.TBNUmber
+    Friend WithEvents TbNumberRent2 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberRent1 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNOR As JalroDex.TBNUmber
+    Friend WithEvents ComboBoxFoodPlan As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Frm_ReserveEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonExit As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageName As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageArrival As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageNoofRooms As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageAdvanceReceipt As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageRoomBlock As System.Windows.Forms.TabPage
+    Friend WithEvents Button1Next As System.Windows.Forms.Button
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageNewGuest As System.Windows.Forms.TabPage
+    Friend WithEvents TbNumberNGName As JalroDex.TBNUmber
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxNGAddress As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberNGEMail As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGFax As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGPhone As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGPIN As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGCity As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGadd3 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGAdd2 As JalroDex.TBNUmber
+    Friend WithEvents TbNumberNGAdd1 As JalroDex.TBNUmber
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TbNumberPickUpFlightno As JalroDex.TBNUmber
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPickup As System.Windows.Forms.ComboBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberPickUp As JalroDex.TBNUmber
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxPickUp As System.Windows.Forms.CheckBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberBookedBy As JalroDex.TBNUmber
+    Friend WithEvents ComboBoxHours As System.Windows.Forms.ComboBox
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TbNumberDays As JalroDex.TBNUmber
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents DGV21 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button2Next As System.Windows.Forms.Button
+    Friend WithEvents LabelWarning As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class Frm_Reserve_Reg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonExit As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonTentative As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonOnlyConfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBothConfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonShowBoth As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonShowCancelled As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonShowLive As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBoxInterNet As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxShowOnlytoArrive As System.Windows.Forms.CheckBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPagePeriod As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageSingleDate As System.Windows.Forms.TabPage
+    Friend WithEvents ButtonGoForward As System.Windows.Forms.Button
+    Friend WithEvents ButtonGoBack As System.Windows.Forms.Button
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabPageTACompany As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageGuestName As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RBBookingDateWise As System.Windows.Forms.RadioButton
+    Friend WithEvents RBArrivalDateWise As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RBGuestName As System.Windows.Forms.RadioButton
+    Friend WithEvents RBTACompany As System.Windows.Forms.RadioButton
+    Friend WithEvents RBSingleDate As System.Windows.Forms.RadioButton
+    Friend WithEvents RBSpecificPeriod As System.Windows.Forms.RadioButton
+    Friend WithEvents RBShowAll As System.Windows.Forms.RadioButton
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonRefresh As System.Windows.Forms.Button
+    Friend WithEvents ButtonMatrix As System.Windows.Forms.Button
+    Friend WithEvents ButtonPrintWin As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ReceiveAdvanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvanceDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoShowChargesListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CancelRoomsORPartOfRoomsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReviveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BlockRoomsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlockedRoomDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ArrivedRooomDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvanceRefundToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

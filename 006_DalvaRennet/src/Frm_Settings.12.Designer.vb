@@ -1,0 +1,75 @@
+Imports JalroDex
+
+Partial Class Frm_Settings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CB_BillFormat As CheckBox
+    Friend WithEvents CBManualCode As CheckBox
+    Friend WithEvents CBPostingDate As CheckBox
+    Friend WithEvents CBG_FPCheck As CheckBox
+    Friend WithEvents Button10 As Button
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents CBKeyCard As ComboBox
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents TBDai As TBNUmber
+    Friend WithEvents CBinbuiltSMS As CheckBox
+    Friend WithEvents ButtonSMSSettings As Button
+    Friend WithEvents TBAdvanceName As TBNUmber
+    Friend WithEvents Label94 As Label
+    Friend WithEvents CBAutoEno As CheckBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents ComboBoxLT As ComboBox
+    Friend WithEvents CBExbedSplit As CheckBox
+    Friend WithEvents CB_NewBillFormat3 As CheckBox
+    Friend WithEvents GroupBoxNEWFormat3 As GroupBox
+    Friend WithEvents LabelPaperSize As Label
+    Friend WithEvents TBPaperHeight As TBNUmber
+    Friend WithEvents TB_G_RedAlert As TBNUmber
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CBEtherNetBuzzer As CheckBox
+    Friend WithEvents ButtonTestBuzzer As Button
+    Friend WithEvents CB_G_GSTBILLFormat As CheckBox
+    Friend WithEvents Label95 As Label
+    Friend WithEvents BuzzerIP As TBNUmber
+    Friend WithEvents CBNoShowGST As ComboBox
+    Friend WithEvents Label96 As Label
+    Friend WithEvents Label97 As Label
+    Friend WithEvents TBGSTState As TBNUmber
+    Friend WithEvents ButtonDefaultPrinterSettingA5 As Button
+    Friend WithEvents TB_LM As TBNUmber
+    Friend WithEvents Label98 As Label
+    Friend WithEvents TBMiniBarPrinter As TBNUmber
+    Friend WithEvents Label99 As Label
+    Friend WithEvents TBGSpace As TBNUmber
+    Friend WithEvents Label100 As Label
+    Friend WithEvents CB_EMAILPHONE As CheckBox
+    Friend WithEvents TBGSTPaidBills As TBNUmber
+    Friend WithEvents Label101 As Label
+    Friend WithEvents CB_RoomSection As CheckBox
+    Friend WithEvents CBShowRent As CheckBox
+    Friend WithEvents CBBillYear As CheckBox
+    Friend WithEvents LabelPowerBrainPW As Label
+    Friend WithEvents LabelPowerBrainEmail As Label
+    Friend WithEvents CB_KOTSettlementBill As CheckBox
+    Friend WithEvents CBSSL As CheckBox
+    Friend WithEvents CBAUTOBUNDLEEXBED As CheckBox
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents Label102 As Label
+    Friend WithEvents TBTEXT As TBNUmber
+    Friend WithEvents LabelDueltter As Label
+    Friend WithEvents GroupBoxEX19 As GroupBox
+    Friend WithEvents RBA5 As RadioButton
+    Friend WithEvents RBA4 As RadioButton
+    Friend WithEvents CB_VAT_ON_TCS As CheckBox
+    Friend WithEvents CB_VAT_ON_EXCISE As CheckBox
+    Friend WithEvents CB_TCS_ON_EXCISE As CheckBox
+    Friend WithEvents CB_TCS_ON_VAT As CheckBox
+    Friend WithEvents TBEXBEDWatcher As TBNUmber
+    Friend WithEvents Label103 As Label
+    Friend WithEvents CB_STOP_ROUNDOFF_AUTOBILLING As CheckBox
+    Friend WithEvents CBGLCheck As CheckBox
+    Friend WithEvents CBdoubleyear As CheckBox
+    Friend WithEvents GroupBox3 As GroupBox
+End Class

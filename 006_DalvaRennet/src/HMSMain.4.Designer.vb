@@ -1,0 +1,4 @@
+Partial Class HMSMain
+    Inherits System.Windows.Forms.Form
+
+End Class

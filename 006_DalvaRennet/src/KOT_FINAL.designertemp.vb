@@ -1,0 +1,4 @@
+Partial Class Frm_KOT_Final
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class PowerTA
+    Inherits System.Windows.Forms.Form
+
+End Class

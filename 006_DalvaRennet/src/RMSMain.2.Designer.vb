@@ -1,0 +1,57 @@
+Partial Class RMSMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TSBShiftF12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBTeldir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents TSSLDatabase As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents TSBSalesReport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSBRunningORderClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBRunningOrderSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnRestaurant As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnStores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnFinAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnAddIns As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChannelMaintanenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChannelReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReceipeMaitanenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateRecipeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WaiterListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSSLVersion As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents HidepowerrmsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResumepowerrmsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitpowerrmsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents TSSLDate As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLTime As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLNum As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLINS As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLCAPS As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TSSLIdleTime As ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents MnLogin As ToolStripMenuItem
+    Friend WithEvents DirectBillingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FlexiRateBillingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents RunningOrderBillingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents HappyHoursSettingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ManagersReportToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaleTaxReportToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KOTWiseCheckingOfBillsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DailySalesReportOutletwiseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SalesReportCategorywiseToolStripMenuItem As ToolStripMenuItem
+End Class
