@@ -10,6 +10,7 @@ Partial Class Frm_Settings
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents chk_strictlt As System.Windows.Forms.CheckBox
     Friend WithEvents Chk_BnoisEno As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_prinolor As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents RBBillGenerationatCheckout As System.Windows.Forms.RadioButton
     Friend WithEvents RBBillGenerationatCheckin As System.Windows.Forms.RadioButton

@@ -18,6 +18,7 @@ Partial Class Frm_Settings
         Me.Label59 = New System.Windows.Forms.Label()
         Me.ListView10 = New System.Windows.Forms.ListView()
         Me.Chk_G_storeminus = New System.Windows.Forms.CheckBox()
+        Me.Chk_prinolor = New System.Windows.Forms.CheckBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
         Me.ListView8 = New System.Windows.Forms.ListView()

@@ -457,5 +457,6 @@ Partial Public Class HMSMain
     Friend WithEvents MonthwiseReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IGuestRegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents KEditGLNsmesBulkEditMivivioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMJalleLin As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -1,4 +1,5 @@
 Option Compare Text
+Imports JalroDex
 
 Partial Public Module Module1
     Public Sub PBACC_Main()
@@ -350,16 +351,16 @@ Partial Public Module Module1
         ' SetLocaleInfo writes the user's regional settings, so the currency symbol, "." decimal
         ' separator and day-first short date apply to every program for this user and persist
         ' after the application exits.
-        lcid = Win32API.GetSystemDefaultLCID()
+        lcid = JalroDex.Win32API.GetSystemDefaultLCID()
         ErrMsg = "1005"
-        Win32API.SetLocaleInfo(lcid, 20, G_ShortCurrency)
+        JalroDex.Win32API.SetLocaleInfo(lcid, 20, G_ShortCurrency)
         ' The broadcast of WM_SETTINGCHANGE to all top-level windows lets running programs reload
         ' the changed locale. It is repeated after each change.
-        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
 
-        Win32API.SetLocaleInfo(lcid, 14, ".")
-        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
-        Win32API.SetLocaleInfo(lcid, 31, strSDate)
-        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        JalroDex.Win32API.SetLocaleInfo(lcid, 14, ".")
+        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        JalroDex.Win32API.SetLocaleInfo(lcid, 31, strSDate)
+        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
     End Sub
 End Module
