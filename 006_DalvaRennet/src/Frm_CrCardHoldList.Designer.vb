@@ -1,0 +1,95 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_CrCardHoldList
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LabelGuest = New System.Windows.Forms.Label()
+        Me.DGV1 = New System.Windows.Forms.DataGridView()
+        Me.ButtonRelease = New System.Windows.Forms.Button()
+        Me.ButtonClose = New System.Windows.Forms.Button()
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelGuest
+        '
+        Me.LabelGuest.AutoSize = True
+        Me.LabelGuest.Location = New System.Drawing.Point(12, 12)
+        Me.LabelGuest.Name = "LabelGuest"
+        Me.LabelGuest.AutoSize = False
+        Me.LabelGuest.Size = New System.Drawing.Size(520, 20)
+        Me.LabelGuest.TabIndex = 0
+        Me.LabelGuest.Text = ""
+        '
+        'DGV1
+        '
+        Me.DGV1.Location = New System.Drawing.Point(12, 40)
+        Me.DGV1.Name = "DGV1"
+        Me.DGV1.AllowUserToAddRows = False
+        Me.DGV1.AllowUserToDeleteRows = False
+        Me.DGV1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGV1.ReadOnly = True
+        Me.DGV1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV1.Size = New System.Drawing.Size(520, 200)
+        Me.DGV1.TabIndex = 1
+        '
+        'ButtonRelease
+        '
+        Me.ButtonRelease.Location = New System.Drawing.Point(366, 248)
+        Me.ButtonRelease.Name = "ButtonRelease"
+        Me.ButtonRelease.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonRelease.Size = New System.Drawing.Size(80, 25)
+        Me.ButtonRelease.TabIndex = 2
+        Me.ButtonRelease.Text = "&Release"
+        Me.ButtonRelease.UseVisualStyleBackColor = True
+        '
+        'ButtonClose
+        '
+        Me.ButtonClose.Location = New System.Drawing.Point(452, 248)
+        Me.ButtonClose.Name = "ButtonClose"
+        Me.ButtonClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonClose.Size = New System.Drawing.Size(80, 25)
+        Me.ButtonClose.TabIndex = 3
+        Me.ButtonClose.Text = "&Close"
+        Me.ButtonClose.UseVisualStyleBackColor = True
+        '
+        'Frm_CrCardHoldList
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(545, 283)
+        Me.Controls.Add(Me.LabelGuest)
+        Me.Controls.Add(Me.DGV1)
+        Me.Controls.Add(Me.ButtonRelease)
+        Me.Controls.Add(Me.ButtonClose)
+        Me.Name = "Frm_CrCardHoldList"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Credit Cards Held"
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelGuest As System.Windows.Forms.Label
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonRelease As System.Windows.Forms.Button
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+End Class
