@@ -38,6 +38,11 @@ namespace DorlaZo
             /// value is 0
             /// </summary>
             CG4_STATUS_OK = 0,
+
+            /// <summary>
+            /// the success code, same as CG4_STATUS_OK
+            /// </summary>
+            OPERATION_SUCCESS = 0,
             
             /// @cond
             CG4_GENERIC_ERR = 0,

@@ -10,7 +10,7 @@ Public Class PBList
     Dim SCROLLSTOP As Boolean
     Dim DPName1, VALName1, CNSTR1 As String
     Dim ManualScroll As Boolean
-    Public Text1 As String
+    Public Text1 As String = ""
     Public Event KeyDown1(ByRef sender As Object, ByRef e As KeyEventArgs)
     Public Event TextChanged1(ByRef sender As Object, ByRef e As EventArgs)
     Public Event LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -168,6 +168,7 @@ Public Class PBList
         Me.SCROLLSTOP = True
         Me.txtSelection.Text = Me.LSTWords.Text
         Me.SCROLLSTOP = False
+        RaiseEvent LostFocus1(sender, e)
 
     End Sub
 
