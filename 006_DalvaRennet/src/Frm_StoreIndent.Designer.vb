@@ -1,0 +1,125 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_StoreIndent
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.ComboBoxStore = New System.Windows.Forms.ComboBox
+        Me.DGV1 = New System.Windows.Forms.DataGridView
+        Me.ButtonGenerate = New System.Windows.Forms.Button
+        Me.ButtonPrint = New System.Windows.Forms.Button
+        Me.ButtonExit = New System.Windows.Forms.Button
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(60, 13)
+        Me.Label1.Text = "Store"
+        Me.Label1.AutoSize = True
+        '
+        'ComboBoxStore
+        '
+        Me.ComboBoxStore.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxStore.FormattingEnabled = True
+        Me.ComboBoxStore.Location = New System.Drawing.Point(80, 12)
+        Me.ComboBoxStore.Name = "ComboBoxStore"
+        Me.ComboBoxStore.Size = New System.Drawing.Size(250, 21)
+        Me.ComboBoxStore.TabIndex = 0
+        '
+        'DGV1
+        '
+        Me.DGV1.AllowUserToAddRows = False
+        Me.DGV1.AllowUserToDeleteRows = False
+        Me.DGV1.ReadOnly = True
+        Me.DGV1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV1.MultiSelect = False
+        Me.DGV1.AllowUserToResizeRows = False
+        Me.DGV1.RowHeadersVisible = False
+        Me.DGV1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGV1.Location = New System.Drawing.Point(12, 72)
+        Me.DGV1.Name = "DGV1"
+        Me.DGV1.Size = New System.Drawing.Size(976, 513)
+        Me.DGV1.TabIndex = 1
+        '
+        'ButtonGenerate
+        '
+        Me.ButtonGenerate.Location = New System.Drawing.Point(739, 597)
+        Me.ButtonGenerate.Name = "ButtonGenerate"
+        Me.ButtonGenerate.Size = New System.Drawing.Size(79, 33)
+        Me.ButtonGenerate.TabIndex = 2
+        Me.ButtonGenerate.Text = "&Generate"
+        Me.ButtonGenerate.UseVisualStyleBackColor = True
+        Me.ButtonGenerate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        'ButtonPrint
+        '
+        Me.ButtonPrint.Location = New System.Drawing.Point(824, 597)
+        Me.ButtonPrint.Name = "ButtonPrint"
+        Me.ButtonPrint.Size = New System.Drawing.Size(79, 33)
+        Me.ButtonPrint.TabIndex = 3
+        Me.ButtonPrint.Text = "&Print"
+        Me.ButtonPrint.UseVisualStyleBackColor = True
+        Me.ButtonPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        'ButtonExit
+        '
+        Me.ButtonExit.Location = New System.Drawing.Point(909, 597)
+        Me.ButtonExit.Name = "ButtonExit"
+        Me.ButtonExit.Size = New System.Drawing.Size(79, 33)
+        Me.ButtonExit.TabIndex = 4
+        Me.ButtonExit.Text = "&Exit"
+        Me.ButtonExit.UseVisualStyleBackColor = True
+        Me.ButtonExit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        '
+        'Frm_StoreIndent
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.Controls.Add(Me.ButtonExit)
+        Me.Controls.Add(Me.ButtonPrint)
+        Me.Controls.Add(Me.ButtonGenerate)
+        Me.Controls.Add(Me.DGV1)
+        Me.Controls.Add(Me.ComboBoxStore)
+        Me.Controls.Add(Me.Label1)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Frm_StoreIndent"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Order Indenting"
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxStore As System.Windows.Forms.ComboBox
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonGenerate As System.Windows.Forms.Button
+    Friend WithEvents ButtonPrint As System.Windows.Forms.Button
+    Friend WithEvents ButtonExit As System.Windows.Forms.Button
+End Class
