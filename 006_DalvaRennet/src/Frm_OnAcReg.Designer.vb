@@ -1,0 +1,154 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_OnAcReg
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ComboBoxCompany = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ComboBoxFY = New System.Windows.Forms.ComboBox()
+        Me.ActiveDPNet1 = New JalroDex.ActiveDPNet()
+        Me.CheckBoxPending = New System.Windows.Forms.CheckBox()
+        Me.DGV1 = New System.Windows.Forms.DataGridView()
+        Me.ButtonPrint = New System.Windows.Forms.Button()
+        Me.ButtonClose = New System.Windows.Forms.Button()
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Company"
+        '
+        'ComboBoxCompany
+        '
+        Me.ComboBoxCompany.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxCompany.FormattingEnabled = True
+        Me.ComboBoxCompany.Location = New System.Drawing.Point(75, 12)
+        Me.ComboBoxCompany.Name = "ComboBoxCompany"
+        Me.ComboBoxCompany.Size = New System.Drawing.Size(250, 21)
+        Me.ComboBoxCompany.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(340, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Fin. Year"
+        '
+        'ComboBoxFY
+        '
+        Me.ComboBoxFY.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxFY.FormattingEnabled = True
+        Me.ComboBoxFY.Location = New System.Drawing.Point(400, 12)
+        Me.ComboBoxFY.Name = "ComboBoxFY"
+        Me.ComboBoxFY.Size = New System.Drawing.Size(180, 21)
+        Me.ComboBoxFY.TabIndex = 3
+        '
+        'ActiveDPNet1
+        '
+        Me.ActiveDPNet1.Location = New System.Drawing.Point(600, 5)
+        Me.ActiveDPNet1.Name = "ActiveDPNet1"
+        Me.ActiveDPNet1.Size = New System.Drawing.Size(380, 45)
+        Me.ActiveDPNet1.TabIndex = 4
+        '
+        'CheckBoxPending
+        '
+        Me.CheckBoxPending.AutoSize = True
+        Me.CheckBoxPending.Location = New System.Drawing.Point(12, 45)
+        Me.CheckBoxPending.Name = "CheckBoxPending"
+        Me.CheckBoxPending.TabIndex = 5
+        Me.CheckBoxPending.Text = "Outstanding only"
+        Me.CheckBoxPending.UseVisualStyleBackColor = True
+        '
+        'DGV1
+        '
+        Me.DGV1.AllowUserToAddRows = False
+        Me.DGV1.AllowUserToDeleteRows = False
+        Me.DGV1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DGV1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV1.MultiSelect = False
+        Me.DGV1.ReadOnly = True
+        Me.DGV1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV1.RowHeadersVisible = False
+        Me.DGV1.Location = New System.Drawing.Point(12, 70)
+        Me.DGV1.Name = "DGV1"
+        Me.DGV1.Size = New System.Drawing.Size(975, 495)
+        Me.DGV1.TabIndex = 6
+        '
+        'ButtonPrint
+        '
+        Me.ButtonPrint.Location = New System.Drawing.Point(785, 575)
+        Me.ButtonPrint.Name = "ButtonPrint"
+        Me.ButtonPrint.Size = New System.Drawing.Size(95, 30)
+        Me.ButtonPrint.TabIndex = 7
+        Me.ButtonPrint.Text = "&Print"
+        Me.ButtonPrint.UseVisualStyleBackColor = True
+        '
+        'ButtonClose
+        '
+        Me.ButtonClose.Location = New System.Drawing.Point(885, 575)
+        Me.ButtonClose.Name = "ButtonClose"
+        Me.ButtonClose.Size = New System.Drawing.Size(95, 30)
+        Me.ButtonClose.TabIndex = 8
+        Me.ButtonClose.Text = "&Close"
+        Me.ButtonClose.UseVisualStyleBackColor = True
+        '
+        'Frm_OnAcReg
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 620)
+        Me.Controls.Add(Me.ButtonClose)
+        Me.Controls.Add(Me.ButtonPrint)
+        Me.Controls.Add(Me.DGV1)
+        Me.Controls.Add(Me.CheckBoxPending)
+        Me.Controls.Add(Me.ActiveDPNet1)
+        Me.Controls.Add(Me.ComboBoxFY)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.ComboBoxCompany)
+        Me.Controls.Add(Me.Label1)
+        Me.KeyPreview = True
+        Me.Name = "Frm_OnAcReg"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "On Account Register"
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFY As System.Windows.Forms.ComboBox
+    Friend WithEvents ActiveDPNet1 As JalroDex.ActiveDPNet
+    Friend WithEvents CheckBoxPending As System.Windows.Forms.CheckBox
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonPrint As System.Windows.Forms.Button
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,121 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Rewrite
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ComboBoxCompany = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ComboBoxFY = New System.Windows.Forms.ComboBox()
+        Me.LabelStatus = New System.Windows.Forms.Label()
+        Me.ButtonRewrite = New System.Windows.Forms.Button()
+        Me.ButtonClose = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Company"
+        '
+        'ComboBoxCompany
+        '
+        Me.ComboBoxCompany.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxCompany.FormattingEnabled = True
+        Me.ComboBoxCompany.Location = New System.Drawing.Point(75, 12)
+        Me.ComboBoxCompany.Name = "ComboBoxCompany"
+        Me.ComboBoxCompany.Size = New System.Drawing.Size(250, 21)
+        Me.ComboBoxCompany.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(340, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Fin. Year"
+        '
+        'ComboBoxFY
+        '
+        Me.ComboBoxFY.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxFY.FormattingEnabled = True
+        Me.ComboBoxFY.Location = New System.Drawing.Point(400, 12)
+        Me.ComboBoxFY.Name = "ComboBoxFY"
+        Me.ComboBoxFY.Size = New System.Drawing.Size(180, 21)
+        Me.ComboBoxFY.TabIndex = 3
+        '
+        'LabelStatus
+        '
+        Me.LabelStatus.AutoSize = True
+        Me.LabelStatus.Location = New System.Drawing.Point(12, 50)
+        Me.LabelStatus.Name = "LabelStatus"
+        Me.LabelStatus.TabIndex = 4
+        Me.LabelStatus.Text = ""
+        '
+        'ButtonRewrite
+        '
+        Me.ButtonRewrite.Location = New System.Drawing.Point(390, 110)
+        Me.ButtonRewrite.Name = "ButtonRewrite"
+        Me.ButtonRewrite.Size = New System.Drawing.Size(95, 30)
+        Me.ButtonRewrite.TabIndex = 5
+        Me.ButtonRewrite.Text = "&Rewrite"
+        Me.ButtonRewrite.UseVisualStyleBackColor = True
+        '
+        'ButtonClose
+        '
+        Me.ButtonClose.Location = New System.Drawing.Point(490, 110)
+        Me.ButtonClose.Name = "ButtonClose"
+        Me.ButtonClose.Size = New System.Drawing.Size(95, 30)
+        Me.ButtonClose.TabIndex = 6
+        Me.ButtonClose.Text = "&Close"
+        Me.ButtonClose.UseVisualStyleBackColor = True
+        '
+        'Frm_Rewrite
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(600, 160)
+        Me.Controls.Add(Me.ButtonClose)
+        Me.Controls.Add(Me.ButtonRewrite)
+        Me.Controls.Add(Me.LabelStatus)
+        Me.Controls.Add(Me.ComboBoxFY)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.ComboBoxCompany)
+        Me.Controls.Add(Me.Label1)
+        Me.KeyPreview = True
+        Me.Name = "Frm_Rewrite"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Rewriting of Books"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxFY As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelStatus As System.Windows.Forms.Label
+    Friend WithEvents ButtonRewrite As System.Windows.Forms.Button
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
+End Class
