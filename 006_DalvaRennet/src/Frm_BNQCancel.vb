@@ -41,7 +41,7 @@ Public Class Frm_BNQCancel
             ComboBoxGL.Visible = False
             TBGLText.Visible = True
         End If
-        LAdvance.Text = Format(GiveNull(RS1!advance), "#0.00")
+        LAdvance.Text = Format(GiveNull(RS1!advance, 0), "#0.00")
         ActiveControl = TBReason
     End Sub
 

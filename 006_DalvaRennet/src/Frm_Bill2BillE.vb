@@ -26,20 +26,20 @@ Public Class Frm_Bill2BillE
         ListViewSubGL.Items.Clear()
         Dim M_Asset As String
         ' The account's asset flag picks which amttyp side of its entries can be reversed.
-        Dim DR As DataRow = ModulePOWERBRAIN.GetDR("select * from glprimld where company=" & m_Company & " and cgp_actno=" & M_Actnum & " and fy=" & m_Fy, 0, 1000000)
+        Dim DR As DataRow = ModuleJALLELIN.GetDR("select * from glprimld where company=" & m_Company & " and cgp_actno=" & M_Actnum & " and fy=" & m_Fy, 0, 1000000)
         If Not IsNothing(DR) Then M_Asset = DR("asset")
         ' Only entries with a nonzero balance, on the account's own side (amttyp) and dated on or
         ' before the voucher date are listed. Comparing day counts from a fixed base ignores time
         ' of day. Ordering by days from today lists the oldest entry first.
-        SQL = "select txndt,partic,amt amount,totamt_balance balance,fdrsno,txnno from vouchers where company=" & m_Company & " and actnum=" & Frm_VCH_Edit.Grid1.CurrentRow.Cells("actnum").Value & " and amttyp='" & M_Asset & "' AND totamt_BALANCE <> 0 and datediff(d,'1/1/90',txndt) <= datediff(d,'1/1/90','" & ModulePOWERBRAIN.FormatDate(Frm_VCH_Edit.DateTimePicker1.Value, "dd MMM yyyy") & "') order by datediff(d,getdate(),txndt)"
-        ModulePOWERBRAIN.ExecuteSQLDs(DS, SQL, "fdr", 10000000, 0, "org")
+        SQL = "select txndt,partic,amt amount,totamt_balance balance,fdrsno,txnno from vouchers where company=" & m_Company & " and actnum=" & Frm_VCH_Edit.Grid1.CurrentRow.Cells("actnum").Value & " and amttyp='" & M_Asset & "' AND totamt_BALANCE <> 0 and datediff(d,'1/1/90',txndt) <= datediff(d,'1/1/90','" & ModuleJALLELIN.FormatDate(Frm_VCH_Edit.DateTimePicker1.Value, "dd MMM yyyy") & "') order by datediff(d,getdate(),txndt)"
+        ModuleJALLELIN.ExecuteSQLDs(DS, SQL, "fdr", 10000000, 0, "org")
         If DS.Tables("fdr").Rows.Count = 0 Then
             MsgBox("Nothing To reverse")
             Me.Close()
         End If
         For i As Int16 = 0 To DS.Tables("fdr").Rows.Count - 1
             With ListViewSubGL.Items.Add(DS.Tables("fdr").Rows(i).Item("fdrsno"))
-                .SubItems.Add((ModulePOWERBRAIN.FormatDate(DS.Tables("fdr").Rows(i).Item("txndt"), "dd/MM/yy")))
+                .SubItems.Add((ModuleJALLELIN.FormatDate(DS.Tables("fdr").Rows(i).Item("txndt"), "dd/MM/yy")))
                 .SubItems.Add(Format(DS.Tables("fdr").Rows(i).Item("balance"), "#0.00"))
                 .SubItems.Add(Format(DS.Tables("fdr").Rows(i).Item("amount"), "#0.00"))
                 .SubItems.Add(DS.Tables("fdr").Rows(i).Item("partic"))

@@ -3,7 +3,7 @@ Option Strict Off
 
 Public Class Frm_ChangePW
     Public Sub BUpdate()
-        If Not (TB1.Text = TB2.Text) Then MsgBox("The Passwords entered are not matching", System.MsgBoxStyle.OkOnly) : Exit Sub
+        If Not (TB1.Text = TB2.Text) Then MsgBox("The Passwords entered are not matching", MsgBoxStyle.OkOnly) : Exit Sub
         If Len(TB1.Text) < 6 Then
             MsgBox("The password should have 6 characters minimum and should contain both alphabets and numericals")
             Exit Sub

@@ -30,7 +30,7 @@ Public Class Frm_DDly
                     ' The report layout must contain a text object named "title" for this lookup
                     ' to succeed.
                     title = cry.ReportDefinition.ReportObjects("title")
-                title.Text = "Door Delivery Report - " & ModulePOWERBRAIN.FormatDate(DateTimePicker1.Value, "dd MMM yyyy")
+                title.Text = "Door Delivery Report - " & ModuleJALLELIN.FormatDate(DateTimePicker1.Value, "dd MMM yyyy")
 
                 CRV1.ReportSource = cry
                     CRV1.Show()

@@ -1,5 +1,5 @@
 Option Explicit On
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports System.Data.SqlClient
 Imports System.Data
 Imports DalvaRen.net.Module1
@@ -22,7 +22,7 @@ Public Class Frm_DVAT30
     End Sub
 
     Private Sub Frm_DVAT31_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Using Cn As New SqlConnection(ModulePOWERBRAIN.CnString)
+        Using Cn As New SqlConnection(ModuleJALLELIN.CnString)
             Cn.Open()
             Dim SqlD As New SqlDataAdapter("select * from store order by storename", Cn)
             SqlD.Fill(DS, "store")

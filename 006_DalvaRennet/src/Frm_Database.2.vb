@@ -9,7 +9,7 @@ Partial Public Class Frm_Database
     Inherits System.Windows.Forms.Form
 
     Private Sub Frm_Database_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        checksetting()
+        checksetting1()
         Beep()
         TbnUmber1.Text = My.Settings.CloudName
 
@@ -49,6 +49,7 @@ Partial Public Class Frm_Database
                     PropagationFlags.None, _
                     AccessControlType.Allow))
             directoryInfo.SetAccessControl(dInfo)
+        Catch ex As PlatformNotSupportedException
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -116,12 +117,14 @@ Partial Public Class Frm_Database
                     Dim Spline() = line.Replace("""", "").Split("=")
                     Select Case Spline(0)
                         Case "myhttp" : MyHTTP = Spline(1)
+                        Case "webserver" : CNSTRWEB = "server=" & Spline(1) & CNSTRWEB.Substring(CNSTRWEB.IndexOf(";"))
                     End Select
                 End While
                 FileClose(1)
             Else
                 FileOpen(1, Application.StartupPath & "\config.ini", OpenMode.Output)
                 WriteLine(1, "myhttp=" & MyHTTP)
+                WriteLine(1, "webserver=" & CNSTRWEB.Split(";")(0).Split("=")(1))
                 FileClose(1)
             End If
 
@@ -440,6 +443,7 @@ Partial Public Class Frm_Database
         Next
         FileClose(1)
         DoSelect()
+        DoOpen()
 
     End Sub
 

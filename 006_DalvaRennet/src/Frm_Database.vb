@@ -9,8 +9,8 @@ Partial Public Class Frm_Database
     ''' fresh window counts as a first time.
     ''' </summary>
     Public g_firsttime As Boolean = True
-    Dim PW As New PowerNPW.Class1
-    Dim PWO1 As New PowerNPW.Class1
+    Dim PW As New HMS_Shell.net.PasswordCodec
+    Dim PWO1 As New HMS_Shell.net.PasswordCodec
     Dim SQL As String
 
     ''' <summary>

@@ -94,7 +94,7 @@ Partial Public Class Frm_GCompanyFoodDiscount
                 ExecuteSQL(sql, 0, 999999999, "org")
             End If
 
-            UpDtCB()
+            FindRate()
             MsgBox("D o n e")
         Catch ex As Exception
             ' A failed read of the selection or a failed write lands here, and the success message

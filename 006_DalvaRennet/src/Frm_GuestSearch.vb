@@ -108,7 +108,7 @@ Public Class Frm_GuestSearch
     End Sub
 
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
-        If e.KeyCode = vbKeyDelete Then
+        If e.KeyCode = Keys.Delete Then
             BDelete()
         End If
     End Sub

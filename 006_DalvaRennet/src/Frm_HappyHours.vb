@@ -1,4 +1,4 @@
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 
 
 ''' <summary>

@@ -3,7 +3,7 @@ Imports Newtonsoft.Json
 
 Imports JalroDex
 Imports RestSharp
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Partial Public Class Frm_KOT_Final
     Inherits System.Windows.Forms.Form
 

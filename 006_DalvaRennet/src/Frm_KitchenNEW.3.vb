@@ -287,7 +287,7 @@ Partial Public Class Frm_KitchenNEW
         CheckedListBox1.Visible = True
         PBList1.Visible = (e.ColumnIndex = 0)
 
-        Array1 = Split(Givenothing(Grid1.CurrentRow.Cells("str1").Value, "").ToString, "***", -1, CompareMethod.Text)
+        Array1 = Split(Givenothing(Grid1.CurrentRow.Cells("str1").Value, "").ToString, "***", -1, Microsoft.VisualBasic.CompareMethod.Text)
         CheckedListBox1.Items.Clear()
         CheckedListBox1.Items.AddRange(Array1)
 

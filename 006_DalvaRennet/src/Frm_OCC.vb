@@ -25,7 +25,7 @@ Public Class Frm_occ
 
         End If
         Dim ds As New DataSet
-        ModulePOWERBRAIN.ExecuteSQLDs(ds, sSQL, "1", 10000000, 0, "org")
+        ModuleJALLELIN.ExecuteSQLDs(ds, sSQL, "1", 10000000, 0, "org")
         ' The table name "1" must match the name passed to ExecuteSQLDs.
         dgv1.DataSource = ds.Tables("1")
     End Sub

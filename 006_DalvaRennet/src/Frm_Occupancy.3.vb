@@ -303,7 +303,7 @@ Partial Public Class Frm_Occupancy
             ' below as a message.
             mstr3 = "declare @errmsg varchar(5000) set @errmsg = '' declare @arr datetime declare @dep datetime if exists (" & mstr1 & ") begin " &
             "set nocount on " &
-                Replace(mstr1, "*", "@arr=arrivaldate,@dep=departuredate", , , CompareMethod.Text) & " order by arrivaldate " &
+                Replace(mstr1, "*", "@arr=arrivaldate,@dep=departuredate", , , Microsoft.VisualBasic.CompareMethod.Text) & " order by arrivaldate " &
                 " set @errmsg = 'The room (" & DRV("rno") & ") where you try to shift is blocked" & vbCr &
             "for the period during which" & vbCr &
             "the expected departure of this room (" & m_DragRno & ") falls' + nChar(13) + " &
@@ -333,7 +333,7 @@ Partial Public Class Frm_Occupancy
 
     Private Sub Grid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Grid1.MouseDown
 
-        If e.Button = Windows.Forms.MouseButtons.Right Then
+        If e.Button = Global.System.Windows.Forms.MouseButtons.Right Then
 
             GetDrv()
             ' Delete is offered only for an occupied room and right 89.
@@ -392,7 +392,7 @@ Partial Public Class Frm_Occupancy
         End If
         '16/05/09 - To avoid single click actions when applicalble
 
-        If e.Button = Windows.Forms.MouseButtons.Left And Not (KeyState1 = &HFF80) Then
+        If e.Button = Global.System.Windows.Forms.MouseButtons.Left And Not (KeyState1 = &HFF80) Then
 
             If e.Clicks = 2 Then
                 Exit Sub
@@ -424,7 +424,7 @@ Partial Public Class Frm_Occupancy
 
                 ' Centres the pointer on the cell; a cell 80 wide gives p.X + 39.
                 Cursor.Position = New Point(CInt(p.X + (DragDropRectangle.Width - 2) / 2), CInt(p.Y + (DragDropRectangle.Height - 1) / 2))
-                Grid1.Cursor = New Cursor(sptr)
+                Grid1.Cursor = New Global.System.Windows.Forms.Cursor(sptr)
 
                 Grid1.Cursor.Draw(GRPH, New System.Drawing.Rectangle(Cursor.Position, DragDripBMP.Size))
 

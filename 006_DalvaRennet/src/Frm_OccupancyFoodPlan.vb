@@ -15,7 +15,7 @@ Public Class Frm_OccupancyFoodPlan
         sSql = "select min(gfoodplan.name) FoodPlan ,sum(male) Male,sum(female) Female,sum(child) Child" _
                  & " from room  join guest on room.gno=guest.gno join gfoodplan on guest.foodplan=gfoodplan.PLANTYPE " _
                  & " group by foodplan"
-        ModulePOWERBRAIN.ExecuteSQLDs(ds, sSql, "1", 10000000, 0, "org")
+        ModuleJALLELIN.ExecuteSQLDs(ds, sSql, "1", 10000000, 0, "org")
         DGV1.DataSource = ds.Tables("1")
 
         For I = 0 To DGV1.Columns.Count - 1
@@ -49,7 +49,7 @@ Public Class Frm_OccupancyFoodPlan
         DGV1.RowHeadersDefaultCellStyle.BackColor = Color.Khaki
         DGV1.ColumnHeadersDefaultCellStyle.BackColor = Color.Khaki
         'dgv sort -off
-        ModulePOWERBRAIN.StopSort(DGV1)
+        ModuleJALLELIN.StopSort(DGV1)
     End Sub
 
     Private Sub ButtonClose_Click(sender As Object, e As EventArgs) Handles ButtonClose.Click

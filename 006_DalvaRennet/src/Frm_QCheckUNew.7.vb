@@ -3,7 +3,7 @@ Imports JalroDex
 Imports System
 Imports System.Windows.Forms
 Imports System.Data
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports System.drawing
@@ -493,7 +493,7 @@ Partial Public Class Frm_QCheckUNew
 
 
    Private Sub TabControl3_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl3.DrawItem
-       ModulePOWERBRAIN.TabHeader(sender, e, TabControl3)
+       ModuleJALLELIN.TabHeader(sender, e, TabControl3)
    End Sub
    Private Sub DateTimePickerDepartureDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePickerDepartureDate.ValueChanged
 

@@ -162,7 +162,7 @@ Partial Public Class Frm_ReserveEdit
                 Str5 = TbNumberNGadd3.Text
                 Str6 = TbNumberNGCity.Text
                 TBNumberNGState.RefreshDRV()
-                Str7 = TBNumberNGState.DRV.Item("name")
+                Str7 = If(IsNothing(TBNumberNGState.DRV), "", TBNumberNGState.DRV.Item("name"))
                 Str8 = TbNumberNGPIN.Text
                 Dim Phone, Fax, EMail, NGAddress As String
                 Phone = TbNumberNGPhone.Text

@@ -5,7 +5,7 @@ Imports System.Drawing
 Imports System.Drawing.Color
 Imports System.Windows.Forms
 Imports Newtonsoft.Json
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports System.Data
 
 Partial Public Class Frm_Reserve_Reg

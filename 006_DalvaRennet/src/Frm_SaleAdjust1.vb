@@ -111,7 +111,7 @@ Public Class Frm_SaleAdjust1
         End With
         Dim I As Integer
         I = GetCatelog(Me, 1, 0)
-        ModulePOWERBRAIN.SetIndex(ComboBoxRestCO, I)
+        ModuleJALLELIN.SetIndex(ComboBoxRestCO, I)
         Started = True
         UpdateLV()
     End Sub

@@ -51,17 +51,17 @@ Partial Class Frm_Settings
             For R As Integer = 0 To SettingsARR.GetUpperBound(0) - 1
                 Debug.Print(CStr(SettingsARR(R)(0)))
                 If opt = 1 Then
-                    SettingsARR(R)(2) = ModulePOWERBRAIN.Givenothing(SettingsARR(R)(2), "")
-                    SettingsARR(R)(3) = ModulePOWERBRAIN.Givenothing(SettingsARR(R)(3), "")
-                    If CStr(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(2), "", 0)).Trim() <> CStr(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(3), "", 0)).Trim() Then
+                    SettingsARR(R)(2) = ModuleJALLELIN.Givenothing(SettingsARR(R)(2), "")
+                    SettingsARR(R)(3) = ModuleJALLELIN.Givenothing(SettingsARR(R)(3), "")
+                    If CStr(ModuleJALLELIN.GiveNull(SettingsARR(R)(2), "", 0)).Trim() <> CStr(ModuleJALLELIN.GiveNull(SettingsARR(R)(3), "", 0)).Trim() Then
                         Dim S As String = Str(R).PadLeft(4) + " " + SettingsARR(R)(0) + " " + SettingsARR(R)(1) + " " + SettingsARR(R)(2).ToString() + " " + SettingsARR(R)(3).ToString()
                         ' Single quotes are doubled so the text stays inside the SQL string
                         ' literal.
-                        ModulePOWERBRAIN.ExecuteSQL("insert into acclog (narration,txntype,txntrace) values ('Configuration Settings Changed - " & Replace(S, "'", "''") & "',253,'" & Replace(CStr(SettingsARR(R)(0)), "'", "''") & "')", 0, 999999999, "org")
+                        ModuleJALLELIN.ExecuteSQL("insert into acclog (narration,txntype,txntrace) values ('Configuration Settings Changed - " & Replace(S, "'", "''") & "',253,'" & Replace(CStr(SettingsARR(R)(0)), "'", "''") & "')", 0, 999999999, "org")
                         Dim LI As ListViewItem = LV1.Items.Add(SettingsARR(R)(0))
                         LI.SubItems.Add(SettingsARR(R)(1))
-                        LI.SubItems.Add(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(2), "", 0))
-                        LI.SubItems.Add(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(3), "", 0))
+                        LI.SubItems.Add(ModuleJALLELIN.GiveNull(SettingsARR(R)(2), "", 0))
+                        LI.SubItems.Add(ModuleJALLELIN.GiveNull(SettingsARR(R)(3), "", 0))
                         ' Only changed rows get this fifth column, which holds the row's index
                         ' in SettingsARR.
                         LI.SubItems.Add(R)
@@ -69,8 +69,8 @@ Partial Class Frm_Settings
                 Else
                     Dim LI As ListViewItem = LV1.Items.Add(SettingsARR(R)(0))
                     LI.SubItems.Add(SettingsARR(R)(1))
-                    LI.SubItems.Add(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(2), "", 0))
-                    LI.SubItems.Add(ModulePOWERBRAIN.GiveNull(SettingsARR(R)(3), "", 0))
+                    LI.SubItems.Add(ModuleJALLELIN.GiveNull(SettingsARR(R)(2), "", 0))
+                    LI.SubItems.Add(ModuleJALLELIN.GiveNull(SettingsARR(R)(3), "", 0))
                 End If
             Next
         Catch ex As Exception

@@ -14,7 +14,7 @@ Public Class Frm_TouchSearch
             Exit Sub
         End If
         SQL = "select name,grp,class,subclass,icode from kitprime where name like '%" & Replace(TbNumber1.Text, "'", "''") & "%' and icode in (select icode from kitmast where outlet=" & Frm_TouchTable.LVOutlet.SelectedItems(0).SubItems(1).Text & " and status=' ') order by name "
-        ModulePOWERBRAIN.ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
+        ModuleJALLELIN.ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
         DGV1.DataSource = DS.Tables("1")
         With DGV1
             .Columns("grp").Visible = False

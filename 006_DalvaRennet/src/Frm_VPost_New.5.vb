@@ -3,9 +3,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class Frm_VPost_New
     Inherits System.Windows.Forms.Form
-    Friend m_Company%, m_FY%
-    Private Pre_Vou()()
-    Private Pre_Vou1()()
+    Friend m_Company%
     Private SCOL%
 
     Sub GetPayee(opt%)

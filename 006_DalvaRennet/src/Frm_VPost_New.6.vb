@@ -60,7 +60,8 @@ Partial Public Class Frm_VPost_New
             xfile = RandFile()
             DROPfile(xfile)
             Dim GRNO As Integer
-            Using cn As New SqlConnection(CnString & "connection timeout=1000000000;")
+            ' Mono's SqlClient never returns from Open when the timeout passes Int32.MaxValue milliseconds.
+            Using cn As New SqlConnection(CnString & "connection timeout=2147483;")
                 cn.Open()
 
                 ' SELECT INTO creates the scratch table with the columns of DUMMYVCH.

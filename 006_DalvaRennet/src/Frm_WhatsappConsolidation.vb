@@ -31,7 +31,7 @@ Public Class Frm_WhatsappConsolidation
               "FROM GUEST " &
               "WHERE WHATSAPP='Y' and datediff(d,'1/1/2000',ci_date) between datediff(d,'1/1/2000','" & SDT & "') and datediff(d,'1/1/2000','" & EDT & "') " &
               "GROUP BY MONTH(CI_DATE) "
-        ModulePOWERBRAIN.ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
+        ModuleJALLELIN.ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
 
         ' These column names must match the aliases in the query.
         DGV1.DataSource = DS.Tables("1")
@@ -42,12 +42,12 @@ Public Class Frm_WhatsappConsolidation
         DGV1.Columns("cnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
 
-        ModulePOWERBRAIN.StopSort(DGV1)
+        ModuleJALLELIN.StopSort(DGV1)
     End Sub
 
     Private Sub Frm_WhatsappConsolidation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ActivedpNet1.DP1.Value = ModulePOWERBRAIN.bom(Now())
-        ActivedpNet1.DP2.Value = ModulePOWERBRAIN.EOM(Now())
+        ActivedpNet1.DP1.Value = ModuleJALLELIN.bom(Now())
+        ActivedpNet1.DP2.Value = ModuleJALLELIN.EOM(Now())
     End Sub
 
     Private Sub Print_Click() Handles Print.Click

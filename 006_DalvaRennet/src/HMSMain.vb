@@ -33,7 +33,7 @@ Partial Public Class HMSMain
             ' Single quotes in the computer name are doubled so the name stays one SQL literal.
             ' Rows with status 'N' are skipped; with no matching row the user shows as "Not
             ' Opened".
-            Dim DR1 As DataRow = GetDR("select * from cashboxuser where computername='" & Replace(ThisComputerName, "'", "''") & "'  and status<>'N'", 0, 1000000)
+            Dim DR1 As DataRow = GetDR("select * from cashboxuser where computername='" & Strings.Replace(ThisComputerName, "'", "''") & "'  and status<>'N'", 0, 1000000)
             If IsNothing(DR1) Then
                 CBUser = "Not Opened"
             Else
@@ -60,7 +60,7 @@ Partial Public Class HMSMain
 
         ' The user is logged out only after the close is confirmed. Quotes in the version and
         ' computer name are doubled for the SQL literal.
-        ExecuteSQL("exec spupdusr ' ','" & Replace(G_Version, "'", "''") & "',1," & User.Number & ",0,'','" & Replace(ThisComputerName, "'", "''") & "'", 0, 999999999, "org")
+        ExecuteSQL("exec spupdusr ' ','" & Strings.Replace(G_Version, "'", "''") & "',1," & User.Number & ",0,'','" & Strings.Replace(ThisComputerName, "'", "''") & "'", 0, 999999999, "org")
 
         ' End stops the process at once, so the tray icon is hidden and disposed here first, and
         ' DoEvents lets pending messages run.

@@ -1,7 +1,7 @@
 Option Compare Text
 Option Strict Off
 Option Explicit On
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 
 Module Module2
     Public Function PWCheck1(ByVal ServiceNo As Integer, Optional ByVal Outlet As Integer = 0, Optional ByVal OutletType As Integer = 0, Optional ByVal StopDefault As Integer = 0) As Boolean

@@ -205,7 +205,7 @@ Partial Module Module3
 
                             m_Group = rskititem("GRP")
 
-                            Print.Write(ModulePOWERBRAIN.FormatDate(Now, "dd MMM yyyy HH:mm"))
+                            Print.Write(ModuleJALLELIN.FormatDate(Now, "dd MMM yyyy HH:mm"))
                             Print.Write("Outlet : " & GETOLNAME(drTable("outlet")).Trim & " " & IIf(GiveNull(drTable("ptype"), 0, 0) = 1, "Table No." & drTable("tno"), IIf(GiveNull(drTable("ptype"), 0, 0) = 2, "R.No." & drTable("rno"), IIf(GiveNull(drTable("ptype"), 0, 0) = 3, "Door Delivery:", ""))))
                             Print.Write("Collect from : " & Trim(rskititem("grpname")))
 
@@ -263,19 +263,19 @@ Partial Module Module3
                         cmKit.CommandText = "select * from kitsale31 where bno in (" & m_Bno & ")"
                         rsKit = cmKit.ExecuteReader
 
-                        m_packingcharges = ModulePOWERBRAIN.GetDR("select top 1 packingchgs from kithist1 where bno in (" & m_Bno & ")", 0, 1000000).Item("packingchgs")
+                        m_packingcharges = ModuleJALLELIN.GetDR("select top 1 packingchgs from kithist1 where bno in (" & m_Bno & ")", 0, 1000000).Item("packingchgs")
                     Else
                         cmKit.CommandText = "select * from currentkot_v11 where cur_bno in (" & m_Bno & ")"
                         rsKit = cmKit.ExecuteReader
 
-                        m_packingcharges = ModulePOWERBRAIN.GetDR("select top 1 packingchgs from currentkot where bno in (" & m_Bno & ")", 0, 1000000).Item("packingchgs")
+                        m_packingcharges = ModuleJALLELIN.GetDR("select top 1 packingchgs from currentkot where bno in (" & m_Bno & ")", 0, 1000000).Item("packingchgs")
                     End If
 
                     If pd = 2 Then
                         Print.Write("Additional Copy")
                     End If
 
-                    Print.Write(ModulePOWERBRAIN.PADC(GetInvoicename(rsoutlet("sttableno"), Format(rskithist1("txndt"), "dd MMM yyyy")), 40, " "))
+                    Print.Write(ModuleJALLELIN.PADC(GetInvoicename(rsoutlet("sttableno"), Format(rskithist1("txndt"), "dd MMM yyyy")), 40, " "))
 
                     Dim m_Kot As Boolean
                     m_Kot = rsKit.Read
@@ -330,28 +330,28 @@ Partial Module Module3
 
                         If rsoutlet("coname") = 1 Then
                             m_outletname = GetCOName(rsco_rest_ol1("cocode")).Trim
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(m_outletname.ToString.Trim, 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(m_outletname.ToString.Trim, 40, " "))
                         End If
 
                         If rsoutlet("chname") = 1 Then
                             m_outletname = Trim(rsco_rest_ol1("chname"))
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(m_outletname.ToString.Trim, 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(m_outletname.ToString.Trim, 40, " "))
                         End If
 
                         If rsoutlet("olname") = 1 Then
                             m_outletname = rsoutlet("name")
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(m_outletname.ToString.Trim, 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(m_outletname.ToString.Trim, 40, " "))
                         End If
 
                         If (rsoutlet("infoline") = 1) Then
                             m_outletname = rsoutlet("infolinedetail")
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(m_outletname.ToString.Trim, 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(m_outletname.ToString.Trim, 40, " "))
                         End If
 
                         If rsoutlet("NoKOTAddress") = 0 Then
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(Mid(Trim(rsco_rest_ol1("add1")) & "," & Trim(rsco_rest_ol1("add2")) & Space(40), 1, 40), 40, " "))
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(Trim(rsco_rest_ol1("city")), 40, " "))
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC("Ph:" & Trim(rsco_rest_ol1("phone")), 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(Mid(Trim(rsco_rest_ol1("add1")) & "," & Trim(rsco_rest_ol1("add2")) & Space(40), 1, 40), 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(Trim(rsco_rest_ol1("city")), 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC("Ph:" & Trim(rsco_rest_ol1("phone")), 40, " "))
                         End If
                     Else
                         For j = 0 To DMPPrePrint1Space
@@ -363,13 +363,13 @@ Partial Module Module3
                     m_Dollar = rskithist1("split")
 
                     If DateDiff(DateInterval.Day, DateSerial(2017, 6, 30), m_txndt) > 0 Then
-                        Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(Trim(rsco_rest_ol1("saletaxno")), 40, " "))
+                        Print.Write(m_strprinter & ModuleJALLELIN.PADC(Trim(rsco_rest_ol1("saletaxno")), 40, " "))
                     Else
-                        Print.Write(m_strprinter & "TIN No " & ModulePOWERBRAIN.PADC(Trim(rsco_rest_ol1("saletaxno")), 40, " "))
+                        Print.Write(m_strprinter & "TIN No " & ModuleJALLELIN.PADC(Trim(rsco_rest_ol1("saletaxno")), 40, " "))
                     End If
 
                     If GiveNull(rsoutlet("FSSAI"), "", 0) <> "" Then
-                        Print.Write(m_strprinter & ModulePOWERBRAIN.PADC("FSSAI " & Trim(rsoutlet("FSSAI")), 40, " "))
+                        Print.Write(m_strprinter & ModuleJALLELIN.PADC("FSSAI " & Trim(rsoutlet("FSSAI")), 40, " "))
                     End If
 
                     If G_PrePrintedKOT = 0 Then
@@ -766,7 +766,7 @@ Partial Module Module3
                                 m_outletname = Mid(m_outletname, 41)
                             Loop
                         Else
-                            Print.Write(m_strprinter & ModulePOWERBRAIN.PADC(m_outletname.ToString.Trim, 40, " "))
+                            Print.Write(m_strprinter & ModuleJALLELIN.PADC(m_outletname.ToString.Trim, 40, " "))
                         End If
                     End If
 

@@ -1,6 +1,6 @@
 Option Compare Text
 Imports DalvaRen.net.Module1
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports System.IO.Ports
 Imports System.Drawing.Printing
 Imports System.Drawing.Image

@@ -199,7 +199,7 @@ Module Module31DotNetKOT
         Dim font1 As New Font("Times New Roman", 9)
         Dim font1Size As Integer = 8
         Dim font1style As System.Drawing.FontStyle = FontStyle.Regular
-        Dim SC As Decimal
+        Dim SC, SCAmt As Decimal
         Dim CESS2 As Decimal
         Dim PP As New ShortStringDictionary
         Dim CTotalTax As Decimal
@@ -699,7 +699,7 @@ Module Module31DotNetKOT
             Dim rdread As Boolean
             rdread = dr1.Read
 
-            Dim SCAMT As Decimal = 0
+            SCAMT = 0
 
 
             ' The header amounts are seeded only when at least one item row exists. With no items

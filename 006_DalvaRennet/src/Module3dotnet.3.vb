@@ -9,7 +9,6 @@ Imports System.IO
 
 Module Module3dotnet
     Private X1 As Single
-    Private PD1 As PrintDocument
     Public Sub PrintCHQ1(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         PD1.PrinterSettings.PrinterName = G_CHEQUEPRINTER
         Dim mFont As String = "Arial Narrow"

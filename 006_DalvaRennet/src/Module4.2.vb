@@ -79,8 +79,8 @@ Partial Module Module4
         If CMethod = 0 Then '//19 Aug 2019
             ' Noon-to-noon method: one row per noon from the check-in day up to the noon before
             ' checkout.
-            dDate = ModulePOWERBRAIN.FormatDate(DateValue(DateAdd("d", -1, COTDate)), "dd MMM yyyy") & " 12:00:00 PM"
-            CIDateNoon = ModulePOWERBRAIN.FormatDate(DateValue(CIDate), "dd MMM yyyy ") & " 12:00:00 PM"
+            dDate = ModuleJALLELIN.FormatDate(DateValue(DateAdd("d", -1, COTDate)), "dd MMM yyyy") & " 12:00:00 PM"
+            CIDateNoon = ModuleJALLELIN.FormatDate(DateValue(CIDate), "dd MMM yyyy ") & " 12:00:00 PM"
             ' Minutes from arrival to that day's noon. Arrival 09:00 gives 180; arrival after noon
             ' gives a negative value and no early charge.
             TM = DateDiff("n", CIDate, CIDateNoon)

@@ -77,7 +77,7 @@ Partial Module Module4
 
 
 
-            Dim cnt As New SqlConnection(ModulePOWERBRAIN.CnString)
+            Dim cnt As New SqlConnection(ModuleJALLELIN.CnString)
             Dim cmd As SqlClient.SqlCommand
             Dim Rs As SqlClient.SqlDataReader
             Dim r_rnoA As String
@@ -529,7 +529,7 @@ Partial Module Module4
 
             ' GRENT holds the room and tariff segments of the stay. While its reader is open,
             ' every other lookup uses its own connection.
-            Using cntgrent As SqlConnection = New SqlConnection(ModulePOWERBRAIN.CnString)
+            Using cntgrent As SqlConnection = New SqlConnection(ModuleJALLELIN.CnString)
                 cntgrent.Open()
                 Dim cmdnew As SqlCommand
                 cmdnew = New SqlClient.SqlCommand
@@ -554,7 +554,7 @@ Partial Module Module4
                         tempci2 = IIf(DateDiff("D", "1/1/80", tempci) <= DateDiff("D", "1/1/80", Cotime2), Cotime2, tempci)
 
                         ErrorNo = 16
-                        Using cnt1 As New SqlConnection(ModulePOWERBRAIN.CnString)
+                        Using cnt1 As New SqlConnection(ModuleJALLELIN.CnString)
                             cnt1.Open()
                             Dim cmdnew1 As New SqlCommand
                             ErrorNo = 16
@@ -622,7 +622,7 @@ Partial Module Module4
                     ' and carry over to later rows when no segment matches.
                     If m_FoundGrrent Then
 
-                        Using cnt1 As New SqlConnection(ModulePOWERBRAIN.CnString)
+                        Using cnt1 As New SqlConnection(ModuleJALLELIN.CnString)
                             cnt1.Open()
                             Dim cmdnew1 As New SqlCommand("select * from grent where gno=@gno and  datediff(s,'1/1/90','" & Format(tempci2, "dd MMM yyyy HH:mm:ss") & "') between datediff(s,'1/1/90',ci_date) and datediff(s,'1/1/90',co_date)", cnt1)
                             cmdnew1.Parameters.AddWithValue("@gno", m_GNo)
@@ -659,7 +659,7 @@ Partial Module Module4
                     Dim sql As String
                     If G_SC_LTRULES = True Then
 
-                        Using cntlt As New SqlConnection(ModulePOWERBRAIN.CnString)
+                        Using cntlt As New SqlConnection(ModuleJALLELIN.CnString)
                             cntlt.Open()
                             Dim cmdLT As New SqlCommand
                             cmdLT.Connection = cntlt

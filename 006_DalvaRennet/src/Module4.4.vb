@@ -1,6 +1,6 @@
 Option Compare Text
 
-Imports DalvaRen.ModulePOWERBRAIN
+Imports DalvaRen.ModuleJALLELIN
 Imports DalvaRen.Module1
 Imports System.Data.SqlClient
 Imports System.Drawing.Printing
@@ -56,7 +56,7 @@ Partial Module Module4
         Dim heads1 As String = ""
         Dim BrnoSQl As String = ""
         Cursor.Current = Cursors.WaitCursor
-        Dim mcon As New SqlConnection(CnString())
+        Dim mcon As New SqlConnection(CnString)
         Dim ci_date As Date
         Dim co_date As Date
         Dim NMCO As Boolean = False

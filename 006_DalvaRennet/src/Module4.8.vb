@@ -1,6 +1,6 @@
 Option Compare Text
 Imports DalvaRen.net.Mgr
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports DalvaRen.net.ModuleKIT
 Imports System
 Imports System.IO
@@ -14,7 +14,7 @@ Partial Module Module4
     ''' e-invoiced.
     ''' </summary>
     Sub CreateEinvoiceSERVICEA(ByVal M_Cno As Integer)
-        If Not ModulePOWERBRAIN.PWCheck(850, 0, 0, "None", 0) Then Exit Sub
+        If Not ModuleJALLELIN.PWCheck(850, 0, 0, "None", 0) Then Exit Sub
         Dim DSEINV As New DataSet
         ' The company is found by walking bill, outlet, channel and company. No einvoiceaccess row
         ' for it means no e-invoice.

@@ -11,7 +11,7 @@ Imports System.Net.Mime
 Imports RestSharp
 Imports JalroDex
 Module ModuleJALLELIN
-    Public PWO As New PowerNPW.Class1
+    Public PWO As New HMS_Shell.net.PasswordCodec
     Structure UserStru
         Dim Name As String
         Dim Number As Integer
@@ -204,14 +204,14 @@ Module ModuleJALLELIN
             End If
         End If
     End Function
-    Function padR(ByVal p1, ByVal p2 As Integer, Optional ByVal c1 As String = " ")
+    Function padR(ByVal p1 As Object, ByVal p2 As Integer, Optional ByVal c1 As String = " ")
         If Len(p1) < p2 Then
             If c1 = " " Then Return p1 + Space(p2 - Len(p1)) Else Return p1 + replicate(c1, p2 - Len(p1))
         Else
             Return p1
         End If
     End Function
-    Function padL(ByVal p1, ByVal p2 As Integer, Optional ByVal c1 As String = " ")
+    Function padL(ByVal p1 As Object, ByVal p2 As Integer, Optional ByVal c1 As String = " ")
         Dim s1 As String
         Dim I As Integer
         p1 = Trim(p1)
@@ -257,7 +257,7 @@ Module ModuleJALLELIN
         Next
         Return False
     End Function
-    Public Function DupId(ByVal id1 As String, Optional ByVal userno = 0) As Boolean
+    Public Function DupId(ByVal id1 As String, Optional ByVal userno As Object = 0) As Boolean
         Dim pw1, pw2 As String
         Dim CN As New SqlClient.SqlConnection(CnString)
         Using CN
@@ -693,7 +693,8 @@ Module ModuleJALLELIN
     Public Sub ExecuteSQL(ByVal sql As String, Optional ByVal NoMsg As Short = 0, Optional ByVal COut As Integer = 999999999, Optional ByVal Cgroup As String = "org")
         Dim [CSTR], CMDstr, cn As String
         If Cgroup = "org" Then [CSTR] = CnString Else [CSTR] = Cgroup
-        If COut > ConnectionTimeOut Then cn = CnString & "connection timeout=" & COut & ";" Else cn = CnString & "connection timeout=" & ConnectionTimeOut & ";"
+        ' Mono's SqlClient never returns from Open when the timeout passes Int32.MaxValue milliseconds.
+        If COut > ConnectionTimeOut Then cn = CnString & "connection timeout=" & Math.Min(COut, Integer.MaxValue \ 1000) & ";" Else cn = CnString & "connection timeout=" & ConnectionTimeOut & ";"
         Try
             Using CMD As New SqlClient.SqlConnection(cn)
                 CMD.Open()
@@ -715,7 +716,7 @@ Module ModuleJALLELIN
     Public Sub ExecuteSQLweb(ByVal sql As String, Optional ByVal NoMsg As Short = 0, Optional ByVal COut As Integer = 999999999, Optional ByVal Cgroup As String = "org")
         Dim [CSTR], CMDstr, cn As String
         [CSTR] = CNSTRWEB
-        If COut > ConnectionTimeOut Then cn = [CSTR] & "connection timeout=" & COut & ";" Else cn = [CSTR] & "connection timeout=" & ConnectionTimeOut & ";"
+        If COut > ConnectionTimeOut Then cn = [CSTR] & "connection timeout=" & Math.Min(COut, Integer.MaxValue \ 1000) & ";" Else cn = [CSTR] & "connection timeout=" & ConnectionTimeOut & ";"
         Try
             Using CMD As New SqlClient.SqlConnection(cn)
                 CMD.Open()

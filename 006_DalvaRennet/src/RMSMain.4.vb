@@ -1,4 +1,4 @@
-Imports DalvaRen.net.ModulePOWERBRAIN
+Imports DalvaRen.net.ModuleJALLELIN
 Imports System.Data.SqlClient
 Imports System.Data.DataTable
 Imports DalvaRen.net.Module1
