@@ -24,7 +24,7 @@ Partial Public Class Frm_QCheckUNew
         End Try
     End Sub
 
-    Private Sub Cmd_Pack_Click()
+    Private Sub Cmd_Pack_Click() Handles ButtonPack.Click
         Dim W As String
         Try
             W = "Error 1"

@@ -24,7 +24,7 @@ Partial Public Class Frm_Reservation
             GCity = TbNumberNGCity.Text : GPin = TbNumberNGPIN.Text : GPhone = TbNumberNGPhone.Text : GFax = TbNumberNGFax.Text
             GEMail = TbNumberNGEMail.Text : GAddress = ComboBoxNGAddress.Text
             TBNumberNGState.RefreshDRV()
-            GState = IIf(IsNothing(TBNumberNGState.DRV), "", Givenothing(TBNumberNGState.DRV.Item("name"), "")).ToString
+            GState = If(IsNothing(TBNumberNGState.DRV), "", Givenothing(TBNumberNGState.DRV.Item("name"), "").ToString)
         ElseIf TabControl2.SelectedIndex = 1 Then
             If IsNothing(ComboBoxRGGuestNames.SelectedItem) Then
                 MsgBox("Please select the Regular Guest")
@@ -47,7 +47,7 @@ Partial Public Class Frm_Reservation
             GCity = TbNumberCGCity.Text : GPin = TbNumberCGPin.Text : GPhone = TbNumberCGPhone.Text : GFax = TbNumberCGFax.Text
             GEMail = TbNumberCGEmail.Text : GAddress = ComboBoxCGAddress.Text
             TBNumberCGState.RefreshDRV()
-            GState = IIf(IsNothing(TBNumberCGState.DRV), "", Givenothing(TBNumberCGState.DRV.Item("name"), "")).ToString
+            GState = If(IsNothing(TBNumberCGState.DRV), "", Givenothing(TBNumberCGState.DRV.Item("name"), "").ToString)
         End If
         If GEMail <> "" Then GEMail = ValidEMailSTR(GEMail)
 
@@ -149,7 +149,7 @@ Partial Public Class Frm_Reservation
                     "@renttype,@extrabeds,@extrabedcharges,@staahid,@gstin,@commrate,@commgstrate,@commtcsrate,@commtdsrate,@commission,@commgst,@commtcs,@commtds select ano=@resno"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@arrival", DateTimePicker1.Value)
-                cmd.Parameters.AddWithValue("@departure", CDate(FormatDate(DateTimePicker2.Value, "dd MMM yyyy ") & ComboBoxHours.Text))
+                cmd.Parameters.AddWithValue("@departure", DateTimePicker2.Value)
                 cmd.Parameters.AddWithValue("@usernm", User.Name)
                 cmd.Parameters.AddWithValue("@name", GName.Trim)
                 cmd.Parameters.AddWithValue("@add1", GAdd1.Trim)
@@ -251,27 +251,27 @@ Partial Public Class Frm_Reservation
             ComboBoxHours.Items.Add(Format(Date.Today.AddHours(I), "HH:mm"))
         Next
         ComboBoxHours.Text = IIf(ComboBoxHours.Items.Contains(Mid(Givenothing(G_12NoonSTR, ""), 1, 5)), Mid(Givenothing(G_12NoonSTR, ""), 1, 5), "12:00")
-        TBNumberNGState.LSTWords = ListBox1
-        TBNumberNGState.SHLSTBOX = True
         With TBNumberNGState
+            .LSTWords = ListBox1
+            .SHLSTBOX = True
             .CNSTR = CnString
             .SQL = "select '.' + name + '.' name1, * from states order by name"
             .DPMember = "name1"
             .VALMember = "ctrlno"
             .GetData()
         End With
-        TBNumberCGState.LSTWords = ListBox2
-        TBNumberCGState.SHLSTBOX = True
         With TBNumberCGState
+            .LSTWords = ListBox2
+            .SHLSTBOX = True
             .CNSTR = CnString
             .SQL = "select '.' + name + '.' name1, * from states order by name"
             .DPMember = "name1"
             .VALMember = "ctrlno"
             .GetData()
         End With
-        PBList1.LSTWords = ListBox3
-        PBList1.SHLSTBOX = True
         With PBList1
+            .LSTWords = ListBox3
+            .SHLSTBOX = True
             .CNSTR = CnString
             .SQL = "select '.' + name + '.' name1, * from guestad order by name"
             .DPMember = "name1"

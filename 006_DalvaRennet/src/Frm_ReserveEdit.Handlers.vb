@@ -6,6 +6,10 @@ Partial Public Class Frm_ReserveEdit
     Private Sub Frm_ReserveEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DS = New DataSet
         m_Temp = "RS" & RandFile()
+        DGV1.Columns.Clear()
+        GridBlock.Columns.Clear()
+        ComboBoxNGAddress.Items.Clear()
+        ComboBoxHours.Items.Clear()
         ExecuteSQLDs(DS, "select * from wings order by description", "wings", 10000000, 0, "org")
         ComboBoxRoomType.DataSource = DS.Tables("wings")
         ComboBoxRoomType.DisplayMember = "description"
@@ -20,9 +24,9 @@ Partial Public Class Frm_ReserveEdit
         For I As Integer = 0 To 23
             ComboBoxHours.Items.Add(Format(Date.Today.AddHours(I), "HH:mm"))
         Next
-        TBNumberNGState.LSTWords = ListBox1
-        TBNumberNGState.SHLSTBOX = True
         With TBNumberNGState
+            .LSTWords = ListBox1
+            .SHLSTBOX = True
             .CNSTR = CnString
             .SQL = "select '.' + name + '.' name1, * from states order by name"
             .DPMember = "name1"
@@ -69,7 +73,7 @@ Partial Public Class Frm_ReserveEdit
         If Not IsDBNull(DR("pickuptime")) Then DateTimePicker3.Value = DR("pickuptime")
         ComboBoxPickup.Text = Givenothing(DR("pickupstation"), "").ToString.Trim
         TbNumberPickUpFlightno.Text = Givenothing(DR("pickupfltno"), "").ToString.Trim
-        Chk_Tent.Checked = Givenothing(DR("tentative"), "").ToString.Trim = "Y"
+        Chk_Tent.Checked = Givenothing(DR("tentative"), "").ToString.Trim = "Y" Or Givenothing(DR("tentative"), "").ToString.Trim = "1"
         If Not IsDBNull(DR("tent_upto")) Then DTTent.Value = DR("tent_upto")
         TbNumberMemo.Text = Givenothing(DR("details"), "").ToString.Trim
         ComboBoxRentType.SelectedValue = CInt(Val(Givenothing(DR("renttype"), 0).ToString))
@@ -93,7 +97,7 @@ Partial Public Class Frm_ReserveEdit
         End Using
         For Each R As DataRow In DS.Tables("lines").Rows
             DGV1.Rows.Add(R("roomtype").ToString.Trim, Givenothing(R("fpname"), "").ToString, R("noofrooms"), Val(Givenothing(R("rent1"), 0).ToString), Val(Givenothing(R("rent2"), 0).ToString), _
-                Val(Givenothing(R("discount"), 0).ToString), Val(Givenothing(R("sc"), 0).ToString), ComboBoxLT.Items(Math.Min(Math.Max(CInt(Val(Givenothing(R("lttype"), 0).ToString)), 0), 2)), _
+                Val(Givenothing(R("discount"), 0).ToString), Val(Givenothing(R("sc"), 0).ToString), ComboBoxLT.Items(CInt(Val(Givenothing(R("lttype"), 0).ToString))), _
                 Val(Givenothing(R("food"), 0).ToString), Val(Givenothing(R("extrabed"), 0).ToString), Val(Givenothing(R("autobillamt"), 0).ToString))
             GridBlock.Rows.Add(R("roomtype").ToString.Trim, R("noofrooms"), Givenothing(R("blockedrooms"), "").ToString.Replace(" ", ""))
         Next

@@ -6,7 +6,7 @@ Module ModulePOSTING
         Dim DR As DataRow = GetDRParams("select top 1 fy from finyear where company=@company and [date]<=@txndate order by [date] desc", _
             New SqlParameter("@company", Company), New SqlParameter("@txndate", TxnDate.Date))
         If IsNothing(DR) Then Return 0
-        If DateDiff(DateInterval.Day, TxnDate, EofyFY(DR("fy"))) < 0 Then Return 0
+        If TxnDate > EofyFY(DR("fy")) Then Return 0
         Return DR("fy")
     End Function
 

@@ -14,7 +14,8 @@ class Db
     public string Name;
     public SqliteConnection Conn;
     public readonly object Lock = new();
-    public int TranCount;
+    public Session TranOwner;
+    public bool TranJoined;
     public readonly Dictionary<string, long> Ident = new(StringComparer.OrdinalIgnoreCase);
     readonly Dictionary<string, List<ColInfo>> cols = new(StringComparer.OrdinalIgnoreCase);
     Dictionary<string, ObjInfo> objs;

@@ -71,21 +71,10 @@ static class Funcs
         F(c, "patindex", a =>
         {
             if (a[0] == null || a[1] == null) return null;
-            var re = "^" + LikeRegex(Conv.ToStr(a[0])) + "$";
-            var s = Conv.ToStr(a[1]);
-            for (int i = 0; i <= s.Length; i++)
-            {
-                var m = System.Text.RegularExpressions.Regex.Match(s.Substring(i), re.TrimStart('^').StartsWith(".*") ? re : re, System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Singleline);
-                if (m.Success) return (long)(i + 1);
-                if (!Conv.ToStr(a[0]).StartsWith("%")) break;
-            }
-            if (Conv.ToStr(a[0]).StartsWith("%"))
-            {
-                var inner = Conv.ToStr(a[0]).Trim('%');
-                var m2 = System.Text.RegularExpressions.Regex.Match(s, LikeRegex(inner), System.Text.RegularExpressions.RegexOptions.IgnoreCase);
-                return m2.Success ? (long)(m2.Index + 1) : 0L;
-            }
-            return 0L;
+            var p = Conv.ToStr(a[0]); bool lead = p.StartsWith("%"), trail = p.EndsWith("%") && p.Length > 1;
+            var core = p.Substring(lead ? 1 : 0, p.Length - (lead ? 1 : 0) - (trail ? 1 : 0));
+            var m = System.Text.RegularExpressions.Regex.Match(Conv.ToStr(a[1]), (lead ? "" : "^") + LikeRegex(core) + (trail ? "" : "$"), System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Singleline);
+            return m.Success ? (long)(m.Index + 1) : 0L;
         });
         F(c, "like", a => a[0] == null || a[1] == null ? null : System.Text.RegularExpressions.Regex.IsMatch(Conv.ToStr(a[0]), "^" + LikeRegex(Conv.ToStr(a[1])) + "$", System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Singleline) ? 1L : 0L);
         F(c, "replace", a => a[0] == null || a[1] == null || a[2] == null ? null : Conv.ToStr(a[1]) == "" ? Conv.ToStr(a[0]) : Conv.ToStr(a[0]).Replace(Conv.ToStr(a[1]), Conv.ToStr(a[2]), StringComparison.OrdinalIgnoreCase));
@@ -124,7 +113,7 @@ static class Funcs
             if (a[0] is long x && a[1] is long y) return x / y;
             return Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
         });
-        F(c, "mod", a => a[0] == null || a[1] == null ? null : a[0] is long x && a[1] is long y ? (y == 0 ? throw new SqlError(8134, "Divide by zero error encountered.") : x % y) : Conv.ToDouble(a[0]) % Conv.ToDouble(a[1]));
+        F(c, "mod", a => a[0] == null || a[1] == null ? null : a[0] is long x && a[1] is long y ? (y == 0 ? throw new SqlError(8134, "Divide by zero error encountered.") : (object)(x % y)) : Conv.ToDouble(a[0]) % Conv.ToDouble(a[1]));
         F(c, "objid", a => a[0] == null ? null : (long)ObjId(Conv.ToStr(a[0])));
         F(c, "typeid", a => (long)TypeId(Conv.ToStr(a[0])));
         F(c, "typelen", a => (long)TypeLen(Conv.ToStr(a[0])));
@@ -140,7 +129,7 @@ static class Funcs
         s = s.Trim(); var t = type.ToLowerInvariant();
         if (t == "bit") return s.Equals("true", StringComparison.OrdinalIgnoreCase) ? 1L : s.Equals("false", StringComparison.OrdinalIgnoreCase) || s == "" ? 0L
             : double.TryParse(s, NumberStyles.Float, Inv, out var b) ? (b != 0 ? 1L : 0L) : throw new SqlError(245, $"Conversion failed when converting the varchar value '{v}' to data type bit.");
-        if (s == "") return t.Contains("int") ? 0L : 0.0;
+        if (s == "") return t.Contains("int") ? (object)0L : 0.0;
         if (t.Contains("int")) return long.TryParse(s, NumberStyles.Integer, Inv, out var l) ? l : throw new SqlError(245, $"Conversion failed when converting the varchar value '{v}' to data type {t}.");
         return double.TryParse(s.TrimStart('$'), NumberStyles.Float | NumberStyles.AllowThousands, Inv, out var d) ? d : throw new SqlError(8114, $"Error converting data type varchar to {(t.StartsWith("money") ? "money" : "numeric")}.");
     }
@@ -207,11 +196,14 @@ static class Funcs
         if (a is byte[] || b is byte[]) return null;
         if (sa && Conv.LooksDate(a)) return Conv.ToDate(a).AddDays(Conv.ToDouble(b)).ToString(Conv.DateFmt, Inv);
         if (sb && Conv.LooksDate(b)) return Conv.ToDate(b).AddDays(Conv.ToDouble(a)).ToString(Conv.DateFmt, Inv);
-        if (sa) { var s = ((string)a).Trim(); if (b is long && long.TryParse(s, out var la)) return la + (long)b; return Conv.ToDouble(a) + Conv.ToDouble(b); }
-        if (sb) { var s = ((string)b).Trim(); if (a is long && long.TryParse(s, out var lb)) return (long)a + lb; return Conv.ToDouble(a) + Conv.ToDouble(b); }
+        if (sa) { var s = ((string)a).Trim(); if (s == "") return b; if (b is long && long.TryParse(s, out var la)) return la + (long)b; return NumOf(s, b) + Conv.ToDouble(b); }
+        if (sb) { var s = ((string)b).Trim(); if (s == "") return a; if (a is long && long.TryParse(s, out var lb)) return (long)a + lb; return Conv.ToDouble(a) + NumOf(s, a); }
         if (a is long x && b is long y) return x + y;
         return Conv.ToDouble(a) + Conv.ToDouble(b);
     }
+
+    static double NumOf(string s, object other) => double.TryParse(s, NumberStyles.Float, Inv, out var d) ? d
+        : throw new SqlError(245, $"Conversion failed when converting the varchar value '{s}' to data type {(other is long ? "int" : "float")}.");
 
     static string Part(string p) => p.ToLowerInvariant() switch
     {

@@ -39,20 +39,24 @@ partial class Session
     {
         Tds = tds;
         Db = Db.Get(db);
+        loginDb = db;
     }
 
     public string Suffix => "_s" + Tds.Spid;
 
+    readonly string loginDb;
     public void Close()
     {
         lock (Db.Lock) { Reset(); }
+        Db = Db.Get(loginDb);
     }
 
     public void Reset()
     {
         try
         {
-            if (TranCount > 0) { Db.TranCount -= TranCount; TranCount = 0; if (Db.TranCount <= 0) { Db.TranCount = 0; try { Db.Exec("ROLLBACK"); } catch { } } }
+            TranCount = 0;
+            if (Db.TranOwner == this) { Db.TranOwner = null; Db.TranJoined = false; try { Db.Exec("ROLLBACK"); } catch { } Monitor.PulseAll(Db.Lock); }
             foreach (var t in temps) try { Db.Exec($"DROP TABLE IF EXISTS temp.{Q(t)}"); } catch { }
             temps.Clear(); Db.SchemaChanged(); NoCount = false; identityInsert.Clear();
         }
@@ -76,8 +80,7 @@ partial class Session
     {
         if (TranCount == 0)
         {
-            if (Db.TranCount == 0) Db.Exec("BEGIN");
-            Db.TranCount++;
+            if (Db.TranOwner == null) { Db.Exec("BEGIN"); Db.TranOwner = this; }
             w.EnvChangeBytes(8, TranDesc, new byte[0]);
         }
         TranCount++;
@@ -88,18 +91,29 @@ partial class Session
         TranCount--;
         if (TranCount == 0)
         {
-            Db.TranCount--;
-            if (Db.TranCount == 0) Db.Exec("COMMIT");
+            if (Db.TranOwner == this) { Db.TranOwner = null; Db.TranJoined = false; Db.Exec("COMMIT"); Monitor.PulseAll(Db.Lock); }
             w.EnvChangeBytes(9, new byte[0], TranDesc);
         }
     }
     public void Rollback(TokenWriter w)
     {
         if (TranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
-        TranCount = 0; Db.TranCount--;
-        Db.Exec("ROLLBACK"); Db.Ident.Clear();
-        if (Db.TranCount > 0) Db.Exec("BEGIN");
+        TranCount = 0;
+        if (Db.TranOwner == this) { Db.TranOwner = null; Db.TranJoined = false; Db.Exec("ROLLBACK"); Db.Ident.Clear(); Monitor.PulseAll(Db.Lock); }
         w.EnvChangeBytes(10, new byte[0], TranDesc);
+    }
+
+    // One SQLite transaction at a time: others wait for it to end; a session still waiting after
+    // two seconds (the same client writing through a second connection inside its transaction) joins it.
+    public void WaitTurn()
+    {
+        var until = DateTime.UtcNow.AddSeconds(2);
+        while (Db.TranOwner != null && Db.TranOwner != this && !Db.TranJoined)
+        {
+            var left = until - DateTime.UtcNow;
+            if (left <= TimeSpan.Zero) { Db.TranJoined = true; break; }
+            Monitor.Wait(Db.Lock, left);
+        }
     }
 
     // ---- entry points
@@ -108,6 +122,7 @@ partial class Session
     {
         lock (Db.Lock)
         {
+            WaitTurn();
             Db.Current = this;
             var ctx = new Ctx { W = w, InProc = rpc, Text = sql };
             if (pars != null) foreach (var p in pars) ctx.Vars[p.Name] = new Var(p.Type, Conv.ToDb(p.Value) is DBNull ? null : Conv.ToDb(p.Value));
@@ -149,6 +164,7 @@ partial class Session
         }
         lock (Db.Lock)
         {
+            WaitTurn();
             Db.Current = this;
             var ctx = new Ctx { W = w, InProc = true };
             bool failed = false; object status = 0L; bool nc = NoCount;
@@ -222,6 +238,7 @@ partial class Session
         if (msg.Contains("no such table")) return new SqlError(208, $"Invalid object name '{Unmangle(detail)}'.");
         if (msg.Contains("ambiguous column name")) return new SqlError(209, $"Ambiguous column name '{detail.Split('.').Last()}'.");
         if (msg.Contains(" values for ") && msg.Contains(" columns")) return new SqlError(213, "Column name or number of supplied values does not match table definition.");
+        if (msg.Contains("no tables specified")) return new SqlError(263, "Must specify table to select from.");
         if (msg.Contains("no such column")) { var cm = System.Text.RegularExpressions.Regex.Match(msg, "no such column: \"?([^\"\\s']+)"); return new SqlError(207, $"Invalid column name '{(cm.Success ? cm.Groups[1].Value : detail).Split('.').Last()}'."); }
         if (msg.Contains("UNIQUE constraint failed")) return new SqlError(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object '{detail.Split('.')[0]}'.", 1, 14);
         if (msg.Contains("NOT NULL constraint failed")) { var p = detail.Split('.'); return new SqlError(515, $"Cannot insert the value NULL into column '{p.Last()}', table '{p[0]}'; column does not allow nulls. INSERT fails."); }
@@ -436,10 +453,17 @@ partial class Session
                 }
                 break;
             case RestoreStatement s:
-                throw new SqlError(3201, "Cannot open backup device. Operating system error 2(The system cannot find the file specified.).", 1, 16);
+                {
+                    var dev = s.Devices.Count > 0 && s.Devices[0].PhysicalDevice != null ? Conv.ToStr(Eval(s.Devices[0].PhysicalDevice, ctx)) : "";
+                    if (File.Exists(dev)) ctx.W.Error(3241, $"The media family on device '{dev}' is incorrectly formed. SQL Server cannot process this media family.", 1, 16);
+                    else ctx.W.Error(3201, $"Cannot open backup device '{dev}'. Operating system error 2(The system cannot find the file specified.).", 1, 16);
+                    throw new SqlError(3013, "RESTORE DATABASE is terminating abnormally.", 1, 16);
+                }
             case BackupDatabaseStatement:
                 throw new SqlError(3201, "Cannot open backup device. Operating system error 3(The system cannot find the path specified.).", 1, 16);
             case AlterDatabaseSetStatement s:
+                if (s.DatabaseName != null && !Db.Exists(s.DatabaseName.Value) && !s.DatabaseName.Value.Equals("master", StringComparison.OrdinalIgnoreCase))
+                    throw new SqlError(5011, $"User does not have permission to alter database '{s.DatabaseName.Value}', the database does not exist, or the database is not in a state that allows access checks.", 1, 14);
                 break;
             case AlterDatabaseStatement:
                 break;
@@ -448,12 +472,6 @@ partial class Session
             case UpdateStatisticsStatement: case WaitForStatement:
                 break;
             case DbccStatement s:
-                if (s.Command == DbccCommand.CheckIdent && s.Literals.Count > 0 && s.Literals[0].Value is string)
-                {
-                    // DBCC CHECKIDENT (table, RESEED, n)
-                    var parts = s.Literals.Select(l => l.Value).ToList();
-                }
-                foreach (var l in s.Literals) { }
                 if (s.Command == DbccCommand.CheckIdent) DbccCheckIdent(s, ctx);
                 break;
             default:
@@ -477,9 +495,9 @@ partial class Session
     static object Compound(AssignmentKind k, object a, object b) => k switch
     {
         AssignmentKind.AddEquals => Funcs.Add(a, b),
-        AssignmentKind.SubtractEquals => a == null || b == null ? null : a is long x && b is long y ? x - y : Conv.ToDouble(a) - Conv.ToDouble(b),
-        AssignmentKind.MultiplyEquals => a == null || b == null ? null : a is long x2 && b is long y2 ? x2 * y2 : Conv.ToDouble(a) * Conv.ToDouble(b),
-        AssignmentKind.DivideEquals => a == null || b == null ? null : a is long x3 && b is long y3 ? x3 / y3 : Conv.ToDouble(a) / Conv.ToDouble(b),
+        AssignmentKind.SubtractEquals => a == null || b == null ? null : a is long x && b is long y ? (object)(x - y) : Conv.ToDouble(a) - Conv.ToDouble(b),
+        AssignmentKind.MultiplyEquals => a == null || b == null ? null : a is long x2 && b is long y2 ? (object)(x2 * y2) : Conv.ToDouble(a) * Conv.ToDouble(b),
+        AssignmentKind.DivideEquals => a == null || b == null ? null : a is long x3 && b is long y3 ? (object)(x3 / y3) : Conv.ToDouble(a) / Conv.ToDouble(b),
         _ => b
     };
 

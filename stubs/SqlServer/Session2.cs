@@ -8,6 +8,8 @@ partial class Session
     readonly Dictionary<string, string> pseudoBase = new(StringComparer.OrdinalIgnoreCase);
     static int pseudoN;
     public string LastErrorMessage => lastError?.Message;
+    public int? LastErrorNumber => lastError?.Number;
+    public long ScopeIdentity;
 
     public List<ColInfo> ColumnsOf(string table)
     {
@@ -116,12 +118,6 @@ partial class Session
                     trTypes.TryGetValue(r.GetName(i), out var t);
                     decl = DeclOf(t, has ? r.GetValue(i) : null);
                 }
-                else
-                {
-                    // keep the full declared type of a direct column reference
-                    var full = FullDecl(decl);
-                    decl = full ?? decl;
-                }
                 decls.Add(decl); names.Add(r.GetName(i));
             }
         }
@@ -135,9 +131,6 @@ partial class Session
         RowCount = cnt;
         Done(ctx, cnt, true);
     }
-
-    // GetDataTypeName drops "(...)" only; our encoded types carry no parentheses, so it is whole.
-    static string FullDecl(string decl) => decl;
 
     // ---- INSERT
     void RunInsert(InsertSpecification ins, Ctx ctx)
@@ -170,6 +163,7 @@ partial class Session
                 {
                     var rows = v.RowValues.Select(rv =>
                     {
+                        if (rv.ColumnValues.Count < names.Count) throw new SqlError(109, "There are more columns in the INSERT statement than values specified in the VALUES clause. The number of values in the VALUES clause must match the number of columns specified in the INSERT statement.", 1, 15);
                         if (rv.ColumnValues.Count != names.Count) throw new SqlError(110, "There are fewer columns in the INSERT statement than values specified in the VALUES clause. The number of values in the VALUES clause must match the number of columns specified in the INSERT statement.", 1, 15);
                         var vals = rv.ColumnValues.Select((e, i) =>
                         {
@@ -213,6 +207,7 @@ partial class Session
         long before = trig.Count > 0 ? Conv.ToLong(Db.Scalar($"SELECT ifnull(max(rowid),0) FROM {Q(tn)}")) : 0;
         int nrows = NonQuery(sql, tr);
         RowCount = nrows;
+        if (addId && nrows > 0) ScopeIdentity = LastIdentity;
         if (explicitId) Db.Ident.Remove(tn);
         if (trig.Count > 0) FireTriggers(tn, "Insert", $"SELECT * FROM {Q(tn)} WHERE rowid > {before}", null, ctx);
         Done(ctx, nrows, true);
@@ -263,7 +258,6 @@ partial class Session
         var sets = u.SetClauses.Select(c => c as AssignmentSetClause ?? throw new SqlError(50000, "Unsupported SET")).ToList();
         if (sets.Any(c => c.Column == null)) throw new SqlError(50000, "The SQL Server stand-in does not support SET @variable in UPDATE");
         string sql, filter;
-        var scopeTr = tr;
         var (tn, alias, from) = Target(u.Target, u.FromClause, tr, ctx);
         if (ColumnsOf(tn) == null) throw new SqlError(208, $"Invalid object name '{Unmangle(tn)}'.");
         var tcols = ColumnsOf(tn);
@@ -302,11 +296,7 @@ partial class Session
         if (u.TopRowFilter != null) { filter += " LIMIT " + tr.Expr(u.TopRowFilter.Expression); sql = $"UPDATE {Q(tn)} SET {string.Join(", ", sets.Select(c => Q(c.Column.MultiPartIdentifier.Identifiers.Last().Value) + " = " + SetExpr(c)))} WHERE rowid IN ({filter})"; }
         var trig = Triggers(tn, "Update");
         string ids = null;
-        if (trig.Count > 0)
-        {
-            ids = RowIds(filter, tr);
-            ctx.Pseudo.TryGetValue("", out _);
-        }
+        if (trig.Count > 0) ids = RowIds(filter, tr);
         string del = null;
         if (ids != null) del = CopyPseudo(tn, $"SELECT * FROM {Q(tn)} WHERE rowid IN ({ids})");
         int n = NonQuery(sql, tr);

@@ -117,7 +117,6 @@ class TdsSession
     {
         uint ver = BitConverter.ToUInt32(d, 4);
         TdsVersion = (ver >> 24) >= 0x71 && (ver >> 24) <= 0x74 ? ver : 0x74000004;
-        if ((ver & 0xFF) == 0x71 || ver == 0x00000071) TdsVersion = 0x71000001;
         int ps = BitConverter.ToInt32(d, 8);
         string Str(int o) { int ib = BitConverter.ToUInt16(d, o), cch = BitConverter.ToUInt16(d, o + 2); return Encoding.Unicode.GetString(d, ib, cch * 2); }
         string db = Str(68); if (db == "") db = "master";
@@ -144,9 +143,13 @@ class TdsSession
         int req = BitConverter.ToUInt16(d, p);
         try
         {
-            if (req == 5) { Sql.Begin(w); }
-            else if (req == 7) { Sql.Commit(w); }
-            else if (req == 8) { Sql.Rollback(w); }
+            lock (Sql.Db.Lock)
+            {
+                Sql.WaitTurn();
+                if (req == 5) Sql.Begin(w);
+                else if (req == 7) Sql.Commit(w);
+                else if (req == 8) Sql.Rollback(w);
+            }
             w.Done(0xFD, 0, 0, 0);
         }
         catch (Exception e) { w.Error(3903, e.Message); w.Done(0xFD, 2, 0, 0); }
@@ -473,6 +476,16 @@ class Col
             else if (anyInt) { Kind = 'i'; if (Size == 0) Size = 4; }
             else { Kind = 'i'; Size = 4; }
         }
+        if (Kind is 'i' or 'b' or 'f' or 'm' or 'd' or 't')
+            foreach (var r in rows)
+            {
+                var v = r[idx >= 0 ? idx : Index];
+                if (v is string sv && !(Kind == 't' ? Conv.TryDate(sv, out _) : double.TryParse(sv, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out _))) { Kind = 's'; break; }
+                if (Kind == 'i' && (v is double || v is decimal)) { Kind = 'f'; }
+                if (Kind == 'i' && Size < 8 && v is long lv && (lv > int.MaxValue || lv < int.MinValue)) Size = 8;
+                if (Kind == 't' && (v is long || v is double)) { Kind = v is long ? 'i' : 'f'; Size = 8; break; }
+            }
+        if (Kind == 'd') Prec = 38;
         if (Kind == 'g') foreach (var r in rows) { var v = r[idx >= 0 ? idx : Index]; if (v is string sv && !Guid.TryParse(sv, out _)) { Kind = 's'; break; } }
         if (Kind == 's' || Kind == 'x')
             foreach (var r in rows)
@@ -485,8 +498,6 @@ class Col
         if (Kind == 'x' && baseT == "image") Plp = true;
         if (Kind == 's' && (baseT == "text" || baseT == "ntext" || t.Contains("max"))) Plp = true;
         if (Kind == 'x' && t.Contains("max")) Plp = true;
-        if ((Kind == 's' || Kind == 'x') && !s_long) Plp = false;
     }
-    [ThreadStatic] public static bool s_long;
     public int Index;
 }

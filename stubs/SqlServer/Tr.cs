@@ -146,8 +146,8 @@ class Tr
                     if (inner.Cols != null) foreach (var c in inner.Cols) if (c.Name != "" && c.Name != "*" && c.Type != null) types[c.Name] = c.Type;
                     var alias = d.Alias?.Value ?? "__d" + (++aliasN);
                     scopes[^1].Add((alias, null, types));
-                    var colAliases = d.Columns.Count > 0 ? "(" + string.Join(", ", d.Columns.Select(c => Q(c.Value))) + ")" : "";
-                    if (colAliases != "") return "(SELECT * FROM (" + sql + ")) AS " + Q(alias);
+                    if (d.Columns.Count > 0 && inner.Cols != null && inner.Cols.Count == d.Columns.Count)
+                        return "(SELECT " + string.Join(", ", d.Columns.Select((c, i) => Q(inner.Cols[i].Name == "" ? "__c" + (i + 1) : inner.Cols[i].Name) + " AS " + Q(c.Value))) + " FROM (" + sql + ")) AS " + Q(alias);
                     return "(" + sql + ") AS " + Q(alias);
                 }
             case SchemaObjectFunctionTableReference f:
@@ -268,8 +268,9 @@ class Tr
             case VariableReference v:
                 {
                     if (!ctx.Vars.TryGetValue(v.Name, out var vv)) throw new SqlError(137, $"Must declare the scalar variable \"{v.Name}\".", 1, 15);
-                    Params[v.Name] = vv.Value;
-                    return v.Name;
+                    var pn = v.Name.ToLowerInvariant();
+                    Params[pn] = vv.Value;
+                    return pn;
                 }
             case GlobalVariableExpression g: return Global(g.Name);
             case ParenthesisExpression p: return "(" + Expr(p.Expression) + ")";
@@ -365,10 +366,16 @@ class Tr
             throw new SqlError(50000, "The SQL Server stand-in does not support method calls");
         if (f.CallTarget != null || s.Db.Objects.TryGetValue(name, out var ob) && ob.Type == "FN")
             if (s.Db.Objects.ContainsKey(name)) return "tsql_udf(" + Lit(f.FunctionName.Value) + (a.Count > 0 ? ", " + All() : "") + ")";
+        if (f.CallTarget != null) throw new SqlError(4121, $"Cannot find either column \"dbo\" or the user-defined function or aggregate \"dbo.{f.FunctionName.Value}\", or the name is ambiguous.");
         string over = f.OverClause != null ? Over(f.OverClause) : "";
         switch (name)
         {
-            case "isnull": return "ifnull(" + A(0) + ", " + (IsDate(a[0]) && !IsDate(a[1]) ? "tsql_date(" + A(1) + ")" : A(1)) + ")";
+            case "isnull":
+                {
+                    var t0 = TypeOf(a[0]);
+                    var second = IsDate(a[0]) && !IsDate(a[1]) ? "tsql_date(" + A(1) + ")" : IsNum(t0) && !IsNum(TypeOf(a[1])) ? "tsql_num(" + A(1) + ", " + Lit(t0) + ")" : A(1);
+                    return "ifnull(" + A(0) + ", " + second + ")";
+                }
             case "getdate": case "sysdatetime": case "current_timestamp": return "tsql_now()";
             case "getutcdate": case "sysutcdatetime": return "tsql_utcnow()";
             case "dateadd": return "tsql_dateadd(" + Lit(Part(a[0])) + ", " + A(1) + ", " + A(2) + ")";
@@ -399,7 +406,7 @@ class Tr
             case "object_name": return "(SELECT name FROM (" + Session.UserObjects + ") WHERE id = " + A(0) + ")";
             case "objectproperty": return "tsql_objprop(" + A(0) + ", " + A(1) + ")";
             case "ident_current": { var v = s.Db.IdentCurrent(s.TableName(Conv.ToStr(s.Eval(a[0], ctx)).Split('.').Last().Trim('[', ']'))); return v == null ? "NULL" : v.ToString(); }
-            case "scope_identity": return s.LastIdentity == 0 ? "NULL" : s.LastIdentity.ToString();
+            case "scope_identity": return s.ScopeIdentity == 0 ? "NULL" : s.ScopeIdentity.ToString();
             case "col_length": return s.ColLength(Conv.ToStr(s.Eval(a[0], ctx)), Conv.ToStr(s.Eval(a[1], ctx)));
             case "db_name": return Lit(s.Db.Name);
             case "db_id": return "1";
@@ -407,7 +414,7 @@ class Tr
             case "host_id": return Lit(Environment.ProcessId.ToString());
             case "suser_sname": case "user_name": case "suser_name": case "current_user": case "system_user": return "'dbo'";
             case "error_message": return s.LastErrorMessage == null ? "NULL" : Lit(s.LastErrorMessage);
-            case "error_number": return s.Error.ToString();
+            case "error_number": return (s.LastErrorNumber ?? 0).ToString();
             case "error_severity": return "16";
             case "error_state": return "1";
             case "error_line": return "1";
@@ -464,8 +471,10 @@ class Tr
                     var ta = TypeOf(b.FirstExpression); var tb = TypeOf(b.SecondExpression);
                     if (b.BinaryExpressionType == BinaryExpressionType.Subtract && Conv.IsDateType(ta) && Conv.IsDateType(tb)) return "float";
                     if (Conv.IsDateType(ta) || Conv.IsDateType(tb)) return "datetime";
-                    if (ta != null && (ta.Contains("char") || ta.Contains("text"))) return ta;
-                    if (tb != null && (tb.Contains("char") || tb.Contains("text"))) return tb;
+                    bool txa = ta != null && (ta.Contains("char") || ta.Contains("text")), txb = tb != null && (tb.Contains("char") || tb.Contains("text"));
+                    if (txa && txb) return ta;
+                    if (txa) return IsNum(tb) ? tb : null;
+                    if (txb) return IsNum(ta) ? ta : null;
                     if (ta == null || tb == null) return null;
                     if (IsInt(ta) && IsInt(tb)) return ta == "bigint" || tb == "bigint" ? "bigint" : "int";
                     if (ta == "float" || tb == "float" || ta == "real" || tb == "real") return "float";

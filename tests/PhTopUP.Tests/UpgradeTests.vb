@@ -105,9 +105,10 @@ Public Class UpgradeTests
     End Sub
 
     <Fact>
-    Public Sub UserUpdateRaisesErrorForBlankComputer()
+    Public Sub UserUpdateRaisesErrorForBlankComputerAndTheLogShowsIt()
         Dim F As Form1 = Upgraded(NewName())
-        Dim Ex = Assert.Throws(Of SqlException)(Sub() Scalar(F, "exec spupdusr 'ADMIN','1',0,1,0,'',''"))
-        Assert.Contains("Computer name is blank", Ex.Message)
+        F.ListView1.Items.Clear()
+        Assert.Null(F.GetDR("exec spupdusr 'ADMIN','1',0,1,0,'',''"))
+        Assert.Contains(Log(F), Function(L) L.Contains("Computer name is blank"))
     End Sub
 End Class

@@ -12,7 +12,8 @@ CREATE TABLE acclog (
     [txntrace] varchar(100) NULL DEFAULT '',
     [txntype] int NULL DEFAULT 0,
     [username] varchar(500) NULL DEFAULT '',
-    [usernm] varchar(100) NULL DEFAULT ''
+    [usernm] varchar(100) NULL DEFAULT '',
+    [txndt] datetime NULL
 )
 GO
 
@@ -68,7 +69,11 @@ CREATE TABLE advance (
     [rnoa] varchar(10) NULL DEFAULT '',
     [split] varchar(1) NULL DEFAULT '',
     [txndt] datetime NULL,
-    [usernm] varchar(100) NULL DEFAULT ''
+    [usernm] varchar(100) NULL DEFAULT '',
+    [crcardbank] varchar(100) NULL DEFAULT '',
+    [crcardname] varchar(100) NULL DEFAULT '',
+    [crcardno] varchar(100) NULL DEFAULT '',
+    [crcardnum] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -88,8 +93,8 @@ GO
 
 CREATE TABLE banqadv (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [advrno] money NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
+    [advrno] int NULL DEFAULT 0,
+    [amount] money NULL DEFAULT 0,
     [bnqctrlno] int NULL DEFAULT 0,
     [crname] varchar(100) NULL DEFAULT '',
     [mop] int NULL DEFAULT 0,
@@ -151,7 +156,7 @@ GO
 CREATE TABLE banquet (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [bnqno] int NULL DEFAULT 0,
-    [cancellglac] varchar(100) NULL DEFAULT '',
+    [cancellglac] int NULL DEFAULT 0,
     [dob] datetime NULL,
     [einvoice] varchar(100) NULL DEFAULT '',
     [ftype] int NULL DEFAULT 0,
@@ -163,7 +168,9 @@ CREATE TABLE banquet (
     [edof] datetime NULL,
     [maxpax] int NULL DEFAULT 0,
     [minpax] int NULL DEFAULT 0,
-    [rate] money NULL DEFAULT 0
+    [rate] money NULL DEFAULT 0,
+    [cancelledon] datetime NULL,
+    [cancellmop] int NULL DEFAULT 0
 )
 GO
 
@@ -250,7 +257,7 @@ CREATE TABLE billhist (
     [food] decimal(18,2) NULL DEFAULT 0,
     [foodgst] money NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
-    [item1] varchar(100) NULL DEFAULT '',
+    [item1] money NULL DEFAULT 0,
     [lrate] money NULL DEFAULT 0,
     [lt] decimal(18,2) NULL DEFAULT 0,
     [ltamt] money NULL DEFAULT 0,
@@ -261,7 +268,17 @@ CREATE TABLE billhist (
     [st] money NULL DEFAULT 0,
     [taxable] money NULL DEFAULT 0,
     [total] money NULL DEFAULT 0,
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [item2] money NULL DEFAULT 0,
+    [item3] money NULL DEFAULT 0,
+    [item4] money NULL DEFAULT 0,
+    [item5] money NULL DEFAULT 0,
+    [item6] money NULL DEFAULT 0,
+    [item7] money NULL DEFAULT 0,
+    [item8] money NULL DEFAULT 0,
+    [item9] money NULL DEFAULT 0,
+    [item10] money NULL DEFAULT 0,
+    [gstexbed] money NULL DEFAULT 0
 )
 GO
 
@@ -326,7 +343,10 @@ CREATE TABLE bills (
     [samt] money NULL DEFAULT 0,
     [st] money NULL DEFAULT 0,
     [cess] money NULL DEFAULT 0,
-    [cess2] money NULL DEFAULT 0
+    [cess2] money NULL DEFAULT 0,
+    [tamt] money NULL DEFAULT 0,
+    [cess1] money NULL DEFAULT 0,
+    [narration] varchar(500) NULL DEFAULT ''
 )
 GO
 
@@ -343,7 +363,9 @@ GO
 
 CREATE TABLE billview (
     [brno] int NULL DEFAULT 0,
-    [split] varchar(100) NULL DEFAULT ''
+    [split] varchar(100) NULL DEFAULT '',
+    [compname] varchar(100) NULL DEFAULT '',
+    [company] int NULL DEFAULT 0
 )
 GO
 
@@ -357,7 +379,13 @@ CREATE TABLE blockrooms (
 GO
 
 CREATE TABLE bnq_mis (
-    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [billdate] datetime NULL,
+    [mop] int NULL DEFAULT 0,
+    [billno] int NULL DEFAULT 0,
+    [bnqname] varchar(500) NULL DEFAULT '',
+    [billamt] money NULL DEFAULT 0,
+    [company] int NULL DEFAULT 0
 )
 GO
 
@@ -365,7 +393,10 @@ CREATE TABLE bnqadv_mis (
     [advrno] money NULL DEFAULT 0,
     [bnqname] varchar(500) NULL DEFAULT '',
     [company] int NULL DEFAULT 0,
-    [complementary] decimal(18,2) NULL DEFAULT 0
+    [complementary] decimal(18,2) NULL DEFAULT 0,
+    [mop] int NULL DEFAULT 0,
+    [amount] varchar(100) NULL DEFAULT '',
+    [txndt] datetime NULL
 )
 GO
 
@@ -440,7 +471,9 @@ CREATE TABLE chalan (
     [phone] varchar(100) NULL DEFAULT '',
     [stype] varchar(100) NULL DEFAULT '',
     [travelagent] decimal(18,2) NULL DEFAULT 0,
-    [tttype] varchar(100) NULL DEFAULT ''
+    [tttype] varchar(100) NULL DEFAULT '',
+    [finalamt] money NULL DEFAULT 0,
+    [split] varchar(1) NULL DEFAULT ''
 )
 GO
 
@@ -474,11 +507,11 @@ GO
 CREATE TABLE chqformat (
     [chqmodel] varchar(100) NULL DEFAULT '',
     [e1width] decimal(18,2) NULL DEFAULT 0,
-    [iheight] varchar(100) NULL DEFAULT '',
-    [ileft] varchar(100) NULL DEFAULT '',
+    [iheight] decimal(18,2) NULL DEFAULT 0,
+    [ileft] decimal(18,2) NULL DEFAULT 0,
     [iname] varchar(500) NULL DEFAULT '',
     [item] varchar(100) NULL DEFAULT '',
-    [itop] varchar(100) NULL DEFAULT '',
+    [itop] decimal(18,2) NULL DEFAULT 0,
     [logodata] image NULL,
     [orientation] decimal(18,2) NULL DEFAULT 0,
     [printvou] decimal(18,2) NULL DEFAULT 0
@@ -728,7 +761,7 @@ CREATE TABLE currentkot_v11 (
     [nokotaddress] decimal(18,2) NULL DEFAULT 0,
     [olname] decimal(18,2) NULL DEFAULT 0,
     [outlet] int NULL DEFAULT 0,
-    [pend_code] varchar(100) NULL DEFAULT '',
+    [pend_code] int NULL DEFAULT 0,
     [pend_type] int NULL DEFAULT 0,
     [phone] varchar(100) NULL DEFAULT '',
     [qty] int NULL DEFAULT 0,
@@ -736,7 +769,14 @@ CREATE TABLE currentkot_v11 (
     [scamt] money NULL DEFAULT 0,
     [sttableno] int NULL DEFAULT 0,
     [tax] money NULL DEFAULT 0,
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [roamt] money NULL DEFAULT 0,
+    [cess21] money NULL DEFAULT 0,
+    [servicetax] varchar(100) NULL DEFAULT '',
+    [st1] money NULL DEFAULT 0,
+    [cess] money NULL DEFAULT 0,
+    [cess1] money NULL DEFAULT 0,
+    [sc1] money NULL DEFAULT 0
 )
 GO
 
@@ -1153,7 +1193,8 @@ GO
 
 CREATE TABLE extrabed (
     [amt] money NULL DEFAULT 0,
-    [gno] int NULL DEFAULT 0
+    [gno] int NULL DEFAULT 0,
+    [txndt] datetime NULL
 )
 GO
 
@@ -1360,7 +1401,8 @@ CREATE TABLE glprimld (
     [tdno] int NULL DEFAULT 0,
     [txndt] datetime NULL,
     [txnglno] varchar(100) NULL DEFAULT '',
-    [txnno] int NULL DEFAULT 0
+    [txnno] int NULL DEFAULT 0,
+    [pan] varchar(20) NULL DEFAULT ''
 )
 GO
 
@@ -1384,7 +1426,8 @@ CREATE TABLE grent (
     [male] int NULL DEFAULT 0,
     [nettrent] money NULL DEFAULT 0,
     [rent] money NULL DEFAULT 0,
-    [rno] int NULL DEFAULT 0
+    [rno] int NULL DEFAULT 0,
+    [ci_date] datetime NULL
 )
 GO
 
@@ -1477,7 +1520,7 @@ CREATE TABLE guest (
     [reserve_adv] money NULL DEFAULT 0,
     [reserve_adv_cno] money NULL DEFAULT 0,
     [reserve_ref] int NULL DEFAULT 0,
-    [rno] varchar(100) NULL DEFAULT '',
+    [rno] int NULL DEFAULT 0,
     [sc] money NULL DEFAULT 0,
     [smssent] varchar(100) NULL DEFAULT '',
     [split] varchar(100) NULL DEFAULT '',
@@ -1490,7 +1533,46 @@ CREATE TABLE guest (
     [userchkin] varchar(100) NULL DEFAULT '',
     [userchkout] varchar(100) NULL DEFAULT '',
     [voucherno] int NULL DEFAULT 0,
-    [whatsapp] varchar(100) NULL DEFAULT ''
+    [whatsapp] varchar(100) NULL DEFAULT '',
+    [ci_time] varchar(20) NULL DEFAULT '',
+    [grno] int NULL DEFAULT 0,
+    [co_time] varchar(20) NULL DEFAULT '',
+    [smstime] datetime NULL,
+    [finalamt] money NULL DEFAULT 0,
+    [slave] varchar(100) NULL DEFAULT '',
+    [master] varchar(100) NULL DEFAULT '',
+    [fp_details] varchar(500) NULL DEFAULT '',
+    [omale] varchar(100) NULL DEFAULT '',
+    [arrivedfrom] varchar(100) NULL DEFAULT '',
+    [destination] varchar(100) NULL DEFAULT '',
+    [autoamt] money NULL DEFAULT 0,
+    [autoitem] varchar(100) NULL DEFAULT '',
+    [autoqty] varchar(100) NULL DEFAULT '',
+    [cistatus] int NULL DEFAULT 0,
+    [wustatus] int NULL DEFAULT 0,
+    [wutimeset] varchar(100) NULL DEFAULT '',
+    [tnxemailsent] varchar(100) NULL DEFAULT '',
+    [emailtime] varchar(100) NULL DEFAULT '',
+    [cardsissued] varchar(100) NULL DEFAULT '',
+    [foodcoupon] varchar(100) NULL DEFAULT '',
+    [gi] varchar(100) NULL DEFAULT '',
+    [allinclusive] varchar(100) NULL DEFAULT '',
+    [st] money NULL DEFAULT 0,
+    [noshow] varchar(100) NULL DEFAULT '',
+    [channelexbedok] varchar(100) NULL DEFAULT '',
+    [dobm] datetime NULL,
+    [dobd] datetime NULL,
+    [domm] varchar(100) NULL DEFAULT '',
+    [domd] varchar(100) NULL DEFAULT '',
+    [dobsmssent] datetime NULL,
+    [domsmssent] varchar(100) NULL DEFAULT '',
+    [dobemailsent] datetime NULL,
+    [domemailsent] varchar(100) NULL DEFAULT '',
+    [inetsmssent] money NULL DEFAULT 0,
+    [inetemailsent] money NULL DEFAULT 0,
+    [porting] varchar(100) NULL DEFAULT '',
+    [repup] varchar(100) NULL DEFAULT '',
+    [fpname] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -1539,7 +1621,15 @@ CREATE TABLE guest_memo (
 GO
 
 CREATE TABLE guest_view1 (
-    [rno] int NULL DEFAULT 0
+    [rno] int NULL DEFAULT 0,
+    [name] varchar(100) NULL DEFAULT '',
+    [city] varchar(100) NULL DEFAULT '',
+    [grpname] varchar(500) NULL DEFAULT '',
+    [ci_time] varchar(100) NULL DEFAULT '',
+    [rent] money NULL DEFAULT 0,
+    [discount] money NULL DEFAULT 0,
+    [gno] int NULL DEFAULT 0,
+    [ci_date] datetime NULL
 )
 GO
 
@@ -1551,7 +1641,11 @@ CREATE TABLE guest_view_adv (
     [narration] varchar(500) NULL DEFAULT '',
     [rno] int NULL DEFAULT 0,
     [split] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [coname] varchar(100) NULL DEFAULT '',
+    [ano] int NULL DEFAULT 0,
+    [amount] varchar(100) NULL DEFAULT '',
+    [mop] int NULL DEFAULT 0
 )
 GO
 
@@ -1578,7 +1672,8 @@ CREATE TABLE guestad (
     [pin] varchar(20) NULL DEFAULT '',
     [plantype] int NULL DEFAULT 0,
     [state] varchar(100) NULL DEFAULT '',
-    [tkttaxrate] varchar(100) NULL DEFAULT ''
+    [tkttaxrate] varchar(100) NULL DEFAULT '',
+    [lastvisit] datetime NULL
 )
 GO
 
@@ -1625,7 +1720,8 @@ CREATE TABLE hkoutlet (
     [outlet] int NULL DEFAULT 0,
     [price] money NULL DEFAULT 0,
     [qty] int NULL DEFAULT 0,
-    [saletax] varchar(100) NULL DEFAULT ''
+    [saletax] varchar(100) NULL DEFAULT '',
+    [name] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -1764,7 +1860,7 @@ CREATE TABLE kithist1 (
     [ndiscgst] money NULL DEFAULT 0,
     [outlet] int NULL DEFAULT 0,
     [packingchgs] money NULL DEFAULT 0,
-    [partpayment] decimal(18,2) NULL DEFAULT 0,
+    [partpayment] money NULL DEFAULT 0,
     [phone] varchar(50) NULL DEFAULT '',
     [pin] varchar(20) NULL DEFAULT '',
     [pmode] int NULL DEFAULT 0,
@@ -1785,7 +1881,9 @@ CREATE TABLE kithist1 (
     [txndt] datetime NULL,
     [txntime] varchar(100) NULL DEFAULT '',
     [usernm] varchar(100) NULL DEFAULT '',
-    [wno] int NULL DEFAULT 0
+    [wno] int NULL DEFAULT 0,
+    [ndiscount] money NULL DEFAULT 0,
+    [pmode1] int NULL DEFAULT 0
 )
 GO
 
@@ -1812,7 +1910,8 @@ CREATE TABLE kititem (
     [pmode] int NULL DEFAULT 0,
     [qty] int NULL DEFAULT 0,
     [tax] money NULL DEFAULT 0,
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [rate] money NULL DEFAULT 0
 )
 GO
 
@@ -1929,7 +2028,8 @@ CREATE TABLE kitsale31 (
     [strate] money NULL DEFAULT 0,
     [tax] money NULL DEFAULT 0,
     [tno] varchar(100) NULL DEFAULT '',
-    [waiter] varchar(100) NULL DEFAULT ''
+    [waiter] varchar(100) NULL DEFAULT '',
+    [icode] int NULL DEFAULT 0
 )
 GO
 
@@ -2066,7 +2166,14 @@ CREATE TABLE onacrc (
     [fy] int NULL DEFAULT 0,
     [onacrcno] int NULL DEFAULT 0,
     [txnglno] int NULL DEFAULT 0,
-    [username] varchar(500) NULL DEFAULT ''
+    [username] varchar(500) NULL DEFAULT '',
+    [mop] int NULL DEFAULT 0,
+    [amount] varchar(100) NULL DEFAULT '',
+    [crbank] varchar(100) NULL DEFAULT '',
+    [crname] varchar(100) NULL DEFAULT '',
+    [crnum] varchar(100) NULL DEFAULT '',
+    [details] varchar(500) NULL DEFAULT '',
+    [txndt] datetime NULL
 )
 GO
 
@@ -2167,7 +2274,9 @@ CREATE TABLE ph_mis (
     [amount] varchar(100) NULL DEFAULT '',
     [company] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0
+    [outlet] int NULL DEFAULT 0,
+    [mop] int NULL DEFAULT 0,
+    [txndt] datetime NULL
 )
 GO
 
@@ -2268,9 +2377,17 @@ CREATE TABLE prepaidcouponmaster (
 GO
 
 CREATE TABLE prepaidcoupons (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [cno] int NULL DEFAULT 0,
     [fromno] int NULL DEFAULT 0,
-    [tono] int NULL DEFAULT 0
+    [tono] int NULL DEFAULT 0,
+    [sdt] datetime NULL,
+    [edt] datetime NULL,
+    [denomination] varchar(100) NULL DEFAULT '',
+    [discount] money NULL DEFAULT 0,
+    [finalamount] money NULL DEFAULT 0,
+    [usernm] varchar(100) NULL DEFAULT '',
+    [mop] int NULL DEFAULT 0
 )
 GO
 
@@ -2278,7 +2395,8 @@ CREATE TABLE prepaidhist (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [couponno] varchar(50) NULL DEFAULT '',
     [txndt] datetime NULL,
-    [amt] money NULL DEFAULT 0
+    [amt] money NULL DEFAULT 0,
+    [series] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -2339,7 +2457,9 @@ CREATE TABLE restco (
     [channel] int NULL DEFAULT 0,
     [company] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0
+    [outlet] int NULL DEFAULT 0,
+    [selfdeal] varchar(100) NULL DEFAULT '',
+    [info] varchar(500) NULL DEFAULT ''
 )
 GO
 
@@ -2482,7 +2602,8 @@ CREATE TABLE serviceagrno (
     [grnocc] decimal(18,2) NULL DEFAULT 0,
     [grnogl] decimal(18,2) NULL DEFAULT 0,
     [outlet] int NULL DEFAULT 0,
-    [usernm] varchar(100) NULL DEFAULT ''
+    [usernm] varchar(100) NULL DEFAULT '',
+    [txndt] datetime NULL
 )
 GO
 
@@ -2561,7 +2682,7 @@ CREATE TABLE setting (
     [enoisgno] int NULL DEFAULT 0,
     [exbedsplit] int NULL DEFAULT 0,
     [exbedwatcher] varchar(100) NULL DEFAULT '',
-    [extrarentgracetime] varchar(100) NULL DEFAULT '',
+    [extrarentgracetime] int NULL DEFAULT 0,
     [fbfbold] int NULL DEFAULT 0,
     [fbfcolor] varchar(100) NULL DEFAULT '',
     [fbfname] varchar(100) NULL DEFAULT '',
@@ -2570,7 +2691,7 @@ CREATE TABLE setting (
     [g_12_24_freeze] int NULL DEFAULT 0,
     [g_12_24_index] int NULL DEFAULT 0,
     [g_12noon] int NULL DEFAULT 0,
-    [g_12noonstr] varchar(100) NULL DEFAULT '',
+    [g_12noonstr] varchar(20) NULL DEFAULT '',
     [g_advance] varchar(100) NULL DEFAULT '',
     [g_advance_with_chkin] int NULL DEFAULT 0,
     [g_advprinter] int NULL DEFAULT 0,
@@ -2581,6 +2702,7 @@ CREATE TABLE setting (
     [g_auto24start] int NULL DEFAULT 0,
     [g_auto_rent] int NULL DEFAULT 0,
     [g_autobillcode] int NULL DEFAULT 0,
+    [g_autobilloutlet] int NULL DEFAULT 0,
     [g_autobillshow] varchar(100) NULL DEFAULT '',
     [g_autologouttime] int NULL DEFAULT 0,
     [g_autospldisc] int NULL DEFAULT 0,
@@ -2681,7 +2803,7 @@ CREATE TABLE setting (
     [g_preprintedfinal] varchar(100) NULL DEFAULT '',
     [g_proformatitle] int NULL DEFAULT 0,
     [g_pulserate] int NULL DEFAULT 0,
-    [g_pwcontrol] varchar(100) NULL DEFAULT '',
+    [g_pwcontrol] int NULL DEFAULT 0,
     [g_pwdays] int NULL DEFAULT 0,
     [g_quick] int NULL DEFAULT 0,
     [g_redalert] int NULL DEFAULT 0,
@@ -2770,9 +2892,12 @@ CREATE TABLE smslink (
 GO
 
 CREATE TABLE smsreminder (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [matter] varchar(100) NULL DEFAULT '',
     [phone] varchar(100) NULL DEFAULT '',
-    [status] varchar(100) NULL DEFAULT ''
+    [status] varchar(100) NULL DEFAULT '',
+    [sentdate] datetime NULL,
+    [txntype] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -2926,7 +3051,8 @@ CREATE TABLE sptbrs_noshow (
     [reason] varchar(200) NULL DEFAULT '',
     [txncat] varchar(100) NULL DEFAULT '',
     [txndt] datetime NULL,
-    [usernm] varchar(100) NULL DEFAULT ''
+    [usernm] varchar(100) NULL DEFAULT '',
+    [sno] int NULL DEFAULT 0
 )
 GO
 
@@ -2941,7 +3067,11 @@ GO
 
 CREATE TABLE sptbrs_rn (
     [ctrlno1] int NULL DEFAULT 0,
-    [glactno] varchar(100) NULL DEFAULT ''
+    [glactno] varchar(100) NULL DEFAULT '',
+    [mop] int NULL DEFAULT 0,
+    [amount] varchar(100) NULL DEFAULT '',
+    [txndt] datetime NULL,
+    [type] int NULL DEFAULT 0
 )
 GO
 
@@ -2965,7 +3095,8 @@ CREATE TABLE staahinv (
 GO
 
 CREATE TABLE staahinvstop (
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [status] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -3006,7 +3137,10 @@ CREATE TABLE stmasterpbacc (
     [discount] money NULL DEFAULT 0,
     [edt] varchar(100) NULL DEFAULT '',
     [g_finalbillul] varchar(100) NULL DEFAULT '',
-    [rate] money NULL DEFAULT 0
+    [rate] money NULL DEFAULT 0,
+    [samt] money NULL DEFAULT 0,
+    [eamt] money NULL DEFAULT 0,
+    [sdt] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -3090,7 +3224,8 @@ CREATE TABLE storeitems (
     [storedept] decimal(18,2) NULL DEFAULT 0,
     [storeno] int NULL DEFAULT 0,
     [strate] money NULL DEFAULT 0,
-    [rate] money NULL DEFAULT 0
+    [rate] money NULL DEFAULT 0,
+    [storename] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -3144,7 +3279,10 @@ CREATE TABLE sttable (
     [lrate] money NULL DEFAULT 0,
     [ltontariff] decimal(18,2) NULL DEFAULT 0,
     [ontariff] varchar(100) NULL DEFAULT '',
-    [rate] money NULL DEFAULT 0
+    [rate] money NULL DEFAULT 0,
+    [sdt] varchar(100) NULL DEFAULT '',
+    [samt] money NULL DEFAULT 0,
+    [eamt] money NULL DEFAULT 0
 )
 GO
 
@@ -3359,9 +3497,9 @@ CREATE TABLE temps12 (
 GO
 
 CREATE TABLE temptables (
+    [tname] varchar(100) NULL DEFAULT '',
     [computer] varchar(100) NULL DEFAULT '',
-    [rv] varchar(100) NULL DEFAULT '',
-    [tname] varchar(100) NULL DEFAULT ''
+    [dob] datetime NULL DEFAULT getdate()
 )
 GO
 
@@ -3443,7 +3581,9 @@ CREATE TABLE tt_mis (
     [complementary] decimal(18,2) NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
     [olname] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0
+    [outlet] int NULL DEFAULT 0,
+    [mop] int NULL DEFAULT 0,
+    [finaldate] datetime NULL
 )
 GO
 
@@ -3602,7 +3742,7 @@ CREATE TABLE wellario (
     [g_shantiqty] decimal(18,3) NULL DEFAULT 0,
     [g_shantirate] money NULL DEFAULT 0,
     [g_shantiamt] money NULL DEFAULT 0,
-    [g_font7] varchar(100) NULL DEFAULT '',
+    [g_font7] decimal(18,2) NULL DEFAULT 0,
     [g_font8] decimal(18,2) NULL DEFAULT 0,
     [g_font9] decimal(18,2) NULL DEFAULT 0,
     [g_shantistart4] decimal(18,2) NULL DEFAULT 0,

@@ -406,6 +406,46 @@ SELECT @ino = isnull(max(ino), 0) + 1 FROM invoice
 INSERT INTO invoice (custid, txndt, ino, btype, amount, samt, st, cess, cess2) VALUES (@custid, @txndt, @ino, @btype, @amount, @samt, @st, @cess, @cess2)
 SET @ctrlno = @@IDENTITY
 GO
+-- delbill: deletes a client bill and its lines (bills, billshist); caller: Frm_BillClientWise.vb.
+CREATE PROCEDURE delbill @ctrlno int
+AS
+SET NOCOUNT ON
+DELETE FROM billshist WHERE bctrlno = @ctrlno
+DELETE FROM bills WHERE ctrlno = @ctrlno
+GO
+-- sptbadvd: deletes a banquet advance receipt (banqadv); callers: Frm_BNQAdvReg.vb, Frm_BnqAdvDet.vb.
+CREATE PROCEDURE sptbadvd @ctrlno int
+AS
+SET NOCOUNT ON
+DELETE FROM banqadv WHERE ctrlno = @ctrlno
+GO
+-- spdrs: deletes a reservation with its room lines, blocked rooms and advances; caller: Frm_Reserve_Reg.3.vb.
+CREATE PROCEDURE spdrs @ctrlno int
+AS
+SET NOCOUNT ON
+DELETE FROM sptbrooms WHERE myctrlno IN (SELECT myctrlno FROM sptbrs1 WHERE ctrlno = @ctrlno)
+DELETE FROM sptbrs_ad WHERE ctrlno = @ctrlno
+DELETE FROM sptbrs1 WHERE ctrlno = @ctrlno
+DELETE FROM sptbrs WHERE ctrlno = @ctrlno
+GO
+-- ta_delentry: deletes a tour package entry (ta_itinerary) with its advances, refused once billed; caller: Frm_TourRegister.vb.
+CREATE PROCEDURE ta_delentry @ctrlno int, @usernm varchar(100) = ''
+AS
+SET NOCOUNT ON
+IF EXISTS (SELECT * FROM ta_itinerary WHERE ctrlno = @ctrlno AND isnull(billed, '') = 'Y')
+BEGIN
+RAISERROR('The tour is billed. Delete the bill first', 16, 1)
+RETURN
+END
+DELETE FROM ta_advance WHERE ictrlno = @ctrlno
+DELETE FROM ta_itinerary WHERE ctrlno = @ctrlno
+GO
+-- ta_deletebill: takes the bill off a tour package entry (billed N, bill number, date and amount cleared); caller: Frm_TourRegister.vb.
+CREATE PROCEDURE ta_deletebill @ctrlno int
+AS
+SET NOCOUNT ON
+UPDATE ta_itinerary SET billed = 'N', billno = 0, billdate = NULL, billamt = 0 WHERE ctrlno = @ctrlno
+GO
 -- The routines below take the parameters and OUTPUT parameters their callers pass; their bodies are still to be written (procedures set their OUTPUT parameters to 0 or blank and return 0, functions return 0 or blank).
 GO
 -- checkltontariff: called by HMSMain.2.vb:171
@@ -445,13 +485,6 @@ GO
 
 -- createproforma: called by ModuleCreateProforma.vb:46
 CREATE PROCEDURE createproforma @p1 varchar(500) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- delbill: called by Frm_BillClientWise.vb:252
-CREATE PROCEDURE delbill @p1 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
@@ -534,14 +567,6 @@ GO
 CREATE PROCEDURE pbpa1508 @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL, @p3 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
-RETURN 0
-GO
-
--- pbpa1u: called by Frm_ResMarkArrived.vb:176
-CREATE PROCEDURE pbpa1u @p1 varchar(100) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 varchar(500) = NULL, @p6 varchar(500) = NULL, @p7 varchar(500) = NULL, @p8 decimal(18,2) = NULL, @p9 varchar(10) = NULL, @p10 numeric(18,0) = NULL OUTPUT, @p11 varchar(500) = NULL
-AS
-SET NOCOUNT ON
-SET @p10 = 0
 RETURN 0
 GO
 
@@ -692,13 +717,6 @@ SET NOCOUNT ON
 RETURN 0
 GO
 
--- spdrs: called by Frm_Reserve_Reg.3.vb:271
-CREATE PROCEDURE spdrs @p1 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
 -- speptr: called by Frm_EPBXVou.vb:35, Frm_EPBXVou.vb:44
 CREATE PROCEDURE speptr @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL
 AS
@@ -781,13 +799,6 @@ SET NOCOUNT ON
 RETURN 0
 GO
 
--- sptbadvd: called by Frm_BNQAdvReg.vb:75, Frm_BnqAdvDet.vb:67
-CREATE PROCEDURE sptbadvd @p1 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
 -- sptbbq: called by Frm_BnqBooking.vb:273
 CREATE PROCEDURE sptbbq @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 numeric(18,0) = NULL OUTPUT, @p6 numeric(18,0) = NULL OUTPUT, @p7 datetime = NULL
 AS
@@ -827,20 +838,6 @@ GO
 
 -- storecreateac: called by Frm_StoreItemsMaster.vb:346
 CREATE PROCEDURE storecreateac @p1 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- ta_delentry: called by Frm_TourRegister.vb:167
-CREATE PROCEDURE ta_delentry @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- ta_deletebill: called by Frm_TourRegister.vb:225
-CREATE PROCEDURE ta_deletebill @p1 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
