@@ -2477,7 +2477,6 @@ CREATE TABLE room (
     [cocode] int NULL DEFAULT 0,
     [code] varchar(100) NULL DEFAULT '',
     [crname] varchar(100) NULL DEFAULT '',
-    [description] varchar(500) NULL DEFAULT '',
     [discount] money NULL DEFAULT 0,
     [drent] money NULL DEFAULT 0,
     [dset] int NULL DEFAULT 0,
