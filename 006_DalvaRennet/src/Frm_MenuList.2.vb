@@ -52,6 +52,7 @@ Partial Public Class Frm_MenuList
         If (ContLoop <= DS.Tables("channel").Rows.Count - 1) Then ComboBoxChannel.SelectedIndex = ContLoop
 
         UpdateGroups()
+        UpdateOutlets()
         UpdateItems()
         Me.ActiveControl = Me.ComboBoxChannel
 

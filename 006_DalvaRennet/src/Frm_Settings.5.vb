@@ -28,9 +28,7 @@ Partial Public Class Frm_Settings
             ComboBox1.Text = Default_smtpport
             ' The e-mail shown is the text before the first "#" in G_MailPW.
             LabelJalleLinEmail.Text = ModuleJALLELIN.G_MailPW.Split("#"c)(0)
-            ' Index 1 needs MySplit to return at least two parts; otherwise this throws and the
-            ' Catch stops the rest of loading.
-            LabelJalleLinPW.Text = ModuleJALLELIN.MySplit(ModuleJALLELIN.G_MailPW, "###")(1)
+            LabelJalleLinPW.Text = ModuleJALLELIN.MySplit(ModuleJALLELIN.G_MailPW & "###", "###")(1)
             ' Option Compare Text makes this comparison case-insensitive, so "owner" also matches;
             ' both the name and number 1 must match.
             LabelJalleLinEmail.Visible = ModuleJALLELIN.User.Name = "OWNER" And ModuleJALLELIN.User.Number = 1
@@ -124,7 +122,7 @@ Partial Public Class Frm_Settings
         TBSTDRate2.Enabled = RBSTDNORules.Checked
         TabControlEx1.SelectedIndex = IIf(TBSTDRate1.Enabled, 0, 1)
     End Sub
-    Private Sub DataCombo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataCombo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOutlets.SelectedIndexChanged
         If Not Started Then Exit Sub
         SQL = "select * from kitmast_v where outlet = @outlet and status = ' ' and norate = 'Y' order by name"
         Using cn = New SqlConnection(CnString)

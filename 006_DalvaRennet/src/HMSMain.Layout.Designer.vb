@@ -2283,7 +2283,7 @@ Partial Class HMSMain
         Me.ToolStripButton2.Image = CType(resources.GetObject("ToolStripButton2.Image"), System.Drawing.Image)
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "Tool Strip Button 2"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'TSBOccupancyChart
         '
@@ -2299,7 +2299,7 @@ Partial Class HMSMain
         Me.ToolStripButton3.Image = CType(resources.GetObject("ToolStripButton3.Image"), System.Drawing.Image)
         Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "Tool Strip Button 3"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripButton4
         '
@@ -2307,7 +2307,7 @@ Partial Class HMSMain
         Me.ToolStripButton4.Image = CType(resources.GetObject("ToolStripButton4.Image"), System.Drawing.Image)
         Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "Tool Strip Button 4"
+        Me.ToolStripButton4.Text = "ToolStripButton4"
         '
         'ToolStripButton5
         '
@@ -2315,7 +2315,7 @@ Partial Class HMSMain
         Me.ToolStripButton5.Image = CType(resources.GetObject("ToolStripButton5.Image"), System.Drawing.Image)
         Me.ToolStripButton5.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "Tool Strip Button 5"
+        Me.ToolStripButton5.Text = "ToolStripButton5"
         '
         'ToolStripButton6
         '
@@ -2323,7 +2323,7 @@ Partial Class HMSMain
         Me.ToolStripButton6.Image = CType(resources.GetObject("ToolStripButton6.Image"), System.Drawing.Image)
         Me.ToolStripButton6.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "Tool Strip Button 6"
+        Me.ToolStripButton6.Text = "ToolStripButton6"
         '
         'ToolStripButton7
         '
@@ -2331,7 +2331,7 @@ Partial Class HMSMain
         Me.ToolStripButton7.Image = CType(resources.GetObject("ToolStripButton7.Image"), System.Drawing.Image)
         Me.ToolStripButton7.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "Tool Strip Button 7"
+        Me.ToolStripButton7.Text = "ToolStripButton7"
         '
         'ToolStripButton8
         '
@@ -2339,7 +2339,7 @@ Partial Class HMSMain
         Me.ToolStripButton8.Image = CType(resources.GetObject("ToolStripButton8.Image"), System.Drawing.Image)
         Me.ToolStripButton8.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "Tool Strip Button 8"
+        Me.ToolStripButton8.Text = "ToolStripButton8"
         '
         'ToolStripButton9
         '
@@ -2347,7 +2347,7 @@ Partial Class HMSMain
         Me.ToolStripButton9.Image = CType(resources.GetObject("ToolStripButton9.Image"), System.Drawing.Image)
         Me.ToolStripButton9.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "Tool Strip Button 9"
+        Me.ToolStripButton9.Text = "ToolStripButton9"
         '
         'TSBUsers
         '
@@ -2355,7 +2355,7 @@ Partial Class HMSMain
         Me.TSBUsers.Image = CType(resources.GetObject("TSBUsers.Image"), System.Drawing.Image)
         Me.TSBUsers.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBUsers.Name = "TSBUsers"
-        Me.TSBUsers.Text = "Users"
+        Me.TSBUsers.Text = "USer/Password Maintanence"
         '
         'TSBSalesF12
         '
@@ -2380,7 +2380,7 @@ Partial Class HMSMain
         Me.TSBTeledir.Image = CType(resources.GetObject("TSBTeledir.Image"), System.Drawing.Image)
         Me.TSBTeledir.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBTeledir.Name = "TSBTeledir"
-        Me.TSBTeledir.Text = "Telephone Directory"
+        Me.TSBTeledir.Text = "Phone Book"
         '
         'TSBLedger
         '
@@ -2459,7 +2459,7 @@ Partial Class HMSMain
         Me.ToolStripButton15.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton15.Name = "ToolStripButton15"
         Me.ToolStripButton15.Tag = "td"
-        Me.ToolStripButton15.Text = "TT Register Display"
+        Me.ToolStripButton15.Text = "TT Register Browsing"
         '
         'TSBKitchen
         '
@@ -2534,7 +2534,8 @@ Partial Class HMSMain
         Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "Tool Strip Button 1"
+        Me.ToolStripButton1.Tag = "fa"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'TSBGLTxn
         '
@@ -2543,7 +2544,7 @@ Partial Class HMSMain
         Me.TSBGLTxn.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBGLTxn.Name = "TSBGLTxn"
         Me.TSBGLTxn.Tag = "fa"
-        Me.TSBGLTxn.Text = "GL Txn. Monthwise"
+        Me.TSBGLTxn.Text = "Ledger - MonthWise"
         '
         'ToolStripButton12
         '
@@ -2551,7 +2552,8 @@ Partial Class HMSMain
         Me.ToolStripButton12.Image = CType(resources.GetObject("ToolStripButton12.Image"), System.Drawing.Image)
         Me.ToolStripButton12.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "Tool Strip Button 12"
+        Me.ToolStripButton12.Tag = "fa"
+        Me.ToolStripButton12.Text = "Trial Balance"
         '
         'ToolStripSeparator4
         '
@@ -2563,8 +2565,7 @@ Partial Class HMSMain
         Me.TSBSundryDR.Image = CType(resources.GetObject("TSBSundryDR.Image"), System.Drawing.Image)
         Me.TSBSundryDR.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBSundryDR.Name = "TSBSundryDR"
-        Me.TSBSundryDR.Tag = "fa"
-        Me.TSBSundryDR.Text = "Sundry Debtors - Collective Dues"
+        Me.TSBSundryDR.Text = "Collective Dues of Sundry Dr.s"
         '
         'ToolStripSeparator5
         '
@@ -2577,7 +2578,7 @@ Partial Class HMSMain
         Me.OnAcREGTSB.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.OnAcREGTSB.Name = "OnAcREGTSB"
         Me.OnAcREGTSB.Tag = "fa"
-        Me.OnAcREGTSB.Text = "On A/C Register"
+        Me.OnAcREGTSB.Text = "On Account Register"
         '
         'TSBGuestDues
         '
@@ -2597,7 +2598,7 @@ Partial Class HMSMain
         Me.ToolStripButton10.Image = CType(resources.GetObject("ToolStripButton10.Image"), System.Drawing.Image)
         Me.ToolStripButton10.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "Tool Strip Button 10"
+        Me.ToolStripButton10.Text = "ToolStripButton10"
         '
         'TSBCashBook
         '
@@ -2634,7 +2635,7 @@ Partial Class HMSMain
         Me.ToolStripButton14.Image = CType(resources.GetObject("ToolStripButton14.Image"), System.Drawing.Image)
         Me.ToolStripButton14.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton14.Name = "ToolStripButton14"
-        Me.ToolStripButton14.Text = "Tool Strip Button 14"
+        Me.ToolStripButton14.Text = "ToolStripButton14"
         '
         'TSBTally
         '
@@ -2643,7 +2644,7 @@ Partial Class HMSMain
         Me.TSBTally.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBTally.Name = "TSBTally"
         Me.TSBTally.Tag = "fa"
-        Me.TSBTally.Text = "Export to Tally"
+        Me.TSBTally.Text = "Contra Entry Checking"
         '
         'TSBRewrite
         '
@@ -2652,7 +2653,7 @@ Partial Class HMSMain
         Me.TSBRewrite.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.TSBRewrite.Name = "TSBRewrite"
         Me.TSBRewrite.Tag = "fa"
-        Me.TSBRewrite.Text = "Rewriting of Books"
+        Me.TSBRewrite.Text = "Rewriting Financial Books"
         '
         'TLSPettyCash
         '
@@ -2694,7 +2695,7 @@ Partial Class HMSMain
         Me.ToolStripButton16.Image = CType(resources.GetObject("ToolStripButton16.Image"), System.Drawing.Image)
         Me.ToolStripButton16.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton16.Name = "ToolStripButton16"
-        Me.ToolStripButton16.Text = "Tool Strip Button 16"
+        Me.ToolStripButton16.Text = "ToolStripButton16"
         '
         'StatusStrip
         '

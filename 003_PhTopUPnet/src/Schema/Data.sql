@@ -27,3 +27,8 @@ declare @n int set @n=0 while @n<=999 begin if not exists(select * from servicep
 GO
 if not exists(select * from comtest1) insert into comtest1 (epbx,system,sms,systemsms) values (0,0,0,0)
 GO
+-- Idle and automatic log-out minutes (Frm_Settings slots 10 and 11) of the computer running the upgrade: Main1 reads
+-- them by computername, and at 0 the main window's first timer tick closes the program.
+if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=10) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),10,999,'')
+if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=11) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),11,999,'')
+GO
