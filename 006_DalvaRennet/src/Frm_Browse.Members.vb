@@ -5,7 +5,10 @@ Partial Public Class Frm_Browse
         Dim DateField As String = IIf(RB_Chkout.Checked, "guest.co_date", "guest.ci_date")
         Dim Where As String = " where 1=1"
         Dim CMD As New SqlCommand
-        If RadioButton2.Checked Then
+        If TabControl1.SelectedIndex = 2 Then
+            Where &= " and exists (select * from billhist1 where billhist1.brno=guest.brno and billhist1.bno=@bno)"
+            CMD.Parameters.AddWithValue("@bno", TextBox2.Text.Trim)
+        ElseIf RadioButton2.Checked Then
             Where &= " and " & DateField & ">=@dt1 and " & DateField & "<@dt2"
             CMD.Parameters.AddWithValue("@dt1", DateTimePicker1.Value.Date)
             CMD.Parameters.AddWithValue("@dt2", DateTimePicker2.Value.Date.AddDays(1))
@@ -14,6 +17,16 @@ Partial Public Class Frm_Browse
             CMD.Parameters.AddWithValue("@dt1", DateTimePicker3.Value.Date)
             CMD.Parameters.AddWithValue("@dt2", DateTimePicker3.Value.Date.AddDays(1))
         End If
+        If TabControl1.SelectedIndex = 1 Then
+            Where &= " and isnull(guest.name,'')+' '+isnull(guest.add1,'')+' '+isnull(guest.add2,'')+' '+isnull(guest.add3,'')+' '+isnull(guest.city,'')+' '+isnull(guest.phone,'') like @str"
+            CMD.Parameters.AddWithValue("@str", "%" & TextBox1.Text.Trim & "%")
+        End If
+        If Val(ComboBox1.SelectedValue) <> 0 Then
+            Where &= " and exists (select * from billhist1 where billhist1.brno=guest.brno and billhist1.company=@company)"
+            CMD.Parameters.AddWithValue("@company", CInt(ComboBox1.SelectedValue))
+        End If
+        If Check6.Checked Then Where &= " and exists (select * from billhist1 where billhist1.brno=guest.brno and billhist1.split='Y')"
+        If Check7.Checked Then Where &= " and guest.rent=0"
         If RB_Chkout.Checked Then Where &= " and guest.co_date is not null"
         Dim MOP As Integer = -1
         If RB_Cash.Checked Then MOP = 0
@@ -42,6 +55,7 @@ Partial Public Class Frm_Browse
         DataGrid1.Columns("gno").Visible = False
         DataGrid1.Columns("brno").Visible = False
         DataGrid1.Columns("company").Visible = False
+        LabelTotalCount.Text = DS.Tables("browse").Rows.Count
     End Sub
 
     Private Sub ButtonRetrieve_Click_1(ByVal sender As Object, ByVal e As EventArgs)

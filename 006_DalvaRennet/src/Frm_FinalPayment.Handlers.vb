@@ -147,7 +147,7 @@ Partial Public Class Frm_FinalPayment
             If Co_Array(IJ, 8) = "Y" Then
                 Select Case Val(Co_Array(IJ, 2))
                     Case 1
-                        If Trim(Co_Array(IJ, 4)) = "" Then MsgBox("Enter the Credit Card Number for " & Co_Array(IJ, 1)) : Exit Sub
+                        If Trim(Replace(Co_Array(IJ, 4), "-", "")) = "" Then MsgBox("Enter the Credit Card Number for " & Co_Array(IJ, 1)) : Exit Sub
                     Case 2
                         If Trim(Co_Array(IJ, 4)) = "" Then MsgBox("Enter the Cheque/DD Number for " & Co_Array(IJ, 1)) : Exit Sub
                     Case 3

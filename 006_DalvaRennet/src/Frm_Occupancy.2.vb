@@ -191,7 +191,7 @@ Partial Public Class Frm_Occupancy
                     ReDim Preserve picarr(nrow)(MaxY)
                     ReDim Preserve picarrX(nrow + 1)
                     ReDim Preserve picarrX(nrow)(MaxY)
-                    ReDim Preserve picarrX(nrow)(19)(2)
+                    ReDim Preserve picarrX(nrow)(MaxY)(2)
 
                     Grid1.Rows(nrow).Height = mheight
                     ErrMsg = "5"

@@ -106,6 +106,18 @@ Partial Public Class Frm_Occupancy
         Label12.Text = "Occupied Rooms : " & DT.Rows.Count
     End Sub
 
+    Private Sub Grid2_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid2.RowEnter
+        If e.RowIndex < 0 Then Exit Sub
+        With Grid2.Rows(e.RowIndex)
+            Label23.Text = "Room " & .Cells("Room").Value & " : " & .Cells("Guest Name").Value
+            Label24.Text = "City : " & .Cells("City").Value
+            Label25.Text = "Check-In : " & Format(GiveNull(.Cells("Check-In").Value, "", 0), "dd/MM/yy HH:mm")
+            Label26.Text = "Exp.Departure : " & Format(GiveNull(.Cells("Exp.Departure").Value, "", 0), "dd/MM/yy HH:mm")
+            Label27.Text = "Pax : " & .Cells("Pax").Value
+            Label28.Text = "Rent : " & Format(GiveNull(.Cells("Rent").Value, 0, 0), "0.00")
+        End With
+    End Sub
+
     Sub FillGrid3()
         Dim DT As New DataTable
         Using CN As New SqlConnection(CnString)
@@ -120,11 +132,11 @@ Partial Public Class Frm_Occupancy
         Dim DT5 As New DataTable
         Using CN As New SqlConnection(CnString)
             Dim DA As New SqlDataAdapter("select [Room]=room.rnoa,[Guest Name]=guest.name,[Check-In]=guest.ci_date from guest join room on room.rno=guest.rno " & _
-                "where datediff(d,guest.ci_date,@dt)>=0 and datediff(d,@dt,isnull(guest.co_date,case when guest.expecteddep>getdate() then guest.expecteddep else getdate() end))>0 order by room.rno", CN)
+                "where datediff(d,guest.ci_date,@dt)>=0 and datediff(d,@dt,isnull(guest.co_date,case when guest.expecteddep>getdate() then guest.expecteddep else getdate()+1 end))>0 order by room.rno", CN)
             DA.SelectCommand.Parameters.AddWithValue("@dt", DateTimePicker1.Value.Date)
             DA.Fill(DT4)
             DA.SelectCommand.CommandText = "select [Room]=rnoa,[Room Type]=roomtype from room where rno not in (select guest.rno from guest " & _
-                "where datediff(d,guest.ci_date,@dt)>=0 and datediff(d,@dt,isnull(guest.co_date,case when guest.expecteddep>getdate() then guest.expecteddep else getdate() end))>0) order by rno"
+                "where datediff(d,guest.ci_date,@dt)>=0 and datediff(d,@dt,isnull(guest.co_date,case when guest.expecteddep>getdate() then guest.expecteddep else getdate()+1 end))>0) order by rno"
             DA.Fill(DT5)
         End Using
         Grid4.DataSource = DT4

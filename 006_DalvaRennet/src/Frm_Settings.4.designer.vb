@@ -620,7 +620,7 @@ Partial Class Frm_Settings
         'attractServiceTax
         '
         Me.attractServiceTax.HeaderText = "Attracts Service Tax"
-        Me.attractServiceTax.Name = "attractServiceTax"
+        Me.attractServiceTax.Name = "attractservicetax"
         Me.attractServiceTax.Width = 70
         '
         'fractionalqty
@@ -659,7 +659,7 @@ Partial Class Frm_Settings
         'STTABLENO
         '
         Me.STTABLENO.HeaderText = "Service Tax Table No."
-        Me.STTABLENO.Name = "STTABLENO"
+        Me.STTABLENO.Name = "sttableno"
         Me.STTABLENO.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.STTABLENO.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         Me.STTABLENO.Width = 150
@@ -667,7 +667,7 @@ Partial Class Frm_Settings
         'VATONST
         '
         Me.VATONST.HeaderText = "VAT on Service Tax"
-        Me.VATONST.Name = "VATONST"
+        Me.VATONST.Name = "vatonst"
         Me.VATONST.Width = 60
         '
         'kottimes

@@ -317,7 +317,7 @@ Partial Public Module Module1
                 DoInfoSMS()
             End If
         Catch ex As Exception
-            MsgBox("Main2 Error:" & ex.Message)
+            MsgBox("Main2 Error:" & ex.Message) : End
         End Try
     End Sub
 End Module

@@ -1,12 +1,12 @@
 /* Stand-in for proRFL.Dll, the USB encoder of the PROUSB card locks, which can't be had. It acts
  * as an encoder with one card on it; the card's data is kept in the file named by PRORFL_CARD
  * (else proRFL.card in the working directory), so a card written by one call or run is read by
- * the next. The card data is a string of hex digits:
+ * the next. The card data is a string of hex digits but for the lock no:
  *   1-6 "551501", 7-8 card type (00 blank, 01 guest, 02 limit), 9-10 hotel id / 65536,
  *   11-14 hotel id mod 16384, 15-18 card no, 19-20 dai, 21-22 llock, 23-24 pdoors,
- *   25-30 lock no, 31-40 begin time, 41-50 end time (times yyMMddHHmm).
- * A card never written reads as all F. Only the 12 functions ModuleCardLockPROUSB declares are
- * here; a string argument is the caller's buffer, filled up to its length. */
+ *   25-30 lock no (as given, right-aligned), 31-40 begin time, 41-50 end time (yyMMddHHmm).
+ * A card never written is a blank card of hotel 1. Only the 12 functions ModuleCardLockPROUSB
+ * declares are here; a string argument is the caller's buffer, filled up to its length. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -25,11 +25,11 @@ static void put(char *buf, const char *text)
     memcpy(buf, text, n < room ? n : room);
 }
 
-static void field(char *dst, const char *src, size_t len)
+static void field(char *dst, const char *src, size_t len, char fill)
 {
     size_t n = strlen(src);
     while (n > 0 && src[n - 1] == ' ') n--;
-    memset(dst, '0', len);
+    memset(dst, fill, len);
     if (n > len) n = len;
     memcpy(dst + len - n, src, n);
     dst[len] = 0;
@@ -61,16 +61,19 @@ int GetDLLVersion(char *sDllVer) { put(sDllVer, "proRFL stand-in 1.0"); return 0
 int initializeUSB(unsigned char fUSB) { return 0; }
 int Buzzer(unsigned char fUSB, int t) { return 0; }
 
+static void blank(char *card, int hotel)
+{
+    int n = header(card, 0, hotel);
+    memset(card + n, '0', CARD_LEN - n);
+    card[CARD_LEN] = 0;
+}
+
 int ReadCard(unsigned char fUSB, char *buffer)
 {
     char card[CARD_LEN + 1];
     FILE *f = fopen(card_file(), "r");
-    memset(card, 'F', CARD_LEN);
-    card[CARD_LEN] = 0;
-    if (f) {
-        if (!fgets(card, sizeof card, f)) memset(card, 'F', CARD_LEN);
-        fclose(f);
-    }
+    if (!f || !fgets(card, sizeof card, f)) blank(card, 1);
+    if (f) fclose(f);
     put(buffer, card);
     return 0;
 }
@@ -80,7 +83,7 @@ int GuestCard(unsigned char fUSB, int dlsCoID, int cardNo, int dai, int llock, i
 {
     char card[64], lock[7], b[11], e[11];
     int n = header(card, 1, dlsCoID);
-    field(lock, lockNo, 6); field(b, bTime, 10); field(e, eTime, 10);
+    field(lock, lockNo, 6, ' '); field(b, bTime, 10, '0'); field(e, eTime, 10, '0');
     sprintf(card + n, "%04X%02X%02X%02X%s%s%s", cardNo & 0xFFFF, dai & 0xFF, llock & 0xFF, pdoors & 0xFF, lock, b, e);
     return write_card(card, cardHexStr);
 }
@@ -89,17 +92,15 @@ int LimitCard(unsigned char fUSB, int dlsCoID, int cardNo, int dai, char *bTime,
 {
     char card[64], lock[7], b[11];
     int n = header(card, 2, dlsCoID);
-    field(lock, lCardNo, 6); field(b, bTime, 10);
+    field(lock, lCardNo, 6, ' '); field(b, bTime, 10, '0');
     sprintf(card + n, "%04X%02X0000%s%s0000000000", cardNo & 0xFFFF, dai & 0xFF, lock, b);
     return write_card(card, cardHexStr);
 }
 
 int CardErase(unsigned char fUSB, int dlsCoID, char *cardHexStr)
 {
-    char card[64];
-    int n = header(card, 0, dlsCoID);
-    memset(card + n, '0', CARD_LEN - n);
-    card[CARD_LEN] = 0;
+    char card[CARD_LEN + 1];
+    blank(card, dlsCoID);
     return write_card(card, cardHexStr);
 }
 

@@ -170,19 +170,41 @@ CREATE TABLE banquet (
     [minpax] int NULL DEFAULT 0,
     [rate] money NULL DEFAULT 0,
     [cancelledon] datetime NULL,
-    [cancellmop] int NULL DEFAULT 0
+    [cancellmop] int NULL DEFAULT 0,
+    [company] int NULL DEFAULT 0,
+    [gcompany] int NULL DEFAULT 0,
+    [contactperson] varchar(100) NULL DEFAULT '',
+    [contactno] varchar(100) NULL DEFAULT '',
+    [address] varchar(50) NULL DEFAULT '',
+    [add1] varchar(500) NULL DEFAULT '',
+    [add2] varchar(500) NULL DEFAULT '',
+    [add3] varchar(500) NULL DEFAULT '',
+    [city] varchar(100) NULL DEFAULT '',
+    [state] varchar(100) NULL DEFAULT '',
+    [pin] varchar(20) NULL DEFAULT '',
+    [phone] varchar(100) NULL DEFAULT '',
+    [fax] varchar(100) NULL DEFAULT '',
+    [email] varchar(100) NULL DEFAULT '',
+    [foodrate] money NULL DEFAULT 0,
+    [gstin] varchar(50) NULL DEFAULT '',
+    [cancellreason] varchar(500) NULL DEFAULT '',
+    [cancelledby] varchar(100) NULL DEFAULT '',
+    [billdate] datetime NULL,
+    [billno] int NULL DEFAULT 0,
+    [crname] varchar(100) NULL DEFAULT '',
+    [billamount] money NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE banquet1 (
-    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ctrlno] int NULL DEFAULT 0,
     [detail] varchar(500) NULL DEFAULT '',
     [mode] int NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE banquet2 (
-    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ctrlno] int NULL DEFAULT 0,
     [foodcode] int NULL DEFAULT 0
 )
 GO
@@ -1465,7 +1487,7 @@ CREATE TABLE guest (
     [autobill] varchar(1) NULL DEFAULT '',
     [bno] int NULL DEFAULT 0,
     [brno] int NULL DEFAULT 0,
-    [carno] int NULL DEFAULT 0,
+    [carno] varchar(100) NULL DEFAULT '',
     [channel] int NULL DEFAULT 0,
     [channelamt] money NULL DEFAULT 0,
     [channelexbed] decimal(18,2) NULL DEFAULT 0,
@@ -1494,8 +1516,8 @@ CREATE TABLE guest (
     [gstinsplit] varchar(100) NULL DEFAULT '',
     [guestname] varchar(500) NULL DEFAULT '',
     [guests] varchar(100) NULL DEFAULT '',
-    [idno] int NULL DEFAULT 0,
-    [idtype] int NULL DEFAULT 0,
+    [idno] varchar(100) NULL DEFAULT '',
+    [idtype] varchar(100) NULL DEFAULT '',
     [ischannel] int NULL DEFAULT 0,
     [lrate] money NULL DEFAULT 0,
     [lt] varchar(100) NULL DEFAULT '',
@@ -2081,7 +2103,8 @@ CREATE TABLE linker (
     [actnum] int NULL DEFAULT 0,
     [company] int NULL DEFAULT 0,
     [fy] int NULL DEFAULT 0,
-    [linkid] int NULL DEFAULT 0
+    [linkid] int NULL DEFAULT 0,
+    [balance] money NULL DEFAULT 0
 )
 GO
 
@@ -2192,7 +2215,17 @@ GO
 
 CREATE TABLE otacommission (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [txndt] datetime NULL
+    [txndt] datetime NULL,
+    [commrate] money NULL DEFAULT 0,
+    [commgstrate] money NULL DEFAULT 0,
+    [commtcsrate] money NULL DEFAULT 0,
+    [commtdsrate] money NULL DEFAULT 0,
+    [commission] money NULL DEFAULT 0,
+    [commgst] money NULL DEFAULT 0,
+    [commtcs] money NULL DEFAULT 0,
+    [commtds] money NULL DEFAULT 0,
+    [voucherno] varchar(100) NULL DEFAULT '',
+    [usernm] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -3164,7 +3197,18 @@ CREATE TABLE storebills (
     [storeno] int NULL DEFAULT 0,
     [supplier] int NULL DEFAULT 0,
     [txndt] datetime NULL,
-    [txntyp] varchar(1) NULL DEFAULT ''
+    [txntyp] varchar(1) NULL DEFAULT '',
+    [invoice] varchar(100) NULL DEFAULT '',
+    [usernm] varchar(100) NULL DEFAULT '',
+    [saletax] money NULL DEFAULT 0,
+    [othercharges] money NULL DEFAULT 0,
+    [discount] money NULL DEFAULT 0,
+    [amount] money NULL DEFAULT 0,
+    [cashpurchase] varchar(1) NULL DEFAULT 'N',
+    [gstregistered] int NULL DEFAULT 0,
+    [sellername] varchar(100) NULL DEFAULT '',
+    [sellergstin] varchar(100) NULL DEFAULT '',
+    [tobecharged] varchar(1) NULL DEFAULT 'N'
 )
 GO
 

@@ -446,598 +446,1014 @@ AS
 SET NOCOUNT ON
 UPDATE ta_itinerary SET billed = 'N', billno = 0, billdate = NULL, billamt = 0 WHERE ctrlno = @ctrlno
 GO
--- The routines below take the parameters and OUTPUT parameters their callers pass; their bodies are still to be written (procedures set their OUTPUT parameters to 0 or blank and return 0, functions return 0 or blank).
-GO
--- checkltontariff: called by HMSMain.2.vb:171
-CREATE PROCEDURE checkltontariff 
+-- getgrp: the next voucher group number (grno) for a company and date; callers: Frm_VCH_Edit.vb ButtonBRNO, Frm_F12Sales.vb (declare @grno int exec getgrp 'date',company,@grno out).
+CREATE PROCEDURE getgrp @txndt datetime, @company int, @grno int = NULL OUTPUT
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
 GO
-
--- codate: called by Frm_CoDate.vb:65, Frm_CoDate.vb:68
-CREATE PROCEDURE codate @p1 varchar(500) = NULL, @p2 decimal(18,2) = NULL, @p3 varchar(500) = NULL
+-- dateonly: the date part of a date and time (midnight of its day); caller: Frm_SaleTimeWise.vb (datediff(s,dbo.dateonly(txndt1),txndt1)).
+CREATE FUNCTION dateonly (@dt datetime)
+RETURNS datetime
+AS
+BEGIN
+RETURN convert(datetime, convert(varchar(11), @dt, 106))
+END
+GO
+-- billguests: the guests under a room bill (the guests of its group bill number brno, or those of its rent lines); used by the bill builders below.
+CREATE FUNCTION billguests (@cno int)
+RETURNS @g TABLE (gno int)
+AS
+BEGIN
+INSERT INTO @g SELECT gno FROM guest WHERE brno = (SELECT TOP 1 brno FROM billhist1 WHERE cno = @cno) AND isnull(brno, 0) <> 0
+INSERT INTO @g SELECT DISTINCT gno FROM billhist WHERE cno = @cno AND gno NOT IN (SELECT gno FROM @g)
+RETURN
+END
+GO
+-- spautobill: raises once a day the automatic bill of a guest with autobill 'Y' (its item, quantity and rate) on the room in the auto-bill outlet; caller: HMSMain.3.vb.
+CREATE PROCEDURE spautobill @gno int, @dt datetime
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @bno int, @outlet int, @amt money
+SELECT @outlet = isnull(g_autobilloutlet, 0) FROM setting
+IF NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND autobill = 'Y' AND co_date IS NULL) RETURN
+IF EXISTS (SELECT * FROM kithist1 WHERE gno = @gno AND txncat = 'AUTO' AND datediff(d, txndt, @dt) = 0) RETURN
+SELECT @amt = isnull(autoamt, 0) * CASE WHEN isnumeric(autoqty) = 1 THEN convert(money, autoqty) ELSE 1 END FROM guest WHERE gno = @gno
+IF isnull(@amt, 0) = 0 RETURN
+SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
+INSERT INTO kithist1 (bno, txndt, outlet, gno, rno, name, pmode, finalamt, txncat, usernm)
+SELECT @bno, @dt, isnull(@outlet, 0), gno, rno, name, 4, @amt, 'AUTO', 'AUTO' FROM guest WHERE gno = @gno
+INSERT INTO kithist (bno, code, name, qty, rate)
+SELECT @bno, CASE WHEN isnumeric(autoitem) = 1 THEN convert(int, autoitem) ELSE 0 END, 'AUTO BILL', CASE WHEN isnumeric(autoqty) = 1 THEN convert(int, convert(money, autoqty)) ELSE 1 END, isnull(autoamt, 0) FROM guest WHERE gno = @gno
 GO
-
--- createbill: called by Frm_BillFormat3.vb:14, ModuleCreateBill.vb:100, ModuleCreateBill.vb:129, ModuleCreateBill.vb:69
-CREATE PROCEDURE createbill @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 varchar(500) = NULL
+-- checkltontariff: makes sure the luxury tax on tariff table holds a period for today (an open 'N' period when none covers it); caller: HMSMain.2.vb (before the chart opens).
+CREATE PROCEDURE checkltontariff
 AS
 SET NOCOUNT ON
-RETURN 0
+IF NOT EXISTS (SELECT * FROM ltontariff WHERE datediff(d, sdt, getdate()) >= 0 AND datediff(d, getdate(), edt) >= 0)
+INSERT INTO ltontariff (sdt, edt, ltontariff, ltrateontariff, starting) VALUES (convert(varchar(11), getdate(), 106), '31 Dec 2099', 'N', 0, 'N')
 GO
-
--- createbill2gst: called by ModuleBill2.vb:83
-CREATE PROCEDURE createbill2gst @p1 decimal(18,2) = NULL
+-- codate: sets the expected departure of a guest in house, or of every guest in house of a group when the guest number is 0; caller: Frm_CoDate.vb.
+CREATE PROCEDURE codate @expecteddep datetime, @gno int = 0, @grpname varchar(100) = ''
 AS
 SET NOCOUNT ON
-RETURN 0
+IF isnull(@gno, 0) <> 0
+UPDATE guest SET expecteddep = @expecteddep WHERE gno = @gno
+ELSE
+UPDATE guest SET expecteddep = @expecteddep WHERE grpname = @grpname AND co_date IS NULL AND rtrim(isnull(@grpname, '')) <> ''
 GO
-
--- createbillgst: called by Module4.4.vb:250, Modulenew.vb:176
-CREATE PROCEDURE createbillgst @p1 decimal(18,2) = NULL
+-- createbill: the lines of a room bill as printed, oldest first: a line per day of rent and its charges and taxes, the restaurant, phone and service bills put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
+CREATE PROCEDURE createbill @cno int, @format int = 0, @fname varchar(500) = ''
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @company int, @split varchar(10)
+SELECT @company = company, @split = isnull(split, '') FROM billhist1 WHERE cno = @cno
+SELECT txndt, [HSN CODE], narration, amttyp, amt FROM (
+SELECT txndt, '996311' AS [HSN CODE], 'Room Rent-' + ltrim(str(isnull(rno, 0))) AS narration, 'C' AS amttyp, isnull(rent, 0) - isnull(discount, 0) AS amt, 1 AS o FROM billhist WHERE cno = @cno AND isnull(rent, 0) - isnull(discount, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Other Charges', 'C', otherchgs, 2 FROM billhist WHERE cno = @cno AND isnull(otherchgs, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Food', 'C', food, 3 FROM billhist WHERE cno = @cno AND isnull(food, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Extra Bed', 'C', extrabed, 4 FROM billhist WHERE cno = @cno AND isnull(extrabed, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Service Charges', 'C', sc, 5 FROM billhist WHERE cno = @cno AND isnull(sc, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Luxury Tax', 'C', lt, 6 FROM billhist WHERE cno = @cno AND isnull(lt, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'GST', 'C', st, 7 FROM billhist WHERE cno = @cno AND isnull(st, 0) <> 0
+UNION ALL SELECT txndt, '996311', 'Cess', 'C', isnull(cess, 0) + isnull(cess2, 0), 8 FROM billhist WHERE cno = @cno AND isnull(cess, 0) + isnull(cess2, 0) <> 0
+UNION ALL SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 4 AND k.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(k.finalamt, 0) <> 0
+UNION ALL SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 4 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
+UNION ALL SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)) + ' ' + rtrim(isnull(a.narration, '')), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(a.company, 0) = isnull(@company, 0) AND (isnull(a.split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(a.amount, 0) <> 0
+) b ORDER BY txndt, o
 GO
-
--- createproforma: called by ModuleCreateProforma.vb:46
-CREATE PROCEDURE createproforma @p1 varchar(500) = NULL
+-- createbill2gst: the GST summary of a room bill for the second bill layout, as createbillgst; caller: ModuleBill2.vb.
+CREATE PROCEDURE createbill2gst @cno int
 AS
 SET NOCOUNT ON
-RETURN 0
+EXEC createbillgst @cno
 GO
-
--- fillfyforlinker: called by Frm_BR.vb:14
-CREATE PROCEDURE fillfyforlinker @p1 datetime = NULL
+-- createbillgst: the GST summary of a room bill, one row per tax rate (SAC, rate, taxable value, CGST, SGST half each, cess, total); callers: Module4.4.vb, Modulenew.vb (the "gst" table of the GST bill reports).
+CREATE PROCEDURE createbillgst @cno int
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT sac, gstrate, sum(taxable) AS taxable, round(sum(st) / 2, 2) AS cgst, sum(st) - round(sum(st) / 2, 2) AS sgst, 0 AS igst, sum(cess) AS cess, sum(taxable + st + cess) AS total FROM (
+SELECT '996311' AS sac, CASE WHEN isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) - isnull(discount, 0) = 0 THEN 0 ELSE round(isnull(st, 0) * 100 / (isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) - isnull(discount, 0)), 0) END AS gstrate,
+isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) - isnull(discount, 0) AS taxable, isnull(st, 0) AS st, isnull(cess, 0) + isnull(cess2, 0) AS cess
+FROM billhist WHERE cno = @cno) b
+GROUP BY sac, gstrate ORDER BY gstrate
 GO
-
--- findrent: called by Module4.vb:289
-CREATE PROCEDURE findrent @p1 decimal(18,2) = NULL, @p2 varchar(100) = NULL, @p3 decimal(18,2) = NULL, @p4 datetime = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,0) = NULL OUTPUT
+-- createproforma: the lines of a proforma bill for guests in house (comma-separated guest numbers) of a company and split up to a date: a rent line per night at the guest's rent, the restaurant and phone bills on the room, and the advances; caller: ModuleCreateProforma.vb (exec createproforma gnos,company,split,date,temp,newbillformat3).
+CREATE PROCEDURE createproforma @gnos varchar(4000), @company varchar(20) = '1', @split varchar(10) = 'N', @dt varchar(50) = NULL, @temp int = 0, @format int = 0
 AS
 SET NOCOUNT ON
-SET @p6 = 0
-RETURN 0
+DECLARE @upto datetime, @d datetime
+SET @upto = isnull(convert(datetime, @dt), getdate())
+CREATE TABLE #g (gno int)
+EXEC ('insert into #g (gno) select gno from guest where gno in (' + @gnos + ')')
+CREATE TABLE #b (txndt datetime, [HSN CODE] varchar(20), narration varchar(200), amttyp varchar(1), amt money, o int)
+SELECT @d = convert(datetime, convert(varchar(11), min(ci_date), 106)) FROM guest WHERE gno IN (SELECT gno FROM #g)
+WHILE datediff(d, @d, @upto) > 0
+BEGIN
+INSERT INTO #b SELECT @d, '996311', 'Room Rent-' + ltrim(str(isnull(rno, 0))), 'C', isnull(rent, 0) - isnull(discount, 0), 1 FROM guest WHERE gno IN (SELECT gno FROM #g) AND datediff(d, ci_date, @d) >= 0 AND isnull(rent, 0) - isnull(discount, 0) <> 0
+SET @d = dateadd(d, 1, @d)
+END
+INSERT INTO #b SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 4 AND k.gno IN (SELECT gno FROM #g) AND isnull(k.finalamt, 0) <> 0
+INSERT INTO #b SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 4 AND p.gno IN (SELECT gno FROM #g) AND isnull(p.finalamt, 0) <> 0
+INSERT INTO #b SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM #g) AND convert(varchar(20), isnull(a.company, 0)) = @company AND isnull(a.split, 'N') = @split AND isnull(a.amount, 0) <> 0
+SELECT txndt, [HSN CODE], narration, amttyp, amt FROM #b ORDER BY txndt, o
 GO
-
--- getgrprooms: called by Module4.4.vb:260, ModuleCreateBill.vb:491, Modulenew.vb:186
-CREATE PROCEDURE getgrprooms @p1 decimal(18,2) = NULL, @p2 varchar(8000) = NULL OUTPUT, @p3 varchar(8000) = NULL OUTPUT, @p4 varchar(8000) = NULL OUTPUT
+-- fillfyforlinker: sets the financial year of every linked account (linker) to the year the date falls in for its company; caller: Frm_BR.vb MakeDGV.
+CREATE PROCEDURE fillfyforlinker @dt datetime
 AS
 SET NOCOUNT ON
-SET @p2 = ''
-SET @p3 = ''
-SET @p4 = ''
-RETURN 0
+UPDATE linker SET fy = dbo.findfy(company, @dt)
 GO
-
--- getgrprooms1: called by Module3.3.vb:68
-CREATE PROCEDURE getgrprooms1 @p1 varchar(500) = NULL, @p2 varchar(5000) = NULL OUTPUT, @p3 varchar(5000) = NULL OUTPUT, @p4 varchar(5000) = NULL OUTPUT
+-- findrent: the tariff of a room for a rent type on a date: rentmaster's single rent for one head, double for more (the internet rents renti1/renti2 when @inet is 1); caller: Module4.vb GetTariff.
+CREATE PROCEDURE findrent @rtype int, @rnoa varchar(20), @heads int, @dt datetime, @inet int = 0, @tariff decimal(18,0) = NULL OUTPUT
 AS
 SET NOCOUNT ON
-SET @p2 = ''
-SET @p3 = ''
-SET @p4 = ''
-RETURN 0
+SELECT TOP 1 @tariff = CASE WHEN isnull(@heads, 1) <= 1 THEN CASE WHEN @inet = 1 THEN renti1 ELSE rent1 END ELSE CASE WHEN @inet = 1 THEN renti2 ELSE rent2 END END
+FROM rentmaster WHERE rtypectrlno = @rtype AND rno = (SELECT TOP 1 rno FROM room WHERE rtrim(rnoa) = rtrim(@rnoa))
+SET @tariff = isnull(@tariff, 0)
 GO
-
--- getnettrent: called by Module4.5.vb:21
-CREATE PROCEDURE getnettrent @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 varchar(500) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL, @p8 numeric(18,2) = NULL OUTPUT, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL
+-- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.4.vb, Modulenew.vb.
+CREATE PROCEDURE getgrprooms @cno int, @eno varchar(8000) = NULL OUTPUT, @rno varchar(8000) = NULL OUTPUT, @rnoa varchar(8000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
-SET @p8 = 0
-RETURN 0
+SELECT @eno = '', @rno = '', @rnoa = ''
+SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull(g.eno, 0))),
+@rno = @rno + CASE WHEN @rno = '' THEN '' ELSE ',' END + ltrim(str(isnull(g.rno, 0))),
+@rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
+FROM guest g WHERE g.gno IN (SELECT gno FROM dbo.billguests(@cno)) ORDER BY g.rno
 GO
-
--- grpred: called by Frm_GroupRed.vb:92
-CREATE PROCEDURE grpred @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL, @p3 decimal(18,2) = NULL
+-- getgrprooms1: as getgrprooms for the guests of a group name; caller: Module3.3.vb.
+CREATE PROCEDURE getgrprooms1 @grpname varchar(500), @eno varchar(5000) = NULL OUTPUT, @rno varchar(5000) = NULL OUTPUT, @rnoa varchar(5000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT @eno = '', @rno = '', @rnoa = ''
+SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull(g.eno, 0))),
+@rno = @rno + CASE WHEN @rno = '' THEN '' ELSE ',' END + ltrim(str(isnull(g.rno, 0))),
+@rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
+FROM guest g WHERE g.grpname = @grpname AND rtrim(isnull(@grpname, '')) <> '' ORDER BY g.rno
 GO
-
--- invoice_2_bill: called by Frm_Invoice_2_Bill.vb:7
-CREATE PROCEDURE invoice_2_bill @p1 decimal(18,2) = NULL, @p2 datetime = NULL
+-- getnettrent: the rent net of the luxury tax (lttable rate of the rent's slab) and of the service charge rate, for a rent that includes them; caller: Module4.5.vb NettRent.
+CREATE PROCEDURE getnettrent @rent money, @heads int = 1, @rno int = 0, @ontariff int = 0, @dt varchar(50) = NULL, @scrate money = 0, @renttype int = 1, @nettrent numeric(18,2) = NULL OUTPUT, @adroom int = 1, @nrexst int = 0
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @lrate money
+SELECT TOP 1 @lrate = lrate FROM lttable WHERE @rent BETWEEN samt AND eamt
+SET @nettrent = round(@rent * 100 / (100 + isnull(@lrate, 0) + isnull(@scrate, 0)), 2)
 GO
-
--- miscashbox: called by Frm_MIS.6.vb:717
-CREATE PROCEDURE miscashbox @p1 datetime = NULL, @p2 datetime = NULL
+-- grpred: takes the rooms listed in a work table (gno column) out of a group bill: each gets a bill number (brno) of its own; caller: Frm_GroupRed.vb.
+CREATE PROCEDURE grpred @brno int, @table varchar(100), @all int = 0
 AS
 SET NOCOUNT ON
-RETURN 0
+CREATE TABLE #r (gno int)
+EXEC ('insert into #r (gno) select gno from ' + @table)
+UPDATE guest SET brno = gno WHERE brno = @brno AND gno IN (SELECT gno FROM #r) AND gno <> @brno
 GO
-
--- otacommentry: called by Frm_OTACommLeftOut.vb:39, Frm_QCheckUNew.6.vb:320
-CREATE PROCEDURE otacommentry @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 varchar(100) = NULL, @p8 varchar(100) = NULL, @p9 varchar(100) = NULL OUTPUT, @p10 varchar(100) = NULL, @p11 numeric(18,0) = NULL OUTPUT
+-- invoice_2_bill: raises a client bill (bills, next bno, on the date given) from an invoice with the invoice's client and amounts; caller: Frm_Invoice_2_Bill.vb.
+CREATE PROCEDURE invoice_2_bill @ctrlno int, @txndt datetime
 AS
 SET NOCOUNT ON
-SET @p9 = ''
-SET @p11 = 0
-RETURN 0
+DECLARE @bno int
+IF NOT EXISTS (SELECT * FROM invoice WHERE ctrlno = @ctrlno)
+BEGIN
+RAISERROR('Invoice not found', 16, 1)
+RETURN
+END
+SELECT @bno = isnull(max(bno), 0) + 1 FROM bills
+INSERT INTO bills (custid, txndt, bno, btype, amount, samt, st, cess, cess2)
+SELECT custid, @txndt, @bno, btype, amount, samt, st, cess, cess2 FROM invoice WHERE ctrlno = @ctrlno
 GO
-
--- pbpa1508: called by Frm_AdvInd.vb:72, Frm_AdvRegister.vb:173, Frm_MassRent.vb:125
-CREATE PROCEDURE pbpa1508 @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL, @p3 decimal(18,2) = NULL
+-- miscashbox: the restaurant bills of a period split by how they were settled (0 cash, 1 card, 3 GL account, 4 room, 6 complimentary, 2 bill receivable); caller: Frm_MIS.6.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
+CREATE PROCEDURE miscashbox @d1 datetime, @d2 datetime
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT k.bno AS billno, rtrim(isnull(o.name, '')) + ' ' + rtrim(isnull(k.name, '')) AS details,
+CASE WHEN k.pmode = 0 THEN k.finalamt ELSE 0 END AS Cash, CASE WHEN k.pmode = 1 THEN k.finalamt ELSE 0 END AS CreditCard,
+CASE WHEN k.pmode = 3 THEN k.finalamt ELSE 0 END AS GlAccts, CASE WHEN k.pmode = 4 THEN k.finalamt ELSE 0 END AS RoomService,
+CASE WHEN k.pmode = 6 THEN k.finalamt ELSE 0 END AS Complementary, CASE WHEN k.pmode = 2 THEN k.finalamt ELSE 0 END AS BillRec
+FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.txndt BETWEEN @d1 AND @d2 ORDER BY k.bno
 GO
-
--- pbpc1iq: called by Frm_QCheckUNew.6.vb:457, Frm_QCheckUNew.6.vb:714
-CREATE PROCEDURE pbpc1iq @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 varchar(500) = NULL
+-- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.6.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
+CREATE PROCEDURE otacommentry @commrate money = 0, @gstrate money = 0, @tcsrate money = 0, @p4 money = 0, @p5 money = 0, @p6 money = 0, @p7 varchar(100) = '0', @p8 varchar(100) = '0', @p9 varchar(100) = '' OUTPUT, @p10 varchar(100) = '', @commctrlno numeric(18,0) = NULL OUTPUT
 AS
 SET NOCOUNT ON
-RETURN 0
+IF isnumeric(@p7) = 1
+INSERT INTO otacommission (txndt, commrate, commgstrate, commtcsrate, commtdsrate, commission, commgst, commtcs, commtds, voucherno, usernm)
+VALUES (getdate(), @commrate, @gstrate, @tcsrate, @p4, @p5, @p6, convert(money, @p7), convert(money, @p8), @p9, @p10)
+ELSE
+INSERT INTO otacommission (txndt, commrate, commgstrate, commtcsrate, commtdsrate, commission, commgst, commtcs, commtds, voucherno, usernm)
+VALUES (getdate(), @commrate, @gstrate, @tcsrate, 0, @p4, @p5, @p6, 0, @p7, @p8)
+SET @commctrlno = @@IDENTITY
+IF isnumeric(@p7) = 0 SET @p9 = convert(varchar(100), @commctrlno)
 GO
-
--- pbpga1: called by Frm_Occupancy.2.vb:159
-CREATE PROCEDURE pbpga1 @p1 datetime = NULL, @p2 datetime = NULL
+-- pbpa1508: deletes an advance receipt; once its guest has checked out only the administrator (user 1) may, and the guest's room bills are posted again (pbvc); callers: Frm_AdvInd.vb, Frm_AdvRegister.vb, Frm_MassRent.vb.
+CREATE PROCEDURE pbpa1508 @cno int, @usernm varchar(100) = '', @userno int = 0
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @gno int, @brno int, @c int
+SELECT @gno = gno FROM advance WHERE cno = @cno
+IF @gno IS NULL
+BEGIN
+RAISERROR('Advance Receipt not found', 16, 1)
+RETURN
+END
+SELECT @brno = isnull(brno, 0) FROM guest WHERE gno = @gno AND co_date IS NOT NULL
+IF @brno IS NOT NULL AND isnull(@userno, 0) <> 1
+BEGIN
+RAISERROR('The guest has checked out. You are not permitted to delete this Advance Receipt', 16, 1)
+RETURN
+END
+DELETE FROM advance WHERE cno = @cno
+INSERT INTO acclog (narration, gno, txntype) VALUES ('Advance Receipt No.' + ltrim(str(@cno)) + ' deleted by ' + isnull(@usernm, ''), @gno, 10)
+IF @brno IS NOT NULL
+BEGIN
+SET @c = 0
+WHILE EXISTS (SELECT * FROM billhist1 WHERE brno = convert(varchar(100), @brno) AND cno > @c)
+BEGIN
+SELECT @c = min(cno) FROM billhist1 WHERE brno = convert(varchar(100), @brno) AND cno > @c
+EXEC pbvc @c
+END
+END
 GO
-
--- pbpga1_hourly: called by Frm_ResHourly.vb:19
-CREATE PROCEDURE pbpga1_hourly @p1 datetime = NULL
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant, counts the arrival on the reservation, and notes the rent in grent; callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
+@nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @reserve_ref int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
+@octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
+@fp_details varchar(500) = '', @arrivedfrom varchar(100) = '', @destination varchar(100) = '', @autobill varchar(10) = 'N', @autoamt money = 0, @autoitem varchar(100) = '', @autoqty varchar(100) = '', @memo varchar(500) = '', @voucherno varchar(100) = '',
+@idtype varchar(100) = '', @idno varchar(100) = '', @carno varchar(100) = '', @qcheck varchar(10) = 'N', @renttype int = 1, @lttype int = 0, @rent money = 0, @nrexst int = 0, @stopextra int = 0, @mktmgr int = 0, @st int = 0,
+@dobm int = 0, @dobd int = 0, @domm int = 0, @domd int = 0, @extrabedcharges money = 0, @gstin varchar(50) = '', @extrabed decimal(18,2) = 0, @food decimal(18,2) = 0, @otacommctrlno numeric(18,0) = 0
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @gno int, @brno int, @rent1 money
+IF NOT EXISTS (SELECT * FROM room WHERE rno = @rno)
+BEGIN
+RAISERROR('Room not found', 16, 1)
+RETURN
+END
+IF EXISTS (SELECT * FROM room WHERE rno = @rno AND isnull(gno, 0) <> 0)
+BEGIN
+RAISERROR('The Room is already occupied', 16, 1)
+RETURN
+END
+SELECT @gno = isnull(max(gno), 0) + 1 FROM guest
+IF isnull(@eno, 0) = 0 SET @eno = @gno
+SELECT TOP 1 @brno = brno FROM guest WHERE eno = @eno AND co_date IS NULL AND isnull(brno, 0) <> 0
+SET @brno = isnull(@brno, @gno)
+SET @rent1 = CASE WHEN isnull(@rent, 0) = 0 THEN @nettrent ELSE @rent END
+INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, reserve_ref, ci_date, ci_time, male, female, child, nationality, address, foodplan,
+expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, status, split, grpname, grpcounter)
+VALUES (@gno, @eno, @brno, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @reserve_ref, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
+@expecteddep, @lt, @fp_details, @arrivedfrom, @destination, @autobill, @autoamt, @autoitem, @autoqty, @voucherno, @idtype, @idno, @carno, @qcheck, @renttype, @lttype, @nrexst, @stopextra, @mktmgr, @st, @extrabedcharges, @gstin, @extrabed, @food, @otacommctrlno, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), 'I', 'N',
+isnull((SELECT TOP 1 grpname FROM guest WHERE brno = @brno AND gno <> @gno), ''), (SELECT count(*) FROM guest WHERE brno = @brno))
+IF @@ERROR <> 0
+BEGIN
+RAISERROR('Error in Check-In', 16, 1)
+RETURN
+END
+UPDATE room SET gno = @gno, guestname = @name, status = 'O', statusdate = getdate() WHERE rno = @rno
+INSERT INTO grent (gno, rno, rent, discount, nettrent, male, female, ci_date) VALUES (@gno, @rno, @rent1, @rent1 * isnull(@discrate, 0) / 100, @nettrent, @male, @female, isnull(@ci_date, getdate()))
+IF isnull(@reserve_ref, 0) <> 0
+UPDATE sptbrs1 SET arrivedrooms = isnull(arrivedrooms, 0) + 1 WHERE myctrlno = (SELECT TOP 1 myctrlno FROM sptbrs1 WHERE ctrlno = @reserve_ref AND isnull(noofrooms, 0) > isnull(arrivedrooms, 0) + isnull(cancelledrooms, 0))
 GO
-
--- pbpga2: called by Frm_Occupancy.2.vb:375
-CREATE PROCEDURE pbpga2 @p1 datetime = NULL, @p2 datetime = NULL
+-- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
+CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT rr = isnull(sum(isnull(noofrooms, 0) - isnull(arrivedrooms, 0) - isnull(cancelledrooms, 0)), 0) FROM sptbrs_v1 WHERE datediff(d, arrivaldate, @d1) = 0 AND isnull(status, '') = '' AND cancelledon IS NULL
 GO
-
--- pbpk1106: called by Frm_EditKOT.vb:890
-CREATE PROCEDURE pbpk1106 @p1 varchar(500) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL, @p8 decimal(18,2) = NULL, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL
+-- pbpga1_hourly: for each hour of a date: rooms continuing (guests in house then), rooms reserved and rooms available; caller: Frm_ResHourly.vb (four columns in that order).
+CREATE PROCEDURE pbpga1_hourly @dt datetime
 AS
 SET NOCOUNT ON
-RETURN 0
+DECLARE @h int, @t datetime, @total int
+CREATE TABLE #h (hr varchar(5), continuing int, reserved int, available int)
+SELECT @total = count(*) FROM room
+SET @h = 0
+WHILE @h < 24
+BEGIN
+SET @t = dateadd(hh, @h, convert(datetime, convert(varchar(11), @dt, 106)))
+INSERT INTO #h SELECT right('0' + ltrim(str(@h)), 2) + ':00',
+(SELECT count(*) FROM guest WHERE ci_date <= @t AND (co_date IS NULL AND isnull(expecteddep, @t) >= @t OR co_date > @t)),
+isnull((SELECT sum(isnull(noofrooms, 0) - isnull(arrivedrooms, 0) - isnull(cancelledrooms, 0)) FROM sptbrs_v1 WHERE arrivaldate <= @t AND departuredate > @t AND isnull(status, '') = '' AND cancelledon IS NULL), 0), 0
+SET @h = @h + 1
+END
+UPDATE #h SET available = CASE WHEN @total - continuing - reserved > 0 THEN @total - continuing - reserved ELSE 0 END
+SELECT hr, continuing, reserved, available FROM #h ORDER BY hr
 GO
-
--- pbpk1508: called by Frm_F12Sales.vb:243, Frm_F12Sales.vb:264
-CREATE PROCEDURE pbpk1508 @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL
+-- pbpga2: rooms by room type on a date: total, occupied, reserved to arrive, blocked, and available (the sixth column); caller: Frm_Occupancy.2.vb.
+CREATE PROCEDURE pbpga2 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
-RETURN 0
+SELECT roomtype, total, occupied, reserved, blocked, CASE WHEN total - occupied - reserved > 0 THEN total - occupied - reserved ELSE 0 END AS available FROM (
+SELECT r.roomtype, count(*) AS total, sum(CASE WHEN isnull(r.gno, 0) <> 0 THEN 1 ELSE 0 END) AS occupied,
+isnull((SELECT sum(isnull(noofrooms, 0) - isnull(arrivedrooms, 0) - isnull(cancelledrooms, 0)) FROM sptbrs_v1 v WHERE v.roomtype = r.roomtype AND datediff(d, v.arrivaldate, @d1) >= 0 AND datediff(d, @d1, v.departuredate) > 0 AND isnull(v.status, '') = '' AND v.cancelledon IS NULL), 0) AS reserved,
+sum(CASE WHEN dbo.getblockstatus(r.rno, @d1) = 'Y' THEN 1 ELSE 0 END) AS blocked
+FROM room r GROUP BY r.roomtype) t ORDER BY roomtype
 GO
-
--- pbpkb1u: called by Frm_KitchenNEW.vb:239
-CREATE PROCEDURE pbpkb1u @p1 varchar(100) = NULL, @p2 decimal(18,2) = NULL, @p3 datetime = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 varchar(500) = NULL, @p8 varchar(500) = NULL, @p9 varchar(500) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL, @p16 decimal(18,2) = NULL, @p17 decimal(18,2) = NULL, @p18 int = NULL OUTPUT, @p19 varchar(100) = NULL, @p20 varchar(500) = NULL, @p21 varchar(500) = NULL, @p22 varchar(500) = NULL, @p23 varchar(500) = NULL, @p24 varchar(500) = NULL, @p25 varchar(500) = NULL, @p26 varchar(500) = NULL, @p27 varchar(500) = NULL, @p28 varchar(500) = NULL, @p29 varchar(500) = NULL
+-- pbpk1106: saves an edited restaurant bill: its lines from the work table (a copy of DUMMYKIT), the round-off, discounts, packing, part payment, card details, guest, mode and GSTIN, its amounts worked out again and its accounts posted again (serviceavouching); caller: Frm_EditKOT.vb.
+CREATE PROCEDURE pbpk1106 @tb varchar(100), @bno int, @roff money = 0, @discount money = 0, @p5 money = 0, @sc money = 0, @userno int = 0, @p8 money = 0, @p9 money = 0, @p10 money = 0, @rtype int = 0, @ndiscount money = 0, @packing money = 0, @ndiscgst money = 0,
+@partpayment money = NULL, @crname varchar(100) = NULL, @crnum varchar(100) = NULL, @crbank varchar(100) = NULL, @gno int = NULL, @mop int = NULL, @gstin varchar(100) = NULL
 AS
 SET NOCOUNT ON
-SET @p18 = 0
-RETURN 0
+DECLARE @outlet int
+SELECT @outlet = outlet FROM kithist1 WHERE bno = @bno
+IF @outlet IS NULL
+BEGIN
+RAISERROR('Bill not found', 16, 1)
+RETURN
+END
+CREATE TABLE #l (code int, qty int, orate money, strate money, tax money, disc1 money, kot int, st1 money, cess1 money, sc1 money, cess2 money)
+EXEC ('insert into #l (code,qty,orate,strate,tax,disc1,kot,st1,cess1,sc1,cess2) select code,qty,orate,strate,tax,disc1,kot,st1,cess1,sc1,cess2 from ' + @tb)
+DELETE FROM kithist WHERE bno = @bno
+INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot)
+SELECT @bno, l.code, isnull((SELECT TOP 1 name FROM kitmast WHERE code = l.code AND outlet = @outlet), ''), l.qty, l.orate, l.tax, l.disc1, l.st1, l.cess1, l.cess2, l.sc1, l.strate, l.kot FROM #l l
+UPDATE kithist1 SET roamt = @roff, ndiscount = @ndiscount, ndiscgst = @ndiscgst, packingchgs = @packing,
+servicetax = (SELECT isnull(sum(st), 0) FROM kithist WHERE bno = @bno), cess = (SELECT isnull(sum(isnull(cess, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno), scamt = (SELECT isnull(sum(sc), 0) FROM kithist WHERE bno = @bno),
+finalamt = (SELECT isnull(sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(discount, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(sc, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
+partpayment = isnull(@partpayment, partpayment), crname = isnull(@crname, crname), gno = isnull(@gno, gno), pmode = isnull(@mop, pmode), gstin = isnull(@gstin, gstin)
+WHERE bno = @bno
+INSERT INTO acclog (narration, txntype, usernm) VALUES ('Restaurant Bill No.' + ltrim(str(@bno)) + ' edited by user ' + ltrim(str(@userno)), 1106, '')
+IF isnull((SELECT pmode FROM kithist1 WHERE bno = @bno), -1) <> -1 EXEC serviceavouching @bno
 GO
-
--- pbpkb1u_co: called by Frm_KitchenNEW.vb:235
-CREATE PROCEDURE pbpkb1u_co @p1 varchar(100) = NULL, @p2 decimal(18,2) = NULL, @p3 datetime = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 varchar(500) = NULL, @p8 varchar(500) = NULL, @p9 varchar(500) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL, @p16 decimal(18,2) = NULL, @p17 decimal(18,2) = NULL, @p18 int = NULL OUTPUT, @p19 varchar(100) = NULL, @p20 varchar(500) = NULL, @p21 varchar(500) = NULL, @p22 varchar(500) = NULL, @p23 varchar(500) = NULL, @p24 varchar(500) = NULL, @p25 varchar(500) = NULL, @p26 varchar(500) = NULL, @p27 varchar(500) = NULL, @p28 varchar(500) = NULL, @p29 varchar(500) = NULL
+-- pbpk1508: deletes a restaurant bill: its lines, its KOT lines, its posted accounts (updtbal takes them off the balances) and its header, with a line in acclog naming the user; caller: Frm_F12Sales.vb (Delete).
+CREATE PROCEDURE pbpk1508 @bno int, @usernm varchar(100) = '', @userno int = 0
 AS
 SET NOCOUNT ON
-SET @p18 = 0
-RETURN 0
+IF NOT EXISTS (SELECT * FROM kithist1 WHERE bno = @bno)
+BEGIN
+RAISERROR('Bill not found', 16, 1)
+RETURN
+END
+INSERT INTO acclog (narration, txntype, usernm) SELECT 'Restaurant Bill No.' + ltrim(str(bno)) + ' of ' + ltrim(convert(varchar(20), finalamt)) + ' deleted', 1508, @usernm FROM kithist1 WHERE bno = @bno
+DELETE FROM vouchers WHERE txntype = 'KB' AND txnno2 = @bno
+DELETE FROM kithist WHERE bno = @bno
+DELETE FROM currentkot WHERE bno = @bno
+DELETE FROM kithist1 WHERE bno = @bno
 GO
-
--- pbpp1u: called by Frm_ServiceCBilling.vb:179
-CREATE PROCEDURE pbpp1u @p1 varchar(500) = NULL, @p2 decimal(18,2) = NULL, @p3 datetime = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 varchar(500) = NULL, @p8 varchar(500) = NULL, @p9 varchar(500) = NULL, @p10 decimal(18,2) = NULL, @p11 int = NULL OUTPUT, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL, @p16 decimal(18,2) = NULL, @p17 varchar(500) = NULL
+-- pbpkb1u: raises and settles a direct restaurant bill from a work table of lines (a copy of DUMMYKIT: code, qty, orate, strate, amount, tax, disc1, kot, ..., st1, cess1, sc1, cess2) and returns its number; its accounts are posted (serviceavouching); callers: Frm_KitchenNEW.vb, Frm_FlexiRateBillingNEW.Members.vb (same-day bills; pbpkb1u_co for past dates).
+CREATE PROCEDURE pbpkb1u @tb varchar(100), @outlet int, @dt datetime, @mop int = 0, @disc money = 0, @gno int = 0, @gname varchar(100) = '', @cname varchar(100) = '', @ctype varchar(100) = '', @rno int = 0, @waiter int = 0, @roff money = 0, @rtype int = 0, @p14 int = 0,
+@scrate money = 0, @stset int = 0, @scset int = 0, @bno int = NULL OUTPUT, @usernm varchar(100) = '', @pax varchar(100) = '1', @p21 varchar(100) = '', @p22 varchar(100) = '', @p23 varchar(100) = '', @p24 varchar(100) = '', @ndiscount money = 0, @packing money = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = '', @ndiscgst money = 0
 AS
 SET NOCOUNT ON
-SET @p11 = 0
-RETURN 0
+IF @mop = 4 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
+BEGIN
+RAISERROR('The guest is not in house. The bill can not be put on the room', 16, 1)
+RETURN
+END
+CREATE TABLE #l (code int, qty int, orate money, strate money, tax money, disc1 money, kot int, st1 money, cess1 money, sc1 money, cess2 money)
+EXEC ('insert into #l (code,qty,orate,strate,tax,disc1,kot,st1,cess1,sc1,cess2) select code,qty,orate,strate,tax,disc1,kot,st1,cess1,sc1,cess2 from ' + @tb)
+IF NOT EXISTS (SELECT * FROM #l)
+BEGIN
+RAISERROR('There are no items in the bill', 16, 1)
+RETURN
+END
+SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, servicetax, cess, scamt, roamt, scrate, finalamt, split)
+SELECT @bno, isnull((SELECT max(sno) FROM kithist1 WHERE outlet = @outlet), 0) + 1, @outlet, @dt, convert(varchar(8), @dt, 108), 0, @gno, @rno, @gname, @cname, @gstin, @usernm, @mop, @waiter, @packing, @ndiscount, @ndiscgst,
+sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess2, 0)), sum(isnull(sc1, 0)), @roff, @scrate,
+sum(isnull(qty, 0) * isnull(orate, 0) + isnull(tax, 0) - isnull(disc1, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess2, 0)) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
+CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END
+FROM #l
+INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot)
+SELECT @bno, l.code, isnull((SELECT TOP 1 name FROM kitmast WHERE code = l.code AND outlet = @outlet), ''), l.qty, l.orate, l.tax, l.disc1, l.st1, l.cess1, l.cess2, l.sc1, l.strate, l.kot FROM #l l
+EXEC serviceavouching @bno
 GO
-
--- pbvc: called by Frm_AdvInd.vb:141, Frm_AdvInd.vb:147, Frm_MassRent.vb:129, Frm_RentPosting.vb:21
-CREATE PROCEDURE pbvc @p1 decimal(18,2) = NULL
+-- pbpkb1u_co: as pbpkb1u for a bill of a past date, whose callers pass the pax in the 22nd place rather than the 20th; callers: Frm_KitchenNEW.vb, Frm_FlexiRateBillingNEW.Members.vb.
+CREATE PROCEDURE pbpkb1u_co @tb varchar(100), @outlet int, @dt datetime, @mop int = 0, @disc money = 0, @gno int = 0, @gname varchar(100) = '', @cname varchar(100) = '', @ctype varchar(100) = '', @rno int = 0, @waiter int = 0, @roff money = 0, @rtype int = 0, @p14 int = 0,
+@scrate money = 0, @stset int = 0, @scset int = 0, @bno int = NULL OUTPUT, @usernm varchar(100) = '', @p20 varchar(100) = '', @p21 varchar(100) = '', @pax varchar(100) = '1', @p23 varchar(100) = '', @p24 varchar(100) = '', @ndiscount money = 0, @packing money = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = '', @ndiscgst money = 0
 AS
 SET NOCOUNT ON
-RETURN 0
+EXEC pbpkb1u @tb, @outlet, @dt, @mop, @disc, @gno, @gname, @cname, @ctype, @rno, @waiter, @roff, @rtype, @p14, @scrate, @stset, @scset, @bno OUTPUT, @usernm, @pax, '', '', '', '', @ndiscount, @packing, @gstin, @gstinsplit, @ndiscgst
 GO
-
+-- pbpp1u: raises a service (phone and other charges) bill of an outlet for a guest from a work table of lines (a copy of DUMMYPH: name, amt) into phone and phhist, put on the guest's room (pmode 4) with its GST, and returns its cno; caller: Frm_ServiceCBilling.vb (select CNO=@OCNO, then PRINTPH).
+CREATE PROCEDURE pbpp1u @table varchar(100), @outlet int, @txndt datetime, @entrytype int = 0, @p5 int = 0, @gno int = 0, @narration varchar(500) = '', @narration1 varchar(500) = '', @compname varchar(500) = '', @p10 int = 0, @cno int = NULL OUTPUT,
+@p12 int = 0, @p13 int = 0, @strate money = 0, @gst money = 0, @p16 int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
+AS
+SET NOCOUNT ON
+IF NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
+BEGIN
+RAISERROR('The guest is not in house', 16, 1)
+RETURN
+END
+CREATE TABLE #l (name varchar(100), amt money)
+EXEC ('insert into #l (name,amt) select name,amt from ' + @table)
+INSERT INTO phone (gno, outlet, txndt, name, pmode, stamt, finalamt, gstin, split, sno, usernm)
+SELECT @gno, @outlet, @txndt, name, 4, isnull(@gst, 0), isnull((SELECT sum(amt) FROM #l), 0) + isnull(@gst, 0), @gstin, CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END,
+isnull((SELECT max(sno) FROM phone WHERE outlet = @outlet), 0) + 1, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()) FROM guest WHERE gno = @gno
+SET @cno = @@IDENTITY
+INSERT INTO phhist (cno, partic, amount) SELECT @cno, name, amt FROM #l
+GO
+-- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room taken off room service receivable (24), each advance debited by its mode and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
+CREATE PROCEDURE pbvc @cno int
+AS
+SET NOCOUNT ON
+DECLARE @company int, @fy int, @txndt datetime, @bno int, @mop int, @gl int, @grno int, @adv money, @due money
+IF NOT EXISTS (SELECT * FROM billhist1 WHERE cno = @cno)
+BEGIN
+RAISERROR('Bill not found', 16, 1)
+RETURN
+END
+SELECT @company = isnull(company, 1), @txndt = isnull(txndt, getdate()), @bno = CASE WHEN isnumeric(bno) = 1 THEN convert(int, bno) ELSE 0 END, @mop = isnull(mop, 0), @gl = CASE WHEN isnumeric(glactno) = 1 THEN convert(int, glactno) ELSE 0 END FROM billhist1 WHERE cno = @cno
+SET @fy = dbo.findfy(@company, @txndt)
+DELETE FROM vouchers WHERE txntype = 'HB' AND txnno2 = @cno
+SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
+CREATE TABLE #v (actnum int, amt money, amttyp varchar(1), partic varchar(200))
+INSERT INTO #v SELECT 15, sum(isnull(rent, 0)), 'C', 'ROOM RENT' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 18, sum(isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(item1, 0) + isnull(item2, 0) + isnull(item3, 0) + isnull(item4, 0) + isnull(item5, 0) + isnull(item6, 0) + isnull(item7, 0) + isnull(item8, 0) + isnull(item9, 0) + isnull(item10, 0)), 'C', 'OTHER CHARGES' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 49, sum(isnull(sc, 0)), 'C', 'SERVICE CHARGES' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 47, sum(isnull(lt, 0)), 'C', 'LUXURY TAX' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 75, sum(isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0)), 'C', 'GST ON ROOM RENT' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 13, sum(isnull(discount, 0)), 'D', 'DISCOUNT ON ROOM RENT' FROM billhist WHERE cno = @cno
+INSERT INTO #v SELECT 63, isnull(spldiscount, 0), 'D', 'SPECIAL DISCOUNT' FROM billhist1 WHERE cno = @cno
+INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 4 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #v SELECT CASE WHEN mop = 1 THEN 22 WHEN mop = 0 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND isnull(amount, 0) <> 0
+SELECT @due = isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 0) FROM #v
+INSERT INTO #v SELECT CASE WHEN @mop = 0 THEN 1 WHEN @mop = 1 THEN 22 WHEN @gl <> 0 THEN @gl ELSE 23 END, abs(@due), CASE WHEN @due >= 0 THEN 'D' ELSE 'C' END, 'BILL NO.' + ltrim(str(@bno))
+INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype)
+SELECT @company, @fy, @grno, @txndt, getdate(), actnum, amt, amttyp, partic, @bno, @cno, 'HB' FROM #v WHERE isnull(amt, 0) <> 0
+IF @@ERROR <> 0 RAISERROR('Error in posting the Bill', 16, 1)
+GO
+-- serviceavouching: posts the accounts of a restaurant bill as one voucher group (txntype KB, txnno2 the bill number), replacing what was posted for it: the sales net of discount (16) and the taxes (55) credited, the bill's amount debited by its mode (0 cash 1, 1 card 22, 2 bills receivable 23, 3 the guest's GL account when it is a number, 4 room service receivable 24, 6 complimentary 26); updtbal moves the balances; callers: Frm_F12Sales.vb (voucher posting), spkblp, pbpkb1u, pbpk1106.
+CREATE PROCEDURE serviceavouching @bno int
+AS
+SET NOCOUNT ON
+DECLARE @company int, @fy int, @txndt datetime, @pmode int, @gl varchar(100), @grno int, @sales money, @tax money, @amt money
+IF NOT EXISTS (SELECT * FROM kithist1 WHERE bno = @bno)
+BEGIN
+RAISERROR('Bill not found', 16, 1)
+RETURN
+END
+SELECT @company = isnull((SELECT TOP 1 company FROM outlet WHERE code = k.outlet), 1), @txndt = isnull(k.txndt, getdate()), @pmode = isnull(k.pmode, 0), @gl = isnull(k.gl, ''), @amt = isnull(k.finalamt, 0) FROM kithist1 k WHERE k.bno = @bno
+IF isnull(@company, 0) = 0 SET @company = 1
+SET @fy = dbo.findfy(@company, @txndt)
+SELECT @tax = isnull(sum(isnull(tax, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno
+SET @sales = @amt - @tax
+DELETE FROM vouchers WHERE txntype = 'KB' AND txnno2 = @bno
+SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
+INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype)
+SELECT @company, @fy, @grno, @txndt, getdate(), a, v, t, 'RESTAURANT BILL NO.' + ltrim(str(@bno)), @bno, @bno, 'KB' FROM (
+SELECT 16 AS a, @sales AS v, 'C' AS t UNION ALL SELECT 55, @tax, 'C'
+UNION ALL SELECT CASE @pmode WHEN 0 THEN 1 WHEN 1 THEN 22 WHEN 2 THEN 23 WHEN 3 THEN CASE WHEN isnumeric(@gl) = 1 THEN convert(int, @gl) ELSE 23 END WHEN 4 THEN 24 WHEN 6 THEN 26 ELSE 1 END, @amt, 'D') x
+WHERE v <> 0
+IF @@ERROR <> 0 RAISERROR('Error in posting the Restaurant Bill', 16, 1)
+GO
+-- shiftf12: fills temps12 with the accounts of the first company for the financial year of a date and their balances split as debit and credit (only the accounts linked across companies in linker when @linked is 1); caller: Frm_ShiftF12.vb (select * from temps12).
+CREATE PROCEDURE shiftf12 @dt datetime, @linked int = 0
+AS
+SET NOCOUNT ON
+IF object_id('temps12') IS NOT NULL DROP TABLE temps12
+SELECT cgp_desc, CASE WHEN isnull(balance, 0) < 0 THEN -balance ELSE 0 END AS debitbal, CASE WHEN isnull(balance, 0) > 0 THEN balance ELSE 0 END AS creditbal, cgp_actno
+INTO temps12 FROM glprimld WHERE company = 1 AND fy = dbo.findfy(1, @dt) AND isnull(balance, 0) <> 0 AND (@linked = 0 OR cgp_actno IN (SELECT actnum FROM linker WHERE company = 1))
+ORDER BY cgp_desc
+GO
+-- smsinfo: the day's figures for the owner's SMS: rooms occupied, cash received (restaurant cash bills and cash advances), rent charged and banquet advances; caller: ModuleSMS.vb.
+CREATE PROCEDURE smsinfo @dt datetime, @rooms numeric(18,0) = NULL OUTPUT, @cash money = NULL OUTPUT, @rent money = NULL OUTPUT, @banquet money = NULL OUTPUT
+AS
+SET NOCOUNT ON
+SELECT @rooms = count(*) FROM guest WHERE datediff(d, ci_date, @dt) >= 0 AND (co_date IS NULL OR datediff(d, @dt, co_date) > 0)
+SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 0 AND datediff(d, txndt, @dt) = 0), 0) + isnull((SELECT sum(amount) FROM advance WHERE mop = 0 AND datediff(d, txndt, @dt) = 0), 0)
+SELECT @rent = isnull(sum(rent), 0) FROM billhist WHERE datediff(d, txndt, @dt) = 0
+SELECT @banquet = isnull(sum(amount), 0) FROM banqadv WHERE datediff(d, txndt, @dt) = 0
+GO
+-- speptr: puts a telephone call record (epbx) on a guest's account, or takes it off with guest 0; caller: Frm_EPBXVou.vb.
+CREATE PROCEDURE speptr @ctrlno int, @gno int = 0
+AS
+SET NOCOUNT ON
+UPDATE epbx SET gno = isnull(@gno, 0) WHERE ctrlno = @ctrlno
+GO
+-- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.3.vb (auto charges).
+CREATE PROCEDURE spexro @gno int, @dt datetime, @heads int, @rno int
+AS
+SET NOCOUNT ON
+DECLARE @extra int
+SELECT @extra = @heads - isnull(capacity, 0) FROM room WHERE rno = @rno
+IF isnull(@extra, 0) > 0 AND NOT EXISTS (SELECT * FROM extrabed WHERE gno = @gno AND datediff(d, txndt, @dt) = 0)
+INSERT INTO extrabed (gno, txndt, amt) SELECT @gno, @dt, @extra * isnull(extrabedcharges, 0) FROM guest WHERE gno = @gno
+GO
+-- sphsnocode: the HSN/SAC summary of the period for the GST return, B2B (bills with a GSTIN, @b2b 1) or B2CS (without): restaurant bills by their outlet's SAC and rate, room bills under 996311; caller: Frm_GSTHSNReport.vb (the report's "command" table).
+CREATE PROCEDURE sphsnocode @d1 datetime, @d2 datetime, @b2b int
+AS
+SET NOCOUNT ON
+SELECT hsn, description, uqc = 'OTH', sum(qty) AS qty, rate, sum(taxable) AS taxable, 0 AS igst, round(sum(tax) / 2, 2) AS cgst, sum(tax) - round(sum(tax) / 2, 2) AS sgst, sum(cess) AS cess, sum(taxable + tax + cess) AS total FROM (
+SELECT isnull(o.sac, '') AS hsn, isnull(o.name, '') AS description, isnull(h.qty, 0) AS qty, isnull(h.strate, 0) AS rate, isnull(h.qty, 0) * isnull(h.rate, 0) - isnull(h.discount, 0) AS taxable, isnull(h.st, 0) + isnull(h.tax, 0) AS tax, isnull(h.cess, 0) + isnull(h.cess2, 0) AS cess
+FROM kithist h JOIN kithist1 k ON k.bno = h.bno LEFT JOIN outlet o ON o.code = k.outlet
+WHERE datediff(d, @d1, k.txndt) >= 0 AND datediff(d, k.txndt, @d2) >= 0 AND isnull(k.pmode, 0) <> 6 AND (CASE WHEN rtrim(isnull(k.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
+UNION ALL
+SELECT '996311', 'ROOM RENT', 1, CASE WHEN isnull(b.rent, 0) - isnull(b.discount, 0) = 0 THEN 0 ELSE round(isnull(b.st, 0) * 100 / (isnull(b.rent, 0) - isnull(b.discount, 0)), 0) END, isnull(b.rent, 0) - isnull(b.discount, 0), isnull(b.st, 0), isnull(b.cess, 0) + isnull(b.cess2, 0)
+FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
+WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
+) x GROUP BY hsn, description, rate ORDER BY hsn, rate
+GO
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
+AS
+SET NOCOUNT ON
+DECLARE @outlet int, @bno int, @sno int, @disc money, @coupon money, @sql varchar(1000)
+CREATE TABLE #d (outlet int, discount money, couponamt money)
+IF rtrim(isnull(@disctable, '')) <> '' EXEC ('insert into #d (outlet,discount,couponamt) select outlet,discount,couponamt from ' + @disctable)
+CREATE TABLE #c (outlet int, amt money)
+IF rtrim(isnull(@coupontable, '')) <> '' EXEC ('insert into #c (outlet,amt) select outlet,amt from ' + @coupontable)
+SET @outlet = -1
+WHILE EXISTS (SELECT * FROM currentkot WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet > @outlet)
+BEGIN
+SELECT @outlet = min(outlet) FROM currentkot WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet > @outlet
+SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
+SELECT @sno = isnull(max(sno), 0) + 1 FROM kithist1 WHERE outlet = @outlet
+SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
+SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
+UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
+WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, servicetax, cess, scamt, roamt, finalamt, tno)
+SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
+CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
+@guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess21, 0)), sum(isnull(sc1, 0)), max(isnull(roamt, 0)),
+sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + max(isnull(roamt, 0)) + @packing - @coupon,
+CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END
+FROM currentkot WHERE bno = @bno
+INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot, preference)
+SELECT bno, code, name, qty, rate, tax, damt, st1, cess1, cess21, sc1, strate, kot, preference FROM currentkot WHERE bno = @bno
+SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,packingchgs,ppcouponamt,ppc) select bno,finalamt,servicetax,cess,scamt,roamt,packingchgs,ppcouponamt,ppcouponamt from kithist1 where bno=' + convert(varchar(20), @bno)
+IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
+END
+GO
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (0 cash, 1 card, 2 bill receivable, 3 GL account, 4 the guest's room, 6 complimentary), the card or account details, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching); callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
+@crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
+AS
+SET NOCOUNT ON
+DECLARE @b int
+CREATE TABLE #b (bno int)
+IF isnull(@bno, 0) <> 0 INSERT INTO #b VALUES (@bno)
+ELSE INSERT INTO #b SELECT DISTINCT bno FROM currentkot WHERE pend_code = @pcode AND (pend_type = @ptype OR isnull(@ptype, 0) = 0) AND isnull(bno, 0) <> 0 AND bno IN (SELECT bno FROM kithist1 WHERE isnull(pmode, -1) = -1)
+IF NOT EXISTS (SELECT * FROM kithist1 WHERE bno IN (SELECT bno FROM #b))
+BEGIN
+RAISERROR('There is no bill to settle', 16, 1)
+RETURN
+END
+IF @pmode = 4 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
+BEGIN
+RAISERROR('The guest is not in house. The bill can not be put on the room', 16, 1)
+RETURN
+END
+UPDATE kithist1 SET pmode = @pmode, pmode1 = @partmop, partpayment = isnull(@partamt, 0),
+gno = CASE WHEN @pmode = 4 THEN @gno ELSE gno END, rno = CASE WHEN @pmode = 4 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = @gno), rno) ELSE rno END,
+crname = CASE WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 3 THEN @billagainst ELSE gl END,
+gstin = CASE WHEN rtrim(isnull(@gstin, '')) <> '' THEN @gstin ELSE gstin END, split = CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE split END
+WHERE bno IN (SELECT bno FROM #b)
+SET @b = 0
+WHILE EXISTS (SELECT * FROM #b WHERE bno > @b)
+BEGIN
+SELECT @b = min(bno) FROM #b WHERE bno > @b
+EXEC serviceavouching @b
+END
+GO
+-- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.2.vb.
+CREATE PROCEDURE spltp @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
+AS
+SET NOCOUNT ON
+SELECT TOP 1 @lrate = lrate FROM lttable WHERE @amt BETWEEN samt AND eamt
+SET @lrate = isnull(@lrate, 0)
+SET @ltamt = round(@amt * @lrate / 100, 2)
+GO
+-- spltp2: as spltp with the slab taken from the original rent (@rent) rather than the amount taxed; caller: Frm_BillModify4.2.vb.
+CREATE PROCEDURE spltp2 @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
+AS
+SET NOCOUNT ON
+SELECT TOP 1 @lrate = lrate FROM lttable WHERE CASE WHEN isnull(@rent, 0) = 0 THEN @amt ELSE @rent END BETWEEN samt AND eamt
+SET @lrate = isnull(@lrate, 0)
+SET @ltamt = round(@amt * @lrate / 100, 2)
+GO
+-- spshrm: shifts the guest of one room (room name rnoa) to another that is free: the guest and the rooms' occupants follow; refuses an empty source or an occupied target; caller: Frm_Occupancy.3.vb (drag and drop).
+CREATE PROCEDURE spshrm @fromrnoa varchar(100), @tornoa varchar(100)
+AS
+SET NOCOUNT ON
+DECLARE @gno int, @from int, @to int
+SELECT TOP 1 @from = rno, @gno = isnull(gno, 0) FROM room WHERE rtrim(rnoa) = rtrim(@fromrnoa)
+SELECT TOP 1 @to = rno FROM room WHERE rtrim(rnoa) = rtrim(@tornoa)
+IF isnull(@gno, 0) = 0 OR @to IS NULL
+BEGIN
+RAISERROR('There is no guest in the Room to shift', 16, 1)
+RETURN
+END
+IF EXISTS (SELECT * FROM room WHERE rno = @to AND isnull(gno, 0) <> 0)
+BEGIN
+RAISERROR('The Room is already occupied', 16, 1)
+RETURN
+END
+UPDATE room SET gno = @gno, guestname = (SELECT guestname FROM room WHERE rno = @from), status = 'O', statusdate = getdate() WHERE rno = @to
+UPDATE room SET gno = 0, guestname = '', status = 'D', statusdate = getdate() WHERE rno = @from
+UPDATE guest SET rno = @to WHERE gno = @gno
+INSERT INTO acclog (narration, gno, txntype) VALUES ('Room shifted from ' + rtrim(@fromrnoa) + ' to ' + rtrim(@tornoa), @gno, 118)
+GO
+-- spstissueimmediate: issues at once to an outlet everything a store purchase brought in: a storebills row (D, txntyp I, next challan number of the store's issues, issued to the outlet) with a storehist line (D) per purchased line at its price, and the items' stock balances; caller: Frm_StorePurchase.Members.vb IssueImmediate.
+CREATE PROCEDURE spstissueimmediate @bctrlno int, @outlet int = 0, @usernm varchar(100) = ''
+AS
+SET NOCOUNT ON
+DECLARE @b int, @storeno int, @chlno int, @txndt datetime, @fy int
+SELECT @storeno = storeno, @txndt = txndt FROM storebills WHERE bctrlno = @bctrlno AND amttyp = 'C'
+IF @storeno IS NULL
+BEGIN
+RAISERROR('Purchase not found', 16, 1)
+RETURN
+END
+SELECT @b = isnull(max(bctrlno), 0) + 1 FROM storebills
+SELECT @chlno = isnull(max(chlno), 0) + 1 FROM storebills WHERE storeno = @storeno AND amttyp = 'D'
+SET @fy = dbo.findfy(isnull((SELECT TOP 1 company FROM store WHERE storeno = @storeno), 1), @txndt)
+INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, issuedtotype, issuedtocode, usernm)
+VALUES (@b, @storeno, @chlno, @txndt, 'D', 'N', 'I', 1, @outlet, @usernm)
+INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, txndt, issuedtotype, issuedtocode)
+SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt, 1, @outlet FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
+UPDATE storeprimary SET balance = isnull(balance, 0) - isnull((SELECT sum(qty) FROM storehist h WHERE h.bctrlno = @bctrlno AND h.amttyp = 'C' AND h.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM storehist WHERE bctrlno = @bctrlno)
+GO
+-- spstpur: posts a store purchase: a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
+CREATE PROCEDURE spstpur @storeno int, @txndt datetime, @table varchar(100), @saletax money = 0, @gstregistered int = 0, @party int = 0, @supplier int = 0, @invoice varchar(100) = '', @usernm varchar(100) = '', @othercharges money = 0, @discount money = 0, @prate money = 0,
+@bctrlno numeric(18,0) = NULL OUTPUT, @credit int = 0, @tobecharged varchar(10) = 'N', @gstreglist int = 0, @sellername varchar(100) = '', @sellergstin varchar(100) = ''
+AS
+SET NOCOUNT ON
+DECLARE @chlno int, @company int, @fy int, @grno int, @amount money, @supgl int
+CREATE TABLE #l (ctrlno int, qty decimal(18,3), price money, damt money, strate decimal(18,2), saletax money)
+EXEC ('insert into #l (ctrlno,qty,price,damt,strate,saletax) select ctrlno,qty,price,damt,strate,saletax from ' + @table)
+IF NOT EXISTS (SELECT * FROM #l WHERE isnull(qty, 0) <> 0)
+BEGIN
+RAISERROR('There are no items in the Purchase', 16, 1)
+RETURN
+END
+IF isnull(@credit, 0) = 1 AND isnull(@supplier, 0) <> 0 AND NOT EXISTS (SELECT * FROM suppliers WHERE sid = @supplier)
+BEGIN
+RAISERROR('Supplier not found', 16, 1)
+RETURN
+END
+SELECT @company = isnull((SELECT TOP 1 company FROM store WHERE storeno = @storeno), 1)
+SET @fy = dbo.findfy(@company, @txndt)
+SELECT @bctrlno = isnull(max(bctrlno), 0) + 1 FROM storebills
+SELECT @chlno = isnull(max(chlno), 0) + 1 FROM storebills WHERE storeno = @storeno AND amttyp = 'C'
+SELECT @amount = isnull(sum(isnull(qty, 0) * isnull(price, 0) - isnull(damt, 0) + isnull(saletax, 0)), 0) FROM #l
+SET @amount = @amount + isnull(@othercharges, 0) - isnull(@discount, 0)
+INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, supplier, invoice, usernm, saletax, othercharges, discount, amount, cashpurchase, gstregistered, sellername, sellergstin, tobecharged)
+VALUES (@bctrlno, @storeno, @chlno, @txndt, 'C', 'N', 'P', @supplier, ltrim(rtrim(@invoice)), @usernm, @saletax, @othercharges, @discount, @amount, CASE WHEN isnull(@credit, 0) = 0 THEN 'Y' ELSE 'N' END, @gstreglist, @sellername, @sellergstin, @tobecharged)
+INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, strate, saletax, amttyp, adjust, txndt)
+SELECT ctrlno, @bctrlno, qty, price, price, damt, strate, saletax, 'C', 'N', @txndt FROM #l WHERE isnull(qty, 0) <> 0
+UPDATE storeprimary SET balance = isnull(balance, 0) + isnull((SELECT sum(qty) FROM #l WHERE #l.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM #l)
+IF EXISTS (SELECT * FROM store WHERE storeno = @storeno AND fa_posting = 'Y')
+BEGIN
+SELECT @supgl = glactno FROM suppglac WHERE sid = @supplier AND fy = @fy
+IF isnull(@credit, 0) = 1 AND isnull(@supplier, 0) <> 0 AND @supgl IS NULL
+BEGIN
+RAISERROR('The Supplier has no account for the year', 16, 1)
+RETURN
+END
+SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
+INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype, [user])
+SELECT @company, @fy, @grno, @txndt, getdate(), a, v, t, 'PURCHASE INV.' + ltrim(rtrim(@invoice)), @chlno, @bctrlno, 'SP', @usernm FROM (
+SELECT CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END AS a, sum(isnull(l.qty, 0) * isnull(l.price, 0) - isnull(l.damt, 0)) AS v, 'D' AS t FROM #l l JOIN storeitems i ON i.ctrlno = l.ctrlno GROUP BY CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END
+UNION ALL SELECT 54, (SELECT isnull(sum(saletax), 0) FROM #l), 'D'
+UNION ALL SELECT 60, isnull(@othercharges, 0), 'D'
+UNION ALL SELECT 59, isnull(@discount, 0), 'C'
+UNION ALL SELECT CASE WHEN isnull(@credit, 0) = 1 AND @supgl IS NOT NULL THEN @supgl ELSE 1 END, @amount, 'C') x
+WHERE v <> 0
+END
+GO
+-- spstrewritestopgbal: works out again the stock ledger of a store item year by year: each year's opening balance is the previous year's closing one, and its balance the opening plus the year's receipts less issues; callers: Frm_StorePrimary.vb, Frm_RewriteStock.vb.
+CREATE PROCEDURE spstrewritestopgbal @ctrlno int
+AS
+SET NOCOUNT ON
+DECLARE @fy int, @prev decimal(18,3), @first int, @company int
+SELECT @company = isnull((SELECT TOP 1 s.company FROM store s JOIN storeitems i ON i.storeno = s.storeno WHERE i.ctrlno = @ctrlno), 1)
+EXEC storecreateac @ctrlno
+SELECT @fy = min(fy) FROM storeprimary WHERE ictrlno = @ctrlno
+SET @first = 1
+WHILE @fy IS NOT NULL
+BEGIN
+IF @first = 0 UPDATE storeprimary SET opgbal = @prev WHERE ictrlno = @ctrlno AND fy = @fy
+UPDATE storeprimary SET balance = isnull(opgbal, 0) + isnull((SELECT sum(CASE WHEN h.amttyp = 'C' THEN h.qty ELSE -h.qty END) FROM storehist h WHERE h.ctrlno = @ctrlno AND dbo.findfy(@company, h.txndt) = @fy), 0) WHERE ictrlno = @ctrlno AND fy = @fy
+SELECT @prev = balance FROM storeprimary WHERE ictrlno = @ctrlno AND fy = @fy
+SET @first = 0
+SELECT @fy = min(fy) FROM storeprimary WHERE ictrlno = @ctrlno AND fy > @fy
+END
+GO
+-- sptbbq: books a banquet: the banquet row (next booking number bnqno) with the party, function, dates, pax, rates, hall and contact, its instructions (first work table, a copy of DUMMYBNQ1: details, mode 0/1, gridno) into banquet1 and the food items chosen (second work table: the banqfood code in mode) into banquet2, and an advance (with its mode and card or cheque details) into banqadv; returns the banquet's ctrlno and bnqno; caller: Frm_BnqBooking.vb.
+CREATE PROCEDURE sptbbq @company int, @gcompany int, @sdof varchar(50), @edof datetime, @ftype int, @minpax int, @maxpax int, @rate money, @hall decimal(18,2), @contactperson varchar(100), @contactno varchar(100),
+@table1 varchar(100), @table2 varchar(100), @advance money = 0, @mop int = 0, @x varchar(100) = '', @y varchar(100) = '', @z varchar(100) = '',
+@address varchar(50) = '', @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '', @foodrate money = 0, @gstin varchar(50) = '',
+@ctrlno numeric(18,0) = NULL OUTPUT, @cnt numeric(18,0) = NULL OUTPUT, @advdt datetime = NULL
+AS
+SET NOCOUNT ON
+DECLARE @c varchar(20)
+SELECT @cnt = isnull(max(bnqno), 0) + 1 FROM banquet
+INSERT INTO banquet (bnqno, company, gcompany, sdof, edof, ftype, minpax, maxpax, rate, hall, contactperson, contactno, address, name, add1, add2, add3, city, state, pin, phone, fax, email, foodrate, gstin, dob, status, mop)
+VALUES (@cnt, @company, @gcompany, @sdof, @edof, @ftype, @minpax, @maxpax, @rate, @hall, @contactperson, @contactno, @address, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @foodrate, @gstin, getdate(), '', @mop)
+IF @@ERROR <> 0
+BEGIN
+RAISERROR('Error in saving the Banquet booking', 16, 1)
+RETURN
+END
+SET @ctrlno = @@IDENTITY
+SET @c = convert(varchar(20), @ctrlno)
+EXEC ('insert into banquet1 (ctrlno,detail,mode) select ' + @c + ',details,mode from ' + @table1 + ' where rtrim(isnull(details,''''))<>'''' order by mode,gridno')
+EXEC ('insert into banquet2 (ctrlno,foodcode) select ' + @c + ',mode from ' + @table2 + ' order by gridno')
+IF isnull(@advance, 0) > 0
+INSERT INTO banqadv (bnqctrlno, advrno, amount, mop, crname, txndt, usernm)
+VALUES (@ctrlno, isnull((SELECT max(advrno) FROM banqadv), 0) + 1, @advance, @mop, rtrim(@y) + CASE WHEN rtrim(isnull(@x, '')) = '' THEN '' ELSE ' ' + rtrim(@x) END + CASE WHEN rtrim(isnull(@z, '')) = '' THEN '' ELSE ' ' + rtrim(@z) END, isnull(@advdt, getdate()), (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()))
+GO
+-- sptbbqc: cancels a banquet booking: status C, the date, the reason and how the advance goes back (0 cash, 1 a GL account); caller: Frm_BNQCancel.vb.
+CREATE PROCEDURE sptbbqc @ctrlno int, @mop int = 0, @gl varchar(100) = '', @gltext varchar(100) = '', @gltype varchar(100) = '', @reason varchar(500) = ''
+AS
+SET NOCOUNT ON
+IF NOT EXISTS (SELECT * FROM banquet WHERE ctrlno = @ctrlno AND isnull(status, '') <> 'C')
+BEGIN
+RAISERROR('The Banquet booking is not found or already cancelled', 16, 1)
+RETURN
+END
+UPDATE banquet SET status = 'C', cancelledon = getdate(), cancellmop = @mop, cancellglac = CASE WHEN isnumeric(@gl) = 1 THEN convert(int, @gl) ELSE 0 END, cancellreason = @reason,
+cancelledby = isnull((SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), '')
+WHERE ctrlno = @ctrlno
+GO
+-- sptcac_single: moves one voucher line to another account (updtbal takes it off the old balance and puts it on the new); caller: Frm_BalanceTrFr.vb (transfer of entries).
+CREATE PROCEDURE sptcac_single @ctrlno int, @actnum int
+AS
+SET NOCOUNT ON
+IF NOT EXISTS (SELECT * FROM glprimld g JOIN vouchers v ON v.company = g.company AND v.fy = g.fy WHERE v.ctrlno = @ctrlno AND g.cgp_actno = @actnum)
+BEGIN
+RAISERROR('The account to transfer to is not found', 16, 1)
+RETURN
+END
+UPDATE vouchers SET actnum = @actnum WHERE ctrlno = @ctrlno
+GO
+-- sptt11: after a chalan's travel agent amount is changed, keeps its agent on it (whether it went through an agent, and which); caller: Frm_ChalanEdit.vb (inside the caller's transaction).
+CREATE PROCEDURE sptt11 @chctrlno int, @notravelagent int = 0, @travelagent int = 0
+AS
+SET NOCOUNT ON
+UPDATE chalan SET notravelagent = @notravelagent, travelagent = @travelagent WHERE chctrlno = @chctrlno
+IF @@ROWCOUNT = 0 RAISERROR('Chalan not found', 16, 1)
+GO
+-- sptt2: saves a travel desk ticket chalan (chalan: next chctrlno, the outlet's next chalan number unless one is given, address, details, mode, agent, GL account, amounts, guest) and returns its chctrlno as the return value; caller: Frm_Chalan2.vb (exec @ctrlno = sptt2 ...).
+CREATE PROCEDURE sptt2 @outlet int, @chldate datetime, @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @country varchar(100) = '', @p8 varchar(100) = '', @details varchar(500) = '', @mop int = 0, @ta int = 0, @gl int = 0,
+@amt money = 0, @purchase money = 0, @servicetax money = 0, @discount money = 0, @servicechgs money = 0, @tt int = 0, @chlno int = 0, @gno int = 0, @tkttype int = 0, @tab int = 0, @itinerary int = 0, @cess money = 0, @phone varchar(100) = ''
+AS
+SET NOCOUNT ON
+DECLARE @chctrlno int
+SELECT @chctrlno = isnull(max(chctrlno), 0) + 1 FROM chalan
+IF isnull(@chlno, 0) = 0 SELECT @chlno = isnull(max(chlno), 0) + 1 FROM chalan WHERE outlet = @outlet
+INSERT INTO chalan (chctrlno, chlno, chldate, outlet, add1, add2, add3, city, destination, name, mop, travelagent, notravelagent, amt, finalbasic, finaltax, discount, otherchgs, finalamt, gno, stype, tttype, phone)
+VALUES (@chctrlno, @chlno, @chldate, @outlet, @add1, @add2, @add3, @city, @country, @details, @mop, @ta, CASE WHEN isnull(@ta, 0) = 0 THEN 1 ELSE 0 END, @amt, @purchase, @servicetax + isnull(@cess, 0), @discount, @servicechgs,
+@amt + @servicetax + isnull(@cess, 0) + @servicechgs - @discount, @gno, convert(varchar(10), @tkttype), convert(varchar(10), @tt), @phone)
+IF @@ERROR <> 0
+BEGIN
+RAISERROR('Error in saving the Chalan', 16, 1)
+RETURN 0
+END
+RETURN @chctrlno
+GO
+-- storecreateac: opens the stock ledger of a new store item (storeprimary, opening and balance 0) for every financial year of its store's company; caller: Frm_StoreItemsMaster.vb (after the item is inserted).
+CREATE PROCEDURE storecreateac @ctrlno int
+AS
+SET NOCOUNT ON
+INSERT INTO storeprimary (ictrlno, fy, opgbal, balance)
+SELECT @ctrlno, f.fy, 0, 0 FROM finyear f WHERE f.company = isnull((SELECT TOP 1 s.company FROM store s JOIN storeitems i ON i.storeno = s.storeno WHERE i.ctrlno = @ctrlno), 1)
+AND NOT EXISTS (SELECT * FROM storeprimary p WHERE p.ictrlno = @ctrlno AND p.fy = f.fy)
+GO
+-- ta_updtperiodtable: keeps the tour rate periods of each hotel back to back after one is edited: each period ends the day before the next one starts; caller: Frm_TA_RatePeriod.vb.
+CREATE PROCEDURE ta_updtperiodtable
+AS
+SET NOCOUNT ON
+UPDATE ta_rateperiod SET edt = convert(varchar(11), dateadd(d, -1, (SELECT min(convert(datetime, r.sdt)) FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND convert(datetime, r.sdt) > convert(datetime, ta_rateperiod.sdt))), 106)
+WHERE EXISTS (SELECT * FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND convert(datetime, r.sdt) > convert(datetime, ta_rateperiod.sdt))
+GO
+-- updatevattabler: keeps the VAT periods of an outlet back to back after one is edited: each period ends the day before the next one starts; caller: Frm_VATTABLER.vb.
+CREATE PROCEDURE updatevattabler @outlet int
+AS
+SET NOCOUNT ON
+UPDATE vattabler SET edt = convert(varchar(11), dateadd(d, -1, (SELECT min(convert(datetime, v.sdt)) FROM vattabler v WHERE v.outlet = vattabler.outlet AND convert(datetime, v.sdt) > convert(datetime, vattabler.sdt))), 106)
+WHERE outlet = @outlet AND EXISTS (SELECT * FROM vattabler v WHERE v.outlet = vattabler.outlet AND convert(datetime, v.sdt) > convert(datetime, vattabler.sdt))
+GO
+-- updatexxx123: fills the age analysis work table xxx123 (a copy of linker): each linked account's name, on-account flag and balance, the bills on its side (D for debtors, C for creditors) of the year by age (up to 30, 31-60, 61-90, above 90 days) and the amounts against them on account; caller: Frm_AgeAnalysis.vb CollectiveDues.
+CREATE PROCEDURE updatexxx123 @asset varchar(1)
+AS
+SET NOCOUNT ON
+UPDATE xxx123 SET cgp_desc = g.cgp_desc, onac = isnull(g.onac, ''), balance = isnull(g.balance, 0) FROM glprimld g WHERE g.company = xxx123.company AND g.fy = xxx123.fy AND g.cgp_actno = xxx123.actnum
+UPDATE xxx123 SET
+d30 = isnull((SELECT sum(amt) FROM vouchers v WHERE v.company = xxx123.company AND v.fy = xxx123.fy AND v.actnum = xxx123.actnum AND v.amttyp = @asset AND datediff(d, v.txndt, getdate()) <= 30), 0),
+d60 = isnull((SELECT sum(amt) FROM vouchers v WHERE v.company = xxx123.company AND v.fy = xxx123.fy AND v.actnum = xxx123.actnum AND v.amttyp = @asset AND datediff(d, v.txndt, getdate()) BETWEEN 31 AND 60), 0),
+d90 = isnull((SELECT sum(amt) FROM vouchers v WHERE v.company = xxx123.company AND v.fy = xxx123.fy AND v.actnum = xxx123.actnum AND v.amttyp = @asset AND datediff(d, v.txndt, getdate()) BETWEEN 61 AND 90), 0),
+a90 = isnull((SELECT sum(amt) FROM vouchers v WHERE v.company = xxx123.company AND v.fy = xxx123.fy AND v.actnum = xxx123.actnum AND v.amttyp = @asset AND datediff(d, v.txndt, getdate()) > 90), 0),
+balonac = isnull((SELECT sum(amt) FROM vouchers v WHERE v.company = xxx123.company AND v.fy = xxx123.fy AND v.actnum = xxx123.actnum AND v.amttyp <> @asset), 0)
+UPDATE xxx123 SET total = d30 + d60 + d90 + a90, tot = d30 + d60 + d90 + a90 - balonac
+GO
+-- updtrentperiod: keeps the rent periods of a rent type back to back after one is edited: each period ends the day before the next one starts; caller: Frm_RentPeriod.vb.
+CREATE PROCEDURE updtrentperiod @rtype int
+AS
+SET NOCOUNT ON
+UPDATE rentperiod SET edt = convert(varchar(11), dateadd(d, -1, (SELECT min(r.sdt) FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)), 106)
+WHERE rtype = @rtype AND EXISTS (SELECT * FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)
+GO
+-- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.4.vb, Modulenew.vb.
+CREATE FUNCTION advrecpt (@cno int)
+RETURNS varchar(1500)
+AS
+BEGIN
+DECLARE @s varchar(1500)
+SET @s = ''
+SELECT @s = @s + CASE WHEN @s = '' THEN 'Advance Receipt No. ' ELSE ', ' END + ltrim(str(cno)) + ' (' + ltrim(convert(varchar(20), amount)) + ')' FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) ORDER BY cno
+RETURN @s
+END
+GO
+-- billamtcno: the amount of a room bill: its rent lines' totals less the special discount plus the food bills put on it; callers: Frm_Bills.vb, Frm_MassRent.vb.
+CREATE FUNCTION billamtcno (@cno int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT sum(total) FROM billhist WHERE cno = @cno), 0) - isnull((SELECT spldiscount FROM billhist1 WHERE cno = @cno), 0) + isnull((SELECT convert(money, CASE WHEN isnumeric(foodbill) = 1 THEN foodbill ELSE '0' END) FROM billhist1 WHERE cno = @cno), 0)
+END
+GO
+-- findlt: the luxury tax on a rent (as spltp) for the in-house list; caller: Frm_MIS.5.vb.
+CREATE FUNCTION findlt (@amt money, @dt datetime, @flag int, @rno int, @rent money, @heads int, @p7 money, @p8 money, @renttype int)
+RETURNS money
+AS
+BEGIN
+RETURN round(@amt * isnull((SELECT TOP 1 lrate FROM lttable WHERE @amt BETWEEN samt AND eamt), 0) / 100, 2)
+END
+GO
+-- findrentsimple: a rent that includes the luxury tax, net of it; callers: Frm_MIS.5.vb, Frm_MIS.6.vb.
+CREATE FUNCTION findrentsimple (@rent money, @dt datetime)
+RETURNS money
+AS
+BEGIN
+RETURN round(@rent * 100 / (100 + isnull((SELECT TOP 1 lrate FROM lttable WHERE @rent BETWEEN samt AND eamt), 0)), 2)
+END
+GO
+-- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date; caller: Frm_Occupancy.2.vb.
+CREATE FUNCTION getblockstatus (@rno int, @dt datetime)
+RETURNS varchar(100)
+AS
+BEGIN
+IF EXISTS (SELECT * FROM sptbrooms b JOIN sptbrs1 d ON d.myctrlno = b.myctrlno JOIN sptbrs r ON r.ctrlno = d.ctrlno WHERE b.rno = @rno AND isnull(b.status1, '') <> 'Y' AND datediff(d, r.arrivaldate, @dt) >= 0 AND datediff(d, @dt, r.departuredate) > 0 AND r.cancelledon IS NULL) RETURN 'Y'
+RETURN ''
+END
+GO
+-- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.2.vb.
+CREATE FUNCTION getdetails (@gno int)
+RETURNS varchar(500)
+AS
+BEGIN
+RETURN isnull((SELECT TOP 1 rtrim(isnull(name, '')) + CASE WHEN rtrim(isnull(city, '')) = '' THEN '' ELSE ', ' + rtrim(city) END + CASE WHEN rtrim(isnull(grpname, '')) = '' THEN '' ELSE ' (' + rtrim(grpname) + ')' END FROM guest WHERE gno = @gno), '')
+END
+GO
+-- getgstbillno: the GST invoice number of a room bill: the company's bill prefix, S for a supplementary (split Y) bill, and the bill number; callers: ModuleCreateBill.vb, Module4.4.vb, Module4.6.vb, Frm_GST1Addon.vb.
+CREATE FUNCTION getgstbillno (@company int, @bno int, @dt datetime, @split varchar(10))
+RETURNS varchar(100)
+AS
+BEGIN
+RETURN rtrim(isnull((SELECT TOP 1 billprefix FROM company WHERE company = @company), '')) + CASE WHEN @split = 'Y' THEN 'S' ELSE '' END + ltrim(str(@bno))
+END
+GO
+-- getgstbillnoservice: the GST invoice number of a service bill (type 1 restaurant, 2 telephone): the outlet's bill prefix (the company's when it has none) and the serial number; callers: Frm_GST1Addon.vb, Module3.2.vb, Module3.4.vb.
+CREATE FUNCTION getgstbillnoservice (@company int, @sno int, @dt datetime, @type int, @outlet int)
+RETURNS varchar(100)
+AS
+BEGIN
+DECLARE @p varchar(100)
+SELECT TOP 1 @p = rtrim(isnull(billprefix, '')) FROM outlet WHERE code = @outlet
+IF isnull(@p, '') = '' SELECT TOP 1 @p = rtrim(isnull(billprefix, '')) FROM company WHERE company = @company
+RETURN isnull(@p, '') + ltrim(str(@sno))
+END
+GO
+-- getgstbillnoservice1: as getgstbillnoservice for the e-invoices (the last argument is not used); callers: Module4.8.vb, Module4_Einvoice.vb.
+CREATE FUNCTION getgstbillnoservice1 (@company int, @sno int, @dt datetime, @type int, @outlet int, @p6 int)
+RETURNS varchar(100)
+AS
+BEGIN
+RETURN dbo.getgstbillnoservice(@company, @sno, @dt, @type, @outlet)
+END
+GO
+-- getgstrater: the GST rate of an outlet for an amount on a date, from its sttabler slab (rate less its discount); callers: Frm_SaleTax.vb, Frm_F12Full1.vb.
+CREATE FUNCTION getgstrater (@outlet int, @amt money, @dt datetime, @p4 int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT TOP 1 rate - rate * isnull(discount, 0) / 100 FROM sttabler WHERE sttableno = (SELECT TOP 1 sttableno FROM outlet WHERE code = @outlet) AND @amt BETWEEN samt AND eamt AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0), 0)
+END
+GO
+-- getnschgs: the no-show charges taken on a reservation line; caller: Frm_Reserve_Reg.2.vb.
+CREATE FUNCTION getnschgs (@myctrlno int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT sum(amount) FROM sptbrs_noshow WHERE myctrlno = @myctrlno), 0)
+END
+GO
+-- getpreference: the cooking preferences of an item (kept separated by ***) as a list to show; callers: Frm_FlexiRateBillingNEW.vb, Frm_KitchenNEW.3.vb, Frm_Kitchen_KOT.3.vb.
+CREATE FUNCTION getpreference (@preference varchar(500))
+RETURNS varchar(500)
+AS
+BEGIN
+RETURN replace(isnull(@preference, ''), '***', ', ')
+END
+GO
+-- getrent: the tariff of a room for a rent type, single (1) or double (2); caller: Frm_Occupancy.2.vb.
+CREATE FUNCTION getrent (@rtype int, @rno int, @dt datetime, @heads int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT TOP 1 CASE WHEN @heads <= 1 THEN rent1 ELSE rent2 END FROM rentmaster WHERE rtypectrlno = @rtype AND rno = @rno), 0)
+END
+GO
+-- getrentminuscommn: a guest's rent less the travel agent's commission recorded on the check-in; caller: Frm_MIS.6.vb.
+CREATE FUNCTION getrentminuscommn (@gno int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT TOP 1 rent FROM guest WHERE gno = @gno), 0) - isnull((SELECT TOP 1 o.commission FROM otacommission o JOIN guest g ON g.otacommctrlno = o.ctrlno WHERE g.gno = @gno), 0)
+END
+GO
+-- getstockfast (three arguments, as Frm_StorePI.vb:40 passes them): the stock of a store item (lowest units) on a date: its opening balance of the financial year plus what came in (C) less what went out (D) from the year's start up to the date; callers: Frm_StorePI.vb, getstocknew, spstissueimmediate.
+CREATE FUNCTION getstockfast (@ctrlno int, @dt datetime, @fy int)
+RETURNS decimal(18,3)
+AS
+BEGIN
+DECLARE @bofy datetime
+SELECT TOP 1 @bofy = convert(datetime, f.[date]) FROM finyear f JOIN store s ON s.company = f.company JOIN storeitems i ON i.storeno = s.storeno WHERE i.ctrlno = @ctrlno AND f.fy = @fy
+SET @bofy = isnull(@bofy, dbo.getbofy(@dt))
+RETURN isnull((SELECT TOP 1 opgbal FROM storeprimary WHERE ictrlno = @ctrlno AND fy = @fy), 0)
++ isnull((SELECT sum(CASE WHEN amttyp = 'C' THEN qty ELSE -qty END) FROM storehist WHERE ctrlno = @ctrlno AND datediff(d, @bofy, txndt) >= 0 AND datediff(d, txndt, @dt) >= 0), 0)
+END
+GO
+-- getstocknew: the stock of a store item on a date (as getstockfast); callers: Frm_StorePurchase.Members.vb, Frm_StoreEditPurchase.3.vb, Frm_POEdit.2.vb (balance column of the item list).
+CREATE FUNCTION getstocknew (@ctrlno int, @dt datetime, @fy int, @p4 int)
+RETURNS decimal(18,3)
+AS
+BEGIN
+RETURN dbo.getstockfast(@ctrlno, @dt, @fy)
+END
+GO
+-- shfrooms: the rooms a guest of a room bill was shifted from (the rooms of its rent lines other than its present room), comma separated; callers: Module4.4.vb, Modulenew.vb (Shifted Rooms).
+CREATE FUNCTION shfrooms (@cno int)
+RETURNS varchar(500)
+AS
+BEGIN
+DECLARE @s varchar(500)
+SET @s = ''
+SELECT @s = @s + CASE WHEN @s = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = b.rno), ltrim(str(b.rno))))
+FROM (SELECT DISTINCT h.rno FROM billhist h JOIN guest g ON g.gno = h.gno WHERE h.cno = @cno AND h.rno <> g.rno) b
+RETURN @s
+END
+GO
+-- spkblnewfunction: the amount of the pending (not yet billed) KOTs of a table, room or door customer in an outlet (@opt 0) or in all outlets (@opt 1 and 2: food, other); callers: Frm_KOT_Final.3.vb, Frm_KOT_Final.7.vb.
+CREATE FUNCTION spkblnewfunction (@outlet int, @pendtype int, @pcode varchar(500), @opt int)
+RETURNS money
+AS
+BEGIN
+RETURN isnull((SELECT sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) FROM currentkot
+WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND (outlet = @outlet OR @opt <> 0)), 0)
+END
+GO
+-- ttsttype: 1 when a travel desk chalan of the outlet was served through a travel agent (stype 1), 0 for the desk's own; caller: frm_mis2.vb.
+CREATE FUNCTION ttsttype (@outlet int, @stype varchar(10))
+RETURNS int
+AS
+BEGIN
+RETURN CASE WHEN ltrim(rtrim(isnull(@stype, ''))) IN ('1', 'A', 'T') THEN 1 ELSE 0 END
+END
+GO
+-- The routines below take the parameters their callers pass and do nothing on purpose: saleadj* rewrite recorded cash sales with other items to lower the tax shown (Frm_SaleAdjust, Frm_SaleAdjust1) and spchnno/spchnnob renumber issued bills (Frm_KitRenumbering, Frm_BatchPosting); they are not written.
+GO
 -- saleadj: called by Frm_SaleAdjust.vb:162
 CREATE PROCEDURE saleadj @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
 -- saleadj1: called by Frm_SaleAdjust.vb:191
 CREATE PROCEDURE saleadj1 @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
 -- saleadj11: called by Frm_SaleAdjust1.vb:198
 CREATE PROCEDURE saleadj11 @p1 varchar(500) = NULL, @p2 decimal(18,2) = NULL, @p3 datetime = NULL, @p4 datetime = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
 -- saleadj111: called by Frm_SaleAdjust1.vb:258
-CREATE PROCEDURE saleadj111 
+CREATE PROCEDURE saleadj111 @p1 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
 -- saleadj2: called by Frm_SaleAdjust1.vb:162
 CREATE PROCEDURE saleadj2 @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
--- serviceavouching: called by Frm_F12Sales.vb:554
-CREATE PROCEDURE serviceavouching 
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- shiftf12: called by Frm_ShiftF12.vb:34
-CREATE PROCEDURE shiftf12 @p1 datetime = NULL, @p2 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- smsinfo: called by ModuleSMS.vb:62
-CREATE PROCEDURE smsinfo @p1 datetime = NULL, @p2 numeric(18,0) = NULL OUTPUT, @p3 money = NULL OUTPUT, @p4 money = NULL OUTPUT, @p5 money = NULL OUTPUT
-AS
-SET NOCOUNT ON
-SET @p2 = 0
-SET @p3 = 0
-SET @p4 = 0
-SET @p5 = 0
-RETURN 0
-GO
-
 -- spchnno: called by Frm_BatchPosting.vb:21, Frm_KitRenumbering.vb:74
 CREATE PROCEDURE spchnno @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 datetime = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
 GO
-
 -- spchnnob: called by Frm_KitRenumbering.vb:116
 CREATE PROCEDURE spchnnob @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 datetime = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL
 AS
 SET NOCOUNT ON
 RETURN 0
-GO
-
--- speptr: called by Frm_EPBXVou.vb:35, Frm_EPBXVou.vb:44
-CREATE PROCEDURE speptr @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spexro: called by HMSMain.3.vb:367
-CREATE PROCEDURE spexro @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- sphsnocode: called by Frm_GSTHSNReport.vb:48
-CREATE PROCEDURE sphsnocode @p1 datetime = NULL, @p2 datetime = NULL, @p3 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spkblnew: called by Frm_KOT_Final.5.vb:242, Frm_TouchFinal.vb:385
-CREATE PROCEDURE spkblnew @p1 decimal(18,2) = NULL, @p2 varchar(500) = NULL, @p3 varchar(500) = NULL, @p4 varchar(500) = NULL, @p5 decimal(18,2) = NULL, @p6 varchar(500) = NULL, @p7 varchar(500) = NULL, @p8 decimal(18,2) = NULL, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spkblp: called by Frm_KOT_Final.5.vb:281, Frm_KOT_Final.5.vb:318, Frm_KOT_Pymt.vb:414, Frm_TouchSettle.vb:164
-CREATE PROCEDURE spkblp @p1 varchar(500) = NULL, @p2 decimal(18,2) = NULL, @p3 varchar(500) = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 varchar(500) = NULL, @p7 varchar(500) = NULL, @p8 varchar(500) = NULL, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL, @p16 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spltp: called by Frm_BillModify4.2.vb:86, Frm_BillModify4.2.vb:88, Frm_BillModify4.2.vb:93, Frm_BillModify4.2.vb:95
-CREATE PROCEDURE spltp @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 money = NULL OUTPUT, @p4 decimal(18,2) = NULL, @p5 varchar(100) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL, @p8 decimal(18,2) = NULL, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL, @p11 money = NULL OUTPUT
-AS
-SET NOCOUNT ON
-SET @p3 = 0
-SET @p11 = 0
-RETURN 0
-GO
-
--- spltp2: called by Frm_BillModify4.2.vb:101, Frm_BillModify4.2.vb:43, Frm_BillModify4.2.vb:99
-CREATE PROCEDURE spltp2 @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 money = NULL OUTPUT, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL, @p8 decimal(18,2) = NULL, @p9 decimal(18,2) = NULL, @p10 decimal(18,2) = NULL, @p11 money = NULL OUTPUT
-AS
-SET NOCOUNT ON
-SET @p3 = 0
-SET @p11 = 0
-RETURN 0
-GO
-
--- spshrm: called by Frm_Occupancy.3.vb:324
-CREATE PROCEDURE spshrm @p1 varchar(500) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spstissueimmediate: called by Frm_StorePurchase.Members.vb:111
-CREATE PROCEDURE spstissueimmediate @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- spstpur: called by Frm_StorePurchase.vb:101
-CREATE PROCEDURE spstpur @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 varchar(100) = NULL, @p4 decimal(18,2) = NULL, @p5 decimal(18,2) = NULL, @p6 decimal(18,2) = NULL, @p7 decimal(18,2) = NULL, @p8 varchar(500) = NULL, @p9 varchar(100) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 numeric(18,0) = NULL OUTPUT, @p14 decimal(18,2) = NULL, @p15 varchar(100) = NULL, @p16 decimal(18,2) = NULL, @p17 varchar(500) = NULL, @p18 varchar(100) = NULL
-AS
-SET NOCOUNT ON
-SET @p13 = 0
-RETURN 0
-GO
-
--- spstrewritestopgbal: called by Frm_RewriteStock.vb:33, Frm_StorePrimary.vb:126, Frm_StorePrimary.vb:142
-CREATE PROCEDURE spstrewritestopgbal @p1 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- sptbbq: called by Frm_BnqBooking.vb:273
-CREATE PROCEDURE sptbbq @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL, @p4 decimal(18,2) = NULL, @p5 numeric(18,0) = NULL OUTPUT, @p6 numeric(18,0) = NULL OUTPUT, @p7 datetime = NULL
-AS
-SET NOCOUNT ON
-SET @p5 = 0
-SET @p6 = 0
-RETURN 0
-GO
-
--- sptbbqc: called by Frm_BNQCancel.vb:65
-CREATE PROCEDURE sptbbqc 
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- sptcac_single: called by Frm_BalanceTrFr.vb:198
-CREATE PROCEDURE sptcac_single @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- sptt11: called by Frm_ChalanEdit.vb:341
-CREATE PROCEDURE sptt11 @p1 decimal(18,2) = NULL, @p2 decimal(18,2) = NULL, @p3 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- sptt2: called by Frm_Chalan2.vb:440
-CREATE PROCEDURE sptt2 @p1 decimal(18,2) = NULL, @p2 datetime = NULL, @p3 varchar(500) = NULL, @p4 varchar(500) = NULL, @p5 varchar(500) = NULL, @p6 varchar(500) = NULL, @p7 varchar(500) = NULL, @p8 varchar(500) = NULL, @p9 varchar(500) = NULL, @p10 decimal(18,2) = NULL, @p11 decimal(18,2) = NULL, @p12 decimal(18,2) = NULL, @p13 decimal(18,2) = NULL, @p14 decimal(18,2) = NULL, @p15 decimal(18,2) = NULL, @p16 decimal(18,2) = NULL, @p17 decimal(18,2) = NULL, @p18 decimal(18,2) = NULL, @p19 decimal(18,2) = NULL, @p20 decimal(18,2) = NULL, @p21 decimal(18,2) = NULL, @p22 decimal(18,2) = NULL, @p23 decimal(18,2) = NULL, @p24 decimal(18,2) = NULL, @p25 varchar(100) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- storecreateac: called by Frm_StoreItemsMaster.vb:346
-CREATE PROCEDURE storecreateac @p1 decimal(18,2) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- ta_updtperiodtable: called by Frm_TA_RatePeriod.vb:113
-CREATE PROCEDURE ta_updtperiodtable 
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- updatevattabler: called by Frm_VATTABLER.vb:136
-CREATE PROCEDURE updatevattabler 
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- updatexxx123: called by Frm_AgeAnalysis.vb:388
-CREATE PROCEDURE updatexxx123 @p1 varchar(500) = NULL
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- updtrentperiod: called by Frm_RentPeriod.vb:198
-CREATE PROCEDURE updtrentperiod 
-AS
-SET NOCOUNT ON
-RETURN 0
-GO
-
--- advrecpt: called by Module4.4.vb:65, Modulenew.vb:56
-CREATE FUNCTION advrecpt (@p1 decimal(18,2))
-RETURNS varchar(1500)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- billamtcno: called by Frm_Bills.vb:11, Frm_MassRent.vb:131, Frm_MassRent.vb:166, Frm_MassRent.vb:172
-CREATE FUNCTION billamtcno (@p1 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- findlt: called by Frm_MIS.5.vb:291
-CREATE FUNCTION findlt (@p1 decimal(18,2), @p2 datetime, @p3 decimal(18,2), @p4 varchar(100), @p5 decimal(18,2), @p6 decimal(18,2), @p7 decimal(18,2), @p8 decimal(18,2), @p9 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- findrentsimple: called by Frm_MIS.5.vb:333, Frm_MIS.6.vb:904
-CREATE FUNCTION findrentsimple (@p1 decimal(18,2), @p2 datetime)
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getblockstatus: called by Frm_Occupancy.2.vb:127
-CREATE FUNCTION getblockstatus (@p1 varchar(100), @p2 datetime)
-RETURNS varchar(100)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getdetails: called by Frm_Occupancy.2.vb:127
-CREATE FUNCTION getdetails (@p1 decimal(18,2))
-RETURNS varchar(500)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getgstbillno: called by Frm_GST1Addon.vb:63, Frm_GST1Addon.vb:86, Module4.4.vb:320, Module4.6.vb:55
-CREATE FUNCTION getgstbillno (@p1 decimal(18,2), @p2 decimal(18,2), @p3 datetime, @p4 varchar(500))
-RETURNS varchar(100)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getgstbillnoservice: called by Frm_GST1Addon.vb:63, Frm_GST1Addon.vb:86, Module3.2.vb:425, Module3.4.vb:90
-CREATE FUNCTION getgstbillnoservice (@p1 decimal(18,2), @p2 decimal(18,2), @p3 datetime, @p4 decimal(18,2), @p5 decimal(18,2))
-RETURNS varchar(100)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getgstbillnoservice1: called by Module4.8.vb:46, Module4_Einvoice.vb:34, Module4_Einvoice.vb:42, Module4_Einvoice.vb:58
-CREATE FUNCTION getgstbillnoservice1 (@p1 decimal(18,2), @p2 decimal(18,2), @p3 datetime, @p4 decimal(18,2), @p5 decimal(18,2), @p6 decimal(18,2))
-RETURNS varchar(100)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getgstrater: called by Frm_F12Full1.vb:597, Frm_SaleTax.vb:180, Frm_SaleTax.vb:329
-CREATE FUNCTION getgstrater (@p1 decimal(18,2), @p2 decimal(18,2), @p3 datetime, @p4 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getnschgs: called by Frm_Reserve_Reg.2.vb:57, Frm_Reserve_Reg.2.vb:81
-CREATE FUNCTION getnschgs (@p1 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getpreference: called by Frm_FlexiRateBillingNEW.vb:322, Frm_KitchenNEW.3.vb:104, Frm_Kitchen_KOT.3.vb:84, Frm_Kitchen_KOT.3.vb:88
-CREATE FUNCTION getpreference (@p1 varchar(100))
-RETURNS varchar(100)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- getrent: called by Frm_Occupancy.2.vb:127
-CREATE FUNCTION getrent (@p1 decimal(18,2), @p2 varchar(100), @p3 datetime, @p4 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getrentminuscommn: called by Frm_MIS.5.vb:337, Frm_MIS.5.vb:343, Frm_MIS.5.vb:41, Frm_MIS.6.vb:36
-CREATE FUNCTION getrentminuscommn (@p1 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getstockfast: called by Frm_StorePI.vb:40, Frm_StorePI.vb:57
-CREATE FUNCTION getstockfast (@p1 decimal(18,2), @p2 decimal(18,2), @p3 decimal(18,2), @p4 decimal(18,2))
-RETURNS decimal(18,3)
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- getstocknew: called by Frm_POEdit.2.vb:53, Frm_StoreEditPurchase.3.vb:125, Frm_StorePurchase.Members.vb:52
-CREATE FUNCTION getstocknew (@p1 decimal(18,2), @p2 datetime, @p3 decimal(18,2), @p4 decimal(18,2))
-RETURNS decimal(18,3)
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- shfrooms: called by Module4.4.vb:396, Modulenew.vb:305
-CREATE FUNCTION shfrooms (@p1 decimal(18,2))
-RETURNS varchar(500)
-AS
-BEGIN
-RETURN ''
-END
-GO
-
--- spkblnewfunction: called by Frm_KOT_Final.3.vb:142, Frm_KOT_Final.7.vb:76, Frm_KOT_Final.7.vb:83, Frm_KOT_Final.7.vb:90
-CREATE FUNCTION spkblnewfunction (@p1 decimal(18,2), @p2 decimal(18,2), @p3 varchar(500), @p4 decimal(18,2))
-RETURNS money
-AS
-BEGIN
-RETURN 0
-END
-GO
-
--- ttsttype: called by frm_mis2.vb:36
-CREATE FUNCTION ttsttype (@p1 decimal(18,2), @p2 decimal(18,2))
-RETURNS int
-AS
-BEGIN
-RETURN 0
-END
 GO

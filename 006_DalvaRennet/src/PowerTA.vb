@@ -1,0 +1,460 @@
+Option Compare Text
+
+Public Class PowerTA
+
+    Private Sub PowerTA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Frm_Database.Hide()
+        Dim j As ToolStripItem
+        For Each j In ToolStrip1.Items
+            If j.Tag = "fa" Then j.Visible = P_FA
+            If j.Tag = "td" Then j.Visible = P_TD
+        Next
+    End Sub
+
+    Private Sub PowerTA_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+        End
+    End Sub
+
+    Private Sub MNLogin_Click(sender As Object, e As EventArgs) Handles MNLogin.Click
+        If User.Number = 0 Then
+            PW.ShowDialog()
+        Else
+            LogOutME()
+        End If
+    End Sub
+
+    Sub LogOutME(Optional ByVal auto As Integer = 0)
+        On Error Resume Next
+        G_LogOUT = 0
+        ExecuteSQL("exec spupdusr ' ','" & G_Version & "',2," & User.Number & ",0,'','" & Replace(ThisComputerName, "'", "''") & "'", 0, 999999999, "org")
+        For Each ChildForm As Form In Me.MdiChildren
+            ChildForm.Close()
+        Next
+        User.Name = "Not Logged In" : User.Number = 0
+        If auto = 0 Then MsgBox("You are logged out")
+    End Sub
+
+    Private Sub MNExit_Click(sender As Object, e As EventArgs) Handles MNExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub CloseAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseAllToolStripMenuItem.Click
+        For Each ChildForm As Form In Me.MdiChildren
+            ChildForm.Close()
+        Next
+    End Sub
+
+    Private Sub CMHide_Click(sender As Object, e As EventArgs) Handles CMHide.Click
+        Me.Hide()
+    End Sub
+
+    Private Sub CMShow_Click(sender As Object, e As EventArgs) Handles CMShow.Click
+        Me.Show()
+    End Sub
+
+    Private Sub CMClose_Click(sender As Object, e As EventArgs) Handles CMClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub CreateCompanyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateCompanyToolStripMenuItem.Click
+        If User.Number <> 1 Then
+            MsgBox("Contact JalleLin....This option is restricted to JalleLin only")
+        Else
+            LoadForm(Frm_CreateCo)
+        End If
+    End Sub
+
+    Private Sub TravelDeskNewChannelOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TravelDeskNewChannelOpeningToolStripMenuItem.Click
+        If User.Number <> 1 Then
+            MsgBox("Contact JalleLin....This option is restricted to JalleLin only")
+            Exit Sub
+        End If
+        LoadForm(Frm_PhOutletOpen)
+    End Sub
+
+    Private Sub ABalanceInGLAccountsGroupWiseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ABalanceInGLAccountsGroupWiseToolStripMenuItem.Click
+        If PWCheck(161, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GLGroupWise)
+    End Sub
+
+    Private Sub ASetDMPPrinterForReportsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ASetDMPPrinterForReportsToolStripMenuItem.Click
+        LoadForm(Frm_SetPrinter)
+    End Sub
+
+    Private Sub AccessLogAnalysisToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AccessLogAnalysisToolStripMenuItem.Click
+        LoadForm(Frm_AcclogReader)
+    End Sub
+
+    Private Sub AccessLogInitializerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AccessLogInitializerToolStripMenuItem.Click
+        If PWCheck(216, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_AccLogInit)
+    End Sub
+
+    Private Sub AddingMachineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddingMachineToolStripMenuItem.Click
+        Frm_Adding_Machine.Show()
+    End Sub
+
+    Private Sub BTradingProfitLossAccountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BTradingProfitLossAccountToolStripMenuItem.Click
+        If PWCheck(199, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_PL)
+    End Sub
+
+    Private Sub BalanceSheetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BalanceSheetToolStripMenuItem.Click
+        If PWCheck(33, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BLSheet)
+    End Sub
+
+    Private Sub BankBalanceReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BankBalanceReportToolStripMenuItem.Click
+        If PWCheck(34, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BankBalance)
+    End Sub
+
+    Private Sub BlockingOfFinancialYearTransactionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BlockingOfFinancialYearTransactionsToolStripMenuItem.Click
+        If PWCheck(0, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BlockFY)
+    End Sub
+
+    Private Sub CBalanceSheetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CBalanceSheetToolStripMenuItem.Click
+        If PWCheck(33, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BS)
+    End Sub
+
+    Private Sub CServiceNumberMasterDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CServiceNumberMasterDataToolStripMenuItem.Click
+        If PWCheck(107, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ServiceNos)
+    End Sub
+
+    Private Sub ChalanViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChalanViewToolStripMenuItem.Click
+        If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ChalanDP)
+    End Sub
+
+    Private Sub ChartOfAccountsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChartOfAccountsToolStripMenuItem.Click
+        If PWCheck(39, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Chart)
+    End Sub
+
+    Private Sub CompanyLogoSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompanyLogoSettingToolStripMenuItem.Click
+        If PWCheck(25, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_CompanyLogo)
+    End Sub
+
+    Private Sub ContraEntryCheckingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContraEntryCheckingToolStripMenuItem.Click
+        LoadForm(Frm_TallyNew)
+    End Sub
+
+    Private Sub DAgewiseAnalysisOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DAgewiseAnalysisOfSundryDebtorsToolStripMenuItem.Click
+        LoadForm(Frm_AgeAnalysis)
+    End Sub
+
+    Private Sub DLoginStatusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DLoginStatusToolStripMenuItem.Click
+        LoadForm(Frm_LOG)
+    End Sub
+
+    Private Sub DToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DToolStripMenuItem.Click
+        If PWCheck(841, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BR)
+    End Sub
+
+    Private Sub DeletionOfUnusedGLAccountsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeletionOfUnusedGLAccountsToolStripMenuItem.Click
+        If PWCheck(167, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_RemoveGL)
+    End Sub
+
+    Private Sub DetachingFinancialYearsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DetachingFinancialYearsToolStripMenuItem.Click
+        If PWCheck(701, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_FYDetach)
+    End Sub
+
+    Private Sub EBankAccountReconciliationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EBankAccountReconciliationToolStripMenuItem.Click
+        If PWCheck(818, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Recon)
+    End Sub
+
+    Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click
+        If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ShiftF12)
+    End Sub
+
+    Private Sub EditCompanyDetailsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditCompanyDetailsToolStripMenuItem.Click
+        If PWCheck(24, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_EditCo)
+    End Sub
+
+    Private Sub EnteringOpeningBalanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnteringOpeningBalanceToolStripMenuItem.Click
+        If PWCheck(40, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_OpgBal)
+    End Sub
+
+    Private Sub FJournalVoucherContinuousPrintingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FJournalVoucherContinuousPrintingToolStripMenuItem.Click
+        If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Journal)
+    End Sub
+
+    Private Sub GLAccountOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GLAccountOpeningToolStripMenuItem.Click
+        If PWCheck(36, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GLOpen)
+    End Sub
+
+    Private Sub GLTxnMonthwiseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GLTxnMonthwiseToolStripMenuItem.Click
+        If PWCheck(28, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GLTxn)
+    End Sub
+
+    Private Sub GLedgerOfAccountsTotalNewFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GLedgerOfAccountsTotalNewFormatToolStripMenuItem.Click
+        If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Ledger_Total)
+    End Sub
+
+    Private Sub GrantingPermissionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrantingPermissionToolStripMenuItem.Click
+        If PWCheck(106, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GrantPermission)
+    End Sub
+
+    Private Sub HCashFlowStatementToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HCashFlowStatementToolStripMenuItem.Click
+        If PWCheck(32, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_CashFlow)
+    End Sub
+
+    Private Sub HMSConfigurationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HMSConfigurationToolStripMenuItem.Click
+        If PWCheck(55, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Settings)
+    End Sub
+
+    Private Sub ICashFlowStatementPLAccountsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ICashFlowStatementPLAccountsToolStripMenuItem.Click
+        LoadForm(Frm_PLCashFlow)
+    End Sub
+
+    Private Sub LedgersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LedgersToolStripMenuItem.Click
+        If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Ledger)
+    End Sub
+
+    Private Sub LinkingAccountsForBalanceReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LinkingAccountsForBalanceReportToolStripMenuItem.Click
+        If PWCheck(160, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Linker)
+    End Sub
+
+    Private Sub MnCashBook_Click(sender As Object, e As EventArgs) Handles MnCashBook.Click
+        If PWCheck(29, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_CashBook)
+    End Sub
+
+    Private Sub MnPettyCash_Click(sender As Object, e As EventArgs) Handles MnPettyCash.Click
+        If PWCheck(101, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_PettyCash_New)
+    End Sub
+
+    Private Sub MnSundryDebtorsCollectiveDues_Click(sender As Object, e As EventArgs) Handles MnSundryDebtorsCollectiveDues.Click
+        If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ShiftF12)
+    End Sub
+
+    Private Sub MnTBDiff_Click(sender As Object, e As EventArgs) Handles MnTBDiff.Click
+        If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BLSheet)
+    End Sub
+
+    Private Sub NewGLGroupAddtionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewGLGroupAddtionToolStripMenuItem.Click
+        If PWCheck(38, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GLFlag_Edit)
+    End Sub
+
+    Private Sub OnAcREGTSB_Click(sender As Object, e As EventArgs) Handles OnAcREGTSB.Click
+        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_OnAcReg)
+    End Sub
+
+    Private Sub RatePeriodSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RatePeriodSettingToolStripMenuItem.Click
+        LoadForm(Frm_TA_RatePeriod)
+    End Sub
+
+    Private Sub RentSettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RentSettingsToolStripMenuItem.Click
+        LoadForm(Frm_TA_RentSetting)
+    End Sub
+
+    Private Sub ReportOnTravelAgentWiseChalanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReportOnTravelAgentWiseChalanceToolStripMenuItem.Click
+        LoadForm(Frm_CHL_TAgent)
+    End Sub
+
+    Private Sub RewritingOfBooksOnErrorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RewritingOfBooksOnErrorToolStripMenuItem.Click
+        If PWCheck(103, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Rewrite)
+    End Sub
+
+    Private Sub SMSReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SMSReportToolStripMenuItem.Click
+        LoadForm(Frm_SMSReports)
+    End Sub
+
+    Private Sub SearchVouchersByNarrationAmountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SearchVouchersByNarrationAmountToolStripMenuItem.Click
+        LoadForm(Frm_SearchVoucher)
+    End Sub
+
+    Private Sub ServiceTaxMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterToolStripMenuItem.Click
+        LoadForm(Frm_STTableR)
+    End Sub
+
+    Private Sub ServiceTaxSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxSettingToolStripMenuItem.Click
+        LoadForm(Frm_TA_STTableNoForHotelBooking)
+    End Sub
+
+    Private Sub ServiceTaxTablesSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxTablesSettingToolStripMenuItem.Click
+        If PWCheck(833, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_STTable)
+    End Sub
+
+    Private Sub ServiceTaxToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ServiceTaxToolStripMenuItem1.Click
+        LoadForm(Frm__PBACCSTReport)
+    End Sub
+
+    Private Sub SettingPermissibleDaysForVoucherPostingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingPermissibleDaysForVoucherPostingToolStripMenuItem.Click
+        If PWCheck(106, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_UserVPDays)
+    End Sub
+
+    Private Sub TLSPettyCash_Click(sender As Object, e As EventArgs) Handles TLSPettyCash.Click
+        If PWCheck(101, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_PettyCash_New)
+    End Sub
+
+    Private Sub TSBCashBook_Click(sender As Object, e As EventArgs) Handles TSBCashBook.Click
+        If PWCheck(29, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_CashBook)
+    End Sub
+
+    Private Sub TSBGLTxn_Click(sender As Object, e As EventArgs) Handles TSBGLTxn.Click
+        If PWCheck(28, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_GLTxn)
+    End Sub
+
+    Private Sub TSBLedger_Click(sender As Object, e As EventArgs) Handles TSBLedger.Click
+        If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Ledger)
+    End Sub
+
+    Private Sub TSBRewrite_Click(sender As Object, e As EventArgs) Handles TSBRewrite.Click
+        If PWCheck(103, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Rewrite)
+    End Sub
+
+    Private Sub TSBTally_Click(sender As Object, e As EventArgs) Handles TSBTally.Click
+        LoadForm(Frm_TallyNew)
+    End Sub
+
+    Private Sub TSBVPost_Click(sender As Object, e As EventArgs) Handles TSBVPost.Click
+        If PWCheck(26, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_VPost_New)
+    End Sub
+
+    Private Sub TSISubGroupingPL_Click(sender As Object, e As EventArgs) Handles TSISubGroupingPL.Click
+        LoadForm(Frm_PLGroup)
+    End Sub
+
+    Private Sub TSMOnACRegister_Click(sender As Object, e As EventArgs) Handles TSMOnACRegister.Click
+        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_OnAcReg)
+    End Sub
+
+    Private Sub TSMOnAcReceipt_Click(sender As Object, e As EventArgs) Handles TSMOnAcReceipt.Click
+        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_OnAcRc)
+    End Sub
+
+    Private Sub TTChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TTChalanOpeningToolStripMenuItem.Click
+        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Chalan1)
+    End Sub
+
+    Private Sub TelephoneIndexToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelephoneIndexToolStripMenuItem.Click
+        LoadForm(Frm_TeleDir)
+    End Sub
+
+    Private Sub TicketingChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TicketingChalanOpeningToolStripMenuItem.Click
+        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Chalan2)
+    End Sub
+
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_OnAcRc)
+    End Sub
+
+    Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
+        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Chalan1)
+    End Sub
+
+    Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs) Handles ToolStripButton12.Click
+        If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Trial11)
+    End Sub
+
+    Private Sub ToolStripButton13_Click(sender As Object, e As EventArgs) Handles ToolStripButton13.Click
+        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Chalan2)
+    End Sub
+
+    Private Sub ToolStripButton15_Click(sender As Object, e As EventArgs) Handles ToolStripButton15.Click
+        If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ChalanDP)
+    End Sub
+
+    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
+        LoadForm(Frm_ActivateGL)
+    End Sub
+
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
+        LoadForm(Frm_Vou_View)
+    End Sub
+
+    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
+        If PWCheck(167, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BalanceTrFr)
+    End Sub
+
+    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
+        If PWCheck(700, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_InitFY)
+    End Sub
+
+    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
+        If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ChalanDP)
+    End Sub
+
+    Private Sub TrialBalanceDiffFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrialBalanceDiffFormatToolStripMenuItem.Click
+        If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Trial11)
+    End Sub
+
+    Private Sub UserMaintanenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserMaintanenceToolStripMenuItem.Click
+        LoadForm(Frm_Users)
+    End Sub
+
+    Private Sub VBils3ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VBils3ToolStripMenuItem.Click
+        LoadForm(Frm_BillFormat3)
+    End Sub
+
+    Private Sub VoucherPostingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VoucherPostingToolStripMenuItem.Click
+        If PWCheck(26, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_VPost_New)
+    End Sub
+
+    Private Sub WSaleA2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WSaleA2ToolStripMenuItem.Click
+        LoadForm(Frm_SaleAdjust1)
+    End Sub
+
+    Private Sub XSale1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles XSale1ToolStripMenuItem.Click
+        LoadForm(Frm_SaleAdjust)
+    End Sub
+
+    Private Sub YCashBills2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles YCashBills2ToolStripMenuItem.Click
+        LoadForm(Frm_Bills2)
+    End Sub
+
+    Private Sub ZMnCashBills_Click(sender As Object, e As EventArgs) Handles ZMnCashBills.Click
+        LoadForm(Frm_Bills)
+    End Sub
+
+End Class
