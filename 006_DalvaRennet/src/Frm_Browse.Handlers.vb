@@ -262,11 +262,6 @@ Partial Public Class Frm_Browse
             "Nett Rent : " & Format(GiveNull(DR("nettrent"), 0, 0), "0.00"), MsgBoxStyle.Information, "Channel Bill Summary")
     End Sub
 
-    Private Sub WakeUpCallReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpCallReportToolStripMenuItem.Click
-        If Not SelectGuest() Then Exit Sub
-        ShowTable("select [Date]=txndt,[Narration]=narration from acclog where gno=@gno and narration like '%wake%' order by txndt", "No Wake-Up Call for this guest", "Wake-Up Calls")
-    End Sub
-
     Private Sub LuxuryTaxExcepmptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LuxuryTaxExcepmptionToolStripMenuItem.Click, ServiceTaxExcemptionToolStripMenuItem.Click
         If Not SelectGuest() Then Exit Sub
         Dim Cno As Integer = BillCno()
@@ -295,6 +290,15 @@ Partial Public Class Frm_Browse
         If IsNothing(CBMktMgr.SelectedValue) Then MsgBox("Tick 'Filter By Marketing Manager' and select the Marketing Manager first") : Exit Sub
         ExecuteSQLWithParams("update guest set mktmgr=@mktmgr where gno=@gno", New SqlParameter("@mktmgr", CBMktMgr.SelectedValue), New SqlParameter("@gno", G_CO_GNo))
         MsgBox("Marketing Manager changed to " & CBMktMgr.Text)
+    End Sub
+
+    Private Sub ChangeTheClientCmpanyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeTheClientCmpanyToolStripMenuItem.Click
+        If Not SelectGuest() Then Exit Sub
+        Dim CoName As String = InputBox("Name of the Client Company", "Change the Client Company", GetClientCo(G_CO_GNo)).Trim
+        If CoName = "" Then Exit Sub
+        Dim DR As DataRow = GetDRParams("select comno from gcompany where name=@name", New SqlParameter("@name", CoName))
+        If IsNothing(DR) Then MsgBox("No Client Company named " & CoName) : Exit Sub
+        ExecuteSQLWithParams("update guest set company=@company where gno=@gno", New SqlParameter("@company", DR("comno")), New SqlParameter("@gno", G_CO_GNo))
     End Sub
 
     Private Sub TSMNationality_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMNationality.Click

@@ -86,7 +86,7 @@ Partial Class Frm_TallyExportVouchers
         'TBFolder
         '
         Me.TBFolder.NumOnly = CType(0, JalroDex.TBNUmber.Numonly1)
-        Me.TBFolder.TextCase = CType(0, JalroDex.TBNUmber.TextCase1)
+        Me.TBFolder.TextCase = CType(1, JalroDex.TBNUmber.TextCase1)
         Me.TBFolder.Location = New System.Drawing.Point(75, 47)
         Me.TBFolder.Name = "TBFolder"
         Me.TBFolder.Size = New System.Drawing.Size(400, 20)

@@ -495,7 +495,27 @@ CREATE TABLE chalan (
     [travelagent] decimal(18,2) NULL DEFAULT 0,
     [tttype] varchar(100) NULL DEFAULT '',
     [finalamt] money NULL DEFAULT 0,
-    [split] varchar(1) NULL DEFAULT ''
+    [split] varchar(1) NULL DEFAULT '',
+    [basicamt] money NULL DEFAULT 0,
+    [basicamt_t] money NULL DEFAULT 0,
+    [bata] money NULL DEFAULT 0,
+    [bata_t] money NULL DEFAULT 0,
+    [maxkm] decimal(18,2) NULL DEFAULT 0,
+    [maxkm_t] decimal(18,2) NULL DEFAULT 0,
+    [maxhours] decimal(18,2) NULL DEFAULT 0,
+    [maxhours_t] decimal(18,2) NULL DEFAULT 0,
+    [perkm] decimal(18,2) NULL DEFAULT 0,
+    [perkm_t] decimal(18,2) NULL DEFAULT 0,
+    [perhour] decimal(18,2) NULL DEFAULT 0,
+    [perhour_t] decimal(18,2) NULL DEFAULT 0,
+    [minkm] decimal(18,2) NULL DEFAULT 0,
+    [minkm_t] decimal(18,2) NULL DEFAULT 0,
+    [meterreading] decimal(18,2) NULL DEFAULT 0,
+    [vehicletype] varchar(100) NULL DEFAULT '',
+    [vehiclemake] varchar(100) NULL DEFAULT '',
+    [vehicleno] varchar(100) NULL DEFAULT '',
+    [drivername] varchar(100) NULL DEFAULT '',
+    [driverno] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -2260,7 +2280,11 @@ CREATE TABLE outlet (
     [sttableno] int NULL DEFAULT 0,
     [vatname] varchar(100) NULL DEFAULT '',
     [vatonst] money NULL DEFAULT 0,
-    [sac] varchar(50) NULL DEFAULT ''
+    [sac] varchar(50) NULL DEFAULT '',
+    [lux] varchar(1) NULL DEFAULT 'N',
+    [throco1] varchar(1) NULL DEFAULT 'N',
+    [scwithhotelbill] varchar(1) NULL DEFAULT 'N',
+    [freefoodvouching] varchar(1) NULL DEFAULT 'Y'
 )
 GO
 
@@ -2492,7 +2516,8 @@ CREATE TABLE restco (
     [name] varchar(100) NULL DEFAULT '',
     [outlet] int NULL DEFAULT 0,
     [selfdeal] varchar(100) NULL DEFAULT '',
-    [info] varchar(500) NULL DEFAULT ''
+    [info] varchar(500) NULL DEFAULT '',
+    [shname] varchar(10) NULL DEFAULT ''
 )
 GO
 
@@ -2716,9 +2741,9 @@ CREATE TABLE setting (
     [exbedwatcher] varchar(100) NULL DEFAULT '',
     [extrarentgracetime] int NULL DEFAULT 0,
     [fbfbold] int NULL DEFAULT 0,
-    [fbfcolor] varchar(100) NULL DEFAULT '',
-    [fbfname] varchar(100) NULL DEFAULT '',
-    [fbfsize] int NULL DEFAULT 0,
+    [fbfcolor] varchar(100) NULL DEFAULT 'Black',
+    [fbfname] varchar(100) NULL DEFAULT 'Arial',
+    [fbfsize] int NULL DEFAULT 12,
     [foodbillnarration] varchar(100) NULL DEFAULT '',
     [g_12_24_freeze] int NULL DEFAULT 0,
     [g_12_24_index] int NULL DEFAULT 0,
@@ -2874,7 +2899,7 @@ CREATE TABLE setting (
     [keycard] varchar(100) NULL DEFAULT '',
     [kotsettlementbill] int NULL DEFAULT 0,
     [liquor] varchar(100) NULL DEFAULT '',
-    [ltsetting] varchar(100) NULL DEFAULT '',
+    [ltsetting] int NULL DEFAULT 0,
     [manualcode] int NULL DEFAULT 0,
     [manualgno] int NULL DEFAULT 0,
     [mbrprinter] varchar(100) NULL DEFAULT '',
@@ -2895,13 +2920,35 @@ CREATE TABLE setting (
     [shiftrent] int NULL DEFAULT 0,
     [shortcurrency] varchar(100) NULL DEFAULT '',
     [smswatcher] varchar(100) NULL DEFAULT '',
-    [sslenable] varchar(100) NULL DEFAULT '',
+    [sslenable] int NULL DEFAULT 0,
     [stop_roundoff_autobilling] money NULL DEFAULT 0,
-    [sttableno_noshow] varchar(100) NULL DEFAULT '',
+    [sttableno_noshow] int NULL DEFAULT 0,
     [tcsonexcise] int NULL DEFAULT 0,
     [tcsonvat] int NULL DEFAULT 0,
     [vatonexcise] int NULL DEFAULT 0,
-    [vatontcs] int NULL DEFAULT 0
+    [vatontcs] int NULL DEFAULT 0,
+    [billyear] int NULL DEFAULT 0,
+    [cardchargeoutlet] int NULL DEFAULT 0,
+    [fbfitalic] int NULL DEFAULT 0,
+    [g_autoguestad] int NULL DEFAULT 0,
+    [g_autoguestset] int NULL DEFAULT 0,
+    [g_exbed] int NULL DEFAULT 0,
+    [g_gstbillformat] int NULL DEFAULT 0,
+    [g_isdpulse] int NULL DEFAULT 0,
+    [g_kotfinaltime] int NULL DEFAULT 0,
+    [g_occrh] int NULL DEFAULT 0,
+    [g_occrw] int NULL DEFAULT 0,
+    [g_stdpulse] int NULL DEFAULT 0,
+    [onetimeperiod] int NULL DEFAULT 0,
+    [scforall] int NULL DEFAULT 0,
+    [showrent] int NULL DEFAULT 0,
+    [cardchargeamt] money NULL DEFAULT 0,
+    [g_isdrate] money NULL DEFAULT 0,
+    [g_stdrate] money NULL DEFAULT 0,
+    [g_epbxmodel] varchar(100) NULL DEFAULT '',
+    [g_fixstd] varchar(1) NULL DEFAULT 'N',
+    [g_numbering] varchar(1) NULL DEFAULT 'N',
+    [g_strictlt] varchar(1) NULL DEFAULT 'N'
 )
 GO
 
@@ -3649,12 +3696,32 @@ CREATE TABLE ttmaster (
     [perkm_t] decimal(18,2) NULL DEFAULT 0,
     [rno] int NULL DEFAULT 0,
     [tacode] int NULL DEFAULT 0,
-    [travelagent] varchar(100) NULL DEFAULT ''
+    [travelagent] varchar(100) NULL DEFAULT '',
+    [bata] money NULL DEFAULT 0,
+    [bata_t] money NULL DEFAULT 0,
+    [minkm] decimal(18,2) NULL DEFAULT 0,
+    [minkm_t] decimal(18,2) NULL DEFAULT 0,
+    [stype] int NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE ttmaster_nt (
-    [description] varchar(500) NULL DEFAULT ''
+    [description] varchar(500) NULL DEFAULT '',
+    [basic] money NULL DEFAULT 0,
+    [basic_t] money NULL DEFAULT 0,
+    [maxkm] money NULL DEFAULT 0,
+    [maxkm_t] money NULL DEFAULT 0,
+    [maxhrs] money NULL DEFAULT 0,
+    [maxhrs_t] money NULL DEFAULT 0,
+    [perkm] money NULL DEFAULT 0,
+    [perkm_t] money NULL DEFAULT 0,
+    [perhour] money NULL DEFAULT 0,
+    [perhour_t] money NULL DEFAULT 0,
+    [bata] money NULL DEFAULT 0,
+    [bata_t] money NULL DEFAULT 0,
+    [minkm] money NULL DEFAULT 0,
+    [minkm_t] money NULL DEFAULT 0,
+    [stype] int NULL DEFAULT 0
 )
 GO
 
