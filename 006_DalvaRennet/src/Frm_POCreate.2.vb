@@ -28,7 +28,7 @@ Partial Public Class Frm_POCreate
     Private Const COLEXCISEAMT As Integer = 27
     Private Const COLTCSRATE As Integer = 28
     Private Const COLTCSAMT As Integer = 29
-    Private DS As DataSet
+    Private DS As New DataSet
     ''' <summary>
     ''' Tax bases for the current row, recomputed on every keystroke in TBTextChanged from the row's
     ''' committed cells.
@@ -134,7 +134,7 @@ Partial Public Class Frm_POCreate
     ''' Enter walks a fixed column order. From 20 it jumps to cess at 24, so the sales tax columns
     ''' 22 and 23 are reached only by other moves. Columns 2, 3, 5, 7, 14–16 and 21 are skipped.
     ''' </summary>
-    Private Sub TBKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TBKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid1.KeyDown
         If e.KeyCode = Keys.Enter Then
             Select Case Grid1.CurrentCell.ColumnIndex
                 Case 0
@@ -211,16 +211,16 @@ Partial Public Class Frm_POCreate
         End If
     End Sub
 
-    Private Sub Form_POCreate_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_POCreate_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub Form_POCreate_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_POCreate_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Disposes the form on close, so it cannot be shown again.
         Me.Dispose()
     End Sub
 
-    Private Sub Form_POCreate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_POCreate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PBList1.LSTWords = ListBox1
         PBList1.SHLSTBOX = False
         PBList1.ListItemsCount = COLIGSTAMT

@@ -110,7 +110,7 @@ Partial Public Class Frm_POEdit
     ''' Enter steps through the entry columns in a fixed order. Insert and Escape leave the grid for
     ''' the other-charges and supplier fields.
     ''' </summary>
-    Private Sub TBKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TBKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Grid1.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' The Case labels are literal column numbers that mirror the COL constants. If a
             ' constant is renumbered, its Case label must change with it. Columns that have no

@@ -25,14 +25,14 @@ Partial Public Class Frm_POEdit
             For I = 0 To .Rows.Count - 1
 
                 mrow = Grid1.Rows.Add
-                ' Item(2) of a history row is the item control number. The balance comes from the
+                ' The balance comes from the
                 ' stock row for m_FY only.
-                SQL = "select '.' + rtrim(iname) + '.' iname1,*,(select balance from storeprimary where ictrlno=storeitems.ctrlno and fy=" & m_FY & ") balance from storeitems where ctrlno = " & DS.Tables("x").Rows(I).Item(2) & " order by iname"
+                SQL = "select '.' + rtrim(iname) + '.' iname1,*,(select balance from storeprimary where ictrlno=storeitems.ctrlno and fy=" & m_FY & ") balance from storeitems where ctrlno = " & DS.Tables("x").Rows(I).Item("ctrlno") & " order by iname"
                 ' This local DR shadows the form-level one for the rest of the loop body, so
                 ' inside the loop DR means the item row, not the order header.
                 Dim DR As DataRow = GetDR(SQL)
 
-                Grid1.Rows(mrow).Cells(COLCTRLNO).Value = DS.Tables("x").Rows(I).Item(2)
+                Grid1.Rows(mrow).Cells(COLCTRLNO).Value = DS.Tables("x").Rows(I).Item("ctrlno")
                 Grid1.Rows(mrow).Cells(0).Value = DR("iname")
                 Grid1.Rows(mrow).Cells(1).Value = "."
                 If I = 7 Then DR = DR

@@ -136,7 +136,7 @@ Partial Public Class Frm_StorePurchase
 
         End Try
     End Sub
-    Private Sub TBKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TBKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid1.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter skips columns 2, 3, 5 and 7, which are filled when an item is picked. Columns
             ' 22 and 23 are passed over from IGST and can only be reached directly.

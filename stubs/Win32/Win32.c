@@ -1,5 +1,5 @@
 /* Stand-in for the user32.dll and kernel32.dll calls that DalvaRen.net declares itself
- * (GetLastInputInfo, GetTickCount, SendMessage), which Mono has not. GetTickCount counts
+ * (GetLastInputInfo, GetTickCount, SendMessage), which Mono lacks. GetTickCount counts
  * milliseconds on the monotonic clock. GetLastInputInfo gives the tick of the last input from the
  * X server's idle time (MIT-SCREEN-SAVER through libXss, loaded when there); without a display
  * the last input is now. SendMessage delivers nothing to Mono's windows and returns 0. */
