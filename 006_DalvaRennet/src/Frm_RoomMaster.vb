@@ -71,6 +71,7 @@ Public Class Frm_RoomMaster
 
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
         DGV1.EndEdit()
+        BindingContext(DT).EndCurrentEdit()
         Try
             SaveTable(DT, "room", "rno", New String() {"rent1", "rent2"}, False)
             MsgBox("Saved")

@@ -105,6 +105,8 @@ Partial Public Class Frm_StoreEditPurchase
                 DROPfile(NTB)
                 Exit Sub
             End If
+            Dim StmPrate As Integer
+            If RBCash.Checked Then StmPrate = IIf(RBCashInHand.Checked, 0, 2) Else StmPrate = CType(ComboBoxSuppliers.SelectedItem, DataRowView)("stmode")
             Using CN As New SqlConnection(CnString)
                 CN.Open()
                 Dim TR As SqlTransaction = CN.BeginTransaction
@@ -131,8 +133,8 @@ Partial Public Class Frm_StoreEditPurchase
                 CMD.Parameters.AddWithValue("@usernm", "" & User.Name)
                 CMD.Parameters.AddWithValue("@othercharges", Val(TBOTherCharges.Text))
                 CMD.Parameters.AddWithValue("@discount", Val(TBDiscount.Text))
-                CMD.Parameters.AddWithValue("@prate", IIf(RBCash.Checked, IIf(RBCashInHand.Checked, 0, 2), 1))
-                CMD.Parameters.AddWithValue("@credit", IIf(RBCredit.Checked, 1, 0))
+                CMD.Parameters.AddWithValue("@prate", StmPrate)
+                CMD.Parameters.AddWithValue("@credit", IIf(RBCashInHand.Checked, 0, 1))
                 CMD.Parameters.AddWithValue("@gstreglist", IIf(RBCash.Checked And CBGSTRegistered.Checked, 1, 0))
                 CMD.Parameters.AddWithValue("@sellername", IIf(RBCash.Checked, TBSupplierName.Text.Trim, ""))
                 CMD.Parameters.AddWithValue("@sellergstin", IIf(RBCash.Checked, TBGSIN.Text.Trim, ""))

@@ -8,9 +8,9 @@ Partial Public Class Frm_StorePurchase
     End Sub
 
     Private Sub Frm_StorePurchase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PBList1.Bounds = New Rectangle(16, 230, 254, 21)
         PBList1.LSTWords = ListBox1
         PBList1.SHLSTBOX = False
-        PBList1.Bounds = New Rectangle(16, 230, 254, 21)
         PBList1.ListItemsCount = COLIGSTAMT
         ListBox1.Visible = False
         ExecuteSQLDs(DS, "select code,name from outlet order by name", "outlet", 10000000, 0, "org")

@@ -613,13 +613,13 @@ Partial Public Class HMSMain
 
     ''' <summary>
     ''' Logs the user out once the keyboard and mouse have been idle longer than the auto-logout
-    ''' time (minutes).
+    ''' time (minutes); NoStop holds it off as it does Timer1's.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Dim li As LASTINPUTINFO
         li.cbSize = Len(li)
         GetLastInputInfo(li)
-        If User.Number <> 0 And (GetTickCount() - li.dwTime) / 1000 > G_AutoLogoutTime * 60 Then LogOutME(1)
+        If Not NoStop And User.Number <> 0 And (GetTickCount() - li.dwTime) / 1000 > G_AutoLogoutTime * 60 Then LogOutME(1)
     End Sub
 
     ''' <summary>
