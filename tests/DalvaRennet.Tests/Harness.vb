@@ -52,6 +52,13 @@ Public Module Harness
     ' Closes each message box the program opens, answering it with the next queued answer (else its default).
     Public Sub StartWatcher()
         If Watcher IsNot Nothing Then Exit Sub
+        ' Without a handler Mono answers an exception inside an event handler with Application.Exit, which closes the
+        ' main window and ends the process; the exception is recorded among the messages instead.
+        AddHandler Application.ThreadException, Sub(Sender, E)
+                                                    SyncLock Messages
+                                                        Messages.Add("Exception: " & E.Exception.Message)
+                                                    End SyncLock
+                                                End Sub
         Watcher = New Timer(Sub(State)
                                 For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
                                     If F.GetType.Name <> "MessageBoxForm" OrElse F.Tag IsNot Nothing Then Continue For
