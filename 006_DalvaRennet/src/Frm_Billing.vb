@@ -330,7 +330,7 @@ Public Class Frm_Billing
               ' the result is written back to clients.
               If R("gstin").ToString.Trim = "" Then
                 If R("hrsno") <> 0 Then
-                  gstin = GetPageAsString("http://vendor.example/gstin.aspx?sno=" & R("hrsno"), gstin, 60000)
+                  gstin = GetPageAsString(MyHTTP & "gstin.aspx?sno=" & R("hrsno"), gstin, 60000)
                   ExecuteSQL("update clients set gstin='" & Replace(gstin, "'", "''") & "' where ctrlno=" & CDec(ListView1.Items(I).SubItems(2).Text), 0, 999999999, "org")
                 End If
               End If

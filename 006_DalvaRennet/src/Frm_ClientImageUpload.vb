@@ -6,6 +6,6 @@ Public Class Frm_ClientImageUpload
 
     Private Sub Frm_ClientImageUpload_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim dr = GetDR("select *  from company where company=1", 0, 1000000)
-        WebBrowser1.Navigate("http://clientportal.example/clientimageupload.aspx?hotelno=" & dr("serialno"))
+        WebBrowser1.Navigate(MyHTTP & "clientimageupload.aspx?hotelno=" & dr("serialno"))
     End Sub
 End Class

@@ -117,6 +117,8 @@ Partial Public Class Frm_Database
                     Dim Spline() = line.Replace("""", "").Split("=")
                     Select Case Spline(0)
                         Case "myhttp" : MyHTTP = Spline(1)
+                        Case "einvoicetest" : EInvoiceTestAPI = Spline(1)
+                        Case "einvoice" : EInvoiceAPI = Spline(1)
                         Case "webserver" : CNSTRWEB = "server=" & Spline(1) & CNSTRWEB.Substring(CNSTRWEB.IndexOf(";"))
                     End Select
                 End While

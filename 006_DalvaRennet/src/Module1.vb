@@ -14,6 +14,8 @@ Partial Public Module Module1
     Public mPendType As Short
     Public M_KavachRno As String
     Public einvoiceaccess As Integer
+    Public EInvoiceTestAPI As String = "https://testapi.mygstcafe.com"
+    Public EInvoiceAPI As String = "https://api.mygstcafe.com"
     Public G_KOTEDit As Integer
     Public P_EInvoice As Boolean
     Public getsetting2updated As Boolean

@@ -25,12 +25,12 @@ Partial Module Module4
         Dim des As DataRow = GetDR("select * from einvoiceaccess ")
         einvoiceaccess = des.Item("access")
         If einvoiceaccess = 1 Then
-            rURL = New Uri("https://testapi.mygstcafe.com/eicore/v1.03/Invoice")
+            rURL = New Uri(EInvoiceTestAPI & "/eicore/v1.03/Invoice")
 
             SS = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=1")
 
         ElseIf einvoiceaccess = 2 Then
-            rURL = New Uri("https://api.mygstcafe.com/eicore/v1.03/Invoice")
+            rURL = New Uri(EInvoiceAPI & "/eicore/v1.03/Invoice")
 
             SS = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=2")
         End If
@@ -78,7 +78,7 @@ Partial Module Module4
     End Sub
 
     Public Sub Genirn1(ByVal JSONTOPOST As String)
-        Dim rURL As Object = New Uri("https://api.mygstcafe.com/einvoice/api/v1/qrcode")
+        Dim rURL As Object = New Uri(EInvoiceAPI & "/einvoice/api/v1/qrcode")
         Dim SS As DataRow
         Dim request As HttpWebRequest
         Dim Filename As String

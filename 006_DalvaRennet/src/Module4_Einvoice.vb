@@ -69,10 +69,10 @@ Partial Module Module4
         ' Access level 1 uses the test endpoint with header row cno=1, and level 2 uses the live
         ' endpoint with row cno=2.
         If einvoiceaccess = 1 Then
-            strsql = "https://testapi.mygstcafe.com/eicore/v1.03/invoice/irnbydocdetails?"
+            strsql = EInvoiceTestAPI & "/eicore/v1.03/invoice/irnbydocdetails?"
             dr = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=1")
         ElseIf einvoiceaccess = 2 Then
-            strsql = "https://api.mygstcafe.com/eicore/v1.03/invoice/irnbydocdetails?"
+            strsql = EInvoiceAPI & "/eicore/v1.03/invoice/irnbydocdetails?"
             dr = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=2")
         End If
         strsql = strsql & JSONTOPOST
@@ -161,7 +161,7 @@ Partial Module Module4
             ' response_data item as the stored QR data.
             Dim getjson As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(Responsejson)
             Base64String = getjson.Item("response_data").ToString
-            strsql = "insert into qrcode (type,cno,data) values (m_opt+1," & G_GCNo & ",'" & SqlText(Base64String) & "')"
+            strsql = "insert into qrcode (type,cno,data) values (" & OPT + 1 & "," & G_GCNo & ",'" & SqlText(Base64String) & "')"
             ExecuteSQL(strsql)
         Else
             System.Console.WriteLine(c.Infodtls)
@@ -202,10 +202,10 @@ Partial Module Module4
         Dim request As HttpWebRequest
         Dim strsql As String
         If einvoiceaccess = 1 Then
-            strsql = "https://testapi.mygstcafe.com/eicore/v1.03/cancel"
+            strsql = EInvoiceTestAPI & "/eicore/v1.03/cancel"
             dr = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=1")
         ElseIf einvoiceaccess = 2 Then
-            strsql = "https://api.mygstcafe.com/eicore/v1.03/cancel"
+            strsql = EInvoiceAPI & "/eicore/v1.03/cancel"
             dr = GetDR("select * from einvoiceheader where company=" & E_INVOICECOMPANY & " and cno=2")
         End If
         request = HttpWebRequest.Create(strsql)

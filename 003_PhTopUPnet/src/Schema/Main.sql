@@ -1610,8 +1610,8 @@ CREATE TABLE guest (
     [domsmssent] varchar(100) NULL DEFAULT '',
     [dobemailsent] datetime NULL,
     [domemailsent] varchar(100) NULL DEFAULT '',
-    [inetsmssent] money NULL DEFAULT 0,
-    [inetemailsent] money NULL DEFAULT 0,
+    [inetsmssent] varchar(1) NULL DEFAULT '',
+    [inetemailsent] varchar(1) NULL DEFAULT '',
     [porting] varchar(100) NULL DEFAULT '',
     [repup] varchar(100) NULL DEFAULT '',
     [fpname] varchar(100) NULL DEFAULT ''
@@ -2982,6 +2982,8 @@ GO
 
 CREATE TABLE smssername (
     [g_prefix] varchar(100) NULL DEFAULT '',
+    [smsflash] varchar(100) NULL DEFAULT '',
+    [smsheadernumber] varchar(100) NULL DEFAULT '',
     [smspassword] varchar(100) NULL DEFAULT '',
     [smssenderid] int NULL DEFAULT 0,
     [smsusername] varchar(500) NULL DEFAULT ''

@@ -700,16 +700,16 @@ SELECT TOP 1 @brno = brno FROM guest WHERE eno = @eno AND co_date IS NULL AND is
 SET @brno = isnull(@brno, @gno)
 SET @rent1 = CASE WHEN isnull(@rent, 0) = 0 THEN @nettrent ELSE @rent END
 INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, reserve_ref, ci_date, ci_time, male, female, child, nationality, address, foodplan,
-expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, status, split, grpname, grpcounter)
+expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, split, grpname, grpcounter)
 VALUES (@gno, @eno, @brno, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @reserve_ref, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
-@expecteddep, @lt, @fp_details, @arrivedfrom, @destination, @autobill, @autoamt, @autoitem, @autoqty, @voucherno, @idtype, @idno, @carno, @qcheck, @renttype, @lttype, @nrexst, @stopextra, @mktmgr, @st, @extrabedcharges, @gstin, @extrabed, @food, @otacommctrlno, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), 'I', 'N',
+@expecteddep, @lt, @fp_details, @arrivedfrom, @destination, @autobill, @autoamt, @autoitem, @autoqty, @voucherno, @idtype, @idno, @carno, @qcheck, @renttype, @lttype, @nrexst, @stopextra, @mktmgr, @st, @extrabedcharges, @gstin, @extrabed, @food, @otacommctrlno, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), 'N',
 isnull((SELECT TOP 1 grpname FROM guest WHERE brno = @brno AND gno <> @gno), ''), (SELECT count(*) FROM guest WHERE brno = @brno))
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in Check-In', 16, 1)
 RETURN
 END
-UPDATE room SET gno = @gno, guestname = @name, status = 'O', statusdate = getdate() WHERE rno = @rno
+UPDATE room SET gno = @gno, guestname = @name WHERE rno = @rno
 INSERT INTO grent (gno, rno, rent, discount, nettrent, male, female, ci_date) VALUES (@gno, @rno, @rent1, @rent1 * isnull(@discrate, 0) / 100, @nettrent, @male, @female, isnull(@ci_date, getdate()))
 IF isnull(@reserve_ref, 0) <> 0
 UPDATE sptbrs1 SET arrivedrooms = isnull(arrivedrooms, 0) + 1 WHERE myctrlno = (SELECT TOP 1 myctrlno FROM sptbrs1 WHERE ctrlno = @reserve_ref AND isnull(noofrooms, 0) > isnull(arrivedrooms, 0) + isnull(cancelledrooms, 0))
@@ -1039,8 +1039,8 @@ BEGIN
 RAISERROR('The Room is already occupied', 16, 1)
 RETURN
 END
-UPDATE room SET gno = @gno, guestname = (SELECT guestname FROM room WHERE rno = @from), status = 'O', statusdate = getdate() WHERE rno = @to
-UPDATE room SET gno = 0, guestname = '', status = 'D', statusdate = getdate() WHERE rno = @from
+UPDATE room SET gno = @gno, guestname = (SELECT guestname FROM room WHERE rno = @from), grpname = (SELECT grpname FROM room WHERE rno = @from) WHERE rno = @to
+UPDATE room SET gno = 0, guestname = '', grpname = '' WHERE rno = @from
 UPDATE guest SET rno = @to WHERE gno = @gno
 INSERT INTO acclog (narration, gno, txntype) VALUES ('Room shifted from ' + rtrim(@fromrnoa) + ' to ' + rtrim(@tornoa), @gno, 118)
 GO

@@ -1,0 +1,117 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 24: the outside services, answered by stubs/WebServices (HTTP on 127.0.0.1:8091, SMTP on 127.0.0.1:2525,
+' what it receives kept in the temp folder's "webservices") and the CDO.Message stand-in in stubs/CDO.
+Public Class OutsideServicesTests
+    Implements IDisposable
+
+    Private ReadOnly Received As String = IO.Path.Combine(IO.Path.GetTempPath, "webservices")
+
+    Public Sub New()
+        Harness.BehindLicence()
+        MyHTTP = "http://127.0.0.1:8091/"
+        EInvoiceTestAPI = "http://127.0.0.1:8091" : EInvoiceAPI = "http://127.0.0.1:8091"
+        G_EMailOption = 1 : G_PEmail = "hotel@example.test" : G_PEmailPW = "secret" : G_PEmailSMTP = "127.0.0.1" : G_PEmailPort = 2525
+        Harness.Scalar("update setting set sslenable=0,secretmail=''")
+        RSSETTING = GetDR("select * from setting", 0, 1000000)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf F Is Frm_Occupancy Then F.Close()
+        Next
+    End Sub
+
+    Private Function MailWith(ByVal Subject As String) As String
+        Return IO.Directory.GetFiles(Received, "mail-*.eml").Select(Function(F) IO.File.ReadAllText(F)).FirstOrDefault(Function(T) T.Contains("Subject: " & Subject))
+    End Function
+
+    <Fact>
+    Public Sub MailWithAnAttachmentReachesTheSmtpServer()
+        Dim Subject = "Bill " & Guid.NewGuid.ToString("N")
+        Dim FileName = IO.Path.Combine(IO.Path.GetTempPath, "bill42.pdf")
+        IO.File.WriteAllText(FileName, "%PDF bill 42")
+        Dim Files As New Collection
+        Files.Add(FileName)
+        SendThis(Subject, "Bill attached", G_PEmail, "guest@example.test", Files)
+        Assert.Equal("EMail Sent SeccessFully", SendThisError)
+        Dim Mail = MailWith(Subject)
+        Assert.Contains("X-Envelope-To: <guest@example.test>", Mail)
+        Assert.Contains("bill42.pdf", Mail)
+        Assert.Equal("Sent Successfully", Harness.Scalar("select top 1 status from emailreport where message='" & Subject & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CdoMailReachesTheSmtpServer()
+        Dim Subject = "Statement " & Guid.NewGuid.ToString("N")
+        Assert.True(SendCDOMail(Subject, "<b>Statement</b>", "guest@example.test"))
+        Assert.Equal("EMail sent successfully", SendThisError)
+        Assert.Contains("<b>Statement</b>", MailWith(Subject))
+    End Sub
+
+    <Fact>
+    Public Sub SmsFromTheOccupancyChartReachesTheGatewayWithTheFilledTemplate()
+        Harness.Scalar("insert into wings (description,name) values ('DELUXE','DELUXE') " &
+            "insert into room (rno,rnoa,roomwing,roomtype,gno,status,code,capacity) values (101,'101',1,'DELUXE',0,' ','000101',2) " &
+            "insert into room (rno,rnoa,roomwing,roomtype,gno,status,code,capacity) values (103,'103',1,'DELUXE',7,' ','000103',2) " &
+            "insert into guest (gno,rno,name,city,phone,ci_date,expecteddep,male,female,child,rent,nettrent,company,lttype,cno,eno) " &
+            "values (7,103,'ANIL MENON','KOCHI','9847000000',getdate()-1,getdate(),1,1,0,2000,2000,0,0,0,5) " &
+            "insert into occupancy (c1,c2,c3) values (null,'101','103') update setting set g_occcols=3,netwidth=60,netheight=40 " &
+            "insert into smssername (smsusername,smspassword,smssenderid,smsheadernumber,smsflash,g_prefix) values ('hotel','pw',55,'HOTELS','0','91') " &
+            "insert into smslink (typename,strvar) values ('id','17')")
+        RSSETTING = GetDR("select * from setting", 0, 1000000)
+        Harness.Scalar("drop procedure pbpga2")
+        Harness.Scalar("create procedure pbpga2 @p1 datetime = null, @p2 datetime = null as select roomtype,0,0,0,0,count(*) from room where gno=0 group by roomtype")
+        Dim F As New Frm_Occupancy
+        F.Show()
+        Application.DoEvents()
+        F.Grid1.CurrentCell = F.Grid1.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(C) CStr(C.Value) = "103")
+        F.SendSMSToolStripMenuItem.PerformClick()
+        Assert.Contains("SMS sent to 9847000000", Harness.Messages)
+        Assert.EndsWith("user=hotel|pass=pw|to=919847000000|sender=55|header=HOTELS|flash=0|text=Dear ANIL MENON, Internet Access for Room 103 : User ID 103 Password 7",
+                        IO.File.ReadAllLines(IO.Path.Combine(Received, "sms.txt")).Last)
+        Assert.Equal("Y", Harness.Scalar("select inetsmssent from guest where gno=7"))
+    End Sub
+
+    <Fact>
+    Public Sub EInvoiceForARestaurantBillStoresItsIrnAndQrAndACancelClearsIt()
+        Harness.Scalar("insert into outlet (code,channel,company,billprefix) values (3,2,1,'R') insert into restco (channel,company) values (2,1) " &
+            "insert into kithist1 (bno,outlet,txndt) values (42,3,'2026-12-10') update einvoiceaccess set access=1 where company=1 " &
+            "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,1,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','','') " &
+            "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,3,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','text','qr')")
+        einvoiceaccess = 1 : E_INVOICECOMPANY = 1 : m_Company = 1
+        CreateRequest(42, 1)
+        Dim Irn = BitConverter.ToString(Security.Cryptography.SHA256.Create.ComputeHash(Text.Encoding.UTF8.GetBytes("32AAACH1234K1Z52026INVR42"))).Replace("-", "").ToLower
+        Assert.Equal(Irn, Harness.Scalar("select irn from kithistirn where cno=42"))
+        Assert.Equal("Y", Harness.Scalar("select einvoice from kithist1 where bno=42"))
+        Assert.Equal(Harness.Scalar("select qrcode from kithistirn where cno=42"), Harness.Scalar("select data from qrcode where type=2 and cno=42"))
+        CancelRequest(CInt(Harness.Scalar("select ctrlno from kithistirn where cno=42")), 1)
+        Assert.Equal("N", Harness.Scalar("select einvoice from kithist1 where bno=42"))
+    End Sub
+    <Fact>
+    Public Sub EInvoiceRefusedForAMissingGstinStoresNothing()
+        Harness.Scalar("insert into outlet (code,channel,company) values (3,2,1) insert into restco (channel,company) values (2,1) " &
+            "insert into kithist1 (bno,outlet,txndt) values (43,3,'2026-12-10') update einvoiceaccess set access=1 where company=1 " &
+            "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption) values (1,1,'','ERP','u','p','c','a','s','N')")
+        einvoiceaccess = 1 : E_INVOICECOMPANY = 1
+        CreateRequest(43, 1)
+        Assert.Contains(Harness.Messages, Function(M) M.Contains("Gstin is missing"))
+        Assert.Equal(0, Harness.Scalar("select count(*) from kithistirn"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintingAKotRingsTheNetworkBuzzer()
+        Harness.Scalar("update setting set g_ethernetprint=1,gbuzzerip='127.0.0.1:8091'")
+        RSSETTING = GetDR("select * from setting", 0, 1000000)
+        Dim Rings = IO.Path.Combine(Received, "buzzer.txt")
+        Dim Before = If(IO.File.Exists(Rings), IO.File.ReadAllLines(Rings).Length, 0)
+        G_KOTFontName = "Arial"
+        GetType(Module3dotnet).GetField("STRCut", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "KOT 12")
+        GetType(Module3dotnet).GetField("STRCut1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, "2&&&&&&TEA######no sugar")
+        Using Page As New Bitmap(300, 600), G = Graphics.FromImage(Page)
+            PrintkotsProc(Nothing, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 300, 600), New Rectangle(0, 0, 300, 600), New Printing.PageSettings))
+        End Using
+        Assert.Equal(Before + 1, IO.File.ReadAllLines(Rings).Length)
+    End Sub
+End Class
