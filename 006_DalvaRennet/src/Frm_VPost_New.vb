@@ -51,12 +51,12 @@ Partial Public Class Frm_VPost_New
     Friend WithEvents DataGridViewTextBoxColumn21 As Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
-    ''' Dim at class level makes these fields Private. Strings, DS and DRV start as Nothing, the
+    ''' Dim at class level makes these fields Private. Strings and DRV start as Nothing, the
     ''' Booleans as False and CNT as 0, so code must not rely on any of them being set before it
     ''' assigns them.
     ''' </summary>
     Dim LastNarration As String
-    Dim DS As DataSet
+    Dim DS As New DataSet
     Dim DRV As DataRowView
     Dim Initializing As Boolean
     Dim Initializing1 As Boolean
