@@ -460,7 +460,7 @@ BEGIN
 RETURN convert(datetime, convert(varchar(11), @dt, 106))
 END
 GO
--- billguests: the guests under a room bill (the guests of its group bill number brno, or those of its rent lines); used by the bill builders below.
+-- billguests: the guests under a room bill (the guests of its group bill number brno, or those of its rent lines); callers: createbill, getgrprooms, advrecpt, pbvc, pbpa1508 (through pbvc).
 CREATE FUNCTION billguests (@cno int)
 RETURNS @g TABLE (gno int)
 AS
