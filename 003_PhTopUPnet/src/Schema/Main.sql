@@ -3334,8 +3334,17 @@ CREATE TABLE storepohist (
     [qty] decimal(18,3) NULL DEFAULT 0,
     [rate] money NULL DEFAULT 0,
     [saletax] money NULL DEFAULT 0,
-    [seller] decimal(18,2) NULL DEFAULT 0,
-    [storeno] int NULL DEFAULT 0
+    [seller] int NULL DEFAULT 0,
+    [storeno] int NULL DEFAULT 0,
+    [price] money NULL DEFAULT 0,
+    [drate] decimal(18,2) NULL DEFAULT 0,
+    [damt] money NULL DEFAULT 0,
+    [cgstrate] decimal(18,2) NULL DEFAULT 0,
+    [cgstamt] money NULL DEFAULT 0,
+    [sgstrate] decimal(18,2) NULL DEFAULT 0,
+    [sgstamt] money NULL DEFAULT 0,
+    [igstrate] decimal(18,2) NULL DEFAULT 0,
+    [igstamt] money NULL DEFAULT 0
 )
 GO
 
@@ -3353,7 +3362,7 @@ CREATE TABLE storepurchaseorder (
     [otherchgs] money NULL DEFAULT 0,
     [pono] int NULL DEFAULT 0,
     [saletax] money NULL DEFAULT 0,
-    [seller] decimal(18,2) NULL DEFAULT 0,
+    [seller] int NULL DEFAULT 0,
     [status] varchar(100) NULL DEFAULT '',
     [storeno] int NULL DEFAULT 0,
     [txndt] datetime NULL,

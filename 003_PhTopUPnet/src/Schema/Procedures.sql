@@ -1064,11 +1064,13 @@ INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, 
 SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt, 1, @outlet FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
 UPDATE storeprimary SET balance = isnull(balance, 0) - isnull((SELECT sum(qty) FROM storehist h WHERE h.bctrlno = @bctrlno AND h.amttyp = 'C' AND h.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM storehist WHERE bctrlno = @bctrlno)
 GO
--- spstpur: posts a store purchase: a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
+-- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
 CREATE PROCEDURE spstpur @storeno int, @txndt datetime, @table varchar(100), @saletax money = 0, @gstregistered int = 0, @party int = 0, @supplier int = 0, @invoice varchar(100) = '', @usernm varchar(100) = '', @othercharges money = 0, @discount money = 0, @prate money = 0,
 @bctrlno numeric(18,0) = NULL OUTPUT, @credit int = 0, @tobecharged varchar(10) = 'N', @gstreglist int = 0, @sellername varchar(100) = '', @sellergstin varchar(100) = ''
 AS
 SET NOCOUNT ON
+-- The form sends 1 in @gstregistered for a credit purchase; @credit carries its cash-in-hand or petty-cash choice.
+SET @credit = CASE WHEN isnull(@gstregistered, 0) = 1 THEN 1 ELSE 0 END
 DECLARE @chlno int, @company int, @fy int, @grno int, @amount money, @supgl int
 CREATE TABLE #l (ctrlno int, qty decimal(18,3), price money, damt money, strate decimal(18,2), saletax money)
 EXEC ('insert into #l (ctrlno,qty,price,damt,strate,saletax) select ctrlno,qty,price,damt,strate,saletax from ' + @table)
@@ -1086,7 +1088,7 @@ SELECT @company = isnull((SELECT TOP 1 company FROM store WHERE storeno = @store
 SET @fy = dbo.findfy(@company, @txndt)
 SELECT @bctrlno = isnull(max(bctrlno), 0) + 1 FROM storebills
 SELECT @chlno = isnull(max(chlno), 0) + 1 FROM storebills WHERE storeno = @storeno AND amttyp = 'C'
-SELECT @amount = isnull(sum(isnull(qty, 0) * isnull(price, 0) - isnull(damt, 0) + isnull(saletax, 0)), 0) FROM #l
+SELECT @amount = isnull(sum(isnull(price, 0) - isnull(damt, 0) + isnull(saletax, 0)), 0) FROM #l
 SET @amount = @amount + isnull(@othercharges, 0) - isnull(@discount, 0)
 INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, supplier, invoice, usernm, saletax, othercharges, discount, amount, cashpurchase, gstregistered, sellername, sellergstin, tobecharged)
 VALUES (@bctrlno, @storeno, @chlno, @txndt, 'C', 'N', 'P', @supplier, ltrim(rtrim(@invoice)), @usernm, @saletax, @othercharges, @discount, @amount, CASE WHEN isnull(@credit, 0) = 0 THEN 'Y' ELSE 'N' END, @gstreglist, @sellername, @sellergstin, @tobecharged)
@@ -1104,7 +1106,7 @@ END
 SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
 INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype, [user])
 SELECT @company, @fy, @grno, @txndt, getdate(), a, v, t, 'PURCHASE INV.' + ltrim(rtrim(@invoice)), @chlno, @bctrlno, 'SP', @usernm FROM (
-SELECT CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END AS a, sum(isnull(l.qty, 0) * isnull(l.price, 0) - isnull(l.damt, 0)) AS v, 'D' AS t FROM #l l JOIN storeitems i ON i.ctrlno = l.ctrlno GROUP BY CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END
+SELECT CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END AS a, sum(isnull(l.price, 0) - isnull(l.damt, 0)) AS v, 'D' AS t FROM #l l JOIN storeitems i ON i.ctrlno = l.ctrlno GROUP BY CASE WHEN isnumeric(i.glactno) = 1 THEN convert(int, i.glactno) ELSE 64 END
 UNION ALL SELECT 54, (SELECT isnull(sum(saletax), 0) FROM #l), 'D'
 UNION ALL SELECT 60, isnull(@othercharges, 0), 'D'
 UNION ALL SELECT 59, isnull(@discount, 0), 'C'
