@@ -2,7 +2,7 @@ Option Compare Text
 Imports System.Data.SqlClient
 
 Public Class Frm_CreateClients
-    Dim DS As New DataSet
+    Protected DS As New DataSet
 
     Private Sub Frm_CreateClients_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ExecuteSQLDs(DS, "select ctrlno,description from period order by ctrlno", "period")
@@ -12,7 +12,7 @@ Public Class Frm_CreateClients
         Me.ActiveControl = TB_name
     End Sub
 
-    Private Sub BUpdate()
+    Protected Overridable Sub BUpdate()
         If TB_name.Text.Trim = "" Then MsgBox("Enter the client name") : TB_name.Focus() : Exit Sub
         ExecuteSQLWithParams("insert into clients (name,add1,add2,add3,city,phone,email,gstin,amount,ptype) values (@name,@add1,@add2,@add3,@city,@phone,@email,@gstin,@amount,@ptype)", _
             New SqlParameter("@name", TB_name.Text.Trim), _

@@ -1,14 +1,13 @@
 Option Compare Text
 Imports System.Data.SqlClient
 
+' The client's details in the layout of Frm_CreateClients, read from and written back to the client G_ClientID.
 Public Class Frm_EditClients
-    Dim DS As New DataSet
+    Inherits Frm_CreateClients
 
     Private Sub Frm_EditClients_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ExecuteSQLDs(DS, "select ctrlno,description from period order by ctrlno", "period")
-        ComboBoxPeriod.DataSource = DS.Tables("period")
-        ComboBoxPeriod.DisplayMember = "description"
-        ComboBoxPeriod.ValueMember = "ctrlno"
+        Me.Text = "Edit Client"
+        ButtonUpdate.Text = "&Update"
         Dim DR As DataRow = GetDRParams("select * from clients where ctrlno=@ctrlno", New SqlParameter("@ctrlno", G_ClientID))
         If IsNothing(DR) Then Exit Sub
         TB_name.Text = Trim(GiveNull(DR("name"), ""))
@@ -21,10 +20,9 @@ Public Class Frm_EditClients
         TB_gstin.Text = Trim(GiveNull(DR("gstin"), ""))
         TB_amount.Text = Trim(GiveNull(DR("amount"), ""))
         ComboBoxPeriod.SelectedValue = CInt(GiveNull(DR("ptype"), 0))
-        Me.ActiveControl = TB_name
     End Sub
 
-    Private Sub BUpdate()
+    Protected Overrides Sub BUpdate()
         If TB_name.Text.Trim = "" Then MsgBox("Enter the client name") : TB_name.Focus() : Exit Sub
         ExecuteSQLWithParams("update clients set name=@name,add1=@add1,add2=@add2,add3=@add3,city=@city,phone=@phone,email=@email,gstin=@gstin,amount=@amount,ptype=@ptype where ctrlno=@ctrlno", _
             New SqlParameter("@name", TB_name.Text.Trim), _
@@ -41,44 +39,4 @@ Public Class Frm_EditClients
         MsgBox("Client details updated")
         Me.Close()
     End Sub
-
-    Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click
-        BUpdate()
-    End Sub
-
-    Private Sub TB_name_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_name.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_add1.Focus()
-    End Sub
-    Private Sub TB_add1_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_add1.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_add2.Focus()
-    End Sub
-    Private Sub TB_add2_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_add2.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_add3.Focus()
-    End Sub
-    Private Sub TB_add3_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_add3.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_city.Focus()
-    End Sub
-    Private Sub TB_city_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_city.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_phone.Focus()
-    End Sub
-    Private Sub TB_phone_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_phone.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_email.Focus()
-    End Sub
-    Private Sub TB_email_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_email.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_gstin.Focus()
-    End Sub
-    Private Sub TB_gstin_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_gstin.KeyDown
-        If e.KeyCode = Keys.Enter Then TB_amount.Focus()
-    End Sub
-    Private Sub TB_amount_KeyDown(sender As Object, e As KeyEventArgs) Handles TB_amount.KeyDown
-        If e.KeyCode = Keys.Enter Then ComboBoxPeriod.Focus()
-    End Sub
-    Private Sub ButtonClose_Click(sender As Object, e As EventArgs) Handles ButtonClose.Click
-        Me.Close()
-    End Sub
-
-    Private Sub Frm_EditClients_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
-    End Sub
-
 End Class

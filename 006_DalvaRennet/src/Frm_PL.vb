@@ -1,56 +1,11 @@
 Option Compare Text
 
+' The trading / profit & loss account for the chosen company, year and dates, in the layout and with the work of Frm_Trial11.
 Public Class Frm_PL
-    Dim Started As Boolean
-    Friend m_Company, m_FY As Integer
+    Inherits Frm_Trial11
 
-    Private Sub Frm_PL_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.WindowState = FormWindowState.Maximized
-    End Sub
-
-    Private Sub Frm_PL_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
-    End Sub
-
-    Private Sub Frm_PL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Frm_Ledger.FillCompany(ComboBoxCompany)
-        Started = True
-        UpDtFY()
-    End Sub
-
-    Sub UpDtFY()
-        If Started = False Then Exit Sub
-        Started = False
-        m_Company = ComboBoxCompany.SelectedValue
-        Frm_Ledger.FillFY(ComboBoxFY, m_Company)
-        Started = True
-        ChangeFY()
-    End Sub
-
-    Sub ChangeFY()
-        If Started = False Or ComboBoxFY.SelectedIndex < 0 Then Exit Sub
-        Started = False
-        m_FY = ComboBoxFY.SelectedValue
-        ActiveDPNet1.DP1.Value = BOFYFY(m_FY)
-        ActiveDPNet1.DP2.Value = EofyFY(m_FY)
-        Started = True
-        Generate()
-    End Sub
-
-    Private Sub ComboBoxCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCompany.SelectedIndexChanged
-        UpDtFY()
-    End Sub
-
-    Private Sub ComboBoxFY_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxFY.SelectedIndexChanged
-        ChangeFY()
-    End Sub
-
-    Private Sub ActiveDPNet1_On_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActiveDPNet1.On_Changed
-        Generate()
-    End Sub
-
-    Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
-        Me.Close()
+    Public Sub New()
+        Me.Text = "Trading / Profit & Loss Account"
     End Sub
 
     ''' <summary>
@@ -58,7 +13,7 @@ Public Class Frm_PL
     ''' result for the period on the expenditure (debit) or income (credit) side, then the net profit
     ''' or loss.
     ''' </summary>
-    Sub Generate()
+    Overrides Sub Generate()
         If Started = False Then Exit Sub
         Dim B As DataTable = Frm_Ledger.BalanceTable(m_Company, m_FY, ActiveDPNet1.DP1.Value, ActiveDPNet1.DP2.Value)
         Dim T As New DataTable
@@ -88,27 +43,15 @@ Public Class Frm_PL
         DGV1.Columns("Income").DefaultCellStyle.Format = "#0.00"
     End Sub
 
-    Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click
-        Generate()
-    End Sub
+    Protected Overrides ReadOnly Property PrintSQL As String
+        Get
+            Return "select flgname,cgp_desc,case when closing < 0 then -closing else 0 end expenditure,case when closing > 0 then closing else 0 end income from (" & Frm_Ledger.BalanceSQL & ") t where al='Z' and closing <> 0 order by flgname,cgp_desc"
+        End Get
+    End Property
 
-    Private Sub DGV1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellDoubleClick
-        If IsNothing(DGV1.CurrentRow) Then Exit Sub
-        If DGV1.CurrentRow.Cells("cgp_actno").Value = 0 Then Exit Sub
-        G_GRActno = DGV1.CurrentRow.Cells("cgp_actno").Value
-        G_GRCompany = m_Company
-        G_GRfy = m_FY
-        LoadForm(Frm_GLTxnDrill)
-    End Sub
-
-    Private Sub ButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrint.Click
-        With G_Cry
-            .CryNo = 44
-            .Crystr = Frm_Ledger.CryVars(m_Company, m_FY, ActiveDPNet1.DP1.Value, ActiveDPNet1.DP2.Value) & "select flgname,cgp_desc,case when closing < 0 then -closing else 0 end expenditure,case when closing > 0 then closing else 0 end income from (" & Frm_Ledger.BalanceSQL & ") t where al='Z' and closing <> 0 order by flgname,cgp_desc"
-            .CryTitle = "Profit & Loss Account - " & ComboBoxCompany.Text.Trim & " from " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " to " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
-            .CryCompany = m_Company
-            .CryFy = m_FY
-        End With
-        Frm_Cry_ReportViewer.ShowDialog()
-    End Sub
+    Protected Overrides ReadOnly Property PrintTitle As String
+        Get
+            Return "Profit & Loss Account - " & ComboBoxCompany.Text.Trim & " from " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " to " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
+        End Get
+    End Property
 End Class

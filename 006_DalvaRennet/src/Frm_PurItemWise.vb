@@ -2,14 +2,27 @@ Public Class Frm_PurItemWise
     Dim DS As New DataSet
     Dim Started As Boolean
 
+    ' The report's query (@storeno, @sdt, @edt) and the columns its total row adds up; the other store reports
+    ' of this layout give theirs.
+    Protected Overridable ReadOnly Property ReportSQL As String
+        Get
+            Return "select i.iname [Item],i.huname [Unit]," & _
+                "cast(sum(h.qty/cast(i.luperhu as decimal(18,3))) as decimal(18,3)) [Quantity],cast(sum(h.qty*h.rate/cast(i.luperhu as decimal(18,3))-isnull(h.damt,0)) as decimal(18,2)) [Value] " & _
+                "from storehist h join storeitems i on h.ctrlno=i.ctrlno " & _
+                "where i.storeno=@storeno and i.luperhu<>0 and h.amttyp='C' and h.adjust='N' and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by i.iname,i.huname order by i.iname"
+        End Get
+    End Property
+
+    Protected Overridable ReadOnly Property Totals As String()
+        Get
+            Return {"Value"}
+        End Get
+    End Property
+
     Sub BGenerate()
         If Not Started Or ComboBoxStore.SelectedIndex < 0 Then Exit Sub
-        Dim SQL As String = "select i.iname [Item],i.huname [Unit]," & _
-            "cast(sum(h.qty/cast(i.luperhu as decimal(18,3))) as decimal(18,3)) [Quantity],cast(sum(h.qty*h.rate/cast(i.luperhu as decimal(18,3))-isnull(h.damt,0)) as decimal(18,2)) [Value] " & _
-            "from storehist h join storeitems i on h.ctrlno=i.ctrlno " & _
-            "where i.storeno=@storeno and i.luperhu<>0 and h.amttyp='C' and h.adjust='N' and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by i.iname,i.huname order by i.iname"
         Using CN As New SqlClient.SqlConnection(CnString)
-            Dim DA As New SqlClient.SqlDataAdapter(SQL, CN)
+            Dim DA As New SqlClient.SqlDataAdapter(ReportSQL, CN)
             DA.SelectCommand.Parameters.AddWithValue("@storeno", ComboBoxStore.SelectedValue)
             DA.SelectCommand.Parameters.AddWithValue("@sdt", ActiveDPNet1.DP1.Value.Date)
             DA.SelectCommand.Parameters.AddWithValue("@edt", ActiveDPNet1.DP2.Value.Date)
@@ -18,7 +31,9 @@ Public Class Frm_PurItemWise
         End Using
         Dim T As DataRow = DS.Tables("dgv").NewRow
         T(0) = "Total"
-        T("Value") = GiveNull(DS.Tables("dgv").Compute("sum([Value])", ""), 0)
+        For Each C As String In Totals
+            T(C) = GiveNull(DS.Tables("dgv").Compute("sum([" & C & "])", ""), 0)
+        Next
         DS.Tables("dgv").Rows.Add(T)
         DGV1.DataSource = DS.Tables("dgv")
         DGV1.Columns(0).Width = 250
@@ -65,7 +80,7 @@ Public Class Frm_PurItemWise
         With G_Cry
             .CryNo = 77
             .CryPara1 = DS.Tables("dgv")
-            .CryTitle = "Purchase - Itemwise" & " - " & ComboBoxStore.Text & " - " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " TO " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
+            .CryTitle = Me.Text & " - " & ComboBoxStore.Text & " - " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " TO " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
             Frm_Cry_ReportViewer.ShowDialog()
         End With
     End Sub

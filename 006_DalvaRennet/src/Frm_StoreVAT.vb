@@ -1,77 +1,23 @@
+' The store's report purchase by purchase with its VAT, in the layout and with the work of Frm_PurItemWise.
 Public Class Frm_StoreVAT
-    Dim DS As New DataSet
-    Dim Started As Boolean
+    Inherits Frm_PurItemWise
 
-    Sub BGenerate()
-        If Not Started Or ComboBoxStore.SelectedIndex < 0 Then Exit Sub
-        Dim SQL As String = "select isnull((select name from suppliers where sid=b.supplier),'Cash') [Supplier],b.txndt [Date],b.chlno [Chalan No],cast(h.strate as decimal(18,2)) [VAT %]," & _
-            "cast(sum(isnull(h.price,0)-isnull(h.damt,0)) as decimal(18,2)) [Purchase Value],cast(sum(isnull(h.saletax,0)) as decimal(18,2)) [VAT] " & _
-            "from storebills b join storehist h on b.bctrlno=h.bctrlno " & _
-            "where b.storeno=@storeno and b.amttyp='C' and b.adjust='N' and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by b.supplier,b.txndt,b.chlno,h.strate order by b.txndt,b.chlno"
-        Using CN As New SqlClient.SqlConnection(CnString)
-            Dim DA As New SqlClient.SqlDataAdapter(SQL, CN)
-            DA.SelectCommand.Parameters.AddWithValue("@storeno", ComboBoxStore.SelectedValue)
-            DA.SelectCommand.Parameters.AddWithValue("@sdt", ActiveDPNet1.DP1.Value.Date)
-            DA.SelectCommand.Parameters.AddWithValue("@edt", ActiveDPNet1.DP2.Value.Date)
-            DSClear(DS, "dgv")
-            DA.Fill(DS, "dgv")
-        End Using
-        Dim T As DataRow = DS.Tables("dgv").NewRow
-        T(0) = "Total"
-        T("Purchase Value") = GiveNull(DS.Tables("dgv").Compute("sum([Purchase Value])", ""), 0)
-        T("VAT") = GiveNull(DS.Tables("dgv").Compute("sum([VAT])", ""), 0)
-        DS.Tables("dgv").Rows.Add(T)
-        DGV1.DataSource = DS.Tables("dgv")
-        DGV1.Columns(0).Width = 250
-        For Each C As DataGridViewColumn In DGV1.Columns
-            If C.ValueType Is GetType(Decimal) Then C.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            If C.ValueType Is GetType(Date) Then C.DefaultCellStyle.Format = "dd MMM yyyy"
-        Next
-        DGV1.Rows(DGV1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Cyan
+    Public Sub New()
+        Me.Text = "Store - VAT Report"
     End Sub
 
-    Private Sub Frm_StoreVAT_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.WindowState = FormWindowState.Maximized
-    End Sub
+    Protected Overrides ReadOnly Property ReportSQL As String
+        Get
+            Return "select isnull((select name from suppliers where sid=b.supplier),'Cash') [Supplier],b.txndt [Date],b.chlno [Chalan No],cast(h.strate as decimal(18,2)) [VAT %]," & _
+                "cast(sum(isnull(h.price,0)-isnull(h.damt,0)) as decimal(18,2)) [Purchase Value],cast(sum(isnull(h.saletax,0)) as decimal(18,2)) [VAT] " & _
+                "from storebills b join storehist h on b.bctrlno=h.bctrlno " & _
+                "where b.storeno=@storeno and b.amttyp='C' and b.adjust='N' and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by b.supplier,b.txndt,b.chlno,h.strate order by b.txndt,b.chlno"
+        End Get
+    End Property
 
-    Private Sub Frm_StoreVAT_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        MyBase.Dispose()
-    End Sub
-
-    Private Sub Frm_StoreVAT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ExecuteSQLDs(DS, "select * from store order by storename", "store", 10000000, 0, "org")
-        With ComboBoxStore
-            .DataSource = DS.Tables("store")
-            .DisplayMember = "storename"
-            .ValueMember = "storeno"
-        End With
-        Started = True
-        BGenerate()
-    End Sub
-
-    Private Sub ComboBoxStore_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxStore.SelectedIndexChanged
-        BGenerate()
-    End Sub
-
-    Private Sub ActiveDPNet1_On_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActiveDPNet1.On_Changed
-        BGenerate()
-    End Sub
-
-    Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click
-        BGenerate()
-    End Sub
-
-    Private Sub ButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrint.Click
-        If Not DS.Tables.Contains("dgv") Then Exit Sub
-        With G_Cry
-            .CryNo = 77
-            .CryPara1 = DS.Tables("dgv")
-            .CryTitle = "Store - VAT Report" & " - " & ComboBoxStore.Text & " - " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " TO " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
-            Frm_Cry_ReportViewer.ShowDialog()
-        End With
-    End Sub
-
-    Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
-        Me.Close()
-    End Sub
+    Protected Overrides ReadOnly Property Totals As String()
+        Get
+            Return {"Purchase Value", "VAT"}
+        End Get
+    End Property
 End Class

@@ -1,78 +1,24 @@
+' The store's report department by department, in the layout and with the work of Frm_PurItemWise.
 Public Class Frm_Store_Issue_DeptWise
-    Dim DS As New DataSet
-    Dim Started As Boolean
+    Inherits Frm_PurItemWise
 
-    Sub BGenerate()
-        If Not Started Or ComboBoxStore.SelectedIndex < 0 Then Exit Sub
-        Dim SQL As String = "select isnull(d.name,'(No Department)') [Department]," & _
-            "cast(sum(case when h.amttyp='C' and h.adjust='N' then h.qty*h.rate/cast(i.luperhu as decimal(18,3))-isnull(h.damt,0) else 0 end) as decimal(18,2)) [Purchase Value]," & _
-            "cast(sum(case when h.amttyp='D' and h.adjust='N' then h.qty*h.rate/cast(i.luperhu as decimal(18,3)) else 0 end) as decimal(18,2)) [Issue Value] " & _
-            "from storehist h join storeitems i on h.ctrlno=i.ctrlno left join storedept d on i.storedept=d.ctrlno " & _
-            "where i.storeno=@storeno and i.luperhu<>0 and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by d.name order by d.name"
-        Using CN As New SqlClient.SqlConnection(CnString)
-            Dim DA As New SqlClient.SqlDataAdapter(SQL, CN)
-            DA.SelectCommand.Parameters.AddWithValue("@storeno", ComboBoxStore.SelectedValue)
-            DA.SelectCommand.Parameters.AddWithValue("@sdt", ActiveDPNet1.DP1.Value.Date)
-            DA.SelectCommand.Parameters.AddWithValue("@edt", ActiveDPNet1.DP2.Value.Date)
-            DSClear(DS, "dgv")
-            DA.Fill(DS, "dgv")
-        End Using
-        Dim T As DataRow = DS.Tables("dgv").NewRow
-        T(0) = "Total"
-        T("Purchase Value") = GiveNull(DS.Tables("dgv").Compute("sum([Purchase Value])", ""), 0)
-        T("Issue Value") = GiveNull(DS.Tables("dgv").Compute("sum([Issue Value])", ""), 0)
-        DS.Tables("dgv").Rows.Add(T)
-        DGV1.DataSource = DS.Tables("dgv")
-        DGV1.Columns(0).Width = 250
-        For Each C As DataGridViewColumn In DGV1.Columns
-            If C.ValueType Is GetType(Decimal) Then C.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            If C.ValueType Is GetType(Date) Then C.DefaultCellStyle.Format = "dd MMM yyyy"
-        Next
-        DGV1.Rows(DGV1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Cyan
+    Public Sub New()
+        Me.Text = "Purchase/Issue - Department-Wise"
     End Sub
 
-    Private Sub Frm_Store_Issue_DeptWise_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Me.WindowState = FormWindowState.Maximized
-    End Sub
+    Protected Overrides ReadOnly Property ReportSQL As String
+        Get
+            Return "select isnull(d.name,'(No Department)') [Department]," & _
+                "cast(sum(case when h.amttyp='C' and h.adjust='N' then h.qty*h.rate/cast(i.luperhu as decimal(18,3))-isnull(h.damt,0) else 0 end) as decimal(18,2)) [Purchase Value]," & _
+                "cast(sum(case when h.amttyp='D' and h.adjust='N' then h.qty*h.rate/cast(i.luperhu as decimal(18,3)) else 0 end) as decimal(18,2)) [Issue Value] " & _
+                "from storehist h join storeitems i on h.ctrlno=i.ctrlno left join storedept d on i.storedept=d.ctrlno " & _
+                "where i.storeno=@storeno and i.luperhu<>0 and datediff(d,'1/1/90',h.txndt) between datediff(d,'1/1/90',@sdt) and datediff(d,'1/1/90',@edt) group by d.name order by d.name"
+        End Get
+    End Property
 
-    Private Sub Frm_Store_Issue_DeptWise_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        MyBase.Dispose()
-    End Sub
-
-    Private Sub Frm_Store_Issue_DeptWise_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ExecuteSQLDs(DS, "select * from store order by storename", "store", 10000000, 0, "org")
-        With ComboBoxStore
-            .DataSource = DS.Tables("store")
-            .DisplayMember = "storename"
-            .ValueMember = "storeno"
-        End With
-        Started = True
-        BGenerate()
-    End Sub
-
-    Private Sub ComboBoxStore_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxStore.SelectedIndexChanged
-        BGenerate()
-    End Sub
-
-    Private Sub ActiveDPNet1_On_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActiveDPNet1.On_Changed
-        BGenerate()
-    End Sub
-
-    Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click
-        BGenerate()
-    End Sub
-
-    Private Sub ButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrint.Click
-        If Not DS.Tables.Contains("dgv") Then Exit Sub
-        With G_Cry
-            .CryNo = 77
-            .CryPara1 = DS.Tables("dgv")
-            .CryTitle = "Purchase/Issue - Department-Wise" & " - " & ComboBoxStore.Text & " - " & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & " TO " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
-            Frm_Cry_ReportViewer.ShowDialog()
-        End With
-    End Sub
-
-    Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
-        Me.Close()
-    End Sub
+    Protected Overrides ReadOnly Property Totals As String()
+        Get
+            Return {"Purchase Value", "Issue Value"}
+        End Get
+    End Property
 End Class

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Public Class Frm_Trial11
-    Dim Started As Boolean
+    Protected Started As Boolean
     Friend m_Company, m_FY As Integer
 
     Private Sub Frm_Trial11_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -57,7 +57,7 @@ Public Class Frm_Trial11
     ''' Closing balance of every account with one, debit balances left and credit balances right,
     ''' and a total line.
     ''' </summary>
-    Sub Generate()
+    Overridable Sub Generate()
         If Started = False Then Exit Sub
         Dim B As DataTable = Frm_Ledger.BalanceTable(m_Company, m_FY, ActiveDPNet1.DP1.Value, ActiveDPNet1.DP2.Value)
         Dim T As New DataTable
@@ -86,7 +86,7 @@ Public Class Frm_Trial11
     End Sub
 
     Private Sub DGV1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellDoubleClick
-        If IsNothing(DGV1.CurrentRow) Then Exit Sub
+        If IsNothing(DGV1.CurrentRow) OrElse Not DGV1.Columns.Contains("cgp_actno") Then Exit Sub
         If DGV1.CurrentRow.Cells("cgp_actno").Value = 0 Then Exit Sub
         G_GRActno = DGV1.CurrentRow.Cells("cgp_actno").Value
         G_GRCompany = m_Company
@@ -94,11 +94,25 @@ Public Class Frm_Trial11
         LoadForm(Frm_GLTxnDrill)
     End Sub
 
+    ' The printed report's query on the balances and its title; the profit & loss account and the balance
+    ' sheet, in this layout, give theirs.
+    Protected Overridable ReadOnly Property PrintSQL As String
+        Get
+            Return "select cgp_desc,case when closing < 0 then -closing else 0 end debit,case when closing > 0 then closing else 0 end credit from (" & Frm_Ledger.BalanceSQL & ") t where closing <> 0 order by cgp_desc"
+        End Get
+    End Property
+
+    Protected Overridable ReadOnly Property PrintTitle As String
+        Get
+            Return "Trial Balance - " & ComboBoxCompany.Text.Trim & " as at " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
+        End Get
+    End Property
+
     Private Sub ButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrint.Click
         With G_Cry
             .CryNo = 44
-            .Crystr = Frm_Ledger.CryVars(m_Company, m_FY, ActiveDPNet1.DP1.Value, ActiveDPNet1.DP2.Value) & "select cgp_desc,case when closing < 0 then -closing else 0 end debit,case when closing > 0 then closing else 0 end credit from (" & Frm_Ledger.BalanceSQL & ") t where closing <> 0 order by cgp_desc"
-            .CryTitle = "Trial Balance - " & ComboBoxCompany.Text.Trim & " as at " & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
+            .Crystr = Frm_Ledger.CryVars(m_Company, m_FY, ActiveDPNet1.DP1.Value, ActiveDPNet1.DP2.Value) & PrintSQL
+            .CryTitle = PrintTitle
             .CryCompany = m_Company
             .CryFy = m_FY
         End With

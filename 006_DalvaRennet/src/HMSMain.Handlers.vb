@@ -331,6 +331,7 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub SMSReportToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles SMSReportToolStripMenuItem1.Click
+        G_SMS2 = 1
         LoadForm(Frm_SMSReport2)
     End Sub
 
@@ -653,5 +654,61 @@ Partial Public Class HMSMain
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         RMSMain.doPrintTablet()
         RMSMain.doPrintBillTablet()
+    End Sub
+
+    Private Sub ChannelManagerRatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChannelManagerRatesToolStripMenuItem.Click
+        LoadForm(Frm_StaahResRateTable)
+    End Sub
+
+    Private Sub DVAT31VARReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DVAT31VARReportToolStripMenuItem.Click
+        LoadForm(Frm_DVAT30)
+    End Sub
+
+    Private Sub EmailReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmailReportToolStripMenuItem.Click
+        G_SMS2 = 0
+        LoadForm(Frm_SMSReport2)
+    End Sub
+
+    Private Sub GB2BAccountsReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GB2BAccountsReportToolStripMenuItem.Click
+        LoadForm(Frm_GST1Addon)
+    End Sub
+
+    Private Sub TSMServiceBSalesReport4_Click(sender As Object, e As EventArgs) Handles TSMServiceBSalesReport4.Click, TSMServiceBSalesReport5.Click
+        If PWCheck(46, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_ServiceBSalesReport)
+    End Sub
+
+    Private Sub TestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestToolStripMenuItem.Click
+        Frm_test.ShowDialog()
+    End Sub
+
+    Private Sub TestToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles TestToolStripMenuItem1.Click
+        Formtest1.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
+        LoadForm(Frm_TA_STTableNoForHotelBooking)
+    End Sub
+
+    Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
+        If PWCheck(15, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_SaleTax)
+    End Sub
+
+    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
+        LoadForm(Frm_SUBGL_Integrity)
+    End Sub
+
+    Private Sub ZCashSalesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZCashSalesToolStripMenuItem.Click
+        If PWCheck(117, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_F12Sales)
+    End Sub
+
+    Private Sub MnFA_Click(sender As Object, e As EventArgs) Handles MnFA.Click, MnEPBX.Click, HotelToolStripMenuItem1.Click, CompanyCreateEditLogoToolStripMenuItem.Click, MasterFilesUpdationsToolStripMenuItem.Click, MasterFilesUpdationsToolStripMenuItem.MouseEnter, MasterFilesUpdationsToolStripMenuItem.MouseHover, ReportsStoresToolStripMenuItem.Click, ReportsStoresToolStripMenuItem.MouseHover, ChannelReportsToolStripMenuItem.Click, ChannelReportsToolStripMenuItem.MouseHover, ComplaintsToolStripMenuItem.Click, ToolStripMenuItem8.Click, ToolStripMenuItem19.Click, ToolStripMenuItem21.Click, ToolStripMenuItem22.Click
+
+    End Sub
+
+    Private Sub MenuStrip_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles MenuStrip.ItemClicked
+
     End Sub
 End Class

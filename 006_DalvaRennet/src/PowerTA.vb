@@ -457,4 +457,16 @@ Public Class PowerTA
         LoadForm(Frm_Bills)
     End Sub
 
+    Private Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
+        LoadForm(Frm_TA_STTableNoForHotelBooking)
+    End Sub
+
+    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
+        LoadForm(Frm_SUBGL_Integrity)
+    End Sub
+
+    Private Sub CMMain_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles CMMain.Opening
+
+    End Sub
+
 End Class

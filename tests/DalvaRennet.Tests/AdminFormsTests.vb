@@ -96,7 +96,7 @@ Public Class AdminFormsTests
     End Sub
 
     <Fact>
-    Public Sub NewClientNeedsANameAndItsBillsAndInvoicesAreListed()
+    Public Sub NewClientNeedsANameIsEditedAndItsBillsAndInvoicesAreListed()
         Dim F As Frm_CreateClients = DalvaRen.net.My.MyProject.Forms.Frm_CreateClients
         LoadForm(F)
         F.ButtonUpdate.PerformClick()
@@ -106,6 +106,13 @@ Public Class AdminFormsTests
         F.TB_amount.Text = "2500"
         F.ButtonUpdate.PerformClick()
         Dim Client As Integer = Harness.Scalar("select ctrlno from clients where name='ACME SOFTWARE' and amount=2500")
+        G_ClientID = Client
+        Dim E As Frm_EditClients = DalvaRen.net.My.MyProject.Forms.Frm_EditClients
+        LoadForm(E)
+        Assert.Equal("32CCCCC3333C1Z3", E.TB_gstin.Text)
+        E.TB_city.Text = "KOCHI"
+        E.ButtonUpdate.PerformClick()
+        Assert.Equal(1, Harness.Scalar("select count(*) from clients where city='KOCHI'"))
         Harness.Scalar("insert into bills (bno,custid,amount,txndt) values (41," & Client & ",2950,getdate()) insert into invoice (custid,amount,txndt) values (" & Client & ",2950,getdate())")
         Dim My = DalvaRen.net.My.MyProject.Forms
         For Each G As Form In New Form() {My.Frm_BillsShow, My.Frm_PBACCGST, My.Frm_InvoiceShow}

@@ -30,12 +30,23 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub MenuAndToolbarOpenTheirFormsAsChildrenAndCloseAllClosesThem()
+        Harness.Scalar("insert into restco (channel,name) values (1,'RESTAURANT')")
         ShowMain()
         Main.TSBGLTxn.PerformClick()
         Main.RentTypeTableToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Assert.Contains(DalvaRen.net.My.MyProject.Forms.Frm_GLTxn, Main.MdiChildren)
         Assert.Contains(DalvaRen.net.My.MyProject.Forms.Frm_RentType, Main.MdiChildren)
+        Dim Items As New Dictionary(Of ToolStripItem, Type) From {
+            {Main.ChannelManagerRatesToolStripMenuItem, GetType(Frm_StaahResRateTable)}, {Main.DVAT31VARReportToolStripMenuItem, GetType(Frm_DVAT30)},
+            {Main.EmailReportToolStripMenuItem, GetType(Frm_SMSReport2)}, {Main.GB2BAccountsReportToolStripMenuItem, GetType(Frm_GST1Addon)},
+            {Main.TSMServiceBSalesReport4, GetType(Frm_ServiceBSalesReport)}, {Main.ToolStripMenuItem17, GetType(Frm_SaleTax)},
+            {Main.ToolStripMenuItem18, GetType(Frm_SUBGL_Integrity)}}
+        For Each Item In Items
+            Item.Key.PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Main.MdiChildren, Function(F) F.GetType Is Item.Value)
+        Next
         Main.CloseAllToolStripMenuItem.PerformClick()
         Assert.Empty(Main.MdiChildren)
         Assert.Empty(Harness.Messages)
@@ -86,6 +97,8 @@ Public Class MainWindowTests
         Application.DoEvents()
         Dim F As Form = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
         Assert.Contains(F, F.MdiParent.MdiChildren)
+        TA.ToolStripMenuItem18.PerformClick()
+        Assert.Contains(DalvaRen.net.My.MyProject.Forms.Frm_SUBGL_Integrity, TA.MdiChildren)
         User.Number = 2
         TA.TravelDeskNewChannelOpeningToolStripMenuItem.PerformClick()
         Assert.Equal("Contact JalleLin....This option is restricted to JalleLin only", Assert.Single(Harness.Messages))
