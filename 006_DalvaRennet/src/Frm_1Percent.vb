@@ -12,7 +12,7 @@ Public Class Frm_1Percent
         DGV1.AutoGenerateColumns = False
 
         DGV1.Columns("code").DataPropertyName = "code"
-        DGV1.Columns("oname").DataPropertyName = "name"
+        DGV1.Columns("ONAME").DataPropertyName = "name"
         DGV1.Columns("onepercent").DataPropertyName = "onepercent"
         DGV1.DataSource = DsTemp.Tables("1")
         NotUpdatingDGV = True

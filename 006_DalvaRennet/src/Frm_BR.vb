@@ -25,8 +25,8 @@ Public Class Frm_BR
         ExecuteSQLDs(ds, SQL, "1", 10000000, 0, "org")
         DGV1.AutoGenerateColumns = False
         DGV1.DataSource = ds.Tables("1")
-        DGV1.Columns("cname").DataPropertyName = "cgp_desc"
-        DGV1.Columns("email").DataPropertyName = "email"
+        DGV1.Columns("CName").DataPropertyName = "cgp_desc"
+        DGV1.Columns("Email").DataPropertyName = "email"
         DGV1.Columns("cgp_actno").DataPropertyName = "cgp_actno"
         DGV1.Columns("linkid").DataPropertyName = "linkid"
 

@@ -7,7 +7,7 @@ Public Class Frm_BnqAddGLAccount
         ExecuteSQLDs(ds, "select *,(select  cgp_Desc from chart where cgp_Actno=banqacno.cgp_actno) as Title from banqacno order by description", "1", 10000000, 0, "org")
         DGV1.DataSource = ds.Tables("1")
         DGV1.Columns("ctrlno").Visible = False
-        DGV1.Columns("Description").Width = 200
+        DGV1.Columns("description").Width = 200
         DGV1.Columns("Title").Width = 200
         DGV1.Columns("amttyp").Width = 50
         DGV1.Columns("cgp_actno").Width = 60

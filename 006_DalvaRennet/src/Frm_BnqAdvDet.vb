@@ -15,14 +15,14 @@ Public Class Frm_BnqAdvDet
         ' Sys.No stays in the grid while hidden because it is the receipt key used for deletion
         ' and reprint.
         DGV1.Columns("Sys.No").Visible = False
-        DGV1.Columns("Adv.Rec.No").Width = 70
+        DGV1.Columns("ADv.Rec.No").Width = 70
         DGV1.Columns("Rec.Date").Width = 120
         DGV1.Columns("Rec.Date").DefaultCellStyle.Format = "dd MMM yyyy HH:mm"
         DGV1.Columns("Amount").Width = 80
         DGV1.Columns("Amount").DefaultCellStyle.Format = "#0.00"
         DGV1.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DGV1.Columns("Mode of Payment").Width = 200
-        DGV1.Columns("Adv.Rec.No").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DGV1.Columns("ADv.Rec.No").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
     End Sub
 
     Private Sub Frm_BnqAdvDet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -84,7 +84,7 @@ Public Class Frm_CompBus
         Next
         ' In company mode the column sums male plus female guests (PAX). In manager mode it counts
         ' bookings.
-        If RBCo.Checked = True Then Grid1.Columns("guestsx").HeaderText = "PAX" Else Grid1.Columns("guestsx").HeaderText = "Visits"
+        If RBCo.Checked = True Then Grid1.Columns("Guestsx").HeaderText = "PAX" Else Grid1.Columns("Guestsx").HeaderText = "Visits"
         ' With user row adding off, more than one row means data plus the totals row, so the last
         ' row is the total.
         If Grid1.Rows.Count > 1 Then Grid1.Rows(Grid1.RowCount - 1).DefaultCellStyle.BackColor = Color.Red

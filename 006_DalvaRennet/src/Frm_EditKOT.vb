@@ -484,7 +484,7 @@ Public Class Frm_EditKOT
         Grid1.Columns("code").Visible = False
         Grid1.Columns("kot").Width = 60
         Grid1.Columns("orate").Visible = False
-        Grid1.Columns("St1").Visible = False
+        Grid1.Columns("st1").Visible = False
         Grid1.Columns("cess1").Visible = False
         Grid1.Columns("cess2").Visible = False
         Grid1.Columns("sc1").Visible = False

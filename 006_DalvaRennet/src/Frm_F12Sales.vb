@@ -147,12 +147,12 @@ Public Class Frm_F12Sales
         Grid1.Columns(10).Width = 60 : Grid1.Columns(10).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
         Grid1.Columns("bno").Visible = False
         Grid1.Columns("strbno").Visible = False
-        Grid1.Columns("room no").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid1.Columns("Room No").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Grid1.Columns("KOT").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grid1.Columns("room no").Width = 50
-        Grid1.Columns("time").Width = 35
-        Grid1.Columns("time").Width = 40
-        Grid1.Columns("COUPONAMT").Width = 60
+        Grid1.Columns("Room No").Width = 50
+        Grid1.Columns("Time").Width = 35
+        Grid1.Columns("Time").Width = 40
+        Grid1.Columns("CouponAmt").Width = 60
 
         Grid1.Columns(14).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
         Grid1.SelectionMode = DataGridViewSelectionMode.FullRowSelect

@@ -30,7 +30,7 @@ Public Class Frm_FFMaster
         ExecuteSQLDs(ds, SQL, "1", 10000000, 0, "org")
         DGV1.DataSource = ds.Tables("1")
         DGV1.Columns("ctrlno").Visible = False
-        DGV1.Columns("item name").Width = 300
+        DGV1.Columns("Item Name").Width = 300
         If pos = 1 Then
             ' Restore only when the saved indexes still fall inside the reloaded row count.
             If ctr < DGV1.Rows.Count Then

@@ -115,8 +115,8 @@ Public Class Frm_GSTActnum
         SQL = "select Name,Actnum,ctrlno from gstactnum "
         ExecuteSQLDs(DS, SQL, "2", 10000000, 0, "org")
         DGV1.DataSource = DS.Tables("2")
-        DGV1.Columns("name").Width = 200
-        DGV1.Columns("actnum").Width = 60
+        DGV1.Columns("Name").Width = 200
+        DGV1.Columns("Actnum").Width = 60
         ' ctrlno is hidden but must stay in the table, because update and delete find the row by
         ' it.
         DGV1.Columns("ctrlno").Visible = False

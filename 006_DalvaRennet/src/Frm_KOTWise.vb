@@ -37,17 +37,17 @@ Public Class Frm_KOTWise
         ' Widths and formats address the column aliases set in the SQL above. Renaming an alias
         ' there means renaming it here too.
         Grid1.Columns("KOT No").Width = 70
-        Grid1.Columns("B.No").Width = 70
+        Grid1.Columns("B.no").Width = 70
         Grid1.Columns("Item Name").Width = 120
         Grid1.Columns("Quantity").Width = 70
-        Grid1.Columns("rate").Width = 70
-        Grid1.Columns("amount").Width = 70
+        Grid1.Columns("Rate").Width = 70
+        Grid1.Columns("Amount").Width = 70
         Grid1.Columns("Time").Width = 40
-        Grid1.Columns("rate").DefaultCellStyle.Format = "#0.00"
-        Grid1.Columns("amount").DefaultCellStyle.Format = "#0.00"
-        Grid1.Columns("quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grid1.Columns("rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grid1.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid1.Columns("Rate").DefaultCellStyle.Format = "#0.00"
+        Grid1.Columns("Amount").DefaultCellStyle.Format = "#0.00"
+        Grid1.Columns("Quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid1.Columns("Rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid1.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Me.Cursor = Cursors.Default
 
     End Sub

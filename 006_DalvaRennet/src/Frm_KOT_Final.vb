@@ -127,7 +127,7 @@ Partial Public Class Frm_KOT_Final
     ''' Class-level Dim fields are Private to Frm_KOT_Final, are shared by every partial file of the
     ''' class, and keep their values across event handlers for the life of the form. Until assigned
     ''' they hold defaults: Integers 0, Booleans False, Strings and object references Nothing, so
-    ''' DS, DR or DRV used before assignment throws NullReferenceException.
+    ''' DR or DRV used before assignment throws NullReferenceException.
     ''' </summary>
     Dim m_ol As Integer
     ''' <summary>
@@ -135,7 +135,7 @@ Partial Public Class Frm_KOT_Final
     ''' is an Integer.
     ''' </summary>
     Dim DR As DataRow, m_outlet As Integer
-    Dim DS As DataSet
+    Dim DS As New DataSet
     Dim DRV As DataRowView
     ''' <summary>
     ''' SQL and SQL1 start as Nothing rather than an empty string until first assigned.

@@ -57,7 +57,7 @@ Public Class Frm_LT
             DGV1.Columns(2).Visible = False
             DGV1.Columns(3).Visible = False
             DGV1.Columns("glactno").Visible = False
-            DGV1.Columns("gl name").Width = 150
+            DGV1.Columns("GL Name").Width = 150
         End Using
 
     End Sub

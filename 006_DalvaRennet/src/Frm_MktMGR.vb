@@ -91,8 +91,8 @@ Public Class Frm_MktMGR
             .AutoGenerateColumns = False
             .DataSource = ds.Tables("1")
             .Columns("ctrlno").DataPropertyName = "ctrlno"
-            .Columns("mgrname").DataPropertyName = "name"
-            .Columns("status").DataPropertyName = "status"
+            .Columns("MGRName").DataPropertyName = "name"
+            .Columns("Status").DataPropertyName = "status"
             .Columns("doj").DataPropertyName = "doj"
             .Columns("doj").DefaultCellStyle.Format = "dd MMM yyyy"
         End With

@@ -120,9 +120,9 @@ Public Class Frm_OTAAccounts
         With DGV1
             .DataSource = DS.Tables("1")
         End With
-        DGV1.Columns("name").Width = 300
-        DGV1.Columns("glactno").Width = 100
-        DGV1.Columns("Ctrlno").Visible = False
+        DGV1.Columns("Name").Width = 300
+        DGV1.Columns("Glactno").Width = 100
+        DGV1.Columns("ctrlno").Visible = False
         ' The year comes from today's date, so only ledger accounts of the current financial year
         ' can be chosen.
         mFY = GetFY(1, Now, "")

@@ -61,8 +61,8 @@ Public Partial Class Frm_OTACommission_Periodwise
         DGV1.Columns("cno").Visible = False
 
         DGV1.Columns("txndt").DefaultCellStyle.Format = "dd MMM yyyy HH:mmm"
-        DGV1.Columns("billamount").DefaultCellStyle.Format = "#0.00"
-        DGV1.Columns("rent").DefaultCellStyle.Format = "#0.00"
+        DGV1.Columns("BILLAMOUNT").DefaultCellStyle.Format = "#0.00"
+        DGV1.Columns("RENT").DefaultCellStyle.Format = "#0.00"
 
         ' Columns are picked by position in the SELECT list. Here 3 to 12 run from BILLAMOUNT to
         ' usernm, so reordering the query changes which columns get aligned.
@@ -76,25 +76,25 @@ Public Partial Class Frm_OTACommission_Periodwise
         DGV1.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DGV1.ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.True
         DGV1.Columns("txndt").HeaderText = "Txn. Date"
-        DGV1.Columns("OTANAME").HeaderText = "OTA Name"
-        DGV1.Columns("guestname").HeaderText = "Guest Name"
+        DGV1.Columns("OTAName").HeaderText = "OTA Name"
+        DGV1.Columns("GuestName").HeaderText = "Guest Name"
         DGV1.Columns("voucherno").HeaderText = "Voucher No."
-        DGV1.Columns("Commission").HeaderText = "Commn. Amount"
+        DGV1.Columns("commission").HeaderText = "Commn. Amount"
         DGV1.Columns("usernm").HeaderText = "user Name"
         DGV1.Columns("entrydate").HeaderText = "Check-In Date"
 
         DGV1.Columns("commrate").HeaderText = "Comn Rate"
         DGV1.Columns("gstrate").HeaderText = "GST Rate"
-        DGV1.Columns("TCSRATE").HeaderText = "TCS Rate"
-        DGV1.Columns("totalcommn").HeaderText = "Total Commn."
-        DGV1.Columns("billamount").HeaderText = "Bill Amount"
+        DGV1.Columns("tcsrate").HeaderText = "TCS Rate"
+        DGV1.Columns("TotalCommn").HeaderText = "Total Commn."
+        DGV1.Columns("BILLAMOUNT").HeaderText = "Bill Amount"
 
 
         Call StopSort(Me.DGV1)
 
         If DGV1.Rows.Count > 0 Then DGV1.Rows(DGV1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Cyan
         ' Freezing this column also freezes every column to its left.
-        DGV1.Columns("totalcommn").Frozen = True
+        DGV1.Columns("TotalCommn").Frozen = True
         Application.DoEvents()
 
     End Sub

@@ -12,7 +12,7 @@ Public Class Frm_Res_ArrRoom
     Public Sub MakeDGV()
         Dim DT As New DataTable
         Using Cn As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select [Room No]=rnoa,[Guest Name]=name,[Check In]=convert(varchar(20),ci_date,103),[Check Out]=convert(varchar(20),co_date,103),[Advance Adjusted]=convert(varchar(20),isnull(reserve_adv,0)) from guest where reserve_ref in (select myctrlno from sptbrs1 where ctrlno=@ctrlno) order by ci_date", Cn)
+            Dim DA As New SqlDataAdapter("select [Room No]=(select rnoa from room where rno=guest.rno),[Guest Name]=name,[Check In]=convert(varchar(20),ci_date,103),[Check Out]=convert(varchar(20),co_date,103),[Advance Adjusted]=convert(varchar(20),isnull(reserve_adv,0)) from guest where reserve_ref in (select myctrlno from sptbrs1 where ctrlno=@ctrlno) order by ci_date", Cn)
             DA.SelectCommand.Parameters.AddWithValue("@ctrlno", CInt(G_RS_CtrlNo))
             DA.Fill(DT)
         End Using

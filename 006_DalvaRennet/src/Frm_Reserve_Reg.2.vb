@@ -206,13 +206,13 @@ Partial Public Class Frm_Reserve_Reg
     DGV1.Columns("Guest Name").Width = 150
     DGV1.Columns("City").Width = 80
     DGV1.Columns("myctrlno").HeaderText = "Res.Ref.No."
-    DGV1.Columns("company Name").Width = 150
+    DGV1.Columns("Company Name").Width = 150
     DGV1.Columns("Arrived Rooms").Width = 40
     DGV1.Columns("Cancelled Room").Width = 40
-    DGV1.Columns("mktmgr").Width = 0
-    DGV1.Columns("AutoBillAMt").DefaultCellStyle.Format = "#0.00"
-    DGV1.Columns("AutoBillAMt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-    DGV1.Columns("AutoBillAMt").Width = 80
+    DGV1.Columns("mktmgr").Width = 5
+    DGV1.Columns("AutoBillAmt").DefaultCellStyle.Format = "#0.00"
+    DGV1.Columns("AutoBillAmt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+    DGV1.Columns("AutoBillAmt").Width = 80
 
     ' The old position is restored only if that row still exists in the new result.
     If CurRow < DGV1.Rows.Count Then

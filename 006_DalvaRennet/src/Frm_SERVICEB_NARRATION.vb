@@ -55,18 +55,18 @@ Public Class Frm_SERVICEB_NARRATION
         ' These lookups use the column aliases from the query, so renaming an alias there breaks
         ' them.
         dgv1.Columns("txndt").DefaultCellStyle.Format = "dd MMM yyyy"
-        dgv1.Columns("amount").DefaultCellStyle.Format = "#0.00"
-        dgv1.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dgv1.Columns("bno").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgv1.Columns("AMOUNT").DefaultCellStyle.Format = "#0.00"
+        dgv1.Columns("AMOUNT").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgv1.Columns("BNO").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ' cno stays in the grid, hidden, because the double-click reads it.
-        dgv1.Columns("cno").Visible = False
+        dgv1.Columns("CNO").Visible = False
         dgv1.Columns("txndt").Width = 80
-        dgv1.Columns("bno").Width = 60
-        dgv1.Columns("payment mode").Width = 100
-        dgv1.Columns("guest name/gl name").Width = 200
+        dgv1.Columns("BNO").Width = 60
+        dgv1.Columns("Payment Mode").Width = 100
+        dgv1.Columns("Guest Name/GL Name").Width = 200
         dgv1.Columns("partic").Width = 300
-        dgv1.Columns("amount").Width = 100
-        dgv1.Columns("amount").Width = 80
+        dgv1.Columns("AMOUNT").Width = 100
+        dgv1.Columns("AMOUNT").Width = 80
 
 
     End Sub

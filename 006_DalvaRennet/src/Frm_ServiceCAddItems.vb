@@ -16,7 +16,7 @@ Public Class Frm_ServiceCAddItems
         DGV1.Columns(0).Width = 200
         DGV1.Columns(1).Width = 100
         ' Column 2 holds ctrlno, which BUpdate reads as the row key.
-        DGV1.Columns(2).Width = 0
+        DGV1.Columns(2).Width = 5
         ' A rate of 5 shows as 5.00.
         DGV1.Columns(1).DefaultCellStyle.Format = "#0.00"
         Call GetDGVPOS(DGV1, "1")

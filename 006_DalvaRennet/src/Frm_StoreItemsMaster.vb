@@ -135,17 +135,17 @@ Public Class Frm_StoreItemsMaster
                 DGV1.Columns(10).Visible = False
                 DGV1.Columns(11).Width = 30
                 DGV1.Columns(12).Width = 70
-                DGV1.Columns("itceligible").HeaderText = "ITC  ELI GIB LE"
+                DGV1.Columns("ITCEligible").HeaderText = "ITC  ELI GIB LE"
                 ' Each edit box takes the width of its grid column and sits directly after the
                 ' previous one, starting at the grid's left edge. For example, Item Name is 206
                 ' wide at X 12, so Lower Unit starts at X 218.
-                TBName.Width = DGV1.Columns("Item NAme").Width
+                TBName.Width = DGV1.Columns("Item Name").Width
                 TBLUName.Width = DGV1.Columns("Lower Unit").Width
                 TBHUName.Width = DGV1.Columns("Higher Unit").Width
-                TBLUperHU.Width = DGV1.Columns("Lower Unit Per Higher Unit").Width
+                TBLUperHU.Width = DGV1.Columns("Lower Unit per Higher Unit").Width
                 TBSTRate.Width = DGV1.Columns("ST Rate").Width
                 TBLStock.Width = DGV1.Columns("Lower Stock Limit for Indent").Width
-                ComboBoxDept.Width = DGV1.Columns("store department").Width
+                ComboBoxDept.Width = DGV1.Columns("Store Department").Width
                 ComboboxGLAC.Width = DGV1.Columns("GL A/C to debit the Purchases").Width
                 TBLocation.Width = 100
                 TBName.Location = New Point(DGV1.Location.X, TBName.Location.Y)

@@ -18,8 +18,8 @@ label1:
 
         DGV1.AutoGenerateColumns = False
         DGV1.DataSource = DsDvSites.Tables("1")
-        DGV1.Columns("sno").DataPropertyName = "sno"
-        DGV1.Columns("cname").DataPropertyName = "cname"
+        DGV1.Columns("SNo").DataPropertyName = "sno"
+        DGV1.Columns("CName").DataPropertyName = "cname"
         DGV1.Columns("ltxndt").DataPropertyName = "ltxndt"
         DGV1.Columns("ctrlno").DataPropertyName = "ctrlno"
         DGV1.Columns("button").DataPropertyName = "button"
@@ -50,9 +50,9 @@ label1:
         End If
 
         ' Only user number 1 may edit names or see the Update, Delete and Set Online buttons.
-        DGV1.Columns("cname").ReadOnly = Not (User.Number = 1)
+        DGV1.Columns("CName").ReadOnly = Not (User.Number = 1)
         DGV1.Columns("button").Visible = User.Number = 1
-        DGV1.Columns("delete").Visible = User.Number = 1
+        DGV1.Columns("Delete").Visible = User.Number = 1
         DGV1.Columns("Change").Visible = User.Number = 1
 
 
@@ -80,7 +80,7 @@ label1:
             ExecuteSQL("update systems set cname = '" & CStr(PWO.DUMP(PWO.PWFORTR(DGV1.Rows(e.RowIndex).Cells("cname").Value.ToString().Trim().ToLower(), "ENCRYPTION_KEY_PLACEHOLDER"))).Replace("'", "''") & "' where ctrlno=" & DGV1.Rows(e.RowIndex).Cells("ctrlno").Value, 0, 999999999, "org")
             UpdateDGV()
         End If
-        If e.ColumnIndex = DGV1.Columns("delete").Index Then
+        If e.ColumnIndex = DGV1.Columns("Delete").Index Then
             ' No and Cancel both leave without deleting and skip the Set Online check.
             If MsgBox("Are you sure to Delete this Row", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                 ExecuteSQL("delete from systems where ctrlno=" & DGV1.Rows(e.RowIndex).Cells("ctrlno").Value, 0, 999999999, "org")

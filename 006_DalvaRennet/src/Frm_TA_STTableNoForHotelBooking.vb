@@ -26,8 +26,8 @@ Public Class Frm_TA_STTableNoForHotelBooking
             DGV1.Columns("servicetype").Visible = False
             DGV1.Columns("sttableno").Visible = False
             DGV1.Columns("method").Visible = False
-            DGV1.Columns("servicename").Width = 160
-            DGV1.Columns("sttablename").Width = 170
+            DGV1.Columns("ServiceName").Width = 160
+            DGV1.Columns("STTableName").Width = 170
             DGV1.Columns("MethodName").Width = 100
             ' Column 4 is ServiceName, the first visible column. CurrentCell cannot be set on the
             ' hidden columns before it.

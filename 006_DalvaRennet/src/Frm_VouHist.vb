@@ -18,17 +18,17 @@ Public Class Frm_VouHist
             DGV1.Columns(I).Visible = False
         Next
         DGV1.Columns("EditDate").Visible = True
-        DGV1.Columns("txndt").Visible = True
-        DGV1.Columns("partic").Visible = True
-        DGV1.Columns("amt").Visible = True
+        DGV1.Columns("TXNDT").Visible = True
+        DGV1.Columns("PARTIC").Visible = True
+        DGV1.Columns("AMT").Visible = True
         DGV1.Columns("amttyp").Visible = True
         ' Column names come from the first select, so User_Name also labels the current voucher's
         ' user.
-        DGV1.Columns("user_name").Visible = True
+        DGV1.Columns("User_Name").Visible = True
 
-        DGV1.Columns("txndt").DefaultCellStyle.Format = "dd MMM yyyy"
-        DGV1.Columns("amt").DefaultCellStyle.Format = "#0.00"
-        DGV1.Columns("amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DGV1.Columns("TXNDT").DefaultCellStyle.Format = "dd MMM yyyy"
+        DGV1.Columns("AMT").DefaultCellStyle.Format = "#0.00"
+        DGV1.Columns("AMT").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         Me.Cursor = Cursors.Default
     End Sub

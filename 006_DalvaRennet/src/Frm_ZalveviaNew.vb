@@ -43,9 +43,9 @@ Public Class Frm_ZalveviaNew
         ' are generated from the query.
         DGV1.AutoGenerateColumns = False
         DGV1.DataSource = DS.Tables("ols")
-        DGV1.Columns("G_ZALVEVIA").DataPropertyName = "G_ZALVEVIA"
+        DGV1.Columns("g_zalvevia").DataPropertyName = "G_ZALVEVIA"
         DGV1.Columns("outlet").DataPropertyName = "name"
-        DGV1.Columns("code").DataPropertyName = "code"
+        DGV1.Columns("CODE").DataPropertyName = "code"
         DGV1.Columns("G_SHANTISTART1").DataPropertyName = "G_SHANTISTART1"
         DGV1.Columns("G_SHANTISTART2").DataPropertyName = "G_SHANTISTART2"
         DGV1.Columns("G_SHANTISTART3").DataPropertyName = "G_SHANTISTART3"
@@ -66,8 +66,8 @@ Public Class Frm_ZalveviaNew
         DGV1.Columns("G_FONT9").DataPropertyName = "G_FONT9"
         DGV1.Columns("G_FONT10").DataPropertyName = "G_FONT10"
         DGV1.Columns("G_FONT7").DataPropertyName = "G_FONT7"
-        DGV1.Columns("defvalue").DataPropertyName = "defvalue"
-        DGV1.Columns("reset").DataPropertyName = "reset"
+        DGV1.Columns("DefValue").DataPropertyName = "defvalue"
+        DGV1.Columns("Reset").DataPropertyName = "reset"
 
     End Sub
 

@@ -103,7 +103,8 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub CashBoxPostingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CashBoxPostingToolStripMenuItem.Click
-        LoadForm(Frm_CashBoxPost)
+        ' Posting goes into the user's open cash box, which exists only with cash boxes in use.
+        If G_CashBox = 1 Then LoadForm(Frm_CashBoxPost)
     End Sub
 
     Private Sub CashBoxReviewPrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CashBoxReviewPrintToolStripMenuItem.Click
@@ -340,10 +341,12 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub ServiceTaxMasterTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterTableToolStripMenuItem.Click
+        STTABLENAME = " sttabler "
         LoadForm(Frm_STTableR)
     End Sub
 
     Private Sub ServiceTaxMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterToolStripMenuItem.Click
+        STTABLENAME = " sttabler "
         LoadForm(Frm_STTableR)
     End Sub
 

@@ -28,6 +28,9 @@ Public Class PW
             User.OneTime = True
             ExecuteSQLWithParams("exec spupdusr @usernm,@version,0,@userno,0,'',@computer", New SqlParameter("@usernm", UName), _
                 New SqlParameter("@version", "" & G_Version), New SqlParameter("@userno", User.Number), New SqlParameter("@computer", "" & ThisComputerName))
+            ' With cash boxes in use, a user without an open cash box on this computer opens or joins one first.
+            If G_CashBox = 1 AndAlso IsNothing(GetDRParams("select ctrlno from cashboxuser where computername=@computer and usernm=@usernm and status<>'N'", _
+                New SqlParameter("@computer", "" & ThisComputerName), New SqlParameter("@usernm", UName))) Then Frm_CashBoxOpen.ShowDialog()
         Else
             User1.Name = UName
             User1.Number = DR("userno")

@@ -292,6 +292,7 @@ Public Class PowerTA
     End Sub
 
     Private Sub ServiceTaxMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterToolStripMenuItem.Click
+        STTABLENAME = " sttabler "
         LoadForm(Frm_STTableR)
     End Sub
 

@@ -100,8 +100,8 @@ Public Class frm_mis2
         ' these lookups.
         DGV1.DataSource = DS.Tables("1")
         DGV1.Columns("DDIFF").Visible = False
-        DGV1.Columns("METHOD").Visible = False
-        DGV1.Columns("txndt").DefaultCellStyle.Format = "dd MMM yyyy"
+        DGV1.Columns("Method").Visible = False
+        DGV1.Columns("Txndt").DefaultCellStyle.Format = "dd MMM yyyy"
         DGV1.Columns("cash").DefaultCellStyle.Format = "#0.00"
         DGV1.Columns("cash").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DGV1.Columns("creditcard").DefaultCellStyle.Format = "#0.00"

@@ -52,6 +52,11 @@ Public Module Harness
     ' Closes each message box the program opens, answering it with the next queued answer (else its default).
     Public Sub StartWatcher()
         If Watcher IsNot Nothing Then Exit Sub
+        ' The program's configuration file gives its settings' defaults, and the runner's process doesn't read it: without them
+        ' Mono saves a setting that was never read as empty. Reading each once keeps its default through a save.
+        For Each P As Configuration.SettingsProperty In DalvaRen.net.My.MySettings.Default.Properties
+            DalvaRen.net.My.MySettings.Default(P.Name).ToString()
+        Next
         ' Without a handler Mono answers an exception inside an event handler with Application.Exit, which closes the
         ' main window and ends the process; the exception is recorded among the messages instead.
         AddHandler Application.ThreadException, Sub(Sender, E)

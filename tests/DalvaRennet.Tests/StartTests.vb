@@ -60,6 +60,30 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub WithCashBoxesTheLoginOpensTheUsersCashBoxThatPostingShows()
+        User.Name = "Not Logged In" : User.Number = 0
+        G_CashBox = 1
+        ' The cash box dialog opens inside the login: it is filled and opened as a user would.
+        Dim Opener As New Threading.Timer(Sub(State)
+                                              Dim O = Application.OpenForms.OfType(Of Frm_CashBoxOpen).FirstOrDefault
+                                              If O IsNot Nothing AndAlso O.Visible Then O.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                                          O.TBOpgBal.Text = "500"
+                                                                                                                          O.ButtonOpen.PerformClick()
+                                                                                                                      End Sub))
+                                          End Sub, Nothing, 300, 300)
+        Dim F As PW = DalvaRen.net.My.MyProject.Forms.PW
+        F.Show()
+        F.TBUser.Text = "ADMIN"
+        F.TBPW.Text = "ADMIN1"
+        F.ButtonLogin.PerformClick()
+        Opener.Dispose()
+        Assert.Equal(500D, CDec(Harness.Scalar("select opgbal from cashbox where ctrlno=(select cashboxno from cashboxuser where usernm='ADMIN' and status='Y')")))
+        Dim P As Frm_CashBoxPost = DalvaRen.net.My.MyProject.Forms.Frm_CashBoxPost
+        P.Show()
+        Assert.Equal("Opening Balance : 500.00", P.Label3.Text)
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordIsRefused()
         User.Name = "Not Logged In" : User.Number = 0
         Dim F As PW = DalvaRen.net.My.MyProject.Forms.PW
