@@ -122,7 +122,7 @@ Public Class Frm_AgeAnalysis
         End If
         With DGV1
             .DataSource = DS.Tables("dgv1")
-            .Columns("Title of the Account").Width = 300
+            .Columns("TITLE OF THE ACCOUNT").Width = 300
 
             ' Gives every column after the title a width of 80. The per-column widths set after
             ' this loop override it, so they must stay after it.
@@ -130,7 +130,7 @@ Public Class Frm_AgeAnalysis
                 .Columns(Q).Width = 80
                 .Columns(Q).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             Next
-            .Columns("O/S Balance").Width = 110
+            .Columns("O/S BALANCE").Width = 110
             .Columns("S/O").Width = 20
             .Columns("O/S BALANCE").DefaultCellStyle.Format = "#0.00"
             .Columns("BALANCE ON ACCOUNT").DefaultCellStyle.Format = "#0.00"
@@ -144,10 +144,10 @@ Public Class Frm_AgeAnalysis
 
             ' Hidden rather than removed, because the double-click drill-down reads CGP_ACTNO from
             ' the row.
-            .Columns("cgp_actno").Visible = False
+            .Columns("CGP_ACTNO").Visible = False
             .Columns("txnno").Visible = False
 
-            .Columns("company").Visible = False
+            .Columns("COMPANY").Visible = False
             .Columns("balance1").Visible = False
         End With
         GetDGVPOS(DGV1, Name)

@@ -29,7 +29,7 @@ Public Class Frm_StockRegister
         Dim DR As DataRow = GetDRParams("select isnull((select opgbal from storeprimary where ictrlno=@ctrlno and fy=@fy),0)+isnull((select sum(case when amttyp='C' then qty else -qty end) from storehist where ctrlno=@ctrlno and txndt>=@bofy and txndt<@sdt),0) opg", _
             New SqlClient.SqlParameter("@ctrlno", ComboBoxItem.SelectedValue), New SqlClient.SqlParameter("@fy", FY), New SqlClient.SqlParameter("@bofy", BOFYFY(FY)), New SqlClient.SqlParameter("@sdt", SDT))
         Dim SQL As String = "select h.txndt [Date],b.chlno [Chalan No],case when h.adjust='Y' then 'Adjustment' when h.amttyp='C' then 'Purchase' " & _
-            "when h.issuedtotype=1 then 'Issue - '+isnull((select name from outlet where code=h.issuedtocode),'') else 'Issue - '+isnull((select top 1 iname from hkoutlet where outlet=h.issuedtocode),'') end [Particulars]," & _
+            "when b.issuedtotype=1 then 'Issue - '+isnull((select name from outlet where code=b.issuedtocode),'') else 'Issue - '+isnull((select top 1 iname from hkoutlet where outlet=b.issuedtocode),'') end [Particulars]," & _
             "cast(case when h.amttyp='C' then h.qty else 0 end/@lu as decimal(18,3)) [Received],cast(case when h.amttyp='D' then h.qty else 0 end/@lu as decimal(18,3)) [Issued],cast(0 as decimal(18,3)) [Balance] " & _
             "from storehist h left join storebills b on h.bctrlno=b.bctrlno where h.ctrlno=@ctrlno and h.txndt>=@sdt and datediff(d,h.txndt,@edt)>=0 order by h.txndt,h.bctrlno"
         Using CN As New SqlClient.SqlConnection(CnString)

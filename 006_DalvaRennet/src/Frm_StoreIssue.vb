@@ -126,7 +126,7 @@ Public Class Frm_StoreIssue
             "select @c=isnull(max(chlno),0)+1 from storebills where storeno=@storeno and amttyp=@amttyp " & _
             "insert into storebills (bctrlno,storeno,chlno,txndt,amttyp,adjust,txntyp,issuedtotype,issuedtocode) values (@b,@storeno,@c,@txndt,@amttyp,@adjust,@txntyp,@type,@code) "
         For X As Integer = 0 To Rows.Rows.Count - 1
-            SQL = SQL & "insert into storehist (ctrlno,bctrlno,qty,rate,damt,amttyp,adjust,txndt,issuedtotype,issuedtocode) select ctrlno,@b,@q" & X & "*cast(luperhu as decimal(18,3)),isnull(rate,0),0,@amttyp,@adjust,@txndt,@type,@code from storeitems where ctrlno=@i" & X & " "
+            SQL = SQL & "insert into storehist (ctrlno,bctrlno,qty,rate,damt,amttyp,adjust,txndt) select ctrlno,@b,@q" & X & "*cast(luperhu as decimal(18,3)),isnull(rate,0),0,@amttyp,@adjust,@txndt from storeitems where ctrlno=@i" & X & " "
             CMD.Parameters.AddWithValue("@i" & X, Rows.Rows(X)("ctrlno"))
             CMD.Parameters.AddWithValue("@q" & X, Rows.Rows(X)("Qty"))
         Next

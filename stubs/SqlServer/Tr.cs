@@ -128,6 +128,7 @@ class Tr
             case QualifiedJoin j:
                 {
                     var l = TableRef(j.FirstTableReference); var r = TableRef(j.SecondTableReference);
+                    if (j.SecondTableReference is JoinTableReference) r = "(" + r + ")";
                     var kind = j.QualifiedJoinType switch { QualifiedJoinType.LeftOuter => " LEFT JOIN ", QualifiedJoinType.RightOuter => " RIGHT JOIN ", QualifiedJoinType.FullOuter => " FULL JOIN ", _ => " JOIN " };
                     return l + kind + r + " ON " + Bool(j.SearchCondition);
                 }

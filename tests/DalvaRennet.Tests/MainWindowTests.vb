@@ -30,7 +30,6 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub MenuAndToolbarOpenTheirFormsAsChildrenAndCloseAllClosesThem()
-        Harness.Scalar("insert into restco (channel,name) values (1,'RESTAURANT')")
         ShowMain()
         Main.TSBGLTxn.PerformClick()
         Main.RentTypeTableToolStripMenuItem.PerformClick()

@@ -8,7 +8,7 @@ Public Class RestaurantSetupTests
 
     Public Sub New()
         Harness.BehindLicence()
-        Harness.Scalar("insert into restco (channel,name,company,selfdeal) values (1,'MAIN',1,'Y') update outlet set channel=1 where code=1 " &
+        Harness.Scalar("update restco set name='MAIN' where channel=1 " &
             "insert into outlet (code,name,company,channel) values (2,'BAR',1,1) " &
             "insert into kitgroup (code,name) values ('1','SOUPS') insert into kitgroup (code,name) values ('2','DRINKS') " &
             "insert into kitclass (code,name) values (1,'VEG') insert into kitclass_2 (code,name) values (1,'HOT')")
@@ -152,7 +152,7 @@ Public Class RestaurantSetupTests
     End Sub
 
     Private Function OpenChalan() As Frm_Chalan1
-        Harness.Scalar("insert into toutlet (outlet,name,company) values (1,'TRAVEL DESK',1) insert into travelagent (code,name,outlet) values (4,'ABC TOURS',1)")
+        Harness.Scalar("insert into travelagent (code,name,outlet) values (4,'ABC TOURS',1)")
         Dim F As Frm_Chalan1 = DalvaRen.net.My.MyProject.Forms.Frm_Chalan1
         LoadForm(F)
         F.TabControl1.SelectedIndex = 2

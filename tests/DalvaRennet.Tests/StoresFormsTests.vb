@@ -113,7 +113,7 @@ Public Class StoresFormsTests
 
     <Fact>
     Public Sub TourBillIsTheCostLessDiscountUnderTheNextBillNumber()
-        Harness.Scalar("insert into toutlet (outlet,company,name) values (1,1,'TOURS') " &
+        Harness.Scalar("" &
             "insert into ta_itinerary (name,outlet,tc,billed,billno) values ('OLD TOUR',1,9000,'Y',7) " &
             "insert into ta_itinerary (name,outlet,tc,billed) values ('KERALA TOUR',1,20000,'') " &
             "insert into ta_advance (ictrlno,amt,mop) values (2,5000,1)")
@@ -159,7 +159,7 @@ Public Class StoresFormsTests
 
     <Fact>
     Public Sub TourAdvanceIsSavedAsCashAndNeedsAnAmount()
-        Harness.Scalar("insert into toutlet (outlet,company,name) values (1,1,'TOURS') insert into ta_itinerary (name,outlet,tc,billed) values ('KERALA TOUR',1,20000,'')")
+        Harness.Scalar("insert into ta_itinerary (name,outlet,tc,billed) values ('KERALA TOUR',1,20000,'')")
         G_TACtrlno = 1
         Dim F As Frm_TA_Advance = DalvaRen.net.My.MyProject.Forms.Frm_TA_Advance
         F.Show()

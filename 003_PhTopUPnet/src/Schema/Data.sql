@@ -12,7 +12,14 @@ GO
 -- Financial year from 1 April; fy is the year it starts in.
 if not exists(select * from finyear where company=1) insert into finyear (company,fy,[date],description) values (1,year(dateadd(m,-3,getdate())),convert(datetime,'1 Apr ' + convert(varchar(4),year(dateadd(m,-3,getdate())))),convert(varchar(4),year(dateadd(m,-3,getdate()))) + '-' + convert(varchar(4),year(dateadd(m,-3,getdate()))+1))
 GO
-if not exists(select * from outlet where code=1) insert into outlet (code,name,company,channel,kotdate,autokot) values (1,'RESTAURANT',1,0,getdate(),'N')
+if not exists(select * from restco where channel=1) insert into restco (channel,name,shname,company,selfdeal) values (1,'RESTAURANT','REST',1,'Y')
+GO
+if not exists(select * from outlet where code=1) insert into outlet (code,name,company,channel,kotdate,autokot) values (1,'RESTAURANT',1,1,getdate(),'N')
+GO
+-- The banquet's one name-and-address record, which Frm_Banqco edits in place.
+if not exists(select * from banqco) insert into banqco (company) values (1)
+GO
+if not exists(select * from toutlet where outlet=1) insert into toutlet (outlet,name,company,selfdeal) values (1,'TRAVEL DESK',1,'Y')
 GO
 if not exists(select * from co_rest_ol where ocode=1) insert into co_rest_ol (ocode,olname,cocode,rcode) values (1,'RESTAURANT',1,1)
 GO

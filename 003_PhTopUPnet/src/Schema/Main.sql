@@ -73,7 +73,8 @@ CREATE TABLE advance (
     [crcardbank] varchar(100) NULL DEFAULT '',
     [crcardname] varchar(100) NULL DEFAULT '',
     [crcardno] varchar(100) NULL DEFAULT '',
-    [crcardnum] varchar(100) NULL DEFAULT ''
+    [crcardnum] varchar(100) NULL DEFAULT '',
+    [ano] int NULL DEFAULT 0
 )
 GO
 
@@ -480,6 +481,7 @@ CREATE TABLE chalan (
     [finalamt_t] money NULL DEFAULT 0,
     [finalbasic] money NULL DEFAULT 0,
     [finalbasic_t] money NULL DEFAULT 0,
+    [finalbata] money NULL DEFAULT 0,
     [finalbata_t] money NULL DEFAULT 0,
     [finaldate] datetime NULL,
     [finaltax] money NULL DEFAULT 0,
@@ -1214,6 +1216,18 @@ CREATE TABLE epbxmodel (
 GO
 
 CREATE TABLE epbxstatus (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [extn] varchar(100) NULL DEFAULT '',
+    [guestname] varchar(100) NULL DEFAULT '',
+    [occupancy] int NULL DEFAULT 0,
+    [clean] varchar(10) NULL DEFAULT '',
+    [alarm1] varchar(10) NULL DEFAULT '',
+    [alarm2] varchar(10) NULL DEFAULT '',
+    [alarm3] varchar(10) NULL DEFAULT '',
+    [callset] varchar(1) NULL DEFAULT '',
+    [message] varchar(500) NULL DEFAULT '',
+    [guestgroup] varchar(100) NULL DEFAULT '',
+    [dnd] varchar(10) NULL DEFAULT '',
     [txndt] datetime NULL
 )
 GO
@@ -1441,7 +1455,6 @@ CREATE TABLE glprimld (
     [sttableno] int NULL DEFAULT 0,
     [subgrp] varchar(100) NULL DEFAULT '',
     [tdno] int NULL DEFAULT 0,
-    [txndt] datetime NULL,
     [txnglno] varchar(100) NULL DEFAULT '',
     [txnno] int NULL DEFAULT 0,
     [pan] varchar(20) NULL DEFAULT ''
@@ -1715,7 +1728,9 @@ CREATE TABLE guestad (
     [plantype] int NULL DEFAULT 0,
     [state] varchar(100) NULL DEFAULT '',
     [tkttaxrate] varchar(100) NULL DEFAULT '',
-    [lastvisit] datetime NULL
+    [lastvisit] datetime NULL,
+    [rent] money NULL DEFAULT 0,
+    [discount] money NULL DEFAULT 0
 )
 GO
 
@@ -1925,7 +1940,8 @@ CREATE TABLE kithist1 (
     [usernm] varchar(100) NULL DEFAULT '',
     [wno] int NULL DEFAULT 0,
     [ndiscount] money NULL DEFAULT 0,
-    [pmode1] int NULL DEFAULT 0
+    [pmode1] int NULL DEFAULT 0,
+    [drate] decimal(18,2) NULL DEFAULT 0
 )
 GO
 
@@ -2237,15 +2253,19 @@ CREATE TABLE otacommission (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [txndt] datetime NULL,
     [commrate] money NULL DEFAULT 0,
-    [commgstrate] money NULL DEFAULT 0,
-    [commtcsrate] money NULL DEFAULT 0,
+    [gstrate] money NULL DEFAULT 0,
+    [tcsrate] money NULL DEFAULT 0,
     [commtdsrate] money NULL DEFAULT 0,
     [commission] money NULL DEFAULT 0,
-    [commgst] money NULL DEFAULT 0,
-    [commtcs] money NULL DEFAULT 0,
+    [gst] money NULL DEFAULT 0,
+    [tcs] money NULL DEFAULT 0,
     [commtds] money NULL DEFAULT 0,
     [voucherno] varchar(100) NULL DEFAULT '',
-    [usernm] varchar(100) NULL DEFAULT ''
+    [usernm] varchar(100) NULL DEFAULT '',
+    [status] varchar(1) NULL DEFAULT '',
+    [grno] int NULL DEFAULT 0,
+    [cno] int NULL DEFAULT 0,
+    [entrydate] datetime NULL
 )
 GO
 
@@ -2266,7 +2286,6 @@ CREATE TABLE outlet (
     [name] varchar(100) NULL DEFAULT '',
     [norate] varchar(100) NULL DEFAULT '',
     [onepercent] money NULL DEFAULT 0,
-    [outlet] int NULL DEFAULT 0,
     [roundoff] varchar(100) NULL DEFAULT '',
     [saletaxno] varchar(100) NULL DEFAULT '',
     [sc_door] decimal(18,2) NULL DEFAULT 0,
@@ -2544,7 +2563,6 @@ CREATE TABLE room (
     [gno] int NULL DEFAULT 0,
     [grp] int NULL DEFAULT 0,
     [grpname] varchar(500) NULL DEFAULT '',
-    [gstin] varchar(100) NULL DEFAULT '',
     [guestname] varchar(500) NULL DEFAULT '',
     [hostid] varchar(100) NULL DEFAULT '',
     [kavachadd] decimal(18,2) NULL DEFAULT 0,
@@ -2584,7 +2602,6 @@ CREATE TABLE room (
     [tariff] varchar(100) NULL DEFAULT '',
     [time] datetime NULL,
     [tno] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL,
     [txntime] varchar(100) NULL DEFAULT '',
     [waiter] varchar(100) NULL DEFAULT '',
     [wname] varchar(100) NULL DEFAULT ''
@@ -3283,8 +3300,6 @@ CREATE TABLE storehist (
     [bctrlno] int NULL DEFAULT 0,
     [ctrlno] int NULL DEFAULT 0,
     [damt] money NULL DEFAULT 0,
-    [issuedtocode] int NULL DEFAULT 0,
-    [issuedtotype] int NULL DEFAULT 0,
     [price] money NULL DEFAULT 0,
     [qty] decimal(18,3) NULL DEFAULT 0,
     [rate] money NULL DEFAULT 0,
@@ -3564,12 +3579,16 @@ CREATE TABLE ta_servicetaxsetting (
 GO
 
 CREATE TABLE tdcars (
-    [name] varchar(100) NULL DEFAULT ''
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [name] varchar(100) NULL DEFAULT '',
+    [number] varchar(100) NULL DEFAULT ''
 )
 GO
 
 CREATE TABLE tddrivers (
-    [name] varchar(100) NULL DEFAULT ''
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [name] varchar(100) NULL DEFAULT '',
+    [number] varchar(100) NULL DEFAULT ''
 )
 GO
 

@@ -637,10 +637,10 @@ CREATE PROCEDURE otacommentry @commrate money = 0, @gstrate money = 0, @tcsrate 
 AS
 SET NOCOUNT ON
 IF isnumeric(@p7) = 1
-INSERT INTO otacommission (txndt, commrate, commgstrate, commtcsrate, commtdsrate, commission, commgst, commtcs, commtds, voucherno, usernm)
+INSERT INTO otacommission (txndt, commrate, gstrate, tcsrate, commtdsrate, commission, gst, tcs, commtds, voucherno, usernm)
 VALUES (getdate(), @commrate, @gstrate, @tcsrate, @p4, @p5, @p6, convert(money, @p7), convert(money, @p8), @p9, @p10)
 ELSE
-INSERT INTO otacommission (txndt, commrate, commgstrate, commtcsrate, commtdsrate, commission, commgst, commtcs, commtds, voucherno, usernm)
+INSERT INTO otacommission (txndt, commrate, gstrate, tcsrate, commtdsrate, commission, gst, tcs, commtds, voucherno, usernm)
 VALUES (getdate(), @commrate, @gstrate, @tcsrate, 0, @p4, @p5, @p6, 0, @p7, @p8)
 SET @commctrlno = @@IDENTITY
 IF isnumeric(@p7) = 0 SET @p9 = convert(varchar(100), @commctrlno)
@@ -1060,8 +1060,8 @@ SELECT @chlno = isnull(max(chlno), 0) + 1 FROM storebills WHERE storeno = @store
 SET @fy = dbo.findfy(isnull((SELECT TOP 1 company FROM store WHERE storeno = @storeno), 1), @txndt)
 INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, issuedtotype, issuedtocode, usernm)
 VALUES (@b, @storeno, @chlno, @txndt, 'D', 'N', 'I', 1, @outlet, @usernm)
-INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, txndt, issuedtotype, issuedtocode)
-SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt, 1, @outlet FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
+INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, txndt)
+SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
 UPDATE storeprimary SET balance = isnull(balance, 0) - isnull((SELECT sum(qty) FROM storehist h WHERE h.bctrlno = @bctrlno AND h.amttyp = 'C' AND h.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM storehist WHERE bctrlno = @bctrlno)
 GO
 -- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
