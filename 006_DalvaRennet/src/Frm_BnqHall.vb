@@ -2,10 +2,31 @@ Public Class Frm_BnqHall
     Dim DS As New DataSet
     Dim Started As Boolean
     Dim m_Key As Integer
+
+    ' The list's table, what one entry is called and the banquet column that uses an entry; the banquet function
+    ' master, in this layout, gives its own.
+    Protected Overridable ReadOnly Property ListTable As String
+        Get
+            Return "banqhall"
+        End Get
+    End Property
+
+    Protected Overridable ReadOnly Property Caption As String
+        Get
+            Return "Hall Name"
+        End Get
+    End Property
+
+    Protected Overridable ReadOnly Property UsedBy As String
+        Get
+            Return "hall"
+        End Get
+    End Property
+
     Sub UpdateDGV()
         If Not Started Then Exit Sub
         Using CN As New SqlClient.SqlConnection(CnString)
-            Dim DA As New SqlClient.SqlDataAdapter("select ctrlno,name [Hall Name] from banqhall order by name", CN)
+            Dim DA As New SqlClient.SqlDataAdapter("select ctrlno,name [" & Caption & "] from " & ListTable & " order by name", CN)
             DSClear(DS, "dgv")
             DA.Fill(DS, "dgv")
         End Using
@@ -47,12 +68,12 @@ Public Class Frm_BnqHall
     End Sub
 
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
-        If Trim(TBName.Text) = "" Then MsgBox("Hall Name cannot be blank") : TBName.Focus() : Exit Sub
+        If Trim(TBName.Text) = "" Then MsgBox(Caption & " cannot be blank") : TBName.Focus() : Exit Sub
         Try
             If m_Key = 0 Then
-                ExecuteSQLWithParams("insert into banqhall (name) values (@name)", New SqlClient.SqlParameter("@name", TBName.Text))
+                ExecuteSQLWithParams("insert into " & ListTable & " (name) values (@name)", New SqlClient.SqlParameter("@name", TBName.Text))
             Else
-                ExecuteSQLWithParams("update banqhall set name=@name where ctrlno=@key", New SqlClient.SqlParameter("@key", m_Key), New SqlClient.SqlParameter("@name", TBName.Text))
+                ExecuteSQLWithParams("update " & ListTable & " set name=@name where ctrlno=@key", New SqlClient.SqlParameter("@key", m_Key), New SqlClient.SqlParameter("@name", TBName.Text))
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -63,9 +84,9 @@ Public Class Frm_BnqHall
 
     Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click
         If m_Key = 0 Then Exit Sub
-        If Not IsNothing(GetDRParams("select top 1 ctrlno from banquet where hall=@key", New SqlClient.SqlParameter("@key", m_Key))) Then MsgBox("This entry is in use and cannot be deleted") : Exit Sub
+        If Not IsNothing(GetDRParams("select top 1 ctrlno from banquet where " & UsedBy & "=@key", New SqlClient.SqlParameter("@key", m_Key))) Then MsgBox("This entry is in use and cannot be deleted") : Exit Sub
         If MsgBox("Are you sure to delete this entry", MsgBoxStyle.YesNo + MsgBoxStyle.Critical) <> MsgBoxResult.Yes Then Exit Sub
-        ExecuteSQLWithParams("delete from banqhall where ctrlno=@key", New SqlClient.SqlParameter("@key", m_Key))
+        ExecuteSQLWithParams("delete from " & ListTable & " where ctrlno=@key", New SqlClient.SqlParameter("@key", m_Key))
         UpdateDGV()
     End Sub
 

@@ -59,10 +59,10 @@ Public Class Frm_SMSReports
         If ExecuteSQLDs(ds, SS, "1", 10000000, 0, "org") Then
             DGV1.DataSource = ds.Tables("1")
             ' These names must match the column aliases in the selects.
-            DGV1.Columns("SMS Sent On").Width = 150
+            DGV1.Columns("SMS Sent on").Width = 150
             DGV1.Columns("Ref.No").Width = 80
-            DGV1.Columns("Name").Width = 150
-            DGV1.Columns("Phone").Width = 350
+            DGV1.Columns(ds.Tables("1").Columns("Name").Ordinal).Width = 150
+            DGV1.Columns("phone").Width = 350
         End If
     End Sub
 

@@ -714,4 +714,30 @@ Partial Public Class HMSMain
     Private Sub MenuStrip_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles MenuStrip.ItemClicked
 
     End Sub
+
+    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
+        LoadForm(Frm_TravelAgents)
+    End Sub
+
+    Private Sub TTRateListMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TTRateListMasterToolStripMenuItem.Click
+        LoadForm(Frm_TTRateList)
+    End Sub
+
+    Private Sub ToolStripMenuItem12_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem12.Click
+        LoadForm(Frm_TicketMaster)
+    End Sub
+
+    Private Sub SMSSchedulingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SMSSchedulingToolStripMenuItem.Click
+        LoadForm(Frm_SMSReminders)
+    End Sub
+
+    Private Sub DNationalityMasterUpdationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DNationalityMasterUpdationToolStripMenuItem.Click
+        If PWCheck(500, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_Nationality)
+    End Sub
+
+    Private Sub CreateFunctionMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateFunctionMasterToolStripMenuItem.Click
+        If PWCheck(212, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BnqFunction)
+    End Sub
 End Class

@@ -470,4 +470,31 @@ Public Class PowerTA
 
     End Sub
 
+    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
+        LoadForm(Frm_TravelAgents)
+    End Sub
+
+    Private Sub TTRateListMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TTRateListMasterToolStripMenuItem.Click
+        LoadForm(Frm_TTRateList)
+    End Sub
+
+    Private Sub ToolStripMenuItem12_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem12.Click
+        LoadForm(Frm_TicketMaster)
+    End Sub
+
+    Private Sub SMSSchedulingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SMSSchedulingToolStripMenuItem.Click
+        LoadForm(Frm_SMSReminders)
+    End Sub
+
+    Private Sub StatusBarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StatusBarToolStripMenuItem.Click
+        LoadForm(Frm_TA_Hotels)
+    End Sub
+
+    Private Sub SettingRoomtypeInHotelsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingRoomtypeInHotelsToolStripMenuItem.Click
+        LoadForm(Frm_TA_RoomTypes)
+    End Sub
+
+    Private Sub CityMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CityMasterToolStripMenuItem.Click
+        LoadForm(Frm_TA_City)
+    End Sub
 End Class

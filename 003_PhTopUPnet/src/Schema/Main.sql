@@ -130,7 +130,8 @@ GO
 CREATE TABLE banqfunction (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [company] int NULL DEFAULT 0,
-    [ftype] varchar(100) NULL DEFAULT ''
+    [ftype] varchar(100) NULL DEFAULT '',
+    [name] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -2191,6 +2192,7 @@ CREATE TABLE mktmgr (
 GO
 
 CREATE TABLE nationality (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -3478,12 +3480,14 @@ GO
 CREATE TABLE ta_chalan (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [htl_foodplan] varchar(100) NULL DEFAULT '',
+    [htl_hotelno] int NULL DEFAULT 0,
     [htl_roomtype] int NULL DEFAULT 0,
     [ino] int NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE ta_city (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [cityname] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -3491,7 +3495,10 @@ GO
 CREATE TABLE ta_hotel (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [citycode] int NULL DEFAULT 0,
-    [htl_hotelno] varchar(100) NULL DEFAULT '',
+    [hotelname] varchar(100) NULL DEFAULT '',
+    [add1] varchar(100) NULL DEFAULT '',
+    [add2] varchar(100) NULL DEFAULT '',
+    [add3] varchar(100) NULL DEFAULT '',
     [notravelagent] decimal(18,2) NULL DEFAULT 0,
     [toutlet] int NULL DEFAULT 0,
     [travelagent] decimal(18,2) NULL DEFAULT 0
@@ -3564,7 +3571,9 @@ CREATE TABLE ta_rentperiod (
 GO
 
 CREATE TABLE ta_roomtype (
-    [hotelno] int NULL DEFAULT 0
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [hotelno] int NULL DEFAULT 0,
+    [roomtype] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -3624,8 +3633,11 @@ CREATE TABLE temptables (
 GO
 
 CREATE TABLE tktmaster (
+    [tktctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ondifference] varchar(1) NULL DEFAULT 'N',
     [stttype] int NULL DEFAULT 0,
-    [tktname] varchar(500) NULL DEFAULT ''
+    [tktname] varchar(500) NULL DEFAULT '',
+    [tkttaxrate] decimal(18,2) NULL DEFAULT 0
 )
 GO
 

@@ -1,0 +1,62 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 17: PowerTA's Hotels menu, "2 - Hotel Master" (Frm_TA_Hotels) and "3 - Setting Roomtype in Hotels" (Frm_TA_RoomTypes),
+' in the city that "6 - City Master" (Frm_TA_City) adds.
+Public Class TravelHotelsMastersTests
+    Implements IDisposable
+
+    Public Sub New()
+        Harness.BehindLicence()
+        Dim C As Frm_TA_City = DalvaRen.net.My.MyProject.Forms.Frm_TA_City
+        LoadForm(C)
+        C.TBName.Text = "KOCHI"
+        C.ButtonSave.PerformClick()
+        C.Close()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf F Is Frm_TA_Hotels Or TypeOf F Is Frm_TA_RoomTypes Or TypeOf F Is Frm_TA_RatePeriod Or TypeOf F Is Frm_TA_RentSetting Then F.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AHotelIsAddedAndTheRatePeriodsOfferIt()
+        Dim F As Frm_TA_Hotels = DalvaRen.net.My.MyProject.Forms.Frm_TA_Hotels
+        LoadForm(F)
+        F.ButtonSave.PerformClick()
+        Assert.Equal({"Hotel Name cannot be blank"}, Harness.Messages.ToArray)
+        F.TBHotelName.Text = "SEA VIEW"
+        F.TBAdd1.Text = "BEACH ROAD"
+        F.ButtonSave.PerformClick()
+        Assert.Equal("Sea View|Beach Road|1|1|0", CStr(Harness.Scalar("select hotelname+'|'+add1+'|'+convert(varchar,toutlet)+'|'+convert(varchar,citycode)+'|'+convert(varchar,convert(int,notravelagent)) from ta_hotel")))
+        Assert.Equal(1, F.DGV1.Rows.Count)
+        Dim R As Frm_TA_RatePeriod = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
+        LoadForm(R)
+        R.GetHotels()
+        Assert.Equal("Sea View", R.CB_Hotel.Text)
+        Assert.Single(Harness.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ARoomTypeIsAddedOnceAndTheRentSettingsOfferIt()
+        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)")
+        Dim F As Frm_TA_RoomTypes = DalvaRen.net.My.MyProject.Forms.Frm_TA_RoomTypes
+        LoadForm(F)
+        Assert.Equal("SEA VIEW", F.CB_Hotel.Text)
+        F.TBRoomType.Text = "DELUXE"
+        F.ButtonSave.PerformClick()
+        F.TBRoomType.Text = "deluxe"
+        F.ButtonSave.PerformClick()
+        Assert.Equal({"This Room Type is already there for the Hotel"}, Harness.Messages.ToArray)
+        Assert.Equal("Deluxe", CStr(Harness.Scalar("select roomtype from ta_roomtype where hotelno=(select ctrlno from ta_hotel)")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from ta_roomtype")))
+        Harness.Scalar("insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP')")
+        Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
+        LoadForm(R)
+        R.GetHotels()
+        Assert.Equal("Deluxe", R.CB_RoomType.Text)
+        Assert.Single(Harness.Messages)
+    End Sub
+End Class
