@@ -21,9 +21,6 @@ Public Class OccupancyTests
             "insert into rentperiod (rtype,sdt,edt) values (1,getdate()-10,getdate()+10) " &
             "insert into rentmaster (rno,rtypectrlno,rent1,rent2) values (101,1,1500,1800)")
         RSSETTING = GetDR("select * from setting", 0, 1000000)
-        ' The schema has pbpga2 (rooms available per room type, the sixth column summed) only as an empty stub.
-        Harness.Scalar("drop procedure pbpga2")
-        Harness.Scalar("create procedure pbpga2 @p1 datetime = null, @p2 datetime = null as select roomtype,0,0,0,0,count(*) from room where gno=0 group by roomtype")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

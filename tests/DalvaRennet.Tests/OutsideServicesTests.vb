@@ -61,8 +61,6 @@ Public Class OutsideServicesTests
             "insert into smssername (smsusername,smspassword,smssenderid,smsheadernumber,smsflash,g_prefix) values ('hotel','pw',55,'HOTELS','0','91') " &
             "insert into smslink (typename,strvar) values ('id','17')")
         RSSETTING = GetDR("select * from setting", 0, 1000000)
-        Harness.Scalar("drop procedure pbpga2")
-        Harness.Scalar("create procedure pbpga2 @p1 datetime = null, @p2 datetime = null as select roomtype,0,0,0,0,count(*) from room where gno=0 group by roomtype")
         Dim F As New Frm_Occupancy
         F.Show()
         Application.DoEvents()
