@@ -2,9 +2,22 @@ Imports System.Data.SqlClient
 Public Class Frm_RoomMaster
     Dim DT As New DataTable
 
+    ' The room columns this form edits and their headings; the lock numbers of the card locks, in this layout,
+    ' give theirs.
+    Protected Overridable ReadOnly Property EditedColumns As String()
+        Get
+            Return {"rent1", "rent2"}
+        End Get
+    End Property
+
+    Protected Overridable Sub SetHeadings()
+        DGV1.Columns("rent1").HeaderText = "Rent Single"
+        DGV1.Columns("rent2").HeaderText = "Rent Double"
+    End Sub
+
     Private Sub Frm_RoomMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Using CN As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select rno,rnoa,roomwing,rent1,rent2 from room order by rno", CN)
+            Dim DA As New SqlDataAdapter("select rno,rnoa,roomwing," & String.Join(",", EditedColumns) & " from room order by rno", CN)
             DA.Fill(DT)
         End Using
         DGV1.AllowUserToAddRows = False
@@ -16,8 +29,7 @@ Public Class Frm_RoomMaster
         DGV1.Columns("rno").HeaderText = "Room"
         DGV1.Columns("rnoa").HeaderText = "Room No."
         DGV1.Columns("roomwing").HeaderText = "Type"
-        DGV1.Columns("rent1").HeaderText = "Rent Single"
-        DGV1.Columns("rent2").HeaderText = "Rent Double"
+        SetHeadings()
     End Sub
 
     ''' <summary>
@@ -73,7 +85,7 @@ Public Class Frm_RoomMaster
         DGV1.EndEdit()
         BindingContext(DT).EndCurrentEdit()
         Try
-            SaveTable(DT, "room", "rno", New String() {"rent1", "rent2"}, False)
+            SaveTable(DT, "room", "rno", EditedColumns, False)
             MsgBox("Saved")
         Catch ex As Exception
             MsgBox(ex.Message)

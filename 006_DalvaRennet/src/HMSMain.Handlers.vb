@@ -740,4 +740,9 @@ Partial Public Class HMSMain
         If PWCheck(212, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_BnqFunction)
     End Sub
+
+    Private Sub FSafeLockSerialNumberSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FSafeLockSerialNumberSettingToolStripMenuItem.Click
+        If PWCheck(504, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_LockNumbers)
+    End Sub
 End Class

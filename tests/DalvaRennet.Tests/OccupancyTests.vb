@@ -196,13 +196,18 @@ Public Class OccupancyTests
     End Sub
 
     <Fact>
-    Public Sub GuestCardIsEncodedWithTheRoomLock()
+    Public Sub GuestCardIsEncodedWithTheRoomLockSetInTheLockNumbers()
+        Dim L As Frm_LockNumbers = DalvaRen.net.My.MyProject.Forms.Frm_LockNumbers
+        L.Show()
+        L.DGV1.Rows(2).Cells("code").Value = "000777"
+        L.ButtonSave.PerformClick()
+        Assert.Equal("000777", CStr(Harness.Scalar("select code from room where rno=103")))
         ChartAt("103").GuestCardIssueCard.PerformClick()
         Assert.Contains("Guest Card issued for Room 103", Harness.Messages)
         Assert.True(rdCard())
         Dim LockNo As String = Space(6)
         GetGuestLockNoByCardDataStr(HotelID, bufCard, LockNo)
-        Assert.Equal("000103", LockNo)
+        Assert.Equal("000777", LockNo)
     End Sub
 
     <Fact>
