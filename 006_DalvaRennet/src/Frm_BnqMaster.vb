@@ -1,87 +1,40 @@
+' The banquet master (banqmaster: the banquets and their companies, which bookings name by bnqno), in the layout and
+' with the work of Frm_Store.
 Public Class Frm_BnqMaster
-    Dim DS As New DataSet
-    Dim Started As Boolean
-    Dim m_Key As Integer
-    Sub UpdateDGV()
-        If Not Started Then Exit Sub
-        Using CN As New SqlClient.SqlConnection(CnString)
-            Dim DA As New SqlClient.SqlDataAdapter("select bnqno,name [Banquet Name], company [Company] from banqmaster order by name", CN)
-            DSClear(DS, "dgv")
-            DA.Fill(DS, "dgv")
-        End Using
-        DGV1.DataSource = DS.Tables("dgv")
-        DGV1.Columns("bnqno").Visible = False
-        DGV1.Columns(1).Width = 300
-        BClear()
+    Inherits Frm_Store
+
+    Public Sub New()
+        Me.Text = "Banquet Master"
+        LabelStorename.Text = "Banquet Name"
     End Sub
 
-    Sub BClear()
-        m_Key = 0
-        TBName.Text = ""
-        If ComboBoxCompany.Items.Count > 0 Then ComboBoxCompany.SelectedIndex = 0
-        TBName.Focus()
-    End Sub
+    Protected Overrides ReadOnly Property ListTable As String
+        Get
+            Return "banqmaster"
+        End Get
+    End Property
 
-    Private Sub Frm_BnqMaster_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        MyBase.Dispose()
-    End Sub
+    Protected Overrides ReadOnly Property KeyColumn As String
+        Get
+            Return "bnqno"
+        End Get
+    End Property
 
-    Private Sub Frm_BnqMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ExecuteSQLDs(DS, "select company,name from company order by name", "company", 10000000, 0, "org")
-        With ComboBoxCompany
-            .DataSource = DS.Tables("company")
-            .DisplayMember = "name"
-            .ValueMember = "company"
-        End With
-        Started = True
-        UpdateDGV()
-    End Sub
+    Protected Overrides ReadOnly Property NameColumn As String
+        Get
+            Return "name"
+        End Get
+    End Property
 
-    Private Sub DGV1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellDoubleClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim R As DataGridViewRow = DGV1.Rows(e.RowIndex)
-        m_Key = R.Cells("bnqno").Value
-        TBName.Text = GiveNull(R.Cells(1).Value, "")
-        ComboBoxCompany.SelectedValue = R.Cells(2).Value
-        TBName.Focus()
-    End Sub
+    Protected Overrides ReadOnly Property Caption As String
+        Get
+            Return "Banquet Name"
+        End Get
+    End Property
 
-    Private Sub TBName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBName.KeyDown
-        If e.KeyCode = Keys.Enter Then ComboBoxCompany.Focus()
-    End Sub
-
-    Private Sub ComboBoxCompany_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBoxCompany.KeyDown
-        If e.KeyCode = Keys.Enter Then ButtonSave.Focus()
-    End Sub
-
-    Private Sub ButtonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNew.Click
-        BClear()
-    End Sub
-
-    Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
-        If Trim(TBName.Text) = "" Then MsgBox("Banquet Name cannot be blank") : TBName.Focus() : Exit Sub
-        Try
-            If m_Key = 0 Then
-                ExecuteSQLWithParams("insert into banqmaster (bnqno,name,company) select isnull(max(bnqno),0)+1,@name,@company from banqmaster", New SqlClient.SqlParameter("@name", TBName.Text), New SqlClient.SqlParameter("@company", ComboBoxCompany.SelectedValue))
-            Else
-                ExecuteSQLWithParams("update banqmaster set name=@name,company=@company where bnqno=@key", New SqlClient.SqlParameter("@key", m_Key), New SqlClient.SqlParameter("@name", TBName.Text), New SqlClient.SqlParameter("@company", ComboBoxCompany.SelectedValue))
-            End If
-        Catch ex As Exception
-            MsgBox(ex.Message)
-            Exit Sub
-        End Try
-        UpdateDGV()
-    End Sub
-
-    Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click
-        If m_Key = 0 Then Exit Sub
-        If Not IsNothing(GetDRParams("select top 1 ctrlno from banquet where bnqno=@key", New SqlClient.SqlParameter("@key", m_Key))) Then MsgBox("This entry is in use and cannot be deleted") : Exit Sub
-        If MsgBox("Are you sure to delete this entry", MsgBoxStyle.YesNo + MsgBoxStyle.Critical) <> MsgBoxResult.Yes Then Exit Sub
-        ExecuteSQLWithParams("delete from banqmaster where bnqno=@key", New SqlClient.SqlParameter("@key", m_Key))
-        UpdateDGV()
-    End Sub
-
-    Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
-        Me.Close()
-    End Sub
+    Protected Overrides ReadOnly Property UsedBy As String
+        Get
+            Return "banquet"
+        End Get
+    End Property
 End Class

@@ -56,6 +56,19 @@ Public Class StoresFormsTests
     End Sub
 
     <Fact>
+    Public Sub NewStoreNeedsANameAndTakesTheNextNumber()
+        Harness.Scalar("insert into store (storeno,storename,company) values (4,'BAR STORE',1)")
+        Dim F As Frm_Store = DalvaRen.net.My.MyProject.Forms.Frm_Store
+        F.Show()
+        F.ButtonSave.PerformClick()
+        Assert.Contains("Store Name cannot be blank", Harness.Messages)
+        F.TBStorename.Text = "MAIN STORE"
+        F.ButtonSave.PerformClick()
+        Assert.Equal(5, CInt(Harness.Scalar("select storeno from store where storename='MAIN STORE' and company=1")))
+        Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+    End Sub
+
+    <Fact>
     Public Sub NewSupplierTakesTheNextNumberAndItsGLAccountForTheYear()
         Dim FY As Integer = GetFY(1, Now)
         Harness.Scalar("insert into glprimld (fy,cgp_actno,cgp_desc) values (" & FY & ",501,'SUNDRY CREDITORS') insert into suppliers (sid,name,stmode) values (3,'OLD TRADERS',1)")
