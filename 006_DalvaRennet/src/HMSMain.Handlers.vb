@@ -19,7 +19,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_StoreIndent)
     End Sub
 
-    Private Sub ARegisterBrowsing2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ARegisterBrowsing2ToolStripMenuItem.Click
+    Private Sub ARegisterBrowsing2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ARegisterBrowsing2ToolStripMenuItem.Click, CRegisterBrowsingToolStripMenuItem.Click
         If PWCheck(18, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Browse)
     End Sub
@@ -84,13 +84,8 @@ Partial Public Class HMSMain
         LoadForm(Frm_BlockFY)
     End Sub
 
-    Private Sub CChannelManagerRateUpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CChannelManagerRateUpdateToolStripMenuItem.Click
+    Private Sub CChannelManagerRateUpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CChannelManagerRateUpdateToolStripMenuItem.Click, ChannelManagerRatesToolStripMenuItem.Click
         LoadForm(Frm_StaahResRateTable)
-    End Sub
-
-    Private Sub CRegisterBrowsingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CRegisterBrowsingToolStripMenuItem.Click
-        If PWCheck(18, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Browse)
     End Sub
 
     Private Sub CSalesReportDoorDeilveryAnalysisToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CSalesReportDoorDeilveryAnalysisToolStripMenuItem.Click
@@ -119,7 +114,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_FindClash1)
     End Sub
 
-    Private Sub CompanyLogoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompanyLogoToolStripMenuItem.Click
+    Private Sub CompanyLogoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompanyLogoToolStripMenuItem.Click, UpdateCompanyLogoToolStripMenuItem.Click
         If PWCheck(25, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_CompanyLogo)
     End Sub
@@ -133,7 +128,7 @@ Partial Public Class HMSMain
         Frm_Timeout.ShowDialog()
     End Sub
 
-    Private Sub ContraEntryCheckingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContraEntryCheckingToolStripMenuItem.Click
+    Private Sub ContraEntryCheckingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContraEntryCheckingToolStripMenuItem.Click, TSBTally.Click
         LoadForm(Frm_TallyNew)
     End Sub
 
@@ -173,7 +168,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_Recon)
     End Sub
 
-    Private Sub EDVAT30ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EDVAT30ToolStripMenuItem.Click
+    Private Sub EDVAT30ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EDVAT30ToolStripMenuItem.Click, DVAT31VARReportToolStripMenuItem.Click
         LoadForm(Frm_DVAT30)
     End Sub
 
@@ -194,12 +189,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_GSTActnum)
     End Sub
 
-    Private Sub EditTAXLinesforBillsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditTAXLinesforBillsToolStripMenuItem.Click
-        If PWCheck(24, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_LIC)
-    End Sub
-
-    Private Sub EditTaxLinesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditTaxLinesToolStripMenuItem.Click
+    Private Sub EditTAXLinesforBillsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditTAXLinesforBillsToolStripMenuItem.Click, EditTaxLinesToolStripMenuItem.Click
         If PWCheck(24, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_LIC)
     End Sub
@@ -340,12 +330,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_SearchVoucher)
     End Sub
 
-    Private Sub ServiceTaxMasterTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterTableToolStripMenuItem.Click
-        STTABLENAME = " sttabler "
-        LoadForm(Frm_STTableR)
-    End Sub
-
-    Private Sub ServiceTaxMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterToolStripMenuItem.Click
+    Private Sub ServiceTaxMasterTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxMasterTableToolStripMenuItem.Click, ServiceTaxMasterToolStripMenuItem.Click
         STTABLENAME = " sttabler "
         LoadForm(Frm_STTableR)
     End Sub
@@ -441,10 +426,6 @@ Partial Public Class HMSMain
         LoadForm(Frm_ShiftF12)
     End Sub
 
-    Private Sub TSBTally_Click(sender As Object, e As EventArgs) Handles TSBTally.Click
-        LoadForm(Frm_TallyNew)
-    End Sub
-
     Private Sub TSBVPost_Click(sender As Object, e As EventArgs) Handles TSBVPost.Click
         If PWCheck(26, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_VPost_New)
@@ -508,11 +489,6 @@ Partial Public Class HMSMain
     Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
         If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_ChalanDP)
-    End Sub
-
-    Private Sub UpdateCompanyLogoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateCompanyLogoToolStripMenuItem.Click
-        If PWCheck(25, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_CompanyLogo)
     End Sub
 
     Private Sub UpdatePrePaidCouponDetailsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdatePrePaidCouponDetailsToolStripMenuItem.Click
@@ -657,14 +633,6 @@ Partial Public Class HMSMain
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         RMSMain.doPrintTablet()
         RMSMain.doPrintBillTablet()
-    End Sub
-
-    Private Sub ChannelManagerRatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChannelManagerRatesToolStripMenuItem.Click
-        LoadForm(Frm_StaahResRateTable)
-    End Sub
-
-    Private Sub DVAT31VARReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DVAT31VARReportToolStripMenuItem.Click
-        LoadForm(Frm_DVAT30)
     End Sub
 
     Private Sub EmailReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmailReportToolStripMenuItem.Click

@@ -35,7 +35,7 @@ Public Class PowerTA
         If auto = 0 Then MsgBox("You are logged out")
     End Sub
 
-    Private Sub MNExit_Click(sender As Object, e As EventArgs) Handles MNExit.Click
+    Private Sub MNExit_Click(sender As Object, e As EventArgs) Handles MNExit.Click, CMClose.Click
         Me.Close()
     End Sub
 
@@ -51,10 +51,6 @@ Public Class PowerTA
 
     Private Sub CMShow_Click(sender As Object, e As EventArgs) Handles CMShow.Click
         Me.Show()
-    End Sub
-
-    Private Sub CMClose_Click(sender As Object, e As EventArgs) Handles CMClose.Click
-        Me.Close()
     End Sub
 
     Private Sub CreateCompanyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateCompanyToolStripMenuItem.Click
@@ -125,7 +121,7 @@ Public Class PowerTA
         LoadForm(Frm_ServiceNos)
     End Sub
 
-    Private Sub ChalanViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChalanViewToolStripMenuItem.Click
+    Private Sub ChalanViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChalanViewToolStripMenuItem.Click, ToolStripButton15.Click, ToolStripMenuItem9.Click
         If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_ChalanDP)
     End Sub
@@ -140,7 +136,7 @@ Public Class PowerTA
         LoadForm(Frm_CompanyLogo)
     End Sub
 
-    Private Sub ContraEntryCheckingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContraEntryCheckingToolStripMenuItem.Click
+    Private Sub ContraEntryCheckingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContraEntryCheckingToolStripMenuItem.Click, TSBTally.Click
         LoadForm(Frm_TallyNew)
     End Sub
 
@@ -172,7 +168,7 @@ Public Class PowerTA
         LoadForm(Frm_Recon)
     End Sub
 
-    Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click
+    Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click, MnSundryDebtorsCollectiveDues.Click
         If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_ShiftF12)
     End Sub
@@ -197,7 +193,7 @@ Public Class PowerTA
         LoadForm(Frm_GLOpen)
     End Sub
 
-    Private Sub GLTxnMonthwiseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GLTxnMonthwiseToolStripMenuItem.Click
+    Private Sub GLTxnMonthwiseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GLTxnMonthwiseToolStripMenuItem.Click, TSBGLTxn.Click
         If PWCheck(28, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_GLTxn)
     End Sub
@@ -226,7 +222,7 @@ Public Class PowerTA
         LoadForm(Frm_PLCashFlow)
     End Sub
 
-    Private Sub LedgersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LedgersToolStripMenuItem.Click
+    Private Sub LedgersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LedgersToolStripMenuItem.Click, TSBLedger.Click
         If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Ledger)
     End Sub
@@ -236,19 +232,14 @@ Public Class PowerTA
         LoadForm(Frm_Linker)
     End Sub
 
-    Private Sub MnCashBook_Click(sender As Object, e As EventArgs) Handles MnCashBook.Click
+    Private Sub MnCashBook_Click(sender As Object, e As EventArgs) Handles MnCashBook.Click, TSBCashBook.Click
         If PWCheck(29, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_CashBook)
     End Sub
 
-    Private Sub MnPettyCash_Click(sender As Object, e As EventArgs) Handles MnPettyCash.Click
+    Private Sub MnPettyCash_Click(sender As Object, e As EventArgs) Handles MnPettyCash.Click, TLSPettyCash.Click
         If PWCheck(101, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_PettyCash_New)
-    End Sub
-
-    Private Sub MnSundryDebtorsCollectiveDues_Click(sender As Object, e As EventArgs) Handles MnSundryDebtorsCollectiveDues.Click
-        If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_ShiftF12)
     End Sub
 
     Private Sub MnTBDiff_Click(sender As Object, e As EventArgs) Handles MnTBDiff.Click
@@ -261,7 +252,7 @@ Public Class PowerTA
         LoadForm(Frm_GLFlag_Edit)
     End Sub
 
-    Private Sub OnAcREGTSB_Click(sender As Object, e As EventArgs) Handles OnAcREGTSB.Click
+    Private Sub OnAcREGTSB_Click(sender As Object, e As EventArgs) Handles OnAcREGTSB.Click, TSMOnACRegister.Click
         If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_OnAcReg)
     End Sub
@@ -278,7 +269,7 @@ Public Class PowerTA
         LoadForm(Frm_CHL_TAgent)
     End Sub
 
-    Private Sub RewritingOfBooksOnErrorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RewritingOfBooksOnErrorToolStripMenuItem.Click
+    Private Sub RewritingOfBooksOnErrorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RewritingOfBooksOnErrorToolStripMenuItem.Click, TSBRewrite.Click
         If PWCheck(103, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Rewrite)
     End Sub
@@ -296,7 +287,7 @@ Public Class PowerTA
         LoadForm(Frm_STTableR)
     End Sub
 
-    Private Sub ServiceTaxSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxSettingToolStripMenuItem.Click
+    Private Sub ServiceTaxSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServiceTaxSettingToolStripMenuItem.Click, ToolStripMenuItem13.Click
         LoadForm(Frm_TA_STTableNoForHotelBooking)
     End Sub
 
@@ -314,36 +305,7 @@ Public Class PowerTA
         LoadForm(Frm_UserVPDays)
     End Sub
 
-    Private Sub TLSPettyCash_Click(sender As Object, e As EventArgs) Handles TLSPettyCash.Click
-        If PWCheck(101, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_PettyCash_New)
-    End Sub
-
-    Private Sub TSBCashBook_Click(sender As Object, e As EventArgs) Handles TSBCashBook.Click
-        If PWCheck(29, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_CashBook)
-    End Sub
-
-    Private Sub TSBGLTxn_Click(sender As Object, e As EventArgs) Handles TSBGLTxn.Click
-        If PWCheck(28, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_GLTxn)
-    End Sub
-
-    Private Sub TSBLedger_Click(sender As Object, e As EventArgs) Handles TSBLedger.Click
-        If PWCheck(27, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Ledger)
-    End Sub
-
-    Private Sub TSBRewrite_Click(sender As Object, e As EventArgs) Handles TSBRewrite.Click
-        If PWCheck(103, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Rewrite)
-    End Sub
-
-    Private Sub TSBTally_Click(sender As Object, e As EventArgs) Handles TSBTally.Click
-        LoadForm(Frm_TallyNew)
-    End Sub
-
-    Private Sub TSBVPost_Click(sender As Object, e As EventArgs) Handles TSBVPost.Click
+    Private Sub TSBVPost_Click(sender As Object, e As EventArgs) Handles TSBVPost.Click, VoucherPostingToolStripMenuItem.Click
         If PWCheck(26, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_VPost_New)
     End Sub
@@ -352,17 +314,12 @@ Public Class PowerTA
         LoadForm(Frm_PLGroup)
     End Sub
 
-    Private Sub TSMOnACRegister_Click(sender As Object, e As EventArgs) Handles TSMOnACRegister.Click
-        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_OnAcReg)
-    End Sub
-
-    Private Sub TSMOnAcReceipt_Click(sender As Object, e As EventArgs) Handles TSMOnAcReceipt.Click
+    Private Sub TSMOnAcReceipt_Click(sender As Object, e As EventArgs) Handles TSMOnAcReceipt.Click, ToolStripButton1.Click
         If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_OnAcRc)
     End Sub
 
-    Private Sub TTChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TTChalanOpeningToolStripMenuItem.Click
+    Private Sub TTChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TTChalanOpeningToolStripMenuItem.Click, ToolStripButton11.Click
         If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Chalan1)
     End Sub
@@ -371,34 +328,14 @@ Public Class PowerTA
         LoadForm(Frm_TeleDir)
     End Sub
 
-    Private Sub TicketingChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TicketingChalanOpeningToolStripMenuItem.Click
+    Private Sub TicketingChalanOpeningToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TicketingChalanOpeningToolStripMenuItem.Click, ToolStripButton13.Click
         If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Chalan2)
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
-        If PWCheck(102, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_OnAcRc)
-    End Sub
-
-    Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
-        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Chalan1)
-    End Sub
-
-    Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs) Handles ToolStripButton12.Click
+    Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs) Handles ToolStripButton12.Click, TrialBalanceDiffFormatToolStripMenuItem.Click
         If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Trial11)
-    End Sub
-
-    Private Sub ToolStripButton13_Click(sender As Object, e As EventArgs) Handles ToolStripButton13.Click
-        If PWCheck(57, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Chalan2)
-    End Sub
-
-    Private Sub ToolStripButton15_Click(sender As Object, e As EventArgs) Handles ToolStripButton15.Click
-        If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_ChalanDP)
     End Sub
 
     Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
@@ -419,27 +356,12 @@ Public Class PowerTA
         LoadForm(Frm_InitFY)
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
-        If PWCheck(59, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_ChalanDP)
-    End Sub
-
-    Private Sub TrialBalanceDiffFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrialBalanceDiffFormatToolStripMenuItem.Click
-        If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_Trial11)
-    End Sub
-
     Private Sub UserMaintanenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserMaintanenceToolStripMenuItem.Click
         LoadForm(Frm_Users)
     End Sub
 
     Private Sub VBils3ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VBils3ToolStripMenuItem.Click
         LoadForm(Frm_BillFormat3)
-    End Sub
-
-    Private Sub VoucherPostingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VoucherPostingToolStripMenuItem.Click
-        If PWCheck(26, 0, 0, "None", 0) = False Then Exit Sub
-        LoadForm(Frm_VPost_New)
     End Sub
 
     Private Sub WSaleA2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WSaleA2ToolStripMenuItem.Click
@@ -456,10 +378,6 @@ Public Class PowerTA
 
     Private Sub ZMnCashBills_Click(sender As Object, e As EventArgs) Handles ZMnCashBills.Click
         LoadForm(Frm_Bills)
-    End Sub
-
-    Private Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
-        LoadForm(Frm_TA_STTableNoForHotelBooking)
     End Sub
 
     Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
