@@ -77,8 +77,7 @@ Partial Public Class Frm_SelectKit
         DRV = ComboBoxChannel.SelectedItem
         Dim Code As Integer = CInt(GetDR("select isnull(max(code),0)+1 from outlet")(0))
         ExecuteSQLWithParams("insert into outlet (code,name,channel,company,kotdate,autokot,g_staxincl,stset,scset,lux,throco1,scwithhotelbill,freefoodvouching,billprefix,sac) " & _
-            "values (@code,@name,@channel,@company,getdate(),'N',@staxincl,@stset,@scset,@lux,@throco1,@scwithhotelbill,@freefoodvouching,@billprefix,@sac) " & _
-            "insert into co_rest_ol (ocode,olname,cocode,rcode) values (@code,@name,@company,@channel)", _
+            "values (@code,@name,@channel,@company,getdate(),'N',@staxincl,@stset,@scset,@lux,@throco1,@scwithhotelbill,@freefoodvouching,@billprefix,@sac)", _
             New SqlParameter("@code", Code), New SqlParameter("@name", Trim(TBOutletName.Text)), New SqlParameter("@channel", CInt(DRV("channel"))), _
             New SqlParameter("@company", CInt(DRV("company"))), New SqlParameter("@staxincl", IIf(CheckBoxPriceInclTax.Checked, "Y", "N")), _
             New SqlParameter("@stset", IIf(RBSTAfterDiscount.Checked, 1, 0)), New SqlParameter("@scset", IIf(RBSCAfterDiscount.Checked, 1, 0)), _

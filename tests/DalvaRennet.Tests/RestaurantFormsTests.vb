@@ -7,7 +7,7 @@ Public Class RestaurantFormsTests
 
     Public Sub New()
         Harness.BehindLicence()
-        Harness.Scalar("insert into outlet (code,name) values (1,'MAIN') insert into co_rest_ol (cocode,ocode) values (1,1) " &
+        Harness.Scalar("update outlet set name='MAIN' where code=1 " &
             "insert into kottable (tno) values ('5') insert into kottable (tno) values ('6') insert into kitgroup (code,name) values ('1','SOUPS') " &
             "insert into kitprime (icode,name,grp,class,subclass) values (10,'TOMATO SOUP',1,'0','0') " &
             "insert into kitmast (code,icode,outlet,rate,status) values (100,10,1,80,' ')")

@@ -21,7 +21,6 @@ if not exists(select * from banqco) insert into banqco (company) values (1)
 GO
 if not exists(select * from toutlet where outlet=1) insert into toutlet (outlet,name,company,selfdeal) values (1,'TRAVEL DESK',1,'Y')
 GO
-if not exists(select * from co_rest_ol where ocode=1) insert into co_rest_ol (ocode,olname,cocode,rcode) values (1,'RESTAURANT',1,1)
 GO
 -- Row 22 of stdisd3 holds the mail password that Main1 reads (blank until set).
 if not exists(select * from stdisd3 where sno=22) insert into stdisd3 (sno,isd) values (22,'')

@@ -588,26 +588,6 @@ CREATE TABLE clients (
 )
 GO
 
-CREATE TABLE co_rest_ol (
-    [billdate] datetime NULL,
-    [billsrec] varchar(100) NULL DEFAULT '',
-    [cashsales] money NULL DEFAULT 0,
-    [cocode] int NULL DEFAULT 0,
-    [complementary] decimal(18,2) NULL DEFAULT 0,
-    [creditcard] money NULL DEFAULT 0,
-    [glac] varchar(100) NULL DEFAULT '',
-    [ocode] int NULL DEFAULT 0,
-    [olname] varchar(100) NULL DEFAULT '',
-    [rcode] int NULL DEFAULT 0,
-    [roomno] int NULL DEFAULT 0,
-    [roomservice] decimal(18,2) NULL DEFAULT 0,
-    [sno] int NULL DEFAULT 0,
-    [time] datetime NULL,
-    [userid] int NULL DEFAULT 0,
-    [waiter] varchar(100) NULL DEFAULT ''
-)
-GO
-
 CREATE TABLE co_rest_ol1 (
     [cocode] int NULL DEFAULT 0,
     [coname] decimal(18,2) NULL DEFAULT 0,
@@ -2295,7 +2275,7 @@ CREATE TABLE outlet (
     [sc_table] decimal(18,2) NULL DEFAULT 0,
     [scrate] money NULL DEFAULT 0,
     [scset] decimal(18,2) NULL DEFAULT 0,
-    [servicetax] money NULL DEFAULT 0,
+    [servicetax] varchar(1) NULL DEFAULT 'N',
     [showsc] money NULL DEFAULT 0,
     [stset] decimal(18,2) NULL DEFAULT 0,
     [sttableno] int NULL DEFAULT 0,
@@ -2305,7 +2285,8 @@ CREATE TABLE outlet (
     [lux] varchar(1) NULL DEFAULT 'N',
     [throco1] varchar(1) NULL DEFAULT 'N',
     [scwithhotelbill] varchar(1) NULL DEFAULT 'N',
-    [freefoodvouching] varchar(1) NULL DEFAULT 'Y'
+    [freefoodvouching] varchar(1) NULL DEFAULT 'Y',
+    [guestdetails] int NULL DEFAULT 0
 )
 GO
 

@@ -113,6 +113,11 @@ CREATE VIEW sptbrooms_v AS
 SELECT b.[myctrlno], b.[rno], b.[status1], room.[rnoa], d.[ctrlno], d.[roomtype], d.[noofrooms], d.[arrivedrooms], d.[cancelledrooms], r.[arrivaldate], r.[departuredate]
 FROM sptbrooms b JOIN sptbrs1 d ON d.myctrlno = b.myctrlno JOIN sptbrs r ON r.ctrlno = d.ctrlno LEFT JOIN room ON room.rno = b.rno
 GO
+-- co_rest_ol: each restaurant outlet with its company (cocode), channel (rcode), name (olname), KOT date (billdate) and its billing settings; read by the billing and KOT screens (Frm_KitchenNEW, Frm_FlexiRateBillingNEW, Frm_F12Sales, ...) and the main windows' permission checks.
+CREATE VIEW co_rest_ol AS
+SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], o.[channel] AS [rcode], o.[kotdate] AS [billdate], o.[code], o.[name], o.[company], o.[channel], o.[autokot], o.[billprefix], o.[comno], o.[directtokitchen], o.[duplicate], o.[g_autobilloutlet], o.[g_cutter], o.[g_staxincl], o.[norate], o.[onepercent], o.[roundoff], o.[saletaxno], o.[sc_door], o.[sc_room], o.[sc_table], o.[scrate], o.[scset], o.[servicetax], o.[stset], o.[sttableno], o.[vatname], o.[vatonst], o.[sac], o.[lux], o.[throco1], o.[scwithhotelbill], o.[freefoodvouching], o.[guestdetails]
+FROM outlet o
+GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
