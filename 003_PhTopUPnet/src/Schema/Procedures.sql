@@ -877,7 +877,7 @@ INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, par
 SELECT @company, @fy, @grno, @txndt, getdate(), actnum, amt, amttyp, partic, @bno, @cno, 'HB' FROM #v WHERE isnull(amt, 0) <> 0
 IF @@ERROR <> 0 RAISERROR('Error in posting the Bill', 16, 1)
 GO
--- serviceavouching: posts the accounts of a restaurant bill as one voucher group (txntype KB, txnno2 the bill number), replacing what was posted for it: the sales net of discount (16) and the taxes (55) credited, the bill's amount debited by its mode (0 cash 1, 1 card 22, 2 bills receivable 23, 3 the guest's GL account when it is a number, 4 room service receivable 24, 6 complimentary 26); updtbal moves the balances; callers: Frm_F12Sales.vb (voucher posting), spkblp, pbpkb1u, pbpk1106.
+-- serviceavouching: posts the accounts of a restaurant bill as one voucher group (txntype KB, txnno2 the bill number), replacing what was posted for it: the sales net of discount (16) and the taxes (55) credited, the bill's amount debited by its mode as kithist1.pmode holds it (1 cash 1, 5 card 22, 3 bills receivable 23, 4 the bill's GL account when it is a number, 2 room service receivable 24, 6 complimentary 26); updtbal moves the balances; callers: Frm_F12Sales.vb (voucher posting), spkblp, pbpkb1u, pbpk1106.
 CREATE PROCEDURE serviceavouching @bno int
 AS
 SET NOCOUNT ON
@@ -897,7 +897,7 @@ SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
 INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype)
 SELECT @company, @fy, @grno, @txndt, getdate(), a, v, t, 'RESTAURANT BILL NO.' + ltrim(str(@bno)), @bno, @bno, 'KB' FROM (
 SELECT 16 AS a, @sales AS v, 'C' AS t UNION ALL SELECT 55, @tax, 'C'
-UNION ALL SELECT CASE @pmode WHEN 0 THEN 1 WHEN 1 THEN 22 WHEN 2 THEN 23 WHEN 3 THEN CASE WHEN isnumeric(@gl) = 1 THEN convert(int, @gl) ELSE 23 END WHEN 4 THEN 24 WHEN 6 THEN 26 ELSE 1 END, @amt, 'D') x
+UNION ALL SELECT CASE @pmode WHEN 1 THEN 1 WHEN 5 THEN 22 WHEN 3 THEN 23 WHEN 4 THEN CASE WHEN isnumeric(@gl) = 1 THEN convert(int, @gl) ELSE 23 END WHEN 2 THEN 24 WHEN 6 THEN 26 ELSE 1 END, @amt, 'D') x
 WHERE v <> 0
 IF @@ERROR <> 0 RAISERROR('Error in posting the Restaurant Bill', 16, 1)
 GO

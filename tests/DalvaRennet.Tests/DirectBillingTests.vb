@@ -1,0 +1,46 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' The restaurant's direct billing (Frm_KitchenNEW, 1-Direct Billing): items picked in the grid and the bill settled
+' through the payment control.
+Public Class DirectBillingTests
+    Implements IDisposable
+
+    Public Sub New()
+        Harness.BehindLicence()
+        Harness.Scalar("insert into waiter (code,name) values (1,'RAJU') insert into outletcomputersetting (code,computer) values (1,upper(host_name())) " &
+            "update outlet set servicetax='Y',g_staxincl='N',roundoff='N',sttableno=1 " &
+            "insert into sttabler (sttableno,rate,samt,eamt,sdt,edt,taxname) values (1,5,0,99999999,'1 Jan 2000','31 Dec 2099','GST') " &
+            "insert into kitgroup (code,name) values ('1','SOUPS') insert into kitprime (icode,name,grp,class,subclass,rcode,norate) values (10,'TOMATO SOUP',1,'0','0',1,'N') " &
+            "insert into kitmast (code,icode,outlet,rate,status) values (100,10,1,80,' ')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name <> "MessageBoxForm" Then F.Close()
+        Next
+    End Sub
+
+    Private Sub Invoke(ByVal F As Form, ByVal Name As String, ByVal Sender As Object, ByVal e As KeyEventArgs)
+        F.GetType.GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {Sender, e})
+    End Sub
+
+    <Fact>
+    Public Sub CashBillOfOneItemIsSavedWithItsTaxAndPostedToCash()
+        Dim F As Frm_KitchenNEW = DalvaRen.net.My.MyProject.Forms.Frm_KitchenNEW
+        F.Show()
+        F.ComboBox2.SelectedValue = 1
+        ' Mono keeps no value set in the grid's new row, so the row is added first, as typing into it does.
+        F.Grid1.CurrentCell = F.Grid1(0, F.Grid1.Rows.Add())
+        F.PBList1.TXTSelection.Text = ".TOM"
+        Invoke(F, "PBList1_KeyDown1", F.PBList1, New KeyEventArgs(Keys.Enter))
+        F.Grid1.CurrentCell.Value = 2
+        Invoke(F, "Grid1_KeyDown", F.Grid1, New KeyEventArgs(Keys.Insert))
+        Assert.Equal("168.00", F.Label20.Text)
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.BtnGenerate.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist1 where outlet=1 and pmode=1 and finalamt=168 and servicetax=8 and wno=1")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist where code=100 and qty=2 and rate=80")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from vouchers where txntype='KB' and actnum=1 and amttyp='D' and amt=168")))
+    End Sub
+End Class
