@@ -75,7 +75,6 @@ Partial Public Class Frm_FlexiRateBillingNEW
         KotText.Text = ""
         MEB_Pax.Text = ""
         TBGSTIN.Text = ""
-        DoTotal()
         PrintKit(TBill, 0, 0D, G_Cutter, 0)
         G_KOTGUESTBNo = TBill
         If GuestDetails Then Frm_GetGuestDetails.ShowDialog()
