@@ -1669,22 +1669,6 @@ CREATE TABLE guest_view1 (
 )
 GO
 
-CREATE TABLE guest_view_adv (
-    [cno] int NULL DEFAULT 0,
-    [company] int NULL DEFAULT 0,
-    [ddf] varchar(100) NULL DEFAULT '',
-    [gno] int NULL DEFAULT 0,
-    [narration] varchar(500) NULL DEFAULT '',
-    [rno] int NULL DEFAULT 0,
-    [split] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL,
-    [coname] varchar(100) NULL DEFAULT '',
-    [ano] int NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
-    [mop] int NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE guestad (
     [add1] varchar(500) NULL DEFAULT '',
     [add2] varchar(500) NULL DEFAULT '',

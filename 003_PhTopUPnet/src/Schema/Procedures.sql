@@ -118,6 +118,11 @@ CREATE VIEW co_rest_ol AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], o.[channel] AS [rcode], o.[kotdate] AS [billdate], o.[code], o.[name], o.[company], o.[channel], o.[autokot], o.[billprefix], o.[comno], o.[directtokitchen], o.[duplicate], o.[g_autobilloutlet], o.[g_cutter], o.[g_staxincl], o.[norate], o.[onepercent], o.[roundoff], o.[saletaxno], o.[sc_door], o.[sc_room], o.[sc_table], o.[scrate], o.[scset], o.[servicetax], o.[stset], o.[sttableno], o.[vatname], o.[vatonst], o.[sac], o.[lux], o.[throco1], o.[scwithhotelbill], o.[freefoodvouching], o.[guestdetails]
 FROM outlet o
 GO
+-- guest_view_adv: each advance receipt with its guest (name, eno, room) and company name (coname); read by Frm_AdvInd and Frm_AdvRegister.
+CREATE VIEW guest_view_adv AS
+SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
+FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
+GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
