@@ -52,6 +52,6 @@ Public Class OpenedFormsAccountsTests
         Dim F As Frm_AdvInd = DalvaRen.net.My.MyProject.Forms.Frm_AdvInd
         Assert.Equal("Guest : ANIL MENON", F.Label1.Text)
         Dim Row As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow)
-        Assert.Equal({"1500.00", "Cash", "103"}, {CStr(Row.Cells("Amount").Value), CStr(Row.Cells("MOP").Value), CStr(Row.Cells("Room No").Value)})
+        Assert.Equal({"1", "1500.00", "Cash", "103"}, {CStr(Row.Cells("Receipt NO").Value), CStr(Row.Cells("Amount").Value), CStr(Row.Cells("MOP").Value), CStr(Row.Cells("Room No").Value)})
     End Sub
 End Class

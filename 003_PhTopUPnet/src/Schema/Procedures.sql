@@ -262,12 +262,12 @@ SET @sql = 'insert into vouchers (company,fy,grno,txndt,tmstmp,actnum,amt,amttyp
 EXEC (@sql)
 IF @@ERROR <> 0 RAISERROR('Error in posting Petty Cash', 16, 1)
 GO
--- pbpa1u: takes an advance from a guest into advance (room from room.gno, today's date) and returns its cno (as OUTPUT and as return value); callers: Frm_ResMarkArrived.vb (advance moved from a reservation), Frm_Advance.vb.
+-- pbpa1u: takes an advance from a guest into advance (room from room.gno, today's date, the company's next receipt number as ano) and returns its cno (as OUTPUT and as return value); callers: Frm_ResMarkArrived.vb (advance moved from a reservation), Frm_Advance.vb.
 CREATE PROCEDURE pbpa1u @gno int, @amount money, @company int, @mop int, @crnum varchar(100) = '', @crname varchar(100) = '', @crbank varchar(100) = '', @txntype int = 0, @split varchar(1) = 'N', @cno numeric(18,0) = NULL OUTPUT, @narration varchar(500) = ''
 AS
 SET NOCOUNT ON
-INSERT INTO advance (gno, company, split, amount, mop, narration, rnoa, txndt)
-VALUES (@gno, @company, @split, @amount, @mop, @narration, isnull((SELECT TOP 1 rnoa FROM room WHERE gno = @gno), ''), getdate())
+INSERT INTO advance (gno, company, split, amount, mop, narration, rnoa, txndt, ano)
+VALUES (@gno, @company, @split, @amount, @mop, @narration, isnull((SELECT TOP 1 rnoa FROM room WHERE gno = @gno), ''), getdate(), isnull((SELECT max(ano) FROM advance WHERE company = @company), 0) + 1)
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in saving Advance', 16, 1)
