@@ -25,8 +25,8 @@ Public Class DirectBillingTests
         F.GetType.GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {Sender, e})
     End Sub
 
-    <Fact>
-    Public Sub CashBillOfOneItemIsSavedWithItsTaxAndPostedToCash()
+    ' Opens direct billing on outlet 1 with two TOMATO SOUP in the grid.
+    Private Function BillOfTwoSoups() As Frm_KitchenNEW
         Dim F As Frm_KitchenNEW = DalvaRen.net.My.MyProject.Forms.Frm_KitchenNEW
         F.Show()
         F.ComboBox2.SelectedValue = 1
@@ -36,11 +36,32 @@ Public Class DirectBillingTests
         Invoke(F, "PBList1_KeyDown1", F.PBList1, New KeyEventArgs(Keys.Enter))
         F.Grid1.CurrentCell.Value = 2
         Invoke(F, "Grid1_KeyDown", F.Grid1, New KeyEventArgs(Keys.Insert))
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub CashBillOfOneItemIsSavedWithItsTaxAndPostedToCash()
+        Dim F As Frm_KitchenNEW = BillOfTwoSoups()
         Assert.Equal("168.00", F.Label20.Text)
         Harness.Answers.Enqueue(DialogResult.Yes)
         F.BtnGenerate.PerformClick()
+        ' The saved bill is found for printing (kitsale31, co_rest_ol1), which asks for the printer.
+        Assert.Contains("c h e c k  t h e   p r i n t e r   f o r   o n l i n e", Harness.Messages)
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist1 where outlet=1 and pmode=1 and finalamt=168 and servicetax=8 and wno=1")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist where code=100 and qty=2 and rate=80")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from vouchers where txntype='KB' and actnum=1 and amttyp='D' and amt=168")))
+    End Sub
+
+    ' A bill put on a GL account (KITPayment's mode 4, the account in gno) is debited to that account.
+    <Fact>
+    Public Sub GLBillIsPostedToTheChosenAccount()
+        Harness.Scalar("insert into glprimld (company,fy,cgp_actno,cgp_desc,gstin) values (1,dbo.findfy(1,getdate()),1500,'ABC TRADERS','')")
+        Dim F As Frm_KitchenNEW = BillOfTwoSoups()
+        F.ComboPaymentMode.SelectedIndex = 3
+        F.KitPayment1.PbList1.txtSelection.Text = ".ABC"
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.BtnGenerate.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist1 where pmode=4 and gl='1500' and finalamt=168")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from vouchers where txntype='KB' and actnum=1500 and amttyp='D' and amt=168")))
     End Sub
 End Class

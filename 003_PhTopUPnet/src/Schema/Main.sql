@@ -588,17 +588,6 @@ CREATE TABLE clients (
 )
 GO
 
-CREATE TABLE co_rest_ol1 (
-    [cocode] int NULL DEFAULT 0,
-    [coname] decimal(18,2) NULL DEFAULT 0,
-    [ocode] int NULL DEFAULT 0,
-    [ol] int NULL DEFAULT 0,
-    [olname] varchar(500) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0,
-    [rcode] int NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE colorform (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [c1] varchar(20) NULL DEFAULT '',
@@ -1906,7 +1895,8 @@ CREATE TABLE kithist1 (
     [wno] int NULL DEFAULT 0,
     [ndiscount] money NULL DEFAULT 0,
     [pmode1] int NULL DEFAULT 0,
-    [drate] decimal(18,2) NULL DEFAULT 0
+    [drate] decimal(18,2) NULL DEFAULT 0,
+    [pax] int NULL DEFAULT 0
 )
 GO
 
@@ -2023,36 +2013,6 @@ CREATE TABLE kitprime (
     [shcodeud] varchar(100) NULL DEFAULT '',
     [subclass] varchar(100) NULL DEFAULT '',
     [taxorgst] money NULL DEFAULT 0
-)
-GO
-
-CREATE TABLE kitsale31 (
-    [bno] int NULL DEFAULT 0,
-    [cess] money NULL DEFAULT 0,
-    [cess1] money NULL DEFAULT 0,
-    [cess2] money NULL DEFAULT 0,
-    [discount] money NULL DEFAULT 0,
-    [drate] money NULL DEFAULT 0,
-    [hsn] varchar(100) NULL DEFAULT '',
-    [iname] varchar(500) NULL DEFAULT '',
-    [kot] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0,
-    [pend_code] varchar(100) NULL DEFAULT '',
-    [pend_type] int NULL DEFAULT 0,
-    [ptype] int NULL DEFAULT 0,
-    [qty] int NULL DEFAULT 0,
-    [rate] money NULL DEFAULT 0,
-    [roamt] money NULL DEFAULT 0,
-    [sc1] money NULL DEFAULT 0,
-    [scamt] money NULL DEFAULT 0,
-    [servicetax] varchar(100) NULL DEFAULT '',
-    [st1] money NULL DEFAULT 0,
-    [strate] money NULL DEFAULT 0,
-    [tax] money NULL DEFAULT 0,
-    [tno] varchar(100) NULL DEFAULT '',
-    [waiter] varchar(100) NULL DEFAULT '',
-    [icode] int NULL DEFAULT 0
 )
 GO
 

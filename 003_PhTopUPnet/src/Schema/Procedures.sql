@@ -123,6 +123,18 @@ CREATE VIEW guest_view_adv AS
 SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
 GO
+-- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname) and its GST number (saletaxno); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
+CREATE VIEW co_rest_ol1 AS
+SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno]
+FROM outlet o LEFT JOIN company c ON c.company = o.company LEFT JOIN restco r ON r.channel = o.channel
+GO
+-- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.2 PrintAutoCutDMP, Module3.6, Module3dotnet, Module31DotNetKOT).
+CREATE VIEW kitsale31 AS
+SELECT k.[bno], k.[outlet], k.[sno], k.[txndt], k.[txntime], k.[tno], k.[ptype], k.[gno], k.[crname], k.[gstin], k.[wno], k.[pax], k.[roamt], k.[scamt], k.[servicetax], k.[cess], k.[ppcouponamt], k.[drate],
+g.[address], g.[name] AS [guestname], (SELECT TOP 1 name FROM waiter WHERE code = k.wno) AS [waiter],
+h.[kot], m.[icode], h.[name], p.[name] AS [iname], p.[hsn], h.[qty], h.[rate], h.[strate], h.[tax], h.[discount], h.[st] AS [st1], h.[cess] AS [cess1], h.[sc] AS [sc1], h.[cess2]
+FROM kithist h JOIN kithist1 k ON k.bno = h.bno LEFT JOIN guest g ON g.gno = k.gno LEFT JOIN kitmast m ON m.code = h.code AND m.outlet = k.outlet LEFT JOIN kitprime p ON p.icode = m.icode
+GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
@@ -632,14 +644,14 @@ SELECT @bno = isnull(max(bno), 0) + 1 FROM bills
 INSERT INTO bills (custid, txndt, bno, btype, amount, samt, st, cess, cess2)
 SELECT custid, @txndt, @bno, btype, amount, samt, st, cess, cess2 FROM invoice WHERE ctrlno = @ctrlno
 GO
--- miscashbox: the restaurant bills of a period split by how they were settled (0 cash, 1 card, 3 GL account, 4 room, 6 complimentary, 2 bill receivable); caller: Frm_MIS.6.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
+-- miscashbox: the restaurant bills of a period split by how they were settled (kithist1.pmode 1 cash, 5 card, 4 GL account, 2 room, 6 complimentary, 3 bill receivable); caller: Frm_MIS.6.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
 CREATE PROCEDURE miscashbox @d1 datetime, @d2 datetime
 AS
 SET NOCOUNT ON
 SELECT k.bno AS billno, rtrim(isnull(o.name, '')) + ' ' + rtrim(isnull(k.name, '')) AS details,
-CASE WHEN k.pmode = 0 THEN k.finalamt ELSE 0 END AS Cash, CASE WHEN k.pmode = 1 THEN k.finalamt ELSE 0 END AS CreditCard,
-CASE WHEN k.pmode = 3 THEN k.finalamt ELSE 0 END AS GlAccts, CASE WHEN k.pmode = 4 THEN k.finalamt ELSE 0 END AS RoomService,
-CASE WHEN k.pmode = 6 THEN k.finalamt ELSE 0 END AS Complementary, CASE WHEN k.pmode = 2 THEN k.finalamt ELSE 0 END AS BillRec
+CASE WHEN k.pmode = 1 THEN k.finalamt ELSE 0 END AS Cash, CASE WHEN k.pmode = 5 THEN k.finalamt ELSE 0 END AS CreditCard,
+CASE WHEN k.pmode = 4 THEN k.finalamt ELSE 0 END AS GlAccts, CASE WHEN k.pmode = 2 THEN k.finalamt ELSE 0 END AS RoomService,
+CASE WHEN k.pmode = 6 THEN k.finalamt ELSE 0 END AS Complementary, CASE WHEN k.pmode = 3 THEN k.finalamt ELSE 0 END AS BillRec
 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.txndt BETWEEN @d1 AND @d2 ORDER BY k.bno
 GO
 -- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.6.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
@@ -799,12 +811,12 @@ DELETE FROM kithist WHERE bno = @bno
 DELETE FROM currentkot WHERE bno = @bno
 DELETE FROM kithist1 WHERE bno = @bno
 GO
--- pbpkb1u: raises and settles a direct restaurant bill from a work table of lines (a copy of DUMMYKIT: code, qty, orate, strate, amount, tax, disc1, kot, ..., st1, cess1, sc1, cess2) and returns its number; its accounts are posted (serviceavouching); callers: Frm_KitchenNEW.vb, Frm_FlexiRateBillingNEW.Members.vb (same-day bills; pbpkb1u_co for past dates).
+-- pbpkb1u: raises and settles a direct restaurant bill from a work table of lines (a copy of DUMMYKIT: code, qty, orate, strate, amount, tax, disc1, kot, ..., st1, cess1, sc1, cess2) and returns its number, with the mode of payment as KITPayment gives it (1 cash, 2 the guest's room @gno, 3 bill receivable, 4 the GL account @gno, kept in gl, 5 card, 6 complimentary); its accounts are posted (serviceavouching); callers: Frm_KitchenNEW.vb, Frm_FlexiRateBillingNEW.Members.vb (same-day bills; pbpkb1u_co for past dates).
 CREATE PROCEDURE pbpkb1u @tb varchar(100), @outlet int, @dt datetime, @mop int = 0, @disc money = 0, @gno int = 0, @gname varchar(100) = '', @cname varchar(100) = '', @ctype varchar(100) = '', @rno int = 0, @waiter int = 0, @roff money = 0, @rtype int = 0, @p14 int = 0,
 @scrate money = 0, @stset int = 0, @scset int = 0, @bno int = NULL OUTPUT, @usernm varchar(100) = '', @pax varchar(100) = '1', @p21 varchar(100) = '', @p22 varchar(100) = '', @p23 varchar(100) = '', @p24 varchar(100) = '', @ndiscount money = 0, @packing money = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = '', @ndiscgst money = 0
 AS
 SET NOCOUNT ON
-IF @mop = 4 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
+IF @mop = 2 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
 BEGIN
 RAISERROR('The guest is not in house. The bill can not be put on the room', 16, 1)
 RETURN
@@ -817,11 +829,11 @@ RAISERROR('There are no items in the bill', 16, 1)
 RETURN
 END
 SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, servicetax, cess, scamt, roamt, scrate, finalamt, split)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, servicetax, cess, scamt, roamt, scrate, finalamt, split, pax, gl)
 SELECT @bno, isnull((SELECT max(sno) FROM kithist1 WHERE outlet = @outlet), 0) + 1, @outlet, @dt, convert(varchar(8), @dt, 108), 0, @gno, @rno, @gname, @cname, @gstin, @usernm, @mop, @waiter, @packing, @ndiscount, @ndiscgst,
 sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess2, 0)), sum(isnull(sc1, 0)), @roff, @scrate,
 sum(isnull(qty, 0) * isnull(orate, 0) + isnull(tax, 0) - isnull(disc1, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess2, 0)) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
-CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END
+CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END, @pax, CASE WHEN @mop = 4 THEN convert(varchar(100), @gno) ELSE '' END
 FROM #l
 INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot)
 SELECT @bno, l.code, isnull((SELECT TOP 1 name FROM kitmast WHERE code = l.code AND outlet = @outlet), ''), l.qty, l.orate, l.tax, l.disc1, l.st1, l.cess1, l.cess2, l.sc1, l.strate, l.kot FROM #l l
@@ -852,7 +864,7 @@ isnull((SELECT max(sno) FROM phone WHERE outlet = @outlet), 0) + 1, (SELECT TOP 
 SET @cno = @@IDENTITY
 INSERT INTO phhist (cno, partic, amount) SELECT @cno, name, amt FROM #l
 GO
--- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room taken off room service receivable (24), each advance debited by its mode and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
+-- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), each advance debited by its mode and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
 CREATE PROCEDURE pbvc @cno int
 AS
 SET NOCOUNT ON
@@ -874,7 +886,7 @@ INSERT INTO #v SELECT 47, sum(isnull(lt, 0)), 'C', 'LUXURY TAX' FROM billhist WH
 INSERT INTO #v SELECT 75, sum(isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0)), 'C', 'GST ON ROOM RENT' FROM billhist WHERE cno = @cno
 INSERT INTO #v SELECT 13, sum(isnull(discount, 0)), 'D', 'DISCOUNT ON ROOM RENT' FROM billhist WHERE cno = @cno
 INSERT INTO #v SELECT 63, isnull(spldiscount, 0), 'D', 'SPECIAL DISCOUNT' FROM billhist1 WHERE cno = @cno
-INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 4 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
 INSERT INTO #v SELECT CASE WHEN mop = 1 THEN 22 WHEN mop = 0 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND isnull(amount, 0) <> 0
 SELECT @due = isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 0) FROM #v
 INSERT INTO #v SELECT CASE WHEN @mop = 0 THEN 1 WHEN @mop = 1 THEN 22 WHEN @gl <> 0 THEN @gl ELSE 23 END, abs(@due), CASE WHEN @due >= 0 THEN 'D' ELSE 'C' END, 'BILL NO.' + ltrim(str(@bno))
@@ -920,7 +932,7 @@ CREATE PROCEDURE smsinfo @dt datetime, @rooms numeric(18,0) = NULL OUTPUT, @cash
 AS
 SET NOCOUNT ON
 SELECT @rooms = count(*) FROM guest WHERE datediff(d, ci_date, @dt) >= 0 AND (co_date IS NULL OR datediff(d, @dt, co_date) > 0)
-SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 0 AND datediff(d, txndt, @dt) = 0), 0) + isnull((SELECT sum(amount) FROM advance WHERE mop = 0 AND datediff(d, txndt, @dt) = 0), 0)
+SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 1 AND datediff(d, txndt, @dt) = 0), 0) + isnull((SELECT sum(amount) FROM advance WHERE mop = 0 AND datediff(d, txndt, @dt) = 0), 0)
 SELECT @rent = isnull(sum(rent), 0) FROM billhist WHERE datediff(d, txndt, @dt) = 0
 SELECT @banquet = isnull(sum(amount), 0) FROM banqadv WHERE datediff(d, txndt, @dt) = 0
 GO
@@ -972,12 +984,12 @@ SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
 SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
 UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, servicetax, cess, scamt, roamt, finalamt, tno)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, servicetax, cess, scamt, roamt, finalamt, tno, pax)
 SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
 CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
 @guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess21, 0)), sum(isnull(sc1, 0)), max(isnull(roamt, 0)),
 sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + max(isnull(roamt, 0)) + @packing - @coupon,
-CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END
+CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax
 FROM currentkot WHERE bno = @bno
 INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot, preference)
 SELECT bno, code, name, qty, rate, tax, damt, st1, cess1, cess21, sc1, strate, kot, preference FROM currentkot WHERE bno = @bno
@@ -985,7 +997,7 @@ SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,pa
 IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
 END
 GO
--- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (0 cash, 1 card, 2 bill receivable, 3 GL account, 4 the guest's room, 6 complimentary), the card or account details, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching); callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card or account details, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching); callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
 CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
 @crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -999,14 +1011,14 @@ BEGIN
 RAISERROR('There is no bill to settle', 16, 1)
 RETURN
 END
-IF @pmode = 4 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
+IF @pmode = 2 AND NOT EXISTS (SELECT * FROM guest WHERE gno = @gno AND co_date IS NULL)
 BEGIN
 RAISERROR('The guest is not in house. The bill can not be put on the room', 16, 1)
 RETURN
 END
 UPDATE kithist1 SET pmode = @pmode, pmode1 = @partmop, partpayment = isnull(@partamt, 0),
-gno = CASE WHEN @pmode = 4 THEN @gno ELSE gno END, rno = CASE WHEN @pmode = 4 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = @gno), rno) ELSE rno END,
-crname = CASE WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 3 THEN @billagainst ELSE gl END,
+gno = CASE WHEN @pmode = 2 THEN @gno ELSE gno END, rno = CASE WHEN @pmode = 2 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = @gno), rno) ELSE rno END,
+crname = CASE WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 4 THEN CASE WHEN isnull(@gno, 0) <> 0 THEN convert(varchar(100), @gno) ELSE @billagainst END ELSE gl END,
 gstin = CASE WHEN rtrim(isnull(@gstin, '')) <> '' THEN @gstin ELSE gstin END, split = CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE split END
 WHERE bno IN (SELECT bno FROM #b)
 SET @b = 0
