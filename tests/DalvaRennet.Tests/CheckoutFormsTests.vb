@@ -84,6 +84,7 @@ Public Class CheckoutFormsTests
         Dim Report As DataTable = R.ReportTable()
         Assert.Equal(1, Report.Rows.Count)
         Assert.Equal("101", CStr(Report.Rows(0)("Room")).Trim)
+        Assert.Equal("ROOM A/C", CStr(Report.Rows(0)("Payment Mode")).Trim)
         Assert.Equal(250D, CDec(Report.Rows(0)("Total")))
     End Sub
 

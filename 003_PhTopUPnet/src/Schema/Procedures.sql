@@ -185,7 +185,7 @@ IF datediff(d, @fromdate, @tdt) >= 0 AND datediff(d, @fdt, @todate) >= 0 RETURN 
 RETURN 0
 END
 GO
--- mop, getpmode, advancemop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits them; callers: Frm_BNQDisp.vb, Frm_SERVICEB_NARRATION.vb, Frm_MIS.5.vb.
+-- mop, advancemop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits them; callers: Frm_BNQDisp.vb, Frm_MIS.5.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
 CREATE FUNCTION mop (@mop int)
 RETURNS varchar(100)
 AS
@@ -197,7 +197,7 @@ CREATE FUNCTION getpmode (@pmode int)
 RETURNS varchar(100)
 AS
 BEGIN
-RETURN dbo.mop(@pmode)
+RETURN CASE @pmode WHEN 1 THEN 'CASH' WHEN 2 THEN 'ROOM A/C' WHEN 3 THEN 'BILL RECEIVABLE' WHEN 4 THEN 'GL A/C' WHEN 5 THEN 'CREDIT CARD' WHEN 6 THEN 'COMPLEMENTARY' ELSE '' END
 END
 GO
 CREATE FUNCTION advancemop (@mop int)
@@ -539,8 +539,8 @@ UNION ALL SELECT txndt, '996311', 'Service Charges', 'C', sc, 5 FROM billhist WH
 UNION ALL SELECT txndt, '996311', 'Luxury Tax', 'C', lt, 6 FROM billhist WHERE cno = @cno AND isnull(lt, 0) <> 0
 UNION ALL SELECT txndt, '996311', 'GST', 'C', st, 7 FROM billhist WHERE cno = @cno AND isnull(st, 0) <> 0
 UNION ALL SELECT txndt, '996311', 'Cess', 'C', isnull(cess, 0) + isnull(cess2, 0), 8 FROM billhist WHERE cno = @cno AND isnull(cess, 0) + isnull(cess2, 0) <> 0
-UNION ALL SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 4 AND k.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(k.finalamt, 0) <> 0
-UNION ALL SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 4 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
+UNION ALL SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2 AND k.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(k.finalamt, 0) <> 0
+UNION ALL SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
 UNION ALL SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)) + ' ' + rtrim(isnull(a.narration, '')), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(a.company, 0) = isnull(@company, 0) AND (isnull(a.split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(a.amount, 0) <> 0
 ) b ORDER BY txndt, o
 GO
@@ -575,8 +575,8 @@ BEGIN
 INSERT INTO #b SELECT @d, '996311', 'Room Rent-' + ltrim(str(isnull(rno, 0))), 'C', isnull(rent, 0) - isnull(discount, 0), 1 FROM guest WHERE gno IN (SELECT gno FROM #g) AND datediff(d, ci_date, @d) >= 0 AND isnull(rent, 0) - isnull(discount, 0) <> 0
 SET @d = dateadd(d, 1, @d)
 END
-INSERT INTO #b SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 4 AND k.gno IN (SELECT gno FROM #g) AND isnull(k.finalamt, 0) <> 0
-INSERT INTO #b SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 4 AND p.gno IN (SELECT gno FROM #g) AND isnull(p.finalamt, 0) <> 0
+INSERT INTO #b SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2 AND k.gno IN (SELECT gno FROM #g) AND isnull(k.finalamt, 0) <> 0
+INSERT INTO #b SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM #g) AND isnull(p.finalamt, 0) <> 0
 INSERT INTO #b SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM #g) AND convert(varchar(20), isnull(a.company, 0)) = @company AND isnull(a.split, 'N') = @split AND isnull(a.amount, 0) <> 0
 SELECT txndt, [HSN CODE], narration, amttyp, amt FROM #b ORDER BY txndt, o
 GO
@@ -846,7 +846,7 @@ AS
 SET NOCOUNT ON
 EXEC pbpkb1u @tb, @outlet, @dt, @mop, @disc, @gno, @gname, @cname, @ctype, @rno, @waiter, @roff, @rtype, @p14, @scrate, @stset, @scset, @bno OUTPUT, @usernm, @pax, '', '', '', '', @ndiscount, @packing, @gstin, @gstinsplit, @ndiscgst
 GO
--- pbpp1u: raises a service (phone and other charges) bill of an outlet for a guest from a work table of lines (a copy of DUMMYPH: name, amt) into phone and phhist, put on the guest's room (pmode 4) with its GST, and returns its cno; caller: Frm_ServiceCBilling.vb (select CNO=@OCNO, then PRINTPH).
+-- pbpp1u: raises a service (phone and other charges) bill of an outlet for a guest from a work table of lines (a copy of DUMMYPH: name, amt) into phone and phhist, put on the guest's room (pmode 2) with its GST, and returns its cno; caller: Frm_ServiceCBilling.vb (select CNO=@OCNO, then PRINTPH).
 CREATE PROCEDURE pbpp1u @table varchar(100), @outlet int, @txndt datetime, @entrytype int = 0, @p5 int = 0, @gno int = 0, @narration varchar(500) = '', @narration1 varchar(500) = '', @compname varchar(500) = '', @p10 int = 0, @cno int = NULL OUTPUT,
 @p12 int = 0, @p13 int = 0, @strate money = 0, @gst money = 0, @p16 int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -859,12 +859,12 @@ END
 CREATE TABLE #l (name varchar(100), amt money)
 EXEC ('insert into #l (name,amt) select name,amt from ' + @table)
 INSERT INTO phone (gno, outlet, txndt, name, pmode, stamt, finalamt, gstin, split, sno, usernm)
-SELECT @gno, @outlet, @txndt, name, 4, isnull(@gst, 0), isnull((SELECT sum(amt) FROM #l), 0) + isnull(@gst, 0), @gstin, CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END,
+SELECT @gno, @outlet, @txndt, name, 2, isnull(@gst, 0), isnull((SELECT sum(amt) FROM #l), 0) + isnull(@gst, 0), @gstin, CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END,
 isnull((SELECT max(sno) FROM phone WHERE outlet = @outlet), 0) + 1, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()) FROM guest WHERE gno = @gno
 SET @cno = @@IDENTITY
 INSERT INTO phhist (cno, partic, amount) SELECT @cno, name, amt FROM #l
 GO
--- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), each advance debited by its mode and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
+-- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), each advance debited by its mode (1 cash 1, 2 card 22, others bills receivable 23) and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
 CREATE PROCEDURE pbvc @cno int
 AS
 SET NOCOUNT ON
@@ -887,7 +887,7 @@ INSERT INTO #v SELECT 75, sum(isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0)
 INSERT INTO #v SELECT 13, sum(isnull(discount, 0)), 'D', 'DISCOUNT ON ROOM RENT' FROM billhist WHERE cno = @cno
 INSERT INTO #v SELECT 63, isnull(spldiscount, 0), 'D', 'SPECIAL DISCOUNT' FROM billhist1 WHERE cno = @cno
 INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
-INSERT INTO #v SELECT CASE WHEN mop = 1 THEN 22 WHEN mop = 0 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND isnull(amount, 0) <> 0
+INSERT INTO #v SELECT CASE WHEN mop = 2 THEN 22 WHEN mop = 1 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND isnull(amount, 0) <> 0
 SELECT @due = isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 0) FROM #v
 INSERT INTO #v SELECT CASE WHEN @mop = 0 THEN 1 WHEN @mop = 1 THEN 22 WHEN @gl <> 0 THEN @gl ELSE 23 END, abs(@due), CASE WHEN @due >= 0 THEN 'D' ELSE 'C' END, 'BILL NO.' + ltrim(str(@bno))
 INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype)
@@ -932,7 +932,7 @@ CREATE PROCEDURE smsinfo @dt datetime, @rooms numeric(18,0) = NULL OUTPUT, @cash
 AS
 SET NOCOUNT ON
 SELECT @rooms = count(*) FROM guest WHERE datediff(d, ci_date, @dt) >= 0 AND (co_date IS NULL OR datediff(d, @dt, co_date) > 0)
-SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 1 AND datediff(d, txndt, @dt) = 0), 0) + isnull((SELECT sum(amount) FROM advance WHERE mop = 0 AND datediff(d, txndt, @dt) = 0), 0)
+SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 1 AND datediff(d, txndt, @dt) = 0), 0) + isnull((SELECT sum(amount) FROM advance WHERE mop = 1 AND datediff(d, txndt, @dt) = 0), 0)
 SELECT @rent = isnull(sum(rent), 0) FROM billhist WHERE datediff(d, txndt, @dt) = 0
 SELECT @banquet = isnull(sum(amount), 0) FROM banqadv WHERE datediff(d, txndt, @dt) = 0
 GO
