@@ -14,7 +14,7 @@ Public Class Frm_GST1
     Public Sub MakeDGV()
         Dim DT As New DataTable
         Using Cn As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select [Date]=convert(varchar(20),kithist1.txndt,103),[Bill No]=kithist1.bno,[Outlet]=outlet.name,[Guest]=kithist1.name,[Amount]=kithist1.finalamt,[GST]=isnull(kithist1.servicetax,0),[Cess]=isnull(kithist1.cess,0),[Service Charge]=isnull(kithist1.scamt,0) " & _
+            Dim DA As New SqlDataAdapter("select [Date]=convert(varchar(20),kithist1.txndt,103),[Bill No]=kithist1.bno,[Outlet]=outlet.name,[Guest]=kithist1.name,[Amount]=kithist1.finalamt,[GST]=isnull(kithist1.servicetax,0)+isnull((select sum(st) from kithist where bno=kithist1.bno),0),[Cess]=isnull(kithist1.cess,0)+isnull((select sum(isnull(cess,0)+isnull(cess2,0)) from kithist where bno=kithist1.bno),0),[Service Charge]=isnull(kithist1.scamt,0)+isnull((select sum(sc) from kithist where bno=kithist1.bno),0) " & _
                 "from kithist1 join outlet on outlet.code=kithist1.outlet where datediff(d,@d1,kithist1.txndt)>=0 and datediff(d,kithist1.txndt,@d2)>=0 order by kithist1.txndt,kithist1.bno", Cn)
             DA.SelectCommand.Parameters.AddWithValue("@d1", ActiveDPNet1.DP1.Value.Date)
             DA.SelectCommand.Parameters.AddWithValue("@d2", ActiveDPNet1.DP2.Value.Date)

@@ -14,8 +14,8 @@ Public Class Frm_SACReport
     Public Sub MakeDGV()
         Dim DT As New DataTable
         Using Cn As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select [Outlet]=outlet.name,[SAC]=outlet.sac,[Bills]=count(*),[Amount]=sum(kithist1.finalamt),[GST]=sum(isnull(kithist1.servicetax,0)),[Service Charge]=sum(isnull(kithist1.scamt,0)) " & _
-                "from kithist1 join outlet on outlet.code=kithist1.outlet where datediff(d,@d1,kithist1.txndt)>=0 and datediff(d,kithist1.txndt,@d2)>=0 group by outlet.name,outlet.sac order by outlet.name", Cn)
+            Dim DA As New SqlDataAdapter("select [Outlet]=outlet.name,[SAC]=outlet.sac,[Bills]=count(*),[Amount]=sum(kithist1.finalamt),[GST]=sum(isnull(kithist1.servicetax,0)+isnull(l.st,0)),[Service Charge]=sum(isnull(kithist1.scamt,0)+isnull(l.sc,0)) " & _
+                "from kithist1 join outlet on outlet.code=kithist1.outlet left join (select bno,sum(st) st,sum(sc) sc from kithist group by bno) l on l.bno=kithist1.bno where datediff(d,@d1,kithist1.txndt)>=0 and datediff(d,kithist1.txndt,@d2)>=0 group by outlet.name,outlet.sac order by outlet.name", Cn)
             DA.SelectCommand.Parameters.AddWithValue("@d1", ActiveDPNet1.DP1.Value.Date)
             DA.SelectCommand.Parameters.AddWithValue("@d2", ActiveDPNet1.DP2.Value.Date)
             DA.Fill(DT)

@@ -25,6 +25,51 @@ Partial Public Class Frm_SelectKit
             .DisplayMember = "name"
             .ValueMember = "channel"
         End With
+        ExecuteSQLDs(DS, "select code,name,isnull(coname,0) coname,isnull(chname,0) chname,isnull(olname,0) olname,isnull(infoline,0) infoline,isnull(infolinedetail,'') infolinedetail," & _
+            "isnull(greetingline,'') greetingline,isnull(forstamp,0) forstamp,isnull(nokotaddress,0) nokotaddress,isnull(vatname,'') vatname,isnull(billprefix,'') billprefix,isnull(sac,'') sac,isnull(showsc,0) showsc,isnull(fssai,'') fssai from outlet order by name", "outlet", 10000000, 0, "org")
+        With ComboBoxOutlet
+            .DataSource = DS.Tables("outlet").Copy
+            .DisplayMember = "name"
+            .ValueMember = "code"
+        End With
+        ' Bill print setting: one row an outlet with the heading lines its bill prints.
+        If forstamp.Items.Count = 0 Then forstamp.Items.AddRange(0, 1, 2) : SHOWSC.Items.AddRange(0, 1)
+        DGV1.Rows.Clear()
+        For Each R As DataRow In DS.Tables("outlet").Rows
+            DGV1.Rows.Add(R("name"), R("coname") = 1, R("chname") = 1, R("olname") = 1, R("infoline") = 1, R("code"), R("infolinedetail"), R("greetingline"), R("forstamp"), R("nokotaddress") = 1, R("vatname"), R("billprefix"), R("sac"), CInt(R("showsc")))
+        Next
+    End Sub
+
+    Private Sub ComboBoxOutlet_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxOutlet.SelectedIndexChanged
+        DRV = ComboBoxOutlet.SelectedItem
+        If DRV IsNot Nothing Then TBFSSAI.Text = DRV("fssai")
+    End Sub
+
+    Private Sub ButtonUpdateOutletEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdateOutletEdit.Click
+        If ComboBoxOutlet.SelectedValue Is Nothing Then Exit Sub
+        ExecuteSQLWithParams("update outlet set fssai=@fssai where code=@code", New SqlParameter("@fssai", Trim(TBFSSAI.Text)), New SqlParameter("@code", CInt(ComboBoxOutlet.SelectedValue)))
+        MsgBox("Outlet Details Updated")
+        UpdateLists()
+    End Sub
+
+    Private Sub ButtonReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReset.Click
+        UpdateLists()
+    End Sub
+
+    Private Sub ButtonUpdateSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdateSetting.Click
+        DGV1.EndEdit()
+        For Each R As DataGridViewRow In DGV1.Rows
+            ExecuteSQLWithParams("update outlet set coname=@coname,chname=@chname,olname=@olname,infoline=@infoline,infolinedetail=@infolinedetail,greetingline=@greetingline,forstamp=@forstamp," & _
+                "nokotaddress=@nokotaddress,vatname=@vatname,billprefix=@billprefix,sac=@sac,showsc=@showsc where code=@code", _
+                New SqlParameter("@coname", IIf(R.Cells("coname").Value, 1, 0)), New SqlParameter("@chname", IIf(R.Cells("chname").Value, 1, 0)), _
+                New SqlParameter("@olname", IIf(R.Cells("olname").Value, 1, 0)), New SqlParameter("@infoline", IIf(R.Cells("infoline").Value, 1, 0)), _
+                New SqlParameter("@infolinedetail", Trim(R.Cells("infolinedetail").Value & "")), New SqlParameter("@greetingline", Trim(R.Cells("Greetingline").Value & "")), _
+                New SqlParameter("@forstamp", CInt(R.Cells("forstamp").Value)), New SqlParameter("@nokotaddress", IIf(R.Cells("nokotaddress").Value, 1, 0)), _
+                New SqlParameter("@vatname", Trim(R.Cells("VATName").Value & "")), New SqlParameter("@billprefix", Trim(R.Cells("BillPrefix").Value & "")), _
+                New SqlParameter("@sac", Trim(R.Cells("SAC").Value & "")), New SqlParameter("@showsc", CInt(R.Cells("SHOWSC").Value)), New SqlParameter("@code", CInt(R.Cells("code").Value)))
+        Next
+        MsgBox("Bill Print Setting Updated")
+        UpdateLists()
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged

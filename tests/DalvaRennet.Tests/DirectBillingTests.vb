@@ -9,10 +9,10 @@ Public Class DirectBillingTests
     Public Sub New()
         Harness.BehindLicence()
         Harness.Scalar("insert into waiter (code,name) values (1,'RAJU') insert into outletcomputersetting (code,computer) values (1,upper(host_name())) " &
-            "update outlet set servicetax='Y',g_staxincl='N',roundoff='N',sttableno=1 " &
+            "update outlet set servicetax='Y',g_staxincl='N',roundoff='N',sttableno=1,olname=1 " &
             "insert into sttabler (sttableno,rate,samt,eamt,sdt,edt,taxname) values (1,5,0,99999999,'1 Jan 2000','31 Dec 2099','GST') " &
             "insert into kitgroup (code,name) values ('1','SOUPS') insert into kitprime (icode,name,grp,class,subclass,rcode,norate) values (10,'TOMATO SOUP',1,'0','0',1,'N') " &
-            "insert into kitmast (code,icode,outlet,rate,status) values (100,10,1,80,' ')")
+            "insert into kitmast (code,icode,outlet,name,rate,status) values (100,10,1,'TOMATO SOUP',80,' ')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -41,13 +41,19 @@ Public Class DirectBillingTests
 
     <Fact>
     Public Sub CashBillOfOneItemIsSavedWithItsTaxAndPostedToCash()
+        G_KOTBILLPRINTER = IO.Path.GetTempFileName
         Dim F As Frm_KitchenNEW = BillOfTwoSoups()
         Assert.Equal("168.00", F.Label20.Text)
         Harness.Answers.Enqueue(DialogResult.Yes)
+        Harness.Answers.Enqueue(DialogResult.OK)
         F.BtnGenerate.PerformClick()
-        ' The saved bill is found for printing (kitsale31, co_rest_ol1), which asks for the printer.
+        ' The saved bill is printed (kitsale31, co_rest_ol1, the outlet's print settings) under the outlet's name, with its lines and total.
         Assert.Contains("c h e c k  t h e   p r i n t e r   f o r   o n l i n e", Harness.Messages)
-        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist1 where outlet=1 and pmode=1 and finalamt=168 and servicetax=8 and wno=1")))
+        Dim Printed As String = IO.File.ReadAllText(G_KOTBILLPRINTER)
+        IO.File.Delete(G_KOTBILLPRINTER)
+        Assert.Contains("RESTAURANT", Printed)
+        Assert.Matches("TOMATO SOUP +80.00 +2 +160.00[\s\S]*Total +168.00[\s\S]*KOT\(s\)", Printed)
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist1 where outlet=1 and pmode=1 and finalamt=168 and servicetax=0 and wno=1")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from kithist where code=100 and qty=2 and rate=80")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from vouchers where txntype='KB' and actnum=1 and amttyp='D' and amt=168")))
     End Sub

@@ -151,6 +151,24 @@ Public Class RestaurantSetupTests
         Assert.Equal("MAIN HALL", CStr(Harness.Scalar("select name from restco where channel=1")))
     End Sub
 
+    <Fact>
+    Public Sub AnOutletsBillHeadingAndFSSAIAreSaved()
+        Dim F = OpenSelectKit()
+        F.TabControl1.SelectedTab = F.TBBillTitle
+        Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Outlet").Value) = "BAR")
+        R.Cells("olname").Value = True
+        R.Cells("infoline").Value = True
+        R.Cells("infolinedetail").Value = "OPEN TILL MIDNIGHT"
+        F.ButtonUpdateSetting.PerformClick()
+        F.TabControl1.SelectedTab = F.TBOutletEdit
+        F.ComboBoxOutlet.SelectedValue = 2
+        F.TBFSSAI.Text = "11223344556677"
+        F.ButtonUpdateOutletEdit.PerformClick()
+        Assert.Equal({"Bill Print Setting Updated", "Outlet Details Updated"}, Harness.Messages.ToArray)
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outlet where name='BAR' and olname=1 and infoline=1 and coname=0 and infolinedetail='OPEN TILL MIDNIGHT' and fssai='11223344556677'")))
+        Assert.Equal(0, CInt(Harness.Scalar("select olname from outlet where code=1")))
+    End Sub
+
     Private Function OpenChalan() As Frm_Chalan1
         Harness.Scalar("insert into travelagent (code,name,outlet) values (4,'ABC TOURS',1)")
         Dim F As Frm_Chalan1 = DalvaRen.net.My.MyProject.Forms.Frm_Chalan1

@@ -2230,7 +2230,20 @@ CREATE TABLE outlet (
     [throco1] varchar(1) NULL DEFAULT 'N',
     [scwithhotelbill] varchar(1) NULL DEFAULT 'N',
     [freefoodvouching] varchar(1) NULL DEFAULT 'Y',
-    [guestdetails] int NULL DEFAULT 0
+    [guestdetails] int NULL DEFAULT 0,
+    [coname] int NULL DEFAULT 0,
+    [chname] int NULL DEFAULT 0,
+    [olname] int NULL DEFAULT 0,
+    [infoline] int NULL DEFAULT 0,
+    [infolinedetail] varchar(100) NULL DEFAULT '',
+    [greetingline] varchar(100) NULL DEFAULT '',
+    [forstamp] int NULL DEFAULT 0,
+    [nokotaddress] int NULL DEFAULT 0,
+    [fssai] varchar(50) NULL DEFAULT '',
+    [qtyfraction] int NULL DEFAULT 0,
+    [rnoa] varchar(100) NULL DEFAULT '',
+    [line1] varchar(100) NULL DEFAULT '',
+    [line2] varchar(100) NULL DEFAULT ''
 )
 GO
 

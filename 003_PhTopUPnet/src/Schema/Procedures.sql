@@ -123,9 +123,9 @@ CREATE VIEW guest_view_adv AS
 SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
 GO
--- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname) and its GST number (saletaxno); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
+-- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
-SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno]
+SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
 FROM outlet o LEFT JOIN company c ON c.company = o.company LEFT JOIN restco r ON r.channel = o.channel
 GO
 -- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.2 PrintAutoCutDMP, Module3.6, Module3dotnet, Module31DotNetKOT).
@@ -789,7 +789,6 @@ DELETE FROM kithist WHERE bno = @bno
 INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot)
 SELECT @bno, l.code, isnull((SELECT TOP 1 name FROM kitmast WHERE code = l.code AND outlet = @outlet), ''), l.qty, l.orate, l.tax, l.disc1, l.st1, l.cess1, l.cess2, l.sc1, l.strate, l.kot FROM #l l
 UPDATE kithist1 SET roamt = @roff, ndiscount = @ndiscount, ndiscgst = @ndiscgst, packingchgs = @packing,
-servicetax = (SELECT isnull(sum(st), 0) FROM kithist WHERE bno = @bno), cess = (SELECT isnull(sum(isnull(cess, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno), scamt = (SELECT isnull(sum(sc), 0) FROM kithist WHERE bno = @bno),
 finalamt = (SELECT isnull(sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(discount, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(sc, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
 partpayment = isnull(@partpayment, partpayment), crname = isnull(@crname, crname), gno = isnull(@gno, gno), pmode = isnull(@mop, pmode), gstin = isnull(@gstin, gstin)
 WHERE bno = @bno
@@ -829,9 +828,9 @@ RAISERROR('There are no items in the bill', 16, 1)
 RETURN
 END
 SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, servicetax, cess, scamt, roamt, scrate, finalamt, split, pax, gl)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, roamt, scrate, finalamt, split, pax, gl)
 SELECT @bno, isnull((SELECT max(sno) FROM kithist1 WHERE outlet = @outlet), 0) + 1, @outlet, @dt, convert(varchar(8), @dt, 108), 0, @gno, @rno, @gname, @cname, @gstin, @usernm, @mop, @waiter, @packing, @ndiscount, @ndiscgst,
-sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess2, 0)), sum(isnull(sc1, 0)), @roff, @scrate,
+@roff, @scrate,
 sum(isnull(qty, 0) * isnull(orate, 0) + isnull(tax, 0) - isnull(disc1, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess2, 0)) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
 CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END, @pax, CASE WHEN @mop = 4 THEN convert(varchar(100), @gno) ELSE '' END
 FROM #l
@@ -984,10 +983,10 @@ SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
 SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
 UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, servicetax, cess, scamt, roamt, finalamt, tno, pax)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax)
 SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
 CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
-@guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, sum(isnull(st1, 0)), sum(isnull(cess1, 0) + isnull(cess21, 0)), sum(isnull(sc1, 0)), max(isnull(roamt, 0)),
+@guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, max(isnull(roamt, 0)),
 sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + max(isnull(roamt, 0)) + @packing - @coupon,
 CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax
 FROM currentkot WHERE bno = @bno
