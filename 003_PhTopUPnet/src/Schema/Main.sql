@@ -1896,7 +1896,12 @@ CREATE TABLE kithist1 (
     [ndiscount] money NULL DEFAULT 0,
     [pmode1] int NULL DEFAULT 0,
     [drate] decimal(18,2) NULL DEFAULT 0,
-    [pax] int NULL DEFAULT 0
+    [pax] int NULL DEFAULT 0,
+    [ratetype] int NULL DEFAULT 0,
+    [gno1] int NULL DEFAULT 0,
+    [crname1] varchar(100) NULL DEFAULT '',
+    [crnum1] varchar(100) NULL DEFAULT '',
+    [crbank1] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -1943,53 +1948,6 @@ CREATE TABLE kitmast (
     [subclass] varchar(100) NULL DEFAULT '',
     [tax] money NULL DEFAULT 0,
     [norate] varchar(1) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE kitmast_v (
-    [cardchargeamt] money NULL DEFAULT 0,
-    [code] int NULL DEFAULT 0,
-    [g_12_24_freeze] datetime NULL,
-    [g_12_24_index] varchar(100) NULL DEFAULT '',
-    [g_alphaset] varchar(100) NULL DEFAULT '',
-    [g_auto24end] varchar(100) NULL DEFAULT '',
-    [g_auto24hour] decimal(18,2) NULL DEFAULT 0,
-    [g_auto24start] varchar(100) NULL DEFAULT '',
-    [g_autobillcode] int NULL DEFAULT 0,
-    [g_autobilloutlet] varchar(100) NULL DEFAULT '',
-    [g_blockrooms] decimal(18,2) NULL DEFAULT 0,
-    [g_cashentries] money NULL DEFAULT 0,
-    [g_confirmkotprint] decimal(18,2) NULL DEFAULT 0,
-    [g_early] decimal(18,2) NULL DEFAULT 0,
-    [g_emailoption] decimal(18,2) NULL DEFAULT 0,
-    [g_expshow] decimal(18,2) NULL DEFAULT 0,
-    [g_firsthalfcutofftime] varchar(100) NULL DEFAULT '',
-    [g_foodcoupontype] int NULL DEFAULT 0,
-    [g_foodplantoprintinbill] decimal(18,2) NULL DEFAULT 0,
-    [g_fpcheck] decimal(18,2) NULL DEFAULT 0,
-    [g_guestsignature] decimal(18,2) NULL DEFAULT 0,
-    [g_headotherchgs] money NULL DEFAULT 0,
-    [g_kitroff] decimal(18,2) NULL DEFAULT 0,
-    [g_ltname] varchar(100) NULL DEFAULT '',
-    [g_ltnamesh] varchar(100) NULL DEFAULT '',
-    [g_pemail] varchar(100) NULL DEFAULT '',
-    [g_pemailport] varchar(100) NULL DEFAULT '',
-    [g_pemailpw] varchar(100) NULL DEFAULT '',
-    [g_pemailsmtp] varchar(100) NULL DEFAULT '',
-    [g_postingdate] datetime NULL,
-    [g_proformatitle] decimal(18,2) NULL DEFAULT 0,
-    [g_scvat] money NULL DEFAULT 0,
-    [g_secondhalfcutofftime] varchar(100) NULL DEFAULT '',
-    [g_stonsc] money NULL DEFAULT 0,
-    [g_timecontroledqcheck] decimal(18,2) NULL DEFAULT 0,
-    [g_titleotherchgs] money NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [norate] varchar(100) NULL DEFAULT '',
-    [notaxcategory] money NULL DEFAULT 0,
-    [outlet] int NULL DEFAULT 0,
-    [status] varchar(100) NULL DEFAULT '',
-    [tax] money NULL DEFAULT 0,
-    [taxorgst] money NULL DEFAULT 0
 )
 GO
 

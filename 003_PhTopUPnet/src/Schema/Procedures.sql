@@ -135,6 +135,11 @@ g.[address], g.[name] AS [guestname], (SELECT TOP 1 name FROM waiter WHERE code 
 h.[kot], m.[icode], h.[name], p.[name] AS [iname], p.[hsn], h.[qty], h.[rate], h.[strate], h.[tax], h.[discount], h.[st] AS [st1], h.[cess] AS [cess1], h.[sc] AS [sc1], h.[cess2]
 FROM kithist h JOIN kithist1 k ON k.bno = h.bno LEFT JOIN guest g ON g.gno = k.gno LEFT JOIN kitmast m ON m.code = h.code AND m.outlet = k.outlet LEFT JOIN kitprime p ON p.icode = m.icode
 GO
+-- kitmast_v: each outlet's menu item (kitmast) with its item's name, group, class and tax details (kitprime), as Frm_EditKOT spells it out; read by Frm_EditKOT, Frm_KOTTransfer, Frm_TouchFinal, Frm_Settings, Frm_SaleAdjust, ...
+CREATE VIEW kitmast_v AS
+SELECT kitmast.outlet, kitmast.code, kitmast.rate, kitmast.tax, kitmast.notaxcategory, kitmast.rate1, kitmast.rate2, kitmast.status, kitmast.icode, kitprime.name, kitprime.class, kitprime.grp, kitprime.rcode, kitprime.subclass, kitprime.norate, kitprime.shcode, kitprime.preference, kitprime.shcodeud, kitprime.hsn, kitprime.taxorgst
+FROM kitmast INNER JOIN kitprime ON kitmast.icode = kitprime.icode
+GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
