@@ -25,6 +25,9 @@ Public Class OpenedFormsRestaurantTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            ' Mono's grid clears its selection as it is disposed, after Grid3 is gone, and the running order's
+            ' SelectionChanged refills Grid3: the half-disposed form would be opened again by the next test.
+            If TypeOf F Is Frm_KOT_Final Then CType(F, Frm_KOT_Final).Grid1.DataSource = Nothing
             If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close()
         Next
     End Sub
@@ -46,11 +49,16 @@ Public Class OpenedFormsRestaurantTests
                                     Closer.Stop()
                                     Items = E.ComboBoxItems.Text
                                     If E.Grid1.Rows.Count > 0 Then Lines = CStr(E.Grid1.Rows(0).Cells("iname").Value)
-                                    E.Close()
+                                    ' Saved as it stands, with no part payment.
+                                    E.ButtonNext.PerformClick()
+                                    Harness.Answers.Enqueue(DialogResult.Yes)
+                                    E.ButtonFinish.PerformClick()
                                 End Sub
         Closer.Start()
         S.TSMEdit.PerformClick()
-        Assert.Empty(Harness.Messages)
+        Assert.Equal({"Can these changes be effected ?", "Modifications done successfully"}, Harness.Messages)
+        ' The bill keeps its own mode (raised, not yet settled); a part payment's mode would go to pmode1.
+        Assert.Equal(-1, CInt(Harness.Scalar("select pmode from kithist1")))
         Assert.Equal("TOMATO SOUP", Lines)
         Assert.Equal("TOMATO SOUP", Items)
     End Sub
@@ -62,5 +70,27 @@ Public Class OpenedFormsRestaurantTests
         Dim K As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
         Assert.Equal("MY HOTEL", K.ComboBoxCo.Text)
         Assert.Equal("5", CStr(K.Grid1.Rows(0).Cells("pend_code").Value).Trim)
+    End Sub
+
+    <Fact>
+    Public Sub ARunningOrdersItemIsShiftedToAnotherTable()
+        Harness.Scalar("insert into computerol (computer,outlet) values (upper(host_name()),1) insert into kottable (tno) values ('6')")
+        DalvaRen.net.My.MyProject.Forms.HMSMain.RunningOrderMultiOutletToolStripMenuItem.PerformClick()
+        Dim K As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        Assert.Equal("TOMATO SOUP", CStr(K.Grid2.Rows(0).Cells("Name").Value))
+        ' The transfer dialog takes the new table once it is up.
+        Dim Shifter As New Timer With {.Interval = 300}
+        AddHandler Shifter.Tick, Sub()
+                                     Dim T As Frm_KOTTransfer = Application.OpenForms.OfType(Of Frm_KOTTransfer).FirstOrDefault
+                                     If T Is Nothing OrElse Not T.Visible Then Exit Sub
+                                     Shifter.Stop()
+                                     T.TbnUmber1.Text = "6"
+                                     T.Button1.PerformClick()
+                                 End Sub
+        Shifter.Start()
+        K.ShiftThisItemToOtherTableRoomToolStripMenuItem.PerformClick()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal("6", CStr(Harness.Scalar("select pend_code from currentkot")).Trim)
+        Assert.Equal("6", CStr(K.Grid1.Rows(0).Cells("pend_code").Value).Trim)
     End Sub
 End Class

@@ -754,46 +754,6 @@ CREATE TABLE currentkot (
 )
 GO
 
-CREATE TABLE currentkot_v11 (
-    [add1] varchar(500) NULL DEFAULT '',
-    [add2] varchar(500) NULL DEFAULT '',
-    [bno] int NULL DEFAULT 0,
-    [chname] varchar(500) NULL DEFAULT '',
-    [city] varchar(100) NULL DEFAULT '',
-    [cocode] int NULL DEFAULT 0,
-    [code] int NULL DEFAULT 0,
-    [coname] decimal(18,2) NULL DEFAULT 0,
-    [cur_bno] int NULL DEFAULT 0,
-    [damt] money NULL DEFAULT 0,
-    [grp] int NULL DEFAULT 0,
-    [infoline] decimal(18,2) NULL DEFAULT 0,
-    [infolinedetail] varchar(500) NULL DEFAULT '',
-    [kot] int NULL DEFAULT 0,
-    [kotconstant] varchar(100) NULL DEFAULT '',
-    [kotctrlno] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [nokotaddress] decimal(18,2) NULL DEFAULT 0,
-    [olname] decimal(18,2) NULL DEFAULT 0,
-    [outlet] int NULL DEFAULT 0,
-    [pend_code] int NULL DEFAULT 0,
-    [pend_type] int NULL DEFAULT 0,
-    [phone] varchar(100) NULL DEFAULT '',
-    [qty] int NULL DEFAULT 0,
-    [rate] money NULL DEFAULT 0,
-    [scamt] money NULL DEFAULT 0,
-    [sttableno] int NULL DEFAULT 0,
-    [tax] money NULL DEFAULT 0,
-    [txndt] datetime NULL,
-    [roamt] money NULL DEFAULT 0,
-    [cess21] money NULL DEFAULT 0,
-    [servicetax] varchar(100) NULL DEFAULT '',
-    [st1] money NULL DEFAULT 0,
-    [cess] money NULL DEFAULT 0,
-    [cess1] money NULL DEFAULT 0,
-    [sc1] money NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE currentkotbill (
     [bno] int NULL DEFAULT 0,
     [status] varchar(100) NULL DEFAULT ''

@@ -140,6 +140,14 @@ CREATE VIEW kitmast_v AS
 SELECT kitmast.outlet, kitmast.code, kitmast.rate, kitmast.tax, kitmast.notaxcategory, kitmast.rate1, kitmast.rate2, kitmast.status, kitmast.icode, kitprime.name, kitprime.class, kitprime.grp, kitprime.rcode, kitprime.subclass, kitprime.norate, kitprime.shcode, kitprime.preference, kitprime.shcodeud, kitprime.hsn, kitprime.taxorgst
 FROM kitmast INNER JOIN kitprime ON kitmast.icode = kitprime.icode
 GO
+-- currentkot_v11: each unbilled KOT line (currentkot; cur_bno is its interim bill) with its item's name, group and group name (kitmast, kitprime, kitgroup), its waiter's name (wname), its outlet's name (olname), print settings and company (cocode, coname, address) and channel (chname); read by Frm_KOT_Final (Grid2, Show Bill), Frm_KOT_Pymt, Frm_TouchSettle and the KOT and interim bill prints (Module3.2, Module3.6, Module31DotNetKOT, Module3dotnet).
+CREATE VIEW currentkot_v11 AS
+SELECT c.[kotctrlno], c.[outlet], c.[kot], c.[code], c.[qty], c.[rate], c.[strate], c.[tax], c.[pend_type], c.[pend_code], c.[bno], c.[bno] AS [cur_bno], c.[billtime], c.[waiter], c.[waiter] AS [wno], c.[drate], c.[damt], c.[scrate], c.[scamt], c.[roamt], c.[ratetype], c.[sno], c.[sqno], c.[nett], c.[txndt], c.[preference], c.[servicetax], c.[cess], c.[cess1], c.[cess2], c.[cess21], c.[st1], c.[sc1], c.[ppcouponamt], c.[packingchgs], c.[kotconstant],
+p.[name], p.[name] AS [iname], p.[grp], g.[name] AS [grpname], (SELECT TOP 1 name FROM waiter WHERE code = c.waiter) AS [wname],
+o.[name] AS [olname], o.[sttableno], o.[infoline], o.[infolinedetail], o.[nokotaddress], o.[company] AS [cocode], co.[name] AS [coname], co.[add1], co.[add2], co.[city], co.[phone], (SELECT TOP 1 name FROM restco WHERE channel = o.channel) AS [chname]
+FROM currentkot c LEFT JOIN kitmast m ON m.code = c.code AND m.outlet = c.outlet LEFT JOIN kitprime p ON p.icode = m.icode LEFT JOIN kitgroup g ON g.code = p.grp
+LEFT JOIN outlet o ON o.code = c.outlet LEFT JOIN company co ON co.company = o.company
+GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
@@ -795,7 +803,7 @@ INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2,
 SELECT @bno, l.code, isnull((SELECT TOP 1 name FROM kitmast WHERE code = l.code AND outlet = @outlet), ''), l.qty, l.orate, l.tax, l.disc1, l.st1, l.cess1, l.cess2, l.sc1, l.strate, l.kot FROM #l l
 UPDATE kithist1 SET roamt = @roff, ndiscount = @ndiscount, ndiscgst = @ndiscgst, packingchgs = @packing,
 finalamt = (SELECT isnull(sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(discount, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(sc, 0) + isnull(cess2, 0)), 0) FROM kithist WHERE bno = @bno) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
-partpayment = isnull(@partpayment, partpayment), crname = isnull(@crname, crname), gno = isnull(@gno, gno), pmode = isnull(@mop, pmode), gstin = isnull(@gstin, gstin)
+partpayment = isnull(@partpayment, partpayment), crname1 = isnull(@crname, crname1), crnum1 = isnull(@crnum, crnum1), crbank1 = isnull(@crbank, crbank1), gno1 = isnull(@gno, gno1), pmode1 = isnull(@mop, pmode1), gstin = isnull(@gstin, gstin)
 WHERE bno = @bno
 INSERT INTO acclog (narration, txntype, usernm) VALUES ('Restaurant Bill No.' + ltrim(str(@bno)) + ' edited by user ' + ltrim(str(@userno)), 1106, '')
 IF isnull((SELECT pmode FROM kithist1 WHERE bno = @bno), -1) <> -1 EXEC serviceavouching @bno
