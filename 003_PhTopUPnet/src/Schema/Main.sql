@@ -2962,7 +2962,10 @@ CREATE TABLE sptbrs1 (
     [food] money NULL DEFAULT 0,
     [extrabed] int NULL DEFAULT 0,
     [autobillamt] money NULL DEFAULT 0,
-    [renttype] int NULL DEFAULT 0
+    [renttype] int NULL DEFAULT 0,
+    [channelexbed] decimal(18,2) NULL DEFAULT 0,
+    [channelexbedok] int NULL DEFAULT 0,
+    [rentagreed] money NULL DEFAULT 0
 )
 GO
 

@@ -325,8 +325,8 @@ DELETE FROM sptbrs1 WHERE ctrlno = @resno
 SELECT @n = 1, @last = isnull(max(n), 0) FROM #lines
 WHILE @n <= @last
 BEGIN
-INSERT INTO sptbrs1 (ctrlno, roomtype, noofrooms, rent, rent1, rent2, discount, sc, lttype, fptype, renttype, food, extrabed, autobillamt, arrivaldate, departuredate, name, arrivedrooms, cancelledrooms)
-SELECT @resno, l.roomtype, l.noofrooms, l.rent1, l.rent1, l.rent2, l.discount, l.sc, l.lttype, l.fptype, l.renttype, l.food, l.extrabed, l.autobillamt, r.arrivaldate, r.departuredate, r.name,
+INSERT INTO sptbrs1 (ctrlno, roomtype, noofrooms, rent, rentagreed, rent1, rent2, discount, sc, lttype, fptype, renttype, food, extrabed, autobillamt, arrivaldate, departuredate, name, arrivedrooms, cancelledrooms)
+SELECT @resno, l.roomtype, l.noofrooms, l.rent1, l.rent1, l.rent1, l.rent2, l.discount, l.sc, l.lttype, l.fptype, l.renttype, l.food, l.extrabed, l.autobillamt, r.arrivaldate, r.departuredate, r.name,
 isnull((SELECT TOP 1 arrivedrooms FROM #old WHERE roomtype = l.roomtype), 0), isnull((SELECT TOP 1 cancelledrooms FROM #old WHERE roomtype = l.roomtype), 0)
 FROM #lines l, sptbrs r WHERE l.n = @n AND r.ctrlno = @resno
 SET @myctrlno = @@IDENTITY
