@@ -13,7 +13,7 @@ Public Class OpenedFormsFrontOfficeTests
             "insert into room (rno,rnoa,roomwing,roomtype,gno) values (101,'101',1,'DELUXE',1) " &
             "insert into guest (gno,eno,rno,name,ci_date,rent,male) values (1,1,101,'ANIL',getdate(),1500,1) " &
             "insert into gcompany (comno,name,add1,city,renttype1,mktmgr,commeligibility) values (7,'ACME TRAVELS','MG ROAD','KOCHI',0,0,1) " &
-            "insert into ltmaster (tno,sdt,edt) values (1,'01 Apr 2020','31 dec 9999') insert into lttable (tno,samt,eamt,lrate) values (1,0,100000,12)")
+            "insert into ltmaster (sdt,edt) values ('01 Apr 2020','31 dec 9999') insert into lttable (tno,samt,eamt,lrate) values (1,0,100000,12)")
         Dim F As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         LoadForm(F)
         F.TabControl2.SelectedIndex = 2
@@ -87,5 +87,37 @@ Public Class OpenedFormsFrontOfficeTests
                      End Sub)
         Assert.Empty(Harness.Messages)
         Assert.Equal("150", Amount)
+    End Sub
+
+    ' A luxury tax table entered through Frm_LT from 10 Apr 2026 closes the first one on 9 Apr 2026; a stay arriving
+    ' 5 May 2026 with the tax inside the rent takes the new table's 10%, though as text '05 May 2026' sorts inside
+    ' the old table's '01 Apr 2020'..'09 Apr 2026'.
+    <Fact>
+    Public Sub OTACommissionTakesTheLuxuryTaxTableOfTheArrivalDate()
+        Dim L As Frm_LT = DalvaRen.net.My.MyProject.Forms.Frm_LT
+        LoadForm(L)
+        L.ButtonNewTable.PerformClick()
+        L.DateTimePicker1.Value = #4/10/2026#
+        L.TBLTName.Text = "LUXURY TAX"
+        ' The slab typed into the grid's new row (From, To, Add, Rate); Mono's grid puts the first value typed into
+        ' a new row on a row of its own (left out for its empty To), so From is typed twice.
+        For Each V In {"0", "0", "100000", "0", "10"}.Select(Function(T, I) New With {T, .C = Math.Max(I - 1, 0)})
+            L.DGV2.CurrentCell = L.DGV2(V.C, 0)
+            L.DGV2.BeginEdit(True)
+            L.DGV2.EditingControl.Text = V.T
+            L.DGV2.EndEdit()
+        Next
+        L.ButtonUpdate.PerformClick()
+        L.Close()
+        Harness.Scalar("update sptbrs set arrivaldate='05 May 2026',departuredate='06 May 2026' update sptbrs1 set lttype=1")
+        Dim Amount As String = ""
+        FromRegister(Of Frm_ResOTACommnEdit)(Function(R) R.TSM_OTACommisionEdit,
+                     Sub(C)
+                         C.TBCommRate.Text = "10"
+                         C.Button4.PerformClick()
+                         Amount = C.TBCommAmt.Text
+                     End Sub)
+        Assert.Empty(Harness.Messages)
+        Assert.Equal("135", Amount)
     End Sub
 End Class

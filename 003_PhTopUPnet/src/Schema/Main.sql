@@ -1988,21 +1988,21 @@ CREATE TABLE linker (
 GO
 
 CREATE TABLE ltmaster (
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [glactno] varchar(100) NULL DEFAULT '',
     [ltname] varchar(500) NULL DEFAULT '',
     [ltshname] varchar(100) NULL DEFAULT '',
-    [sdt] varchar(100) NULL DEFAULT '',
-    [tno] int NULL DEFAULT 0
+    [sdt] datetime NULL,
+    [tno] int IDENTITY(1,1) NOT NULL
 )
 GO
 
 CREATE TABLE ltontariff (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [ltontariff] varchar(100) NULL DEFAULT '',
-    [ltrateontariff] money NULL DEFAULT 0,
-    [sdt] varchar(100) NULL DEFAULT '',
+    [ltrateontariff] varchar(100) NULL DEFAULT '',
+    [sdt] datetime NULL,
     [starting] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -3252,12 +3252,12 @@ CREATE TABLE sttable (
     [cessonwhat] money NULL DEFAULT 0,
     [cessonwhat2] money NULL DEFAULT 0,
     [discount] money NULL DEFAULT 0,
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [lrate] money NULL DEFAULT 0,
     [ltontariff] decimal(18,2) NULL DEFAULT 0,
     [ontariff] varchar(100) NULL DEFAULT '',
     [rate] money NULL DEFAULT 0,
-    [sdt] varchar(100) NULL DEFAULT '',
+    [sdt] datetime NULL,
     [samt] money NULL DEFAULT 0,
     [eamt] money NULL DEFAULT 0
 )
