@@ -385,14 +385,6 @@ CREATE TABLE billshist (
 )
 GO
 
-CREATE TABLE billview (
-    [brno] int NULL DEFAULT 0,
-    [split] varchar(100) NULL DEFAULT '',
-    [compname] varchar(100) NULL DEFAULT '',
-    [company] int NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE blockrooms (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [fromdate] datetime NULL,
@@ -629,7 +621,9 @@ CREATE TABLE company (
     [name] varchar(100) NULL DEFAULT '',
     [phone] varchar(100) NULL DEFAULT '',
     [serialno] int NULL DEFAULT 0,
-    [website] varchar(100) NULL DEFAULT ''
+    [website] varchar(100) NULL DEFAULT '',
+    [lic1] varchar(100) NULL DEFAULT '',
+    [lic2] varchar(100) NULL DEFAULT ''
 )
 GO
 
@@ -1012,7 +1006,10 @@ CREATE TABLE dummyreserve (
     [renttype] int NULL DEFAULT 0,
     [roomtype] varchar(100) NULL DEFAULT '',
     [sc] money NULL DEFAULT 0,
-    [wingno] int NULL DEFAULT 0
+    [wingno] int NULL DEFAULT 0,
+    [channelexbed] decimal(18,2) NULL DEFAULT 0,
+    [rentagreed] money NULL DEFAULT 0,
+    [instructions] varchar(500) NULL DEFAULT ''
 )
 GO
 

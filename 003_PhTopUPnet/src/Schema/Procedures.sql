@@ -103,9 +103,9 @@ INSERT INTO comuser (computer, usernm, userno, version_no, inet, sessionid, [hos
 ELSE
 UPDATE comuser SET usernm = @usernm, userno = @userno, version_no = @version, chktime = getdate() WHERE computer = @computer AND [host_id] = host_id()
 GO
--- sptbrs_v1: one row per reserved room line (sptbrs1) with its reservation (sptbrs), company shown as the gcompany name; read by the reservation registers (Frm_Reserve_Reg, Frm_ExpectedArrivals, ModuleSMS).
+-- sptbrs_v1: one row per reserved room line (sptbrs1) with its reservation (sptbrs), company shown as the gcompany name, the food plan's name (fptypename, gfoodplan); read by the reservation registers (Frm_Reserve_Reg, Frm_ExpectedArrivals, ModuleSMS).
 CREATE VIEW sptbrs_v1 AS
-SELECT r.[ctrlno], r.[add1], r.[add2], r.[add3], r.[address], r.[advanceadjd], r.[advancerecd], r.[arrivaldate], r.[bookedby], r.[bookingdate], r.[cancelledon], r.[channel], r.[channelamt], r.[city], r.[commgst], r.[commgstrate], r.[commission], r.[commrate], r.[commtcs], r.[commtcsrate], r.[commtds], r.[commtdsrate], r.[departuredate], r.[details], r.[email], r.[emailsent], r.[extrabedalloted], r.[extrabedcharges], r.[extrabeds], r.[fax], r.[gstin], r.[ischannel], r.[mktmgr], r.[name], r.[phone], r.[pickup], r.[pickupfltno], r.[pickupinstrn], r.[pickupstation], r.[pickuptime], r.[pin], r.[refundamount], r.[renttype], r.[sms1time], r.[smssent], r.[smssent1], r.[smstime], r.[staahid], r.[state], r.[tent_upto], r.[tent_user], r.[tentative], r.[status], r.[noshow], r.[pickupdriver], r.[pickupsenttime], r.[pickuptaxino], r.[glactno], r.[usernm], r.[autobillamt], d.[myctrlno], d.[arrivedrooms], d.[cancelledrooms], d.[fptype], d.[lttype], d.[noofrooms], d.[rent], d.[roomtype], d.[rent1], d.[rent2], d.[discount], d.[sc], d.[food], d.[extrabed], (SELECT TOP 1 name FROM gcompany WHERE comno = r.company) AS [company]
+SELECT r.[ctrlno], r.[add1], r.[add2], r.[add3], r.[address], r.[advanceadjd], r.[advancerecd], r.[arrivaldate], r.[bookedby], r.[bookingdate], r.[cancelledon], r.[channel], r.[channelamt], r.[city], r.[commgst], r.[commgstrate], r.[commission], r.[commrate], r.[commtcs], r.[commtcsrate], r.[commtds], r.[commtdsrate], r.[departuredate], r.[details], r.[email], r.[emailsent], r.[extrabedalloted], r.[extrabedcharges], r.[extrabeds], r.[fax], r.[gstin], r.[ischannel], r.[mktmgr], r.[name], r.[phone], r.[pickup], r.[pickupfltno], r.[pickupinstrn], r.[pickupstation], r.[pickuptime], r.[pin], r.[refundamount], r.[renttype], r.[sms1time], r.[smssent], r.[smssent1], r.[smstime], r.[staahid], r.[state], r.[tent_upto], r.[tent_user], r.[tentative], r.[status], r.[noshow], r.[pickupdriver], r.[pickupsenttime], r.[pickuptaxino], r.[glactno], r.[usernm], r.[autobillamt], d.[myctrlno], d.[arrivedrooms], d.[cancelledrooms], d.[fptype], d.[lttype], d.[noofrooms], d.[rent], d.[roomtype], d.[rent1], d.[rent2], d.[discount], d.[sc], d.[food], d.[extrabed], d.[rentagreed], (SELECT TOP 1 name FROM gfoodplan WHERE plantype = d.fptype) AS [fptypename], (SELECT TOP 1 name FROM gcompany WHERE comno = r.company) AS [company]
 FROM sptbrs r JOIN sptbrs1 d ON d.ctrlno = r.ctrlno
 GO
 -- sptbrooms_v: the rooms blocked for each reserved room line, with the line and its reservation dates; read by Frm_Reservation (FindStatus, GridBlock_Click) and the room availability checks.
@@ -122,6 +122,11 @@ GO
 CREATE VIEW guest_view_adv AS
 SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
+GO
+-- billview: each room bill (billhist1) with its bill register number (brno, as guest.brno) and its company's name (compname); read by Frm_BillFormat3 (the bills of the chosen guest, by cno).
+CREATE VIEW billview AS
+SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], h.[gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
+FROM billhist1 h LEFT JOIN company c ON c.company = h.company
 GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
@@ -537,12 +542,25 @@ UPDATE guest SET expecteddep = @expecteddep WHERE gno = @gno
 ELSE
 UPDATE guest SET expecteddep = @expecteddep WHERE grpname = @grpname AND co_date IS NULL AND rtrim(isnull(@grpname, '')) <> ''
 GO
--- createbill: the lines of a room bill as printed, oldest first: a line per day of rent and its charges and taxes, the restaurant, phone and service bills put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
+-- createbill: the lines of a room bill as printed, oldest first (with a table name @fname, instead the bill's totals by kind into that table: btype 1 rent and charges 'C' / discount 'D', 2 restaurant, 3 service B, 5 advance 'D', 6 room dues, 7 special discount 'D' / food bill 'C'): a line per day of rent and its charges and taxes, the restaurant, phone and service bills put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
 CREATE PROCEDURE createbill @cno int, @format int = 0, @fname varchar(500) = ''
 AS
 SET NOCOUNT ON
 DECLARE @company int, @split varchar(10)
 SELECT @company = company, @split = isnull(split, '') FROM billhist1 WHERE cno = @cno
+IF isnull(@fname, '') <> ''
+BEGIN
+SELECT 1 AS btype, 'C' AS amttyp, isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) + isnull(lt, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0) AS amt INTO #b FROM billhist WHERE cno = @cno
+INSERT INTO #b SELECT 1, 'D', discount FROM billhist WHERE cno = @cno
+INSERT INTO #b SELECT 2, 'C', finalamt FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #b SELECT 3, 'C', finalamt FROM phone WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #b SELECT 6, 'C', amount FROM roomdues WHERE gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #b SELECT 5, 'D', advance FROM billhist1 WHERE cno = @cno
+INSERT INTO #b SELECT 7, 'D', spldiscount FROM billhist1 WHERE cno = @cno
+INSERT INTO #b SELECT 7, 'C', CASE WHEN isnumeric(foodbill) = 1 THEN convert(money, foodbill) ELSE 0 END FROM billhist1 WHERE cno = @cno
+EXEC ('SELECT btype, amttyp, sum(isnull(amt, 0)) AS amt INTO [' + @fname + '] FROM #b GROUP BY btype, amttyp')
+RETURN
+END
 SELECT txndt, [HSN CODE], narration, amttyp, amt FROM (
 SELECT txndt, '996311' AS [HSN CODE], 'Room Rent-' + ltrim(str(isnull(rno, 0))) AS narration, 'C' AS amttyp, isnull(rent, 0) - isnull(discount, 0) AS amt, 1 AS o FROM billhist WHERE cno = @cno AND isnull(rent, 0) - isnull(discount, 0) <> 0
 UNION ALL SELECT txndt, '996311', 'Other Charges', 'C', otherchgs, 2 FROM billhist WHERE cno = @cno AND isnull(otherchgs, 0) <> 0
