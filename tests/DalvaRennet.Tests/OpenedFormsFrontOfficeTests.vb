@@ -76,8 +76,8 @@ Public Class OpenedFormsFrontOfficeTests
         Assert.Equal(1, CInt(Harness.Scalar("select arrivedrooms from sptbrs1")))
     End Sub
 
-    <Fact>
-    Public Sub OTACommissionIsWorkedOutOnTheAgreedRent()
+    ' The OTA commission edit opened from the register, recalculated at 10%: the commission amount it shows.
+    Private Function CommissionAtTenPercent() As String
         Dim Amount As String = ""
         FromRegister(Of Frm_ResOTACommnEdit)(Function(R) R.TSM_OTACommisionEdit,
                      Sub(C)
@@ -85,8 +85,13 @@ Public Class OpenedFormsFrontOfficeTests
                          C.Button4.PerformClick()
                          Amount = C.TBCommAmt.Text
                      End Sub)
+        Return Amount
+    End Function
+
+    <Fact>
+    Public Sub OTACommissionIsWorkedOutOnTheAgreedRent()
+        Assert.Equal("150", CommissionAtTenPercent())
         Assert.Empty(Harness.Messages)
-        Assert.Equal("150", Amount)
     End Sub
 
     ' A luxury tax table entered through Frm_LT from 10 Apr 2026 closes the first one on 9 Apr 2026; a stay arriving
@@ -110,14 +115,7 @@ Public Class OpenedFormsFrontOfficeTests
         L.ButtonUpdate.PerformClick()
         L.Close()
         Harness.Scalar("update sptbrs set arrivaldate='05 May 2026',departuredate='06 May 2026' update sptbrs1 set lttype=1")
-        Dim Amount As String = ""
-        FromRegister(Of Frm_ResOTACommnEdit)(Function(R) R.TSM_OTACommisionEdit,
-                     Sub(C)
-                         C.TBCommRate.Text = "10"
-                         C.Button4.PerformClick()
-                         Amount = C.TBCommAmt.Text
-                     End Sub)
+        Assert.Equal("135", CommissionAtTenPercent())
         Assert.Empty(Harness.Messages)
-        Assert.Equal("135", Amount)
     End Sub
 End Class
