@@ -21,7 +21,7 @@ Public Class Frm_GrantPermission
         ComboBoxUser.DataSource = DT
         ComboBoxUser.DisplayMember = "name"
         ComboBoxUser.ValueMember = "userno"
-        ExecuteSQLDs(DS, "select code=0,name='0 - General (all outlets)' union all select code,name from outlet order by code", "outlets")
+        ExecuteSQLDs(DS, "select code=0,outlettype=0,name='0 - General (all outlets)' union all select code,1,name from outlet union all select company,5,'Company ' + name from company order by outlettype,code", "outlets")
         ComboBoxOutlet.DataSource = DS.Tables("outlets")
         ComboBoxOutlet.DisplayMember = "name"
         ComboBoxOutlet.ValueMember = "code"
@@ -34,14 +34,15 @@ Public Class Frm_GrantPermission
         If Populating Then Exit Sub
         If IsNothing(ComboBoxUser.SelectedValue) Or IsNothing(ComboBoxOutlet.SelectedValue) Then Exit Sub
         Dim Outlet As Integer = ComboBoxOutlet.SelectedValue
+        Dim OutletType As Integer = ComboBoxOutlet.SelectedItem("outlettype")
         DGV1.Rows.Clear()
         Using Cn As New SqlConnection(CnString)
             Cn.Open()
             Dim Cmd As New SqlCommand("select serviceno,servicename,permission=isnull((select top 1 permission from servicepermission where userno=@userno and serviceno=servicenumbers.serviceno and outlet=@outlet and outlettype=@outlettype),'N') " & _
-                "from servicenumbers where isnull(outlettype,0)=@outlettype order by serviceno", Cn)
+                "from servicenumbers where (@outlettype=0 or isnull(outlettype,0)=@outlettype) order by serviceno", Cn)
             Cmd.Parameters.AddWithValue("@userno", CInt(ComboBoxUser.SelectedValue))
             Cmd.Parameters.AddWithValue("@outlet", Outlet)
-            Cmd.Parameters.AddWithValue("@outlettype", IIf(Outlet = 0, 0, 1))
+            Cmd.Parameters.AddWithValue("@outlettype", OutletType)
             Dim RD As SqlDataReader = Cmd.ExecuteReader
             While RD.Read
                 DGV1.Rows.Add(RD("serviceno"), Trim(GiveNull(RD("servicename"), "")), Trim(RD("permission")) = "Y")
@@ -54,12 +55,13 @@ Public Class Frm_GrantPermission
         If IsNothing(ComboBoxUser.SelectedValue) Or IsNothing(ComboBoxOutlet.SelectedValue) Then Exit Sub
         Dim UserNo As Integer = ComboBoxUser.SelectedValue
         Dim Outlet As Integer = ComboBoxOutlet.SelectedValue
+        Dim OutletType As Integer = ComboBoxOutlet.SelectedItem("outlettype")
         DGV1.EndEdit()
         For Each R As DataGridViewRow In DGV1.Rows
             ExecuteSQLWithParams("delete from servicepermission where userno=@userno and serviceno=@serviceno and outlet=@outlet and outlettype=@outlettype " & _
                 "insert into servicepermission (userno,serviceno,outlet,outlettype,permission) values (@userno,@serviceno,@outlet,@outlettype,@permission)", _
                 New SqlParameter("@userno", UserNo), New SqlParameter("@serviceno", CInt(R.Cells(0).Value)), _
-                New SqlParameter("@outlet", Outlet), New SqlParameter("@outlettype", IIf(Outlet = 0, 0, 1)), _
+                New SqlParameter("@outlet", Outlet), New SqlParameter("@outlettype", OutletType), _
                 New SqlParameter("@permission", IIf(CBool(R.Cells(2).Value), "Y", "N")))
         Next
         ACCLOG("Permissions updated for user " & ComboBoxUser.Text, 106)

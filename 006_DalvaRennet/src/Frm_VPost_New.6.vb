@@ -142,8 +142,9 @@ Partial Public Class Frm_VPost_New
                 cm.CommandTimeout = 100000000
                 ' Val gives 0 for a blank or non-numeric TB_MVCHNO. pbpv1u returns the journal
                 ' number through @OGRNO, which is selected as GRNO.
-                SQL = "DECLARE @OGRNO NUMERIC " & " eXEC pbpv1u '" & xfile & "','',0,@OGRNO OUT," & Val(TB_MVCHNO.Text) & " SELECT 'GRNO'= @OGRNO "
+                SQL = "DECLARE @OGRNO NUMERIC " & " eXEC pbpv1u '" & xfile & "','',0,@OGRNO OUT," & Val(TB_MVCHNO.Text) & ",'',@user SELECT 'GRNO'= @OGRNO "
                 cm.Parameters.Clear()
+                cm.Parameters.AddWithValue("@user", User.Name)
                 cm.CommandText = SQL
                 cr = cm.ExecuteReader
 

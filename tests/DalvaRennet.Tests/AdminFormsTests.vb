@@ -43,15 +43,14 @@ Public Class AdminFormsTests
 
     <Fact>
     Public Sub GrantedServiceLetsTheUserThroughAndPostingDaysAreKept()
-        Harness.Scalar("insert into servicenumbers (serviceno,servicename,defaultpermittedto,outlettype) values (106,'USERS',0,0) insert into servicenumbers (serviceno,servicename,defaultpermittedto,outlettype) values (204,'RESERVATIONS',0,0)")
+        Harness.Scalar("insert into servicenumbers (serviceno,servicename,defaultpermittedto,outlettype) values (204,'RESERVATIONS',0,0)")
         Dim U As Frm_Users = DalvaRen.net.My.MyProject.Forms.Frm_Users
         LoadForm(U)
         AddUser(U, "CLERK1", "PASS123")
         Dim F As Frm_GrantPermission = DalvaRen.net.My.MyProject.Forms.Frm_GrantPermission
         LoadForm(F)
         F.ComboBoxUser.SelectedValue = 2
-        Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
-        F.DGV1.Rows(0).Cells(2).Value = True
+        F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(R) CInt(R.Cells(0).Value) = 106).Cells(2).Value = True
         F.ButtonUpdate.PerformClick()
         Assert.Contains("Permissions Updated", Harness.Messages)
         User.Number = 2
@@ -65,7 +64,7 @@ Public Class AdminFormsTests
         Assert.Equal(5, CInt(Harness.Scalar("select vpdays from basic where userno=2")))
         Dim S As Frm_ServiceNos = DalvaRen.net.My.MyProject.Forms.Frm_ServiceNos
         LoadForm(S)
-        S.DGV1.Rows(1).Cells(2).Value = True
+        S.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(R) CInt(R.Cells(0).Value) = 204).Cells(2).Value = True
         S.ButtonUpdate.PerformClick()
         User.Number = 2
         Assert.True(PWCheck1(204))
