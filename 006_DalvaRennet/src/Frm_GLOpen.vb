@@ -86,10 +86,10 @@ Public Class Frm_GLOpen
             New SqlParameter("@city", TBCity.Text.Trim), New SqlParameter("@phone", TBPhone.Text.Trim), New SqlParameter("@email", TBEmail.Text.Trim)}
         Try
             If m_Actnum = 0 Then
-                DR = GetDRParams("set nocount on declare @glactno numeric exec spglno @company,@fy,@desc,@asset,@onac,@flag,@grp,@add1,@add2,@city,@phone,@email,@glactno out,'N' set nocount off select glac=@glactno", P)
+                DR = GetDRParams("set nocount on declare @glactno numeric exec spglno @company,@fy,@desc,@asset,@onac,@flag,@grp,@add1,@add2,@city,@phone,@email,@glactno out,'Y' set nocount off select glac=@glactno", P)
                 If Not IsNothing(DR) Then MsgBox("New Account Opened - Account No. " & DR("glac").ToString)
             Else
-                ExecuteSQLWithParams("update glprimld set cgp_desc=@desc,asset=@asset,onac=@onac,flag=@flag,grp=@grp,add1=@add1,add2=@add2,city=@city,phone=@phone,email=@email where company=@company and cgp_actno=@actnum", P)
+                ExecuteSQLWithParams("update glprimld set cgp_desc=@desc,asset=@asset,onac=@onac,flag=@flag,grp=@grp,al=case when @grp=7 then 'Z' else '' end,add1=@add1,add2=@add2,city=@city,phone=@phone,email=@email where company=@company and cgp_actno=@actnum", P)
                 MsgBox("Account Updated")
             End If
         Catch ex As Exception

@@ -28,7 +28,7 @@ Public Class Frm_VCH_Edit
         m_GRNO = G_GRNumber
         Label2.Text = "GR No." & m_GRNO
         ButtonRefresh_Click(sender, e)
-        If m_ChannelCode = " " Then
+        If Trim(m_ChannelCode) = "" Then
             ButtonDelete.Enabled = PWCheck1(144, m_Company, 5, 0)
             ButtonUpDate.Enabled = PWCheck1(144, m_Company, 5, 0)
             Label1.Text = ""

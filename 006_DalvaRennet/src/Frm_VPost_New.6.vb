@@ -125,6 +125,13 @@ Partial Public Class Frm_VPost_New
                                     cm.Parameters.AddWithValue("@rtxnno", "" & GiveNull(Grid1.Rows(r).Cells("rtxnno").Value, 0, 0))
                                     cm.CommandText = SQL
                                     cm.ExecuteNonQuery()
+                                    ' A payment or receipt line takes its other side from cash (account 1, which the cash book reads).
+                                    If ComboBoxType.SelectedIndex < 2 Then
+                                        cm.Parameters("@ACTNUM").Value = "1"
+                                        cm.Parameters("@AMTTYP").Value = IIf(xtype = "D", "C", "D")
+                                        cm.Parameters("@payee").Value = ""
+                                        cm.ExecuteNonQuery()
+                                    End If
 
                                     For c As Integer = 0 To Grid1.Columns.Count - 1
                                         Pre_Vou(r)(c) = Grid1.Rows(r).Cells(c).Value

@@ -101,7 +101,6 @@ Public Class AccountsFormsTests
 
     <Fact>
     Public Sub NewCategoryNeedsAGroupAndAccountTitlesAreRenamedInBulk()
-        Harness.Scalar("insert into glgroup (code,name) values (7,'PROFIT & LOSS')")
         Dim C As Frm_GLFlag_Edit = DalvaRen.net.My.MyProject.Forms.Frm_GLFlag_Edit
         LoadForm(C)
         C.TBName.Text = "Bank Charges"

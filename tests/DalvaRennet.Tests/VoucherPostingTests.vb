@@ -75,4 +75,111 @@ Public Class VoucherPostingTests
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from vouchers where grno=1 and amt=400 and [user]='ADMIN' and fy=" & FY)))
         Assert.Equal(-400D, CDec(Harness.Scalar("select balance from glprimld where cgp_actno=31")))
     End Sub
+    <Fact>
+    Public Sub NewAccountIsListedForVouchers()
+        OpenAccount("RAVI TRADERS", "SUNDRY DEBTORS")
+        Dim F As Frm_VPost_New = Posting(1)
+        F.PbList1.TXTSelection.Text = ".RAVI"
+        Assert.Equal(".RAVI TRADERS.", F.PbList1.LSTWords.Text)
+    End Sub
+
+    ' A receipt of 5000 + 250 and a payment of 1200 + 300, posted as a user does.
+    Private Sub ReceiptAndPayment()
+        OpenAccount("RAVI TRADERS", "SUNDRY DEBTORS")
+        OpenAccount("OFFICE RENT", "EXPENSES")
+        Dim F As Frm_VPost_New = Posting(1)
+        Line(F, 0, "", "RAVI TRADERS", "BILL 1", 5000)
+        Line(F, 1, "", "RAVI TRADERS", "BILL 2", 250)
+        Save(F)
+        F = Posting(0)
+        Line(F, 0, "", "OFFICE RENT", "JUNE RENT", 1200)
+        Line(F, 1, "", "OFFICE RENT", "JUNE DEPOSIT", 300)
+        Save(F)
+        Assert.Equal(2, Harness.Messages.Where(Function(M) M.StartsWith("Vouchers Posted Successfully")).Count)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptsAndPaymentsPostTheCashSideAndTheBooksTally()
+        ReceiptAndPayment()
+        Dim C As Frm_CashBook = DalvaRen.net.My.MyProject.Forms.Frm_CashBook
+        LoadForm(C)
+        C.DateTimePicker1.Value = BOFYFY(FY).AddMonths(2)
+        Assert.Equal({"5250.00", "1500.00"}, {C.Label_CR.Text, C.Label_DR.Text})
+        Assert.Equal({"BILL 1", "BILL 2", "JUNE RENT", "JUNE DEPOSIT", "Totals"}, C.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Narration").Value)).ToArray)
+        Main.ToolStripButton1.PerformClick()
+        Dim T As Frm_Trial11 = DalvaRen.net.My.MyProject.Forms.Frm_Trial11
+        Dim Total As DataGridViewRow = T.DGV1.Rows(T.DGV1.Rows.Count - 1)
+        Assert.Equal(5250D, CDec(Total.Cells("Debit").Value))
+        Assert.Equal(5250D, CDec(Total.Cells("Credit").Value))
+    End Sub
+
+    <Fact>
+    Public Sub UsersVoucherIsEditedFromTheCashBookAndDeleted()
+        ReceiptAndPayment()
+        Dim C As Frm_CashBook = DalvaRen.net.My.MyProject.Forms.Frm_CashBook
+        LoadForm(C)
+        C.DateTimePicker1.Value = BOFYFY(FY).AddMonths(2)
+        ' The voucher opens as a dialog: it is changed and saved once it shows.
+        Dim Edit As Action(Of Frm_VCH_Edit) = Nothing
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim E As Frm_VCH_Edit = Application.OpenForms.OfType(Of Frm_VCH_Edit).FirstOrDefault(Function(X) X.Visible)
+                               If E Is Nothing Then Exit Sub
+                               T.Stop()
+                               Try
+                                   Edit(E)
+                               Finally
+                                   If E.Visible Then E.Close()
+                               End Try
+                           End Sub
+        Edit = Sub(E)
+                   For Each R As DataGridViewRow In E.Grid1.Rows
+                       If Val(R.Cells(4).Value) = 250 Then R.Cells(4).Value = 450D
+                   Next
+                   Harness.Answers.Enqueue(DialogResult.Yes)
+                   E.ButtonUpDate.PerformClick()
+               End Sub
+        C.DGV1.CurrentCell = C.DGV1.Rows(1).Cells("Narration")
+        T.Start()
+        GetType(Frm_CashBook).GetMethod("DGV1_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {C.DGV1, EventArgs.Empty})
+        Assert.Contains("Vouchers MODIFIED Successfully", Harness.Messages)
+        Assert.Equal(5450D, CDec(Harness.Scalar("select sum(amt) from vouchers where actnum=1 and amttyp='D'")))
+        Edit = Sub(E)
+                   Harness.Answers.Enqueue(DialogResult.Yes)
+                   E.ButtonDelete.PerformClick()
+               End Sub
+        C.DGV1.CurrentCell = C.DGV1.Rows(3).Cells("Narration")
+        T.Start()
+        GetType(Frm_CashBook).GetMethod("DGV1_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {C.DGV1, EventArgs.Empty})
+        Assert.Contains("Journal Entry Deleted Successfully", Harness.Messages)
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers where amttyp='C' and actnum=1")))
+    End Sub
+
+    <Fact>
+    Public Sub ProfitAndLossAndBalanceSheetFollowTheAccountsGroups()
+        Dim G As Frm_GLFlag_Edit = DalvaRen.net.My.MyProject.Forms.Frm_GLFlag_Edit
+        LoadForm(G)
+        G.TBName.Text = "RENT"
+        G.ComboBoxGroup.SelectedIndex = G.ComboBoxGroup.FindStringExact("PROFIT & LOSS")
+        G.ButtonAdd.PerformClick()
+        G.Close()
+        OpenAccount("RAVI TRADERS", "SUNDRY DEBTORS")
+        OpenAccount("OFFICE RENT", "RENT")
+        Dim F As Frm_VPost_New = Posting(1)
+        Line(F, 0, "", "RAVI TRADERS", "BILL 1", 5000)
+        Save(F)
+        F = Posting(0)
+        Line(F, 0, "", "OFFICE RENT", "JUNE RENT", 1200)
+        Save(F)
+        Main.TSBPL.PerformClick()
+        Dim P As Frm_PL = DalvaRen.net.My.MyProject.Forms.Frm_PL
+        Assert.Equal({"OFFICE RENT", "Nett Loss", "Total"}, P.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Particulars").Value)).ToArray)
+        Assert.Equal(1200D, CDec(P.DGV1.Rows(0).Cells("Expenditure").Value))
+        Dim B As Frm_BLSheet = DalvaRen.net.My.MyProject.Forms.Frm_BLSheet
+        LoadForm(B)
+        Dim Rows = B.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Equal({"CURRENT ASSETS", "Nett Loss", "Total"}, Rows.Select(Function(R) CStr(R.Cells("Group").Value)).ToArray)
+        Assert.Equal(1200D, CDec(Rows(0).Cells("Liabilities").Value))
+        Assert.Equal(1200D, CDec(Rows(1).Cells("Assets").Value))
+    End Sub
 End Class

@@ -191,3 +191,15 @@ GO
 if not exists(select * from servicepermission where userno=1 and serviceno=26 and outlet=1 and outlettype=5) insert into servicepermission (userno,serviceno,outlet,outlettype,permission) values (1,26,1,5,'Y')
 if not exists(select * from servicepermission where userno=1 and serviceno=144 and outlet=1 and outlettype=5) insert into servicepermission (userno,serviceno,outlet,outlettype,permission) values (1,144,1,5,'Y')
 GO
+-- The account groups that the categories (glflag.[group]) and the balance sheet (Frm_BS) use; group 7 is the profit & loss.
+if not exists(select * from glgroup where code=1) insert into glgroup (code,name) values (1,'CAPITAL ACCOUNTS')
+if not exists(select * from glgroup where code=2) insert into glgroup (code,name) values (2,'CURRENT ASSETS')
+if not exists(select * from glgroup where code=3) insert into glgroup (code,name) values (3,'CURRENT LIABILITIES')
+if not exists(select * from glgroup where code=4) insert into glgroup (code,name) values (4,'LONG TERM ASSETS')
+if not exists(select * from glgroup where code=5) insert into glgroup (code,name) values (5,'LONG TERM LIABILITIES')
+if not exists(select * from glgroup where code=6) insert into glgroup (code,name) values (6,'STOCK IN HAND')
+if not exists(select * from glgroup where code=7) insert into glgroup (code,name) values (7,'PROFIT & LOSS')
+if not exists(select * from glgroup where code=8) insert into glgroup (code,name) values (8,'FIXED ASSETS')
+if not exists(select * from glgroup where code=9) insert into glgroup (code,name) values (9,'FURNITURES & FIXTURES')
+if not exists(select * from glgroup where code=11) insert into glgroup (code,name) values (11,'CONTROL ACCOUNTS')
+GO

@@ -67,16 +67,16 @@ UPDATE glprimld SET balance = balance + isnull((SELECT sum(CASE WHEN i.amttyp = 
 ltxndt = (SELECT max(i.txndt) FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
 WHERE EXISTS (SELECT * FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
 GO
--- spcu: brings the chart entry of an account (or the whole chart, called without one) into glprimld for every company and financial year: adds the missing ledger and renews its description and flags; callers: Form1.UpDtChart (003), Frm_Chart.vb:195.
+-- spcu: brings the chart entry of an account (or the whole chart, called without one) into glprimld for every company and financial year: adds the missing ledger and renews its description and flags (group 7, profit & loss, is a revenue account: al 'Z'); callers: Form1.UpDtChart (003), Frm_Chart.vb:195.
 CREATE PROCEDURE spcu @actno int = NULL
 AS
 SET NOCOUNT ON
-INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, flag, tdno, asset, onac, grp, permit, opgbal, balance)
-SELECT f.company, f.fy, c.cgp_actno, c.cgp_desc, c.flag, c.tdno, c.asset, c.onac, c.grp, c.permit, 0, 0
+INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, flag, tdno, asset, onac, grp, al, permit, opgbal, balance)
+SELECT f.company, f.fy, c.cgp_actno, c.cgp_desc, c.flag, c.tdno, c.asset, c.onac, c.grp, CASE WHEN c.grp = 7 THEN 'Z' ELSE '' END, c.permit, 0, 0
 FROM chart c CROSS JOIN finyear f
 WHERE (@actno IS NULL OR c.cgp_actno = @actno)
 AND NOT EXISTS (SELECT * FROM glprimld g WHERE g.company = f.company AND g.fy = f.fy AND g.cgp_actno = c.cgp_actno)
-UPDATE glprimld SET cgp_desc = c.cgp_desc, flag = c.flag, tdno = c.tdno, asset = c.asset, onac = c.onac, grp = c.grp, permit = c.permit
+UPDATE glprimld SET cgp_desc = c.cgp_desc, flag = c.flag, tdno = c.tdno, asset = c.asset, onac = c.onac, grp = c.grp, al = CASE WHEN c.grp = 7 THEN 'Z' ELSE '' END, permit = c.permit
 FROM chart c WHERE glprimld.cgp_actno = c.cgp_actno AND (@actno IS NULL OR c.cgp_actno = @actno)
 IF @@ERROR <> 0 RAISERROR('Error in updating Ledger from Chart', 16, 1)
 GO
@@ -158,14 +158,14 @@ CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
 AS
 SET @ret_val = 'T' + left(replace(convert(varchar(36), newid()), '-', ''), 9)
 GO
--- spglno: opens a new ledger account (next number above the chart and every account opened so far) for a company and year and returns its number; callers: Frm_GCompany.vb, Frm_PhOutletOpen.vb, Frm_TA_RatePeriod.vb, Frm_CouponPrePaidNewAccount.vb.
+-- spglno: opens a new ledger account (next number above the chart and every account opened so far) for a company and year and returns its number; an account of group 7 (profit & loss) is a revenue account (al 'Z'); callers: Frm_GCompany.vb, Frm_PhOutletOpen.vb, Frm_TA_RatePeriod.vb, Frm_CouponPrePaidNewAccount.vb.
 CREATE PROCEDURE spglno @company int, @fy int, @desc varchar(100) = '', @asset varchar(10) = '', @onac varchar(10) = '', @flag int = 0, @grp int = 0, @add1 varchar(500) = '', @add2 varchar(500) = '', @city varchar(100) = '', @phone varchar(100) = '', @p12 varchar(100) = '', @glactno numeric(18,0) = NULL OUTPUT, @permit varchar(10) = 'N', @gstin varchar(100) = ''
 AS
 SET NOCOUNT ON
 SELECT @glactno = isnull(max(cgp_actno), 0) + 1 FROM glprimld
 IF @glactno < 1001 SET @glactno = 1001
-INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, add1, add2, city, phone, permit, gstin, opgbal, balance)
-VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, @add1, @add2, @city, @phone, @permit, @gstin, 0, 0)
+INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, al, add1, add2, city, phone, permit, gstin, opgbal, balance)
+VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
 -- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0; updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
@@ -176,7 +176,7 @@ DECLARE @sql varchar(4000)
 IF isnull(@grno, 0) = 0 SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
 SET @ogrno = @grno
 SET @sql = 'insert into vouchers (company,fy,grno,mvchno,channelcode,[user],tmstmp,txndt,actno,actnum,amt,amttyp,partic,payee,billno,billdate_closedate,cashpurchase,chlno_rtxnno,fdrsno,gstin,percentage,seller,sellername,taxtype,totamt_balance,txnno2,txntype) '
-+ 'select company,dbo.findfy(company,txndt),' + convert(varchar(20), @grno) + ',' + convert(varchar(20), isnull(@mvchno, 0)) + ',''' + replace(isnull(@channelcode, ''), '''', '''''') + ''',''' + replace(isnull(@user, ''), '''', '''''') + ''',getdate(),txndt,actno,actnum,amt,amttyp,partic,payee,billno,billdate_closedate,cashpurchase,chlno_rtxnno,fdrsno,gstin,percentage,seller,sellername,taxtype,totamt_balance,txnno2,'
++ 'select company,dbo.findfy(company,txndt),' + convert(varchar(20), @grno) + ',' + convert(varchar(20), isnull(@mvchno, 0)) + ',''' + replace(isnull(@channelcode, ''), '''', '''''') + ''',''' + replace(isnull(@user, ''), '''', '''''') + ''',getdate(),txndt,actno,actnum,amt,amttyp,partic,payee,billno,billdate_closedate,cashpurchase,chlno_rtxnno,fdrsno,gstin,percentage,seller,sellername,taxtype,totamt_balance,isnull(txnno2,0),'
 + 'case when ''' + replace(isnull(@txntype, ''), '''', '''''') + '''='''' then txntyp else ''' + replace(isnull(@txntype, ''), '''', '''''') + ''' end from ' + ltrim(rtrim(@table))
 EXEC (@sql)
 IF @@ERROR <> 0 RAISERROR('Error in posting Vouchers', 16, 1)
