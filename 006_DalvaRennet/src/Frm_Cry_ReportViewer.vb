@@ -100,7 +100,7 @@ Public Class Frm_Cry_ReportViewer
 
     Function IsSQL(ByVal S As String) As Boolean
         S = S.TrimStart(" "c, "("c, vbCr, vbLf, vbTab).ToLower
-        Return S.StartsWith("select ") Or S.StartsWith("exec ")
+        Return S.StartsWith("select ") Or S.StartsWith("exec ") Or S.StartsWith("declare ")
     End Function
 
     Sub FillByCtrlNo(ByVal DS As DataSet, ByVal SQL As String, ByVal CtrlNo As Object)

@@ -51,4 +51,57 @@ Public Class ReportsPermissionsTests
         Assert.DoesNotContain(Main.MdiChildren, Function(C) TypeOf C Is Frm_Trial11)
         Assert.Contains("Service No.30", Assert.Single(Harness.Messages))
     End Sub
+    ' The cells the report window shows when it opens as a dialog from Action; the window is closed once read.
+    Private Function Report(ByVal Action As Action) As List(Of String)
+        Dim Cells As New List(Of String)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim V As Frm_Cry_ReportViewer = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault(Function(X) X.Visible)
+                               If V Is Nothing Then Exit Sub
+                               T.Stop()
+                               Dim Stack As New Stack(Of Control)
+                               Stack.Push(V.CRV1)
+                               While Stack.Count > 0
+                                   Dim C As Control = Stack.Pop
+                                   If TypeOf C Is DataGridView Then
+                                       For Each R As DataGridViewRow In CType(C, DataGridView).Rows
+                                           For Each Cell As DataGridViewCell In R.Cells
+                                               Cells.Add(Convert.ToString(Cell.Value).Trim)
+                                           Next
+                                       Next
+                                   End If
+                                   For Each Child As Control In C.Controls
+                                       Stack.Push(Child)
+                                   Next
+                               End While
+                               V.Close()
+                           End Sub
+        T.Start()
+        Action()
+        Return Cells
+    End Function
+
+    <Fact>
+    Public Sub LedgerAndOnAccountRegisterReportsShowTwoReceipts()
+        Main.TSMOnAcReceipt.PerformClick()
+        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
+        For Each Amount As String In {"400", "250"}
+            R.ComboBoxParty.SelectedValue = 23
+            R.ComboBoxCash.SelectedValue = 1
+            R.TBAmount.Text = Amount
+            R.ButtonSave.PerformClick()
+        Next
+        Assert.Equal(2, Harness.Messages.Where(Function(M) M.StartsWith("Receipt Posted")).Count)
+        Main.LedgersToolStripMenuItem.PerformClick()
+        Dim L As Frm_Ledger = DalvaRen.net.My.MyProject.Forms.Frm_Ledger
+        L.ComboBoxAccount.SelectedValue = 23
+        Dim Cells As List(Of String) = Report(Sub() L.ButtonPrint.PerformClick())
+        Assert.Contains("400.0000", Cells)
+        Assert.Contains("250.0000", Cells)
+        Main.TSMOnACRegister.PerformClick()
+        Dim G As Frm_OnAcReg = DalvaRen.net.My.MyProject.Forms.Frm_OnAcReg
+        Cells = Report(Sub() G.ButtonPrint.PerformClick())
+        Assert.Contains("400.0000", Cells)
+        Assert.Contains("250.0000", Cells)
+    End Sub
 End Class
