@@ -104,4 +104,15 @@ Public Class ReportsPermissionsTests
         Assert.Contains("400.0000", Cells)
         Assert.Contains("250.0000", Cells)
     End Sub
+    <Fact>
+    Public Sub DailyInfoSmsReachesTheGatewayAndTheDayIsMarkedSent()
+        MyHTTP = "http://127.0.0.1:8091/"
+        Harness.Scalar("insert into smssername (smsusername,smspassword,smssenderid,smsheadernumber,smsflash,g_prefix,smsinfophones,restaurantonly,g_result) " &
+            "values ('hotel','pw',55,'HOTELS','0','91','9847000001',0,'message sent') insert into smslink (typename,strvar) values ('id','17')")
+        DoInfoSMS()
+        Assert.Empty(Harness.Messages)
+        Dim Sent As String = IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath, "webservices", "sms.txt")).Last(Function(L) L.Contains("NightsSold"))
+        Assert.Contains("user=hotel|pass=pw|to=919847000001|sender=55|header=HOTELS|flash=0|text=MY HOTEL-", Sent)
+        Assert.Equal("Y", Harness.Scalar("select smssent from infosent where datediff(d,txndt,getdate()-1)=0"))
+    End Sub
 End Class

@@ -1705,7 +1705,6 @@ CREATE TABLE infosent (
     [message] varchar(500) NULL DEFAULT '',
     [monthly] decimal(18,2) NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
-    [smsinfophones] varchar(500) NULL DEFAULT '',
     [smssent] varchar(100) NULL DEFAULT '',
     [smstime] datetime NULL,
     [txndt] datetime NULL
@@ -2854,8 +2853,11 @@ GO
 
 CREATE TABLE smssername (
     [g_prefix] varchar(100) NULL DEFAULT '',
+    [g_result] varchar(100) NULL DEFAULT '',
+    [restaurantonly] int NULL DEFAULT 0,
     [smsflash] varchar(100) NULL DEFAULT '',
     [smsheadernumber] varchar(100) NULL DEFAULT '',
+    [smsinfophones] varchar(500) NULL DEFAULT '',
     [smspassword] varchar(100) NULL DEFAULT '',
     [smssenderid] int NULL DEFAULT 0,
     [smsusername] varchar(500) NULL DEFAULT ''
