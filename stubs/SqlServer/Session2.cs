@@ -840,7 +840,8 @@ partial class Session
                 {
                     var names = new List<string> { "master", "tempdb", "model", "msdb" };
                     foreach (var f in Directory.GetFiles(Program.DataDir, "*.db")) { var n = Path.GetFileNameWithoutExtension(f); if (!names.Contains(n, StringComparer.OrdinalIgnoreCase)) names.Add(n); }
-                    return string.Join(" UNION ALL ", names.Select((n, i) => $"SELECT {Lit(n)} COLLATE CI AS name, {i + 1} AS dbid, {i + 1} AS database_id, {crdate} AS crdate, {crdate} AS create_date, {Lit(Db.FileOf(n))} AS filename, 0 AS status"));
+                    // One VALUES row a database: SQLite limits a compound SELECT to 500 terms, a VALUES list not.
+                    return $"SELECT column1 COLLATE CI AS name, column2 AS dbid, column2 AS database_id, {crdate} AS crdate, {crdate} AS create_date, column3 AS filename, 0 AS status FROM (VALUES " + string.Join(", ", names.Select((n, i) => $"({Lit(n)}, {i + 1}, {Lit(Db.FileOf(n))})")) + ")";
                 }
             case "sys.types": case "systypes": case "dbo.systypes":
                 return "SELECT 'int' AS name, 56 AS system_type_id, 56 AS user_type_id, 56 AS xtype UNION ALL SELECT 'varchar', 167, 167, 167 UNION ALL SELECT 'nvarchar', 231, 231, 231 UNION ALL SELECT 'datetime', 61, 61, 61 UNION ALL SELECT 'decimal', 106, 106, 106 UNION ALL SELECT 'bit', 104, 104, 104 UNION ALL SELECT 'money', 60, 60, 60 UNION ALL SELECT 'float', 62, 62, 62 UNION ALL SELECT 'bigint', 127, 127, 127 UNION ALL SELECT 'image', 34, 34, 34";
