@@ -1339,7 +1339,7 @@ Module ModuleJALLELIN
             If rwf < DGV1.Rows.Count Then
                 DGV1.FirstDisplayedScrollingRowIndex = rwf
                 If rw < DGV1.Rows.Count Then
-                    DGV1.CurrentCell = DGV1(DGV1.FirstDisplayedCell.ColumnIndex, rw)
+                    DGV1.CurrentCell = DGV1(DGV1.Columns.Cast(Of DataGridViewColumn).First(Function(C) C.Visible).Index, rw)
                 End If
                 DGV1.HorizontalScrollingOffset = FR
             End If

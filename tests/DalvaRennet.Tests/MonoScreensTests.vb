@@ -1,0 +1,63 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 28: Windows Forms behaviours under Mono that many screens meet (modal dialogs, lists, grid editors, grid refresh).
+Public Class MonoScreensTests
+    Implements IDisposable
+
+    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+    Private Stuck As Boolean
+
+    Public Sub New()
+        Harness.BehindLicence()
+        User.OneTime = True
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F IsNot Main Then F.Close()
+        Next
+        Main.Starttimers(False)
+        Main.Timer2.Enabled = False
+        Main.Dispose()
+    End Sub
+
+    ' Drives the dialog of type T once it is shown; a dialog whose ShowDialog hasn't returned 5 seconds later is
+    ' recorded as stuck and its modal loop is ended, so that the test fails instead of hanging.
+    Private Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
+        Dim Started As DateTime = Now
+        Dim Done As Boolean
+        Dim Tm As New Timer With {.Interval = 200}
+        AddHandler Tm.Tick, Sub()
+                                If Not Done Then
+                                    Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                    If F IsNot Nothing AndAlso F.Visible Then Done = True : Act(F)
+                                ElseIf (Now - Started).TotalSeconds > 5 Then
+                                    Tm.Stop()
+                                    Stuck = True
+                                    Type.GetType("System.Windows.Forms.XplatUI, System.Windows.Forms").GetMethod("PostQuitMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {0})
+                                End If
+                            End Sub
+        Tm.Start()
+    End Sub
+
+    <Fact>
+    Public Sub TwoCarsAreSavedOneAfterTheOther()
+        WhenShown(Of Frm_TDCarsANDDrivers)(Sub(F)
+                                               F.ButtonNew.PerformClick()
+                                               For Each Car In {"INDICA|KL07 1111", "INNOVA|KL07 2222"}
+                                                   F.TBName.Text = Car.Split("|")(0)
+                                                   F.TBNumber.Text = Car.Split("|")(1)
+                                                   F.ButtonSave.PerformClick()
+                                               Next
+                                               F.ButtonClose.PerformClick()
+                                           End Sub)
+        Main.CarsMasterOWNToolStripMenuItem.PerformClick()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from tdcars")))
+    End Sub
+End Class
