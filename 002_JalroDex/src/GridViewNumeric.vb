@@ -24,6 +24,12 @@ Public Class NDC
         End Get
     End Property
 
+    ' Mono's text box cell puts its own text box in place of the EditType editor the grid created; there the grid
+    ' gives the numeric editor its text itself (EditingControlFormattedValue).
+    Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
+        If Type.GetType("Mono.Runtime") Is Nothing Then MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+    End Sub
+
     ''' <summary>
     ''' Cell values are stored as String, not as a numeric type.
     ''' </summary>

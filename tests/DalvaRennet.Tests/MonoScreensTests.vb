@@ -60,4 +60,18 @@ Public Class MonoScreensTests
         Assert.Empty(Harness.Messages)
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from tdcars")))
     End Sub
+
+    <Fact>
+    Public Sub QuantityIsTypedInThePurchaseGrid()
+        Main.StoreItemsPurchaseToolStripMenuItem.PerformClick()
+        Dim F = DalvaRen.net.My.MyProject.Forms.Frm_StorePurchase
+        Application.DoEvents()
+        F.Grid1.Rows.Add()
+        F.Grid1.CurrentCell = F.Grid1(4, 0)
+        F.Grid1.BeginEdit(True)
+        F.Grid1.EditingControl.Text = "12.5"
+        F.Grid1.EndEdit()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal("12.5", F.Grid1(4, 0).Value)
+    End Sub
 End Class
