@@ -815,6 +815,9 @@ Module ModuleJALLELIN
     End Function
     Sub SetIndex(ByVal CB As ComboBox, ByVal Cat As Integer)
         If CB.Items.Count > 0 Then
+            ' Mono selects the first item as soon as the list is bound, while the form's handler is still held back:
+            ' the index asked for is then passed on to the handler though it doesn't change.
+            If CB.SelectedIndex = IIf(Cat > 0 And Cat < CB.Items.Count, Cat, 0) Then GetType(ComboBox).GetMethod("OnSelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CB, {EventArgs.Empty})
             If Cat > 0 And Cat < CB.Items.Count Then
                 CB.SelectedIndex = Cat
             Else

@@ -74,4 +74,11 @@ Public Class MonoScreensTests
         Assert.Empty(Harness.Messages)
         Assert.Equal("12.5", F.Grid1(4, 0).Value)
     End Sub
+
+    <Fact>
+    Public Sub GLActivationShowsTheOnlyCompanysYears()
+        Main.ToolStripMenuItem20.PerformClick()
+        Dim F = DalvaRen.net.My.MyProject.Forms.Frm_ActivateGL
+        Assert.Equal(Scalar("select fy from finyear where company=1"), F.ComboBoxFY.SelectedValue)
+    End Sub
 End Class
