@@ -26,8 +26,8 @@ Public Class MonoScreensTests
         Main.Dispose()
     End Sub
 
-    ' Drives the dialog of type T once it is shown; a dialog whose ShowDialog hasn't returned 5 seconds later is
-    ' recorded as stuck and its modal loop is ended, so that the test fails instead of hanging.
+    ' Drives the dialog of type T once it is shown; a dialog still open 5 seconds later is recorded as stuck and
+    ' its modal loop is ended, so that the test fails instead of hanging.
     Private Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
         Dim Started As DateTime = Now
         Dim Done As Boolean
@@ -36,6 +36,8 @@ Public Class MonoScreensTests
                                 If Not Done Then
                                     Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault
                                     If F IsNot Nothing AndAlso F.Visible Then Done = True : Act(F)
+                                ElseIf Not Application.OpenForms.OfType(Of T).Any Then
+                                    Tm.Stop()
                                 ElseIf (Now - Started).TotalSeconds > 5 Then
                                     Tm.Stop()
                                     Stuck = True
