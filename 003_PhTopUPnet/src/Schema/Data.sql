@@ -38,3 +38,11 @@ GO
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=10) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),10,999,'')
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=11) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),11,999,'')
 GO
+-- The payment modes the program writes in pmode (phone, kithist1), named as dbo.getpmode names them.
+if not exists(select * from restpmode where pmode=1) insert into restpmode (pmode,name) values (1,'CASH')
+if not exists(select * from restpmode where pmode=2) insert into restpmode (pmode,name) values (2,'ROOM A/C')
+if not exists(select * from restpmode where pmode=3) insert into restpmode (pmode,name) values (3,'BILL RECEIVABLE')
+if not exists(select * from restpmode where pmode=4) insert into restpmode (pmode,name) values (4,'GL A/C')
+if not exists(select * from restpmode where pmode=5) insert into restpmode (pmode,name) values (5,'CREDIT CARD')
+if not exists(select * from restpmode where pmode=6) insert into restpmode (pmode,name) values (6,'COMPLEMENTARY')
+GO
