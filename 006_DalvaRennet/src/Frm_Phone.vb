@@ -55,7 +55,7 @@ Public Class Frm_Phone
             CN.Open()
             Dim TR As SqlTransaction = CN.BeginTransaction
             Try
-                Dim CMD As New SqlCommand("insert into phone (outlet,sno,txndt,pmode,gno,finalamt,stamt,usernm,split) select @outlet,isnull(max(sno),0)+1,getdate(),@pmode,@gno,@amt,0,@user,'N' from phone where outlet=@outlet select cno=@@identity", CN, TR)
+                Dim CMD As New SqlCommand("insert into phone (outlet,sno,txndt,txntime,pmode,gno,rno,finalamt,stamt,usernm,split) select @outlet,isnull(max(sno),0)+1,getdate(),convert(varchar(8),getdate(),108),@pmode,@gno,isnull((select rno from guest where gno=@gno),0),@amt,0,@user,'N' from phone where outlet=@outlet select cno=@@identity", CN, TR)
                 CMD.Parameters.AddWithValue("@outlet", ComboBoxOutlet.SelectedValue)
                 CMD.Parameters.AddWithValue("@pmode", IIf(ComboBoxMOP.SelectedIndex = 1, 2, 1))
                 CMD.Parameters.AddWithValue("@gno", IIf(ComboBoxMOP.SelectedIndex = 1, ComboBoxRoom.SelectedValue, 0))

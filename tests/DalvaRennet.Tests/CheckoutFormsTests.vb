@@ -64,7 +64,7 @@ Public Class CheckoutFormsTests
 
     <Fact>
     Public Sub ServiceBBillOnTheRoomKeepsItsLinesAndNeedsAnAmount()
-        Harness.Scalar("insert into phoutlet (outlet,name) values (1,'LAUNDRY')")
+        Harness.Scalar("insert into phoutlet (name) values ('LAUNDRY')")
         Dim F As Frm_Phone = DalvaRen.net.My.MyProject.Forms.Frm_Phone
         F.Show()
         Assert.Equal(0, F.SaveBill())

@@ -2221,7 +2221,7 @@ GO
 
 CREATE TABLE phhist (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [cno] int NULL DEFAULT 0,
     [partic] varchar(500) NULL DEFAULT ''
 )
@@ -2229,6 +2229,7 @@ GO
 
 CREATE TABLE phone (
     [cno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [damt] money NULL DEFAULT 0,
     [einvoice] varchar(100) NULL DEFAULT '',
     [finalamt] money NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
@@ -2236,10 +2237,15 @@ CREATE TABLE phone (
     [name] varchar(100) NULL DEFAULT '',
     [outlet] int NULL DEFAULT 0,
     [pmode] int NULL DEFAULT 0,
+    [rno] int NULL DEFAULT 0,
+    [scamt] money NULL DEFAULT 0,
+    [scrate] money NULL DEFAULT 0,
     [sno] int NULL DEFAULT 0,
     [split] varchar(100) NULL DEFAULT '',
     [stamt] money NULL DEFAULT 0,
+    [strate] money NULL DEFAULT 0,
     [txndt] datetime NULL,
+    [txntime] varchar(100) NULL DEFAULT '',
     [usernm] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -2278,7 +2284,7 @@ CREATE TABLE phoutlet (
     [lux] varchar(100) NULL DEFAULT '',
     [name] varchar(100) NULL DEFAULT '',
     [ocode] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0,
+    [outlet] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [running] decimal(18,2) NULL DEFAULT 0,
     [sac] decimal(18,2) NULL DEFAULT 0,
     [selfdeal] varchar(100) NULL DEFAULT '',
