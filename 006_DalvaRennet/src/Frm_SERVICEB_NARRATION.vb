@@ -48,8 +48,8 @@ Public Class Frm_SERVICEB_NARRATION
         ' leaves out charges with no phhist row.
         SQL = "SELECT txndt,phone.sno BNO,dbo.getpmode(pmode) [Payment Mode],case when pmode=2 then (select str(rno) + ' ' + name from guest where gno=phone.gno)  when pmode=4 then (select top 1 cgp_Desc from glprimld where company=phoutlet.company and cgp_actno=phone.gno) end  [Guest Name/GL Name],partic,AMOUNT,USERNM,PHONE.CNO " & _
           "  FROM PHone join phoutlet on phone.outlet=phoutlet.outlet join phhist on phone.cno=phhist.cno " & _
-          "WHERE DATEDIFF(d,'1/1/2000',TXNDT) BETWEEN  DATEdiff(d,'1/1/2000','" & Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & Format(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') " & _
-          "ORDER BY TXNDT,PHONE.CNO"
+          "WHERE DATEDIFF(d,'1/1/2000',TXNDT) BETWEEN  DATEdiff(d,'1/1/2000','" & Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & Format(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') AND PHONE.OUTLET=" & Val(PBCBOUTLET.SelectedValue) & _
+          " ORDER BY TXNDT,PHONE.CNO"
         ExecuteSQLDs(DS, SQL, "dgv", 10000000, 0, "org")
         dgv1.DataSource = DS.Tables("dgv")
         ' These lookups use the column aliases from the query, so renaming an alias there breaks

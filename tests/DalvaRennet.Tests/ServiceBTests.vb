@@ -64,4 +64,32 @@ Public Class ServiceBTests
         Assert.DoesNotContain("Nothing to Print", Harness.Messages)
         Assert.Contains(Harness.Messages, Function(M) M.Contains("o n l i n e"))
     End Sub
+    <Fact>
+    Public Sub NarrationListShowsTheChosenOutletsLines()
+        OpenCallOutlets()
+        Bill("LOCAL CALLS", "CALL 1", 10).SaveBill()
+        Bill("STD/ISD CALLS", "CALL 2", 20).SaveBill()
+        Main.BillListWithNARRATIONToolStripMenuItem.PerformClick()
+        Dim F As Frm_SERVICEB_NARRATION = DalvaRen.net.My.MyProject.Forms.Frm_SERVICEB_NARRATION
+        F.PBCBOUTLET.SelectedIndex = F.PBCBOUTLET.FindStringExact("STD/ISD CALLS")
+        Dim Lines = F.dgv1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Single(Lines)
+        Assert.Equal("CALL 2", CStr(Lines(0).Cells("partic").Value))
+    End Sub
+
+    <Fact>
+    Public Sub CallVoucherShowsTheCallsAmount()
+        ' Calls come from the exchange, not from a screen.
+        Harness.Scalar("insert into epbx (phone_num,e_extn,amount) values ('9876543210','101',12.5)")
+        Main.EPBXCallDetailsToolStripMenuItem.PerformClick()
+        Dim F As Frm_EPBX = DalvaRen.net.My.MyProject.Forms.Frm_EPBX
+        F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells("ctrlno")
+        Dim Shown As String = Nothing
+        F.BeginInvoke(New MethodInvoker(Sub()
+                                            Shown = DalvaRen.net.My.MyProject.Forms.Frm_EPBXVou.Label3.Text
+                                            DalvaRen.net.My.MyProject.Forms.Frm_EPBXVou.Close()
+                                        End Sub))
+        F.GetType.GetMethod("DGV1_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.DGV1, New DataGridViewCellEventArgs(0, 0)})
+        Assert.Equal("Amount : 12.50", Shown)
+    End Sub
 End Class

@@ -1129,7 +1129,7 @@ GO
 
 CREATE TABLE epbx (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [e_extn] varchar(100) NULL DEFAULT '',
     [gno] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
