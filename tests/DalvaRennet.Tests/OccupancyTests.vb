@@ -306,7 +306,7 @@ Public Class OccupancyTests
 
     <Fact>
     Public Sub CompanyGuestTakesTheCompanyAddress()
-        Harness.Scalar("insert into mktmgr (ctrlno,name) values (0,'NONE') insert into gcompany (comno,name,add1,city,state,gstin,mktmgr,commeligibility) values (7,'ACME TRAVELS','MG ROAD','KOCHI','KERALA','32AAAAA0000A1Z5',0,0)")
+        Harness.Scalar("set identity_insert mktmgr on insert into mktmgr (ctrlno,name) values (0,'NONE') set identity_insert mktmgr off insert into gcompany (comno,name,add1,city,state,gstin,mktmgr,commeligibility) values (7,'ACME TRAVELS','MG ROAD','KOCHI','KERALA','32AAAAA0000A1Z5',0,0)")
         Dim F = QuickCheckIn("101")
         F.TabControl2.SelectedIndex = 2
         F.ComboBoxCGCompanyName.SelectedValue = 7

@@ -2022,7 +2022,7 @@ CREATE TABLE massdel (
 GO
 
 CREATE TABLE mktmgr (
-    [ctrlno] int NULL DEFAULT 0,
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [doj] datetime NULL,
     [mktmgr] decimal(18,2) NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
