@@ -42,4 +42,19 @@ Public Class MastersClientsTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from mktmgr where name='SUNIL'")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from mktmgr where name='VINOD KUMAR'")))
     End Sub
+    <Fact>
+    Public Sub SettingsChangeShowsInTheAccessLogWithDateComputerAndUser()
+        Main.HMSConfigurationToolStripMenuItem.PerformClick()
+        Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
+        S.text9.Text = CStr(Val(S.text9.Text) + 5)
+        S.ButtonUpdate.PerformClick()
+        S.Close()
+        Main.AccessLogAnalysisToolStripMenuItem.PerformClick()
+        Dim F As Frm_AcclogReader = DalvaRen.net.My.MyProject.Forms.Frm_AcclogReader
+        F.ButtonRefresh.PerformClick()
+        Dim R = F.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Details").Value).StartsWith("Configuration Settings Changed"))
+        Assert.Equal("ADMIN", CStr(R.Cells("User Name").Value).Trim)
+        Assert.StartsWith(Format(Now, "dd MMM yyyy"), CStr(R.Cells("Date/Time").Value))
+        Assert.Contains(F.ListView2.Items.Cast(Of ListViewItem), Function(I) I.Text.Trim.ToUpper = ThisComputerName)
+    End Sub
 End Class

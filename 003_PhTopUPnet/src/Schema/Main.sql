@@ -5,15 +5,18 @@
 -- gimages is in both databases: ModuleBill2.vb reads its empty layout from the main one, the photos live in the images one.
 -- vouchers: the posted voucher lines (actnum, amt, amttyp D/C, company, fy, grno); columns also from DUMMYVCH and the vouhist union in Frm_VouHist.vb.
 GO
+-- acclogusr: the user logged in on the connection's computer (comuser, written at login by spupdusr); acclog's default user.
+if object_id('acclogusr') is null exec('CREATE FUNCTION acclogusr () RETURNS varchar(100) AS BEGIN RETURN isnull((SELECT TOP 1 usernm FROM comuser WHERE computer = host_name() AND [host_id] = host_id()), '''') END')
+GO
 CREATE TABLE acclog (
-    [computer] varchar(100) NULL DEFAULT '',
+    [computer] varchar(100) NULL DEFAULT host_name(),
     [gno] int NULL DEFAULT 0,
     [narration] varchar(500) NULL DEFAULT '',
     [txntrace] varchar(100) NULL DEFAULT '',
     [txntype] int NULL DEFAULT 0,
-    [username] varchar(500) NULL DEFAULT '',
-    [usernm] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL
+    [username] varchar(500) NULL DEFAULT dbo.acclogusr(),
+    [usernm] varchar(100) NULL DEFAULT dbo.acclogusr(),
+    [txndt] datetime NULL DEFAULT getdate()
 )
 GO
 
