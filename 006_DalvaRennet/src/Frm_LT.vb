@@ -177,8 +177,16 @@ Public Class Frm_LT
         GroupBox1.Visible = True
         GroupBox2.Visible = True
         ' The slab grid starts empty for a new table. GroupBox2, which holds the date and names,
-        ' is shown only in this mode.
-        If DS.Tables.Contains("tb2") Then DS.Tables("tb2").Clear()
+        ' is shown only in this mode. Before the first table there is no slab grid yet, so it is built empty.
+        If DS.Tables.Contains("tb2") Then
+            DS.Tables("tb2").Clear()
+        Else
+            DS.Tables.Add("tb2")
+            For Each C As String In New String() {"From Amount", "To Amount", "Add Amount", "Luxury Tax Rate"}
+                DS.Tables("tb2").Columns.Add(C, GetType(Decimal))
+            Next
+            DGV2.DataSource = DS.Tables("tb2")
+        End If
         DGV2.Focus()
     End Sub
 

@@ -57,4 +57,21 @@ Public Class MastersClientsTests
         Assert.StartsWith(Format(Now, "dd MMM yyyy"), CStr(R.Cells("Date/Time").Value))
         Assert.Contains(F.ListView2.Items.Cast(Of ListViewItem), Function(I) I.Text.Trim.ToUpper = ThisComputerName)
     End Sub
+    <Fact>
+    Public Sub FirstLTTableGetsItsSlabsAtCreation()
+        Main.LTTableMasterCreationToolStripMenuItem.PerformClick()
+        Dim F As Frm_LT = DalvaRen.net.My.MyProject.Forms.Frm_LT
+        F.ButtonNewTable.PerformClick()
+        F.TBLTName.Text = "LUXURY TAX"
+        F.TBLTSHname.Text = "LT"
+        Dim Slabs As DataTable = F.DGV2.DataSource
+        Slabs.BeginLoadData()
+        Slabs.Rows.Add(0, 999, 0, 0)
+        Slabs.Rows.Add(1000, 99999, 0, 10)
+        Slabs.EndLoadData()
+        F.DGV2.DataSource = Nothing : F.DGV2.DataSource = Slabs
+        F.ButtonUpdate.PerformClick()
+        Dim Tno As Integer = CInt(Harness.Scalar("select tno from ltmaster where ltname='LUXURY TAX'"))
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from lttable where tno=" & Tno)))
+    End Sub
 End Class
