@@ -111,6 +111,15 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub CheckForBlockConflictsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckForBlockConflictsToolStripMenuItem.Click
+        ' The first room blocked for two reservations whose stays overlap, at the later arrival: Frm_FindClash1 lists the
+        ' reservations holding that room then.
+        Dim DR As DataRow = GetDRParams("select top 1 b.rno,b.arrivaldate from sptbrooms_v a join sptbrooms_v b on b.rno=a.rno and b.myctrlno<>a.myctrlno " & _
+            "and b.arrivaldate>=a.arrivaldate and b.arrivaldate<a.departuredate where isnull(a.status1,'')<>'Y' and isnull(b.status1,'')<>'Y' order by b.arrivaldate,b.rno")
+        G_ClashRNO = 0
+        If Not IsNothing(DR) Then
+            G_ClashRNO = DR("rno")
+            G_ClashDT = Format(DR("arrivaldate"), "dd MMM yyyy HH:mm:ss")
+        End If
         LoadForm(Frm_FindClash1)
     End Sub
 

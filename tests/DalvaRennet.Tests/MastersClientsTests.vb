@@ -74,4 +74,20 @@ Public Class MastersClientsTests
         Dim Tno As Integer = CInt(Harness.Scalar("select tno from ltmaster where ltname='LUXURY TAX'"))
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from lttable where tno=" & Tno)))
     End Sub
+    <Fact>
+    Public Sub OverlappingBlocksOfOneRoomShowAsAConflict()
+        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
+        Dim R As Frm_OccStructure = DalvaRen.net.My.MyProject.Forms.Frm_OccStructure
+        Dim Rooms As DataTable = R.DGV1.DataSource
+        Rooms.Rows.Add(101, "101")
+        R.ButtonSave.PerformClick()
+        ' Two reservations blocked room 101 for stays that came to overlap (the second's dates moved after blocking).
+        For Each Stay In {"0,3", "2,4"}
+            Harness.Scalar("insert into sptbrs (name,arrivaldate,departuredate) values ('GUEST',dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(0) & ",0),dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(1) & ",0)) " &
+                "insert into sptbrs1 (ctrlno,roomtype,noofrooms) values (@@identity,'DELUXE',1) insert into sptbrooms (myctrlno,rno,status1) values (@@identity,101,'N')")
+        Next
+        Main.CheckForBlockConflictsToolStripMenuItem.PerformClick()
+        Dim F As Frm_FindClash1 = DalvaRen.net.My.MyProject.Forms.Frm_FindClash1
+        Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(X) Not X.IsNewRow AndAlso CInt(X.Cells("rno").Value) = 101).Count)
+    End Sub
 End Class
