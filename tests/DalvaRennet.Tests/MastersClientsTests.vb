@@ -18,6 +18,8 @@ Public Class MastersClientsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            ' Closing the accounts window ends the program (End in its FormClosed).
+            If TypeOf F Is PbAccMain Then F.Dispose() : Continue For
             If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close()
         Next
         Main.Starttimers(False)
@@ -89,5 +91,31 @@ Public Class MastersClientsTests
         Main.CheckForBlockConflictsToolStripMenuItem.PerformClick()
         Dim F As Frm_FindClash1 = DalvaRen.net.My.MyProject.Forms.Frm_FindClash1
         Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(X) Not X.IsNewRow AndAlso CInt(X.Cells("rno").Value) = 101).Count)
+    End Sub
+    <Fact>
+    Public Sub ClientsCreatedFromTheScreenAreBilled()
+        Dim P As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
+        P.Show()
+        For Each Client In {"ACME LTD", "BETA TRADERS"}
+            P.BeginInvoke(New MethodInvoker(Sub()
+                                                Dim C As Frm_CreateClients = DalvaRen.net.My.MyProject.Forms.Frm_CreateClients
+                                                C.TB_name.Text = Client
+                                                C.TB_amount.Text = "1000"
+                                                C.ButtonUpdate.PerformClick()
+                                            End Sub))
+            P.SaveToolStripButton.PerformClick()
+        Next
+        P.NewToolStripMenuItem.PerformClick()
+        Dim F As Frm_Billing = DalvaRen.net.My.MyProject.Forms.Frm_Billing
+        Assert.Equal(2, F.ListView1.Items.Count)
+        For Each I As ListViewItem In F.ListView1.Items
+            I.Checked = True
+        Next
+        ' Mono's grid keeps no value the code sets in its new row, so the AMC line is a row as a user's typing makes it.
+        F.MyDGV1.Rows.Add()
+        F.CheckBox1.Checked = True
+        F.ButtonGenerate.PerformClick()
+        Assert.Contains("Process Completed", Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from bills")))
     End Sub
 End Class

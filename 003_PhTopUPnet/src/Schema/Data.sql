@@ -46,3 +46,9 @@ if not exists(select * from restpmode where pmode=4) insert into restpmode (pmod
 if not exists(select * from restpmode where pmode=5) insert into restpmode (pmode,name) values (5,'CREDIT CARD')
 if not exists(select * from restpmode where pmode=6) insert into restpmode (pmode,name) values (6,'COMPLEMENTARY')
 GO
+-- The billing periods of clients (Frm_CreateClients asks for one; Frm_Billing lists and bills clients by them).
+if not exists(select * from period where description='Monthly') insert into period (description) values ('Monthly')
+if not exists(select * from period where description='Quarterly') insert into period (description) values ('Quarterly')
+if not exists(select * from period where description='Half Yearly') insert into period (description) values ('Half Yearly')
+if not exists(select * from period where description='Yearly') insert into period (description) values ('Yearly')
+GO
