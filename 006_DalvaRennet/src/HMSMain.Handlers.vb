@@ -501,7 +501,7 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub UpdatePrePaidCouponDetailsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdatePrePaidCouponDetailsToolStripMenuItem.Click
-        LoadForm(Frm_Coupon)
+        LoadForm(Frm_CouponStock)
     End Sub
 
     Private Sub VATReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VATReportToolStripMenuItem.Click

@@ -118,4 +118,22 @@ Public Class MastersClientsTests
         Assert.Contains("Process Completed", Harness.Messages)
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from bills")))
     End Sub
+    <Fact>
+    Public Sub CouponDetailsShowACompanysCouponBooks()
+        Main.NewAccountOpeningToolStripMenuItem.PerformClick()
+        Dim A As Frm_CouponPrePaidNewAccount = DalvaRen.net.My.MyProject.Forms.Frm_CouponPrePaidNewAccount
+        A.RadioButton1.Checked = True
+        A.TBName.Text = "ACME TRAVELS"
+        A.TBEmail.Text = "acme@example.com"
+        A.ButtonRegister.PerformClick()
+        A.Close()
+        ' A coupon book sold to the company.
+        Harness.Scalar("insert into prepaidcoupons (cno,fromno,tono,sdt,edt,denomination,finalamount) select ctrlno,101,150,getdate(),dateadd(m,6,getdate()),'100',5000 from prepaidcouponmaster where name='ACME TRAVELS'")
+        Main.UpdatePrePaidCouponDetailsToolStripMenuItem.PerformClick()
+        Dim F As Frm_CouponStock = DalvaRen.net.My.MyProject.Forms.Frm_CouponStock
+        F.ComboBoxClient.SelectedIndex = F.ComboBoxClient.FindStringExact("ACME TRAVELS")
+        F.Button1.PerformClick()
+        Dim R = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) Not X.IsNewRow)
+        Assert.Equal(50, CInt(R.Cells("Quantity").Value))
+    End Sub
 End Class
