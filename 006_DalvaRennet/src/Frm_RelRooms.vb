@@ -6,11 +6,11 @@ Public Class Frm_RelRooms
 
     ''' <summary>
     ''' A room is dead-locked when it still holds a guest number whose guest is gone or already
-    ''' checked out (its bill made).
+    ''' checked out (co_date set).
     ''' </summary>
     Public Sub FillGrid()
         Dim DS As New DataSet
-        ExecuteSQLDs(DS, "select room.rno,room.rnoa [Room No.],room.gno,guest.name [Guest],guest.co_date [Checked Out] from room left join guest on guest.gno=room.gno where room.gno<>0 and (guest.gno is null or isnull(guest.brno,0)<>0) order by room.rno", "1", 10000000, 0, "org")
+        ExecuteSQLDs(DS, "select room.rno,room.rnoa [Room No.],room.gno,guest.name [Guest],guest.co_date [Checked Out] from room left join guest on guest.gno=room.gno where room.gno<>0 and (guest.gno is null or guest.co_date is not null) order by room.rno", "1", 10000000, 0, "org")
         DGV1.DataSource = DS.Tables("1")
         DGV1.Columns("rno").Visible = False
     End Sub

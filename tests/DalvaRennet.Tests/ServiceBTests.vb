@@ -92,4 +92,31 @@ Public Class ServiceBTests
         F.GetType.GetMethod("DGV1_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.DGV1, New DataGridViewCellEventArgs(0, 0)})
         Assert.Equal("Amount : 12.50", Shown)
     End Sub
+    <Fact>
+    Public Sub DeadLockListShowsOnlyRoomsWhoseGuestHasLeft()
+        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
+        Dim S As Frm_OccStructure = DalvaRen.net.My.MyProject.Forms.Frm_OccStructure
+        Dim Rooms As DataTable = S.DGV1.DataSource
+        Rooms.Rows.Add(101, "101")
+        Rooms.Rows.Add(102, "102")
+        S.ButtonSave.PerformClick()
+        S.Close()
+        ' Both guests were checked in (check-in gives each a bill number); the one in 102 has checked out, its room still held.
+        Harness.Scalar("insert into guest (gno,eno,brno,rno,name,ci_date) values (1,1,1,101,'RAVI',getdate()-1) update room set gno=1 where rno=101 " &
+            "insert into guest (gno,eno,brno,rno,name,ci_date,co_date) values (2,2,2,102,'ANIL',getdate()-2,getdate()) update room set gno=2 where rno=102")
+        Dim Listed As New List(Of String)
+        Main.BeginInvoke(New MethodInvoker(Sub()
+                                               Dim F As Frm_RelRooms = DalvaRen.net.My.MyProject.Forms.Frm_RelRooms
+                                               For Each R As DataGridViewRow In F.DGV1.Rows
+                                                   Listed.Add(CStr(R.Cells("Room No.").Value).Trim)
+                                               Next
+                                               F.DGV1.Rows(0).Selected = True
+                                               F.ButtonRelease.PerformClick()
+                                               F.Close()
+                                           End Sub))
+        Main.ReleasingDeadLockToolStripMenuItem.PerformClick()
+        Assert.Equal({"102"}, Listed.ToArray)
+        Assert.Equal(1, CInt(Harness.Scalar("select gno from room where rno=101")))
+        Assert.Equal(0, CInt(Harness.Scalar("select gno from room where rno=102")))
+    End Sub
 End Class
