@@ -37,6 +37,8 @@ Public Class Frm_OccStructure
         DGV1.EndEdit()
         Try
             Frm_RoomMaster.SaveTable(DT, "room", "rno", New String() {"rnoa", "roomwing", "gno"}, False)
+            MakeOCC()
+            RSSETTING = GetDR("select * from setting", 0, 1000000)
             MsgBox("Saved")
         Catch ex As Exception
             MsgBox(ex.Message)

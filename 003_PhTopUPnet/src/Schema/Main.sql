@@ -2037,7 +2037,7 @@ CREATE TABLE nationality (
 GO
 
 CREATE TABLE occupancy (
-    [c1] decimal(18,2) NULL DEFAULT 0,
+    [c1] varchar(100) NULL DEFAULT '',
     [c10] varchar(100) NULL DEFAULT '',
     [c11] varchar(100) NULL DEFAULT '',
     [c12] varchar(100) NULL DEFAULT '',
@@ -2776,8 +2776,8 @@ CREATE TABLE setting (
     [manualgno] int NULL DEFAULT 0,
     [mbrprinter] varchar(100) NULL DEFAULT '',
     [msme] varchar(100) NULL DEFAULT '',
-    [netheight] int NULL DEFAULT 0,
-    [netwidth] int NULL DEFAULT 0,
+    [netheight] int NULL DEFAULT 40,
+    [netwidth] int NULL DEFAULT 60,
     [newbillformat3] int NULL DEFAULT 0,
     [nohallcharges] money NULL DEFAULT 0,
     [paperheight] varchar(100) NULL DEFAULT '',

@@ -1,0 +1,58 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' The front office on a fresh database: rooms entered from their menus reach the chart, check-in, charges on the
+' room, check-out and the MIS.
+Public Class FrontOfficeJobsTests
+    Implements IDisposable
+
+    Public Sub New()
+        Harness.BehindLicence()
+        ' Logged in once, as the login (PW) leaves the user: the menus don't ask again.
+        User.OneTime = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name <> "MessageBoxForm" Then F.Close()
+        Next
+        DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
+    End Sub
+
+    ' A room type from "Room Types Setting" and rooms 101 and 102 of that type from "Room Structure Edit/Create".
+    Public Shared Sub EnterRooms()
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim W = Application.OpenForms.OfType(Of Frm_Wings).FirstOrDefault
+                               If W Is Nothing OrElse Not W.Visible Then Exit Sub
+                               T.Stop()
+                               CType(W.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "DELUXE")
+                               W.ButtonSave.PerformClick()
+                               W.Close()
+                           End Sub
+        T.Start()
+        Main.RoomTypesSettingToolStripMenuItem.PerformClick()
+        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
+        Dim S = Application.OpenForms.OfType(Of Frm_OccStructure).Single
+        Dim DT = CType(S.DGV1.DataSource, DataTable)
+        Dim Wing As Integer = CInt(Harness.Scalar("select wingno from wings where description='DELUXE'"))
+        DT.Rows.Add(101, "101", Wing, 0)
+        DT.Rows.Add(102, "102", Wing, 0)
+        S.ButtonSave.PerformClick()
+        S.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RoomsEnteredFromTheirMenusAppearOnTheChart()
+        EnterRooms()
+        DalvaRen.net.My.MyProject.Forms.HMSMain.OccupancyChartToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_Occupancy).Single
+        Application.DoEvents()
+        Dim Cells = F.Grid1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).Select(Function(C) CStr(C.Value)).ToList
+        Assert.Contains("101", Cells)
+        Assert.Contains("102", Cells)
+        Assert.Equal("2", F.Label2.Text)
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
+    End Sub
+End Class
