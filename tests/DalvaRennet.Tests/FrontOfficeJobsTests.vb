@@ -41,6 +41,53 @@ Public Class FrontOfficeJobsTests
         DT.Rows.Add(102, "102", Wing, 0)
         S.ButtonSave.PerformClick()
         S.Close()
+        ' Their rents from the room master, a rent type, and its first period (to a month ahead) from the rent tables.
+        Main.RoomMasterUpdationToolStripMenuItem.PerformClick()
+        Dim RM = Application.OpenForms.OfType(Of Frm_RoomMaster).Single
+        For Each R As DataRow In CType(RM.DGV1.DataSource, DataTable).Rows
+            R("rent1") = 1500 : R("rent2") = 1800
+        Next
+        RM.ButtonSave.PerformClick()
+        RM.Close()
+        Main.RentTypeTableToolStripMenuItem.PerformClick()
+        Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
+        CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "RACK")
+        RT.ButtonSave.PerformClick()
+        RT.Close()
+        Main.RentPeriodTableToolStripMenuItem.PerformClick()
+        Dim RP = Application.OpenForms.OfType(Of Frm_RentPeriod).Single
+        RP.ButtonNew.PerformClick()
+        RP.DateTimePicker2.Value = Now.Date.AddDays(30)
+        RP.ButtonSave.PerformClick()
+        RP.Close()
+    End Sub
+
+    ' The occupancy chart from its menu, on the given room.
+    Public Shared Function ChartAt(ByVal Rno As String) As Frm_Occupancy
+        DalvaRen.net.My.MyProject.Forms.HMSMain.OccupancyChartToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_Occupancy).Single
+        Application.DoEvents()
+        For Each R As DataGridViewRow In F.Grid1.Rows
+            For Each C As DataGridViewCell In R.Cells
+                If CStr(C.Value) = Rno Then F.Grid1.CurrentCell = C
+            Next
+        Next
+        Return F
+    End Function
+
+    ' Quick check-in of a new guest from the chart's menu on the room.
+    Public Shared Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String)
+        ChartAt(Rno).QuickCheckInToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
+        F.TbNumberNGName.Text = Name
+        F.TbNumberNGCity.Text = "KOCHI"
+        F.ButtonNGNext1.PerformClick()
+        F.TbNumber2Male.Text = "1"
+        F.TbNumber2ArrivedFrom.Text = "CHENNAI"
+        F.TbNumber2StayPeriodinDays.Text = "2"
+        F.Button2Next.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonFinish.PerformClick()
     End Sub
 
     <Fact>
@@ -54,5 +101,13 @@ Public Class FrontOfficeJobsTests
         Assert.Contains("102", Cells)
         Assert.Equal("2", F.Label2.Text)
         Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
+    End Sub
+
+    <Fact>
+    Public Sub QuickCheckInWorksOnANewDatabase()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        Assert.Contains("Guest Checked in successfully", Harness.Messages)
+        Assert.Equal("Ravi Kumar", CStr(Harness.Scalar("select guest.name from room join guest on guest.gno=room.gno where room.rno=101")))
     End Sub
 End Class
