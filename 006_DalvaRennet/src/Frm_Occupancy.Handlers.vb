@@ -569,7 +569,7 @@ Partial Public Class Frm_Occupancy
         GetGuestLockNoByCardDataStr(HotelID, bufCard, LockNo)
         GetGuestETimeByCardDataStr(HotelID, bufCard, ETime)
         Dim DR As DataRow = GetDRParams("select rnoa from room where code=@code", New SqlParameter("@code", LockNo.Trim))
-        MsgBox("Lock No. : " & LockNo.Trim & IIf(IsNothing(DR), "", " (Room " & GiveNull(DR("rnoa"), "", 0).ToString.Trim & ")") & vbCr & "Valid upto : " & ETime.Trim, MsgBoxStyle.Information, "Card")
+        MsgBox("Lock No. : " & LockNo.Trim & If(IsNothing(DR), "", " (Room " & GiveNull(DR("rnoa"), "", 0).ToString.Trim & ")") & vbCr & "Valid upto : " & ETime.Trim, MsgBoxStyle.Information, "Card")
     End Sub
 
     Private Sub ClearCardContentsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearCardContentsToolStripMenuItem.Click

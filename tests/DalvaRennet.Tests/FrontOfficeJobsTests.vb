@@ -110,4 +110,13 @@ Public Class FrontOfficeJobsTests
         Assert.Contains("Guest Checked in successfully", Harness.Messages)
         Assert.Equal("Ravi Kumar", CStr(Harness.Scalar("select guest.name from room join guest on guest.gno=room.gno where room.rno=101")))
     End Sub
+
+    <Fact>
+    Public Sub BlankCardReadsAsBlankOnTheChart()
+        Environment.SetEnvironmentVariable("PRORFL_CARD", IO.Path.GetTempFileName)
+        EnterRooms()
+        ChartAt("101").ReadCardToolStripMenuItem.PerformClick()
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
+        Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Lock No. : 000000" & vbCr))
+    End Sub
 End Class
