@@ -3469,7 +3469,7 @@ CREATE TABLE teledir (
     [add2] varchar(500) NULL DEFAULT '',
     [city] varchar(100) NULL DEFAULT '',
     [email] varchar(500) NULL DEFAULT '',
-    [id] varchar(100) NULL DEFAULT '',
+    [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT '',
     [phone1] varchar(100) NULL DEFAULT '',
     [phone2] varchar(100) NULL DEFAULT ''
