@@ -2040,7 +2040,7 @@ CREATE TABLE nationality (
 GO
 
 CREATE TABLE occupancy (
-    [c1] decimal(18,2) NULL DEFAULT 0,
+    [c1] varchar(100) NULL DEFAULT '',
     [c10] varchar(100) NULL DEFAULT '',
     [c11] varchar(100) NULL DEFAULT '',
     [c12] varchar(100) NULL DEFAULT '',
@@ -2785,8 +2785,8 @@ CREATE TABLE setting (
     [manualgno] int NULL DEFAULT 0,
     [mbrprinter] varchar(100) NULL DEFAULT '',
     [msme] varchar(100) NULL DEFAULT '',
-    [netheight] int NULL DEFAULT 0,
-    [netwidth] int NULL DEFAULT 0,
+    [netheight] int NULL DEFAULT 40,
+    [netwidth] int NULL DEFAULT 60,
     [newbillformat3] int NULL DEFAULT 0,
     [nohallcharges] money NULL DEFAULT 0,
     [paperheight] varchar(100) NULL DEFAULT '',
@@ -3478,7 +3478,7 @@ CREATE TABLE teledir (
     [add2] varchar(500) NULL DEFAULT '',
     [city] varchar(100) NULL DEFAULT '',
     [email] varchar(500) NULL DEFAULT '',
-    [id] varchar(100) NULL DEFAULT '',
+    [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT '',
     [phone1] varchar(100) NULL DEFAULT '',
     [phone2] varchar(100) NULL DEFAULT ''
