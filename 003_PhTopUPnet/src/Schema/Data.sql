@@ -51,6 +51,7 @@ if not exists(select * from period where description='Monthly') insert into peri
 if not exists(select * from period where description='Quarterly') insert into period (description) values ('Quarterly')
 if not exists(select * from period where description='Half Yearly') insert into period (description) values ('Half Yearly')
 if not exists(select * from period where description='Yearly') insert into period (description) values ('Yearly')
+GO
 -- The states, named with their GST state code first (the code the settings' GST state and a GSTIN start with).
 if not exists(select * from states where name='01-JAMMU AND KASHMIR') insert into states (name) values ('01-JAMMU AND KASHMIR')
 if not exists(select * from states where name='02-HIMACHAL PRADESH') insert into states (name) values ('02-HIMACHAL PRADESH')
