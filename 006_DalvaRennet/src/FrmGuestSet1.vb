@@ -182,11 +182,11 @@ Public Class FrmGuestSet1
                 "@renttype1" & "," & _
                 Me.ComboBox1.SelectedIndex & ") if @@error<>0 goto e_error "
         Next
-        ' The whole save runs as one batch: rows for this guest and food plan are deleted for
-        ' every rent type, not just the selected one. Then one insert per grid row runs, and any
-        ' failed insert jumps to e_error, which rolls back and raises an error.
+        ' The whole save runs as one batch: rows for this guest, food plan and rent type are
+        ' deleted. Then one insert per grid row runs, and any failed insert jumps to e_error,
+        ' which rolls back and raises an error.
         SQL = "begin transaction " & _
-              " delete from guestset where cno=@cno and fptype=@fptype" & SQLITEMS & _
+              " delete from guestset where cno=@cno and fptype=@fptype and renttype1=@renttype1" & SQLITEMS & _
             " commit transaction return e_error: rollback transaction raiserror('Error',16,-1)"
         Using CN = New System.Data.SqlClient.SqlConnection(CnString)
             CN.Open()

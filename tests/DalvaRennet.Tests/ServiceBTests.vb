@@ -119,4 +119,30 @@ Public Class ServiceBTests
         Assert.Equal(1, CInt(Harness.Scalar("select gno from room where rno=101")))
         Assert.Equal(0, CInt(Harness.Scalar("select gno from room where rno=102")))
     End Sub
+    <Fact>
+    Public Sub GuestRatesOfTwoRentTypesBothStay()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        FrontOfficeJobsTests.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
+        Main.RentTypeTableToolStripMenuItem.PerformClick()
+        Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
+        CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "CORPORATE")
+        RT.ButtonSave.PerformClick()
+        RT.Close()
+        Main.ToolStripMenuItem2.PerformClick()
+        Dim F As FrmGuestSet1 = DalvaRen.net.My.MyProject.Forms.FrmGuestSet1
+        F.PbList1.LSTWords.SelectedIndex = F.PbList1.LSTWords.FindStringExact("RAVI KUMAR")
+        F.ComboBoxFoodPlan.SelectedIndex = F.ComboBoxFoodPlan.FindStringExact("EP")
+        For Each Rent In {"RACK", "CORPORATE"}
+            F.ComboBoxRentType.SelectedIndex = F.ComboBoxRentType.FindStringExact(Rent)
+            F.ButtonEditRentSetting.PerformClick()
+            F.DGV1.Item(1, 0).Value = If(Rent = "RACK", "2000", "1500")
+            Harness.Answers.Enqueue(DialogResult.Yes)
+            F.ButtonSaveToDatabase.PerformClick()
+            F.ButtonCancelEdit.PerformClick()
+        Next
+        Assert.Equal(2000D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='RACK'")))
+        Assert.Equal(1500D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='CORPORATE'")))
+    End Sub
 End Class
