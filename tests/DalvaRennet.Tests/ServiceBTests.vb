@@ -19,6 +19,8 @@ Public Class ServiceBTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            ' Closing the travel desk window ends the program (End in its FormClosed).
+            If TypeOf F Is PowerTA Then F.Dispose() : Continue For
             If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close()
         Next
         Main.Starttimers(False)
@@ -144,5 +146,44 @@ Public Class ServiceBTests
         Next
         Assert.Equal(2000D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='RACK'")))
         Assert.Equal(1500D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='CORPORATE'")))
+    End Sub
+    <Fact>
+    Public Sub RatePeriodsFollowEachOtherAndRentsAreSetForTheLatest()
+        Dim TA As PowerTA = DalvaRen.net.My.MyProject.Forms.PowerTA
+        TA.Show()
+        Application.DoEvents()
+        TA.CityMasterToolStripMenuItem.PerformClick()
+        Dim C As Frm_TA_City = DalvaRen.net.My.MyProject.Forms.Frm_TA_City
+        C.TBName.Text = "KOCHI"
+        C.ButtonSave.PerformClick()
+        C.Close()
+        TA.StatusBarToolStripMenuItem.PerformClick()
+        Dim H As Frm_TA_Hotels = DalvaRen.net.My.MyProject.Forms.Frm_TA_Hotels
+        H.TBHotelName.Text = "SEA VIEW"
+        H.ButtonSave.PerformClick()
+        H.Close()
+        TA.SettingRoomtypeInHotelsToolStripMenuItem.PerformClick()
+        Dim T As Frm_TA_RoomTypes = DalvaRen.net.My.MyProject.Forms.Frm_TA_RoomTypes
+        T.TBRoomType.Text = "DELUXE"
+        T.ButtonSave.PerformClick()
+        T.Close()
+        TA.RatePeriodSettingToolStripMenuItem.PerformClick()
+        Dim P As Frm_TA_RatePeriod = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
+        P.GetHotels()
+        P.ButtonNew.PerformClick()
+        For Each Ends In {#3/14/2027#, #6/9/2027#, #12/31/2027#}
+            P.DateTimePicker2.Value = Ends
+            P.ButtonSave.PerformClick()
+        Next
+        Assert.Equal(#1/1/2028#, P.DateTimePicker1.Value.Date)
+        TA.RentSettingsToolStripMenuItem.PerformClick()
+        Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
+        R.GetHotels()
+        R.DGV1.CurrentCell = R.DGV1.Rows(R.DGV1.Rows.Count - 1).Cells("sdt")
+        R.ButtonNew.PerformClick()
+        R.TBrateSingle.Text = "4500"
+        R.ButtonSave.PerformClick()
+        Assert.Equal(#6/10/2027#, CDate(Harness.Scalar("select p.sdt from ta_rentperiod r join ta_rateperiod p on p.ctrlno=r.tableno where r.ratesingle=4500")))
+        Assert.Equal("EP", CStr(Harness.Scalar("select g.name from ta_rentperiod r join gfoodplan g on g.plantype=r.foodplan")))
     End Sub
 End Class

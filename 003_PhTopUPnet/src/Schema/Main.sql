@@ -3415,9 +3415,9 @@ GO
 
 CREATE TABLE ta_rateperiod (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [hotelno] int NULL DEFAULT 0,
-    [sdt] varchar(100) NULL DEFAULT ''
+    [sdt] datetime NULL
 )
 GO
 

@@ -1269,8 +1269,8 @@ GO
 CREATE PROCEDURE ta_updtperiodtable
 AS
 SET NOCOUNT ON
-UPDATE ta_rateperiod SET edt = convert(varchar(11), dateadd(d, -1, (SELECT min(convert(datetime, r.sdt)) FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND convert(datetime, r.sdt) > convert(datetime, ta_rateperiod.sdt))), 106)
-WHERE EXISTS (SELECT * FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND convert(datetime, r.sdt) > convert(datetime, ta_rateperiod.sdt))
+UPDATE ta_rateperiod SET edt = dateadd(d, -1, (SELECT min(r.sdt) FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND r.sdt > ta_rateperiod.sdt))
+WHERE EXISTS (SELECT * FROM ta_rateperiod r WHERE r.hotelno = ta_rateperiod.hotelno AND r.sdt > ta_rateperiod.sdt)
 GO
 -- updatevattabler: keeps the VAT periods of an outlet back to back after one is edited: each period ends the day before the next one starts; caller: Frm_VATTABLER.vb.
 CREATE PROCEDURE updatevattabler @outlet int
