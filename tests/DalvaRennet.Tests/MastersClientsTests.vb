@@ -71,6 +71,7 @@ Public Class MastersClientsTests
         Slabs.Rows.Add(0, 999, 0, 0)
         Slabs.Rows.Add(1000, 99999, 0, 10)
         Slabs.EndLoadData()
+        ' Mono's grid shows rows added to its bound table only once bound again.
         F.DGV2.DataSource = Nothing : F.DGV2.DataSource = Slabs
         F.ButtonUpdate.PerformClick()
         Dim Tno As Integer = CInt(Harness.Scalar("select tno from ltmaster where ltname='LUXURY TAX'"))
@@ -117,6 +118,9 @@ Public Class MastersClientsTests
         F.ButtonGenerate.PerformClick()
         Assert.Contains("Process Completed", Harness.Messages)
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from bills")))
+        P.SaveToolStripMenuItem.PerformClick()
+        Dim B As Frm_BillsShow = DalvaRen.net.My.MyProject.Forms.Frm_BillsShow
+        Assert.Equal({"ACME LTD", "BETA TRADERS"}, B.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Client").Value).Trim).OrderBy(Function(N) N).ToArray)
     End Sub
     <Fact>
     Public Sub CouponDetailsShowACompanysCouponBooks()
