@@ -5,15 +5,18 @@
 -- gimages is in both databases: ModuleBill2.vb reads its empty layout from the main one, the photos live in the images one.
 -- vouchers: the posted voucher lines (actnum, amt, amttyp D/C, company, fy, grno); columns also from DUMMYVCH and the vouhist union in Frm_VouHist.vb.
 GO
+-- acclogusr: the user logged in on the connection's computer (comuser, written at login by spupdusr); acclog's default user.
+if object_id('acclogusr') is null exec('CREATE FUNCTION acclogusr () RETURNS varchar(100) AS BEGIN RETURN isnull((SELECT TOP 1 usernm FROM comuser WHERE computer = host_name() AND [host_id] = host_id()), '''') END')
+GO
 CREATE TABLE acclog (
-    [computer] varchar(100) NULL DEFAULT '',
+    [computer] varchar(100) NULL DEFAULT host_name(),
     [gno] int NULL DEFAULT 0,
     [narration] varchar(500) NULL DEFAULT '',
     [txntrace] varchar(100) NULL DEFAULT '',
     [txntype] int NULL DEFAULT 0,
-    [username] varchar(500) NULL DEFAULT '',
-    [usernm] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL
+    [username] varchar(500) NULL DEFAULT dbo.acclogusr(),
+    [usernm] varchar(100) NULL DEFAULT dbo.acclogusr(),
+    [txndt] datetime NULL DEFAULT getdate()
 )
 GO
 
@@ -1129,7 +1132,7 @@ GO
 
 CREATE TABLE epbx (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [e_extn] varchar(100) NULL DEFAULT '',
     [gno] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
@@ -2021,7 +2024,7 @@ CREATE TABLE massdel (
 GO
 
 CREATE TABLE mktmgr (
-    [ctrlno] int NULL DEFAULT 0,
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [doj] datetime NULL,
     [mktmgr] decimal(18,2) NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
@@ -2036,7 +2039,7 @@ CREATE TABLE nationality (
 GO
 
 CREATE TABLE occupancy (
-    [c1] decimal(18,2) NULL DEFAULT 0,
+    [c1] varchar(100) NULL DEFAULT '',
     [c10] varchar(100) NULL DEFAULT '',
     [c11] varchar(100) NULL DEFAULT '',
     [c12] varchar(100) NULL DEFAULT '',
@@ -2220,7 +2223,7 @@ GO
 
 CREATE TABLE phhist (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [cno] int NULL DEFAULT 0,
     [partic] varchar(500) NULL DEFAULT ''
 )
@@ -2228,6 +2231,7 @@ GO
 
 CREATE TABLE phone (
     [cno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [damt] money NULL DEFAULT 0,
     [einvoice] varchar(100) NULL DEFAULT '',
     [finalamt] money NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
@@ -2235,10 +2239,15 @@ CREATE TABLE phone (
     [name] varchar(100) NULL DEFAULT '',
     [outlet] int NULL DEFAULT 0,
     [pmode] int NULL DEFAULT 0,
+    [rno] int NULL DEFAULT 0,
+    [scamt] money NULL DEFAULT 0,
+    [scrate] money NULL DEFAULT 0,
     [sno] int NULL DEFAULT 0,
     [split] varchar(100) NULL DEFAULT '',
     [stamt] money NULL DEFAULT 0,
+    [strate] money NULL DEFAULT 0,
     [txndt] datetime NULL,
+    [txntime] varchar(100) NULL DEFAULT '',
     [usernm] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -2277,7 +2286,7 @@ CREATE TABLE phoutlet (
     [lux] varchar(100) NULL DEFAULT '',
     [name] varchar(100) NULL DEFAULT '',
     [ocode] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0,
+    [outlet] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [running] decimal(18,2) NULL DEFAULT 0,
     [sac] decimal(18,2) NULL DEFAULT 0,
     [selfdeal] varchar(100) NULL DEFAULT '',
@@ -2775,8 +2784,8 @@ CREATE TABLE setting (
     [manualgno] int NULL DEFAULT 0,
     [mbrprinter] varchar(100) NULL DEFAULT '',
     [msme] varchar(100) NULL DEFAULT '',
-    [netheight] int NULL DEFAULT 0,
-    [netwidth] int NULL DEFAULT 0,
+    [netheight] int NULL DEFAULT 40,
+    [netwidth] int NULL DEFAULT 60,
     [newbillformat3] int NULL DEFAULT 0,
     [nohallcharges] money NULL DEFAULT 0,
     [paperheight] varchar(100) NULL DEFAULT '',
@@ -3408,9 +3417,9 @@ GO
 
 CREATE TABLE ta_rateperiod (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [hotelno] int NULL DEFAULT 0,
-    [sdt] varchar(100) NULL DEFAULT ''
+    [sdt] datetime NULL
 )
 GO
 
@@ -3471,7 +3480,7 @@ CREATE TABLE teledir (
     [add2] varchar(500) NULL DEFAULT '',
     [city] varchar(100) NULL DEFAULT '',
     [email] varchar(500) NULL DEFAULT '',
-    [id] varchar(100) NULL DEFAULT '',
+    [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT '',
     [phone1] varchar(100) NULL DEFAULT '',
     [phone2] varchar(100) NULL DEFAULT ''
