@@ -37,6 +37,7 @@ Public Class Frm_StoreIndentMark
 
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
         DGV1.EndEdit()
+        BindingContext(DGV1.DataSource).EndCurrentEdit()
         Try
             For Each R As DataRow In DS.Tables("dgv").Rows
                 If R.RowState = DataRowState.Modified Then

@@ -118,7 +118,8 @@ Public Class Frm_StoreIssue
     ''' <summary>
     ''' Writes one store chalan (storebills) and its lines (storehist) in one transaction and
     ''' returns the chalan number. Quantities in Rows are in handling units; storehist keeps them
-    ''' in base units (times luperhu) at the item's rate.
+    ''' in base units (times luperhu) at the item's rate, and the items' stock balances (storeprimary)
+    ''' go up (C) or down (D) by them, as a purchase's do.
     ''' </summary>
     Public Shared Function SaveStoreBill(ByVal StoreNo As Integer, ByVal TxnDt As Date, ByVal AmtTyp As String, ByVal Adjust As String, ByVal IssuedToType As Integer, ByVal IssuedToCode As Integer, ByVal Rows As DataTable) As Object
         Dim CMD As New SqlClient.SqlCommand
@@ -126,7 +127,8 @@ Public Class Frm_StoreIssue
             "select @c=isnull(max(chlno),0)+1 from storebills where storeno=@storeno and amttyp=@amttyp " & _
             "insert into storebills (bctrlno,storeno,chlno,txndt,amttyp,adjust,txntyp,issuedtotype,issuedtocode) values (@b,@storeno,@c,@txndt,@amttyp,@adjust,@txntyp,@type,@code) "
         For X As Integer = 0 To Rows.Rows.Count - 1
-            SQL = SQL & "insert into storehist (ctrlno,bctrlno,qty,rate,damt,amttyp,adjust,txndt) select ctrlno,@b,@q" & X & "*cast(luperhu as decimal(18,3)),isnull(rate,0),0,@amttyp,@adjust,@txndt from storeitems where ctrlno=@i" & X & " "
+            SQL = SQL & "insert into storehist (ctrlno,bctrlno,qty,rate,damt,amttyp,adjust,txndt) select ctrlno,@b,@q" & X & "*cast(luperhu as decimal(18,3)),isnull(rate,0),0,@amttyp,@adjust,@txndt from storeitems where ctrlno=@i" & X & " " & _
+                "update storeprimary set balance=isnull(balance,0)" & IIf(AmtTyp = "C", "+", "-") & "@q" & X & "*(select cast(luperhu as decimal(18,3)) from storeitems where ctrlno=@i" & X & ") where ictrlno=@i" & X & " and fy=dbo.findfy((select company from store where storeno=@storeno),@txndt) "
             CMD.Parameters.AddWithValue("@i" & X, Rows.Rows(X)("ctrlno"))
             CMD.Parameters.AddWithValue("@q" & X, Rows.Rows(X)("Qty"))
         Next

@@ -1116,7 +1116,7 @@ INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, 
 SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
 UPDATE storeprimary SET balance = isnull(balance, 0) - isnull((SELECT sum(qty) FROM storehist h WHERE h.bctrlno = @bctrlno AND h.amttyp = 'C' AND h.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM storehist WHERE bctrlno = @bctrlno)
 GO
--- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
+-- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...) at its rate per higher unit (the reports value qty*rate/luperhu), the items' stock balances and their rate (the average of their purchases, which issues and stock values take), and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
 CREATE PROCEDURE spstpur @storeno int, @txndt datetime, @table varchar(100), @saletax money = 0, @gstregistered int = 0, @party int = 0, @supplier int = 0, @invoice varchar(100) = '', @usernm varchar(100) = '', @othercharges money = 0, @discount money = 0, @prate money = 0,
 @bctrlno numeric(18,0) = NULL OUTPUT, @credit int = 0, @tobecharged varchar(10) = 'N', @gstreglist int = 0, @sellername varchar(100) = '', @sellergstin varchar(100) = ''
 AS
@@ -1145,8 +1145,9 @@ SET @amount = @amount + isnull(@othercharges, 0) - isnull(@discount, 0)
 INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, supplier, invoice, usernm, saletax, othercharges, discount, amount, cashpurchase, gstregistered, sellername, sellergstin, tobecharged)
 VALUES (@bctrlno, @storeno, @chlno, @txndt, 'C', 'N', 'P', @supplier, ltrim(rtrim(@invoice)), @usernm, @saletax, @othercharges, @discount, @amount, CASE WHEN isnull(@credit, 0) = 0 THEN 'Y' ELSE 'N' END, @gstreglist, @sellername, @sellergstin, @tobecharged)
 INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, strate, saletax, amttyp, adjust, txndt)
-SELECT ctrlno, @bctrlno, qty, price, price, damt, strate, saletax, 'C', 'N', @txndt FROM #l WHERE isnull(qty, 0) <> 0
+SELECT l.ctrlno, @bctrlno, l.qty, l.price, l.price * isnull(i.luperhu, 1) / l.qty, l.damt, l.strate, l.saletax, 'C', 'N', @txndt FROM #l l JOIN storeitems i ON i.ctrlno = l.ctrlno WHERE isnull(l.qty, 0) <> 0
 UPDATE storeprimary SET balance = isnull(balance, 0) + isnull((SELECT sum(qty) FROM #l WHERE #l.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM #l)
+UPDATE storeitems SET rate = isnull((SELECT sum(h.qty * h.rate) / sum(h.qty) FROM storehist h JOIN storebills b ON b.bctrlno = h.bctrlno WHERE h.ctrlno = storeitems.ctrlno AND h.amttyp = 'C' AND b.txntyp = 'P' AND h.qty > 0), rate) WHERE ctrlno IN (SELECT ctrlno FROM #l)
 IF EXISTS (SELECT * FROM store WHERE storeno = @storeno AND fa_posting = 'Y')
 BEGIN
 SELECT @supgl = glactno FROM suppglac WHERE sid = @supplier AND fy = @fy
@@ -1184,7 +1185,7 @@ SET @first = 0
 SELECT @fy = min(fy) FROM storeprimary WHERE ictrlno = @ctrlno AND fy > @fy
 END
 GO
--- sptbbq: books a banquet: the banquet row (next booking number bnqno) with the party, function, dates, pax, rates, hall and contact, its instructions (first work table, a copy of DUMMYBNQ1: details, mode 0/1, gridno) into banquet1 and the food items chosen (second work table: the banqfood code in mode) into banquet2, and an advance (with its mode and card or cheque details) into banqadv; returns the banquet's ctrlno and bnqno; caller: Frm_BnqBooking.vb.
+-- sptbbq: books a banquet: the banquet row (bnqno the banquet master chosen, which the caller sends first; company that master's company) with the party, function, dates, pax, rates, hall and contact, its instructions (first work table, a copy of DUMMYBNQ1: details, mode 0/1, gridno) into banquet1 and the food items chosen (second work table: the banqfood code in mode) into banquet2, and an advance (with its mode and card or cheque details) into banqadv; returns the banquet's ctrlno and bnqno; caller: Frm_BnqBooking.vb.
 CREATE PROCEDURE sptbbq @company int, @gcompany int, @sdof varchar(50), @edof datetime, @ftype int, @minpax int, @maxpax int, @rate money, @hall decimal(18,2), @contactperson varchar(100), @contactno varchar(100),
 @table1 varchar(100), @table2 varchar(100), @advance money = 0, @mop int = 0, @x varchar(100) = '', @y varchar(100) = '', @z varchar(100) = '',
 @address varchar(50) = '', @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '', @foodrate money = 0, @gstin varchar(50) = '',
@@ -1192,9 +1193,9 @@ CREATE PROCEDURE sptbbq @company int, @gcompany int, @sdof varchar(50), @edof da
 AS
 SET NOCOUNT ON
 DECLARE @c varchar(20)
-SELECT @cnt = isnull(max(bnqno), 0) + 1 FROM banquet
+SET @cnt = @company
 INSERT INTO banquet (bnqno, company, gcompany, sdof, edof, ftype, minpax, maxpax, rate, hall, contactperson, contactno, address, name, add1, add2, add3, city, state, pin, phone, fax, email, foodrate, gstin, dob, status, mop)
-VALUES (@cnt, @company, @gcompany, @sdof, @edof, @ftype, @minpax, @maxpax, @rate, @hall, @contactperson, @contactno, @address, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @foodrate, @gstin, getdate(), '', @mop)
+VALUES (@cnt, isnull((SELECT TOP 1 company FROM banqmaster WHERE bnqno = @cnt), 1), @gcompany, @sdof, @edof, @ftype, @minpax, @maxpax, @rate, @hall, @contactperson, @contactno, @address, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @foodrate, @gstin, getdate(), '', @mop)
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in saving the Banquet booking', 16, 1)
