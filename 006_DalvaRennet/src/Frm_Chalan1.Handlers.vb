@@ -240,7 +240,7 @@ Partial Public Class Frm_Chalan1
             "insert into chalan (outlet,chldate,chlno,name,add1,add2,add3,city,phone,gno,ogno,notravelagent,travelagent,destination,stype,tttype," & _
             "basicamt,maxkm,maxhours,perkm,perhour,bata,minkm,basicamt_t,maxkm_t,maxhours_t,perkm_t,perhour_t,bata_t,minkm_t," & _
             "vehicletype,vehiclemake,vehicleno,drivername,driverno,meterreading) values " & _
-            "(@outlet,@chldate,@chlno,@name,@add1,@add2,@add3,@city,@phone,@gno,@gno,@notravelagent,@travelagent,@destination,0,@tttype," & _
+            "(@outlet,@chldate,@chlno,@name,@add1,@add2,@add3,@city,@phone,@gno,@gno,@notravelagent,@travelagent,@destination,1,@tttype," & _
             "@r0,@r1,@r2,@r3,@r4,@r5,@r6,@r7,@r8,@r9,@r10,@r11,@r12,@r13,@vehicletype,@vehiclemake,@vehicleno,@drivername,@driverno,@meterreading) " & _
             "update chalan set chctrlno=ctrlno where ctrlno=@@identity " & _
             "select chctrlno,chlno from chalan where ctrlno=@@identity", _

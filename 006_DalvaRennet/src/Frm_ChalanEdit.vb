@@ -50,8 +50,8 @@ Public Class Frm_ChalanEdit
                 Me.Close()
             End If
 
-            ' Only agents of the slip's outlet that have at least one ttmaster rate are listed.
-            SQL = "select * from travelagent where (select count(*) from ttmaster where tacode=travelagent.code) > 0 and outlet=" & DR("Outlet") & " order by name"
+            ' The agents of the slip's outlet are listed.
+            SQL = "select * from travelagent where outlet=" & DR("Outlet") & " order by name"
             If ExecuteSQLDs(DS, SQL, "ta", 10000000, 0, "org") = True Then
                 With ComboBoxTA
                     .DataSource = DS.Tables("ta")
@@ -92,7 +92,6 @@ Public Class Frm_ChalanEdit
 
             DTP1.Value = DR("chldate")
         End If
-        TabControl1.TabPages(0).Hide()
         If ExecuteSQLDs(DS, "select * from room_guest order by rno", "room", 10000000, 0, "org") = True Then
             With ComboBoxRoom
                 .DataSource = DS.Tables("room")
@@ -291,8 +290,9 @@ Public Class Frm_ChalanEdit
             Else
                 M_newgno = 0
             End If
-            ' The check box is written back inverted into notravelagent, so checked stores 0.
-            SQL = "update chalan set destination = '" & Trim(ComboBoxCAT.Text).Replace("'", "''") & "',notravelagent = " & IIf(CBNOTA.Checked = True, 0, 1) & _
+            ' The check box is written back inverted into notravelagent, so checked stores 0. The purpose is the
+            ' category chosen, else the current one.
+            SQL = "update chalan set destination = '" & Trim(IIf(G_TTMaster <> 0 And ComboBoxCAT.Text <> "", ComboBoxCAT.Text, TBCurrentCAT.Text)).Replace("'", "''") & "',notravelagent = " & IIf(CBNOTA.Checked = True, 0, 1) & _
                 ",travelagent = " & GiveNull(ComboBoxTA.SelectedValue, 0, 0) & _
                 ",MAXKM = " & m_maxkm & _
                 ",maxkm_t = " & m_maxkm_t & _

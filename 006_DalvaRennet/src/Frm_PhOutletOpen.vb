@@ -10,6 +10,8 @@ Public Class Frm_PhOutletOpen
     Dim DRV As DataRowView
     Dim present As Boolean, Present1 As Boolean, Present2 As Boolean, Present3 As Boolean
     Dim m_Company As Integer
+    ' Set by the travel desk's menus: a new channel is then a travel desk (toutlet).
+    Public TravelDesk As Boolean
 
     Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
         Close()
@@ -78,7 +80,7 @@ Public Class Frm_PhOutletOpen
 
             UpdateComboboxPH()
 
-            If present Then
+            If present Or TravelDesk Then
                 TabControl1.SelectedIndex = 1
             Else
                 TabControl1.SelectedIndex = 0
@@ -322,6 +324,12 @@ Public Class Frm_PhOutletOpen
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If TBChannelName.Text = "" Then
             MsgBox("Empty Channel Name not valid")
+            Exit Sub
+        End If
+        If TravelDesk Then
+            ExecuteSQLWithParams("insert into toutlet (outlet,name,company,selfdeal) select isnull(max(outlet),0)+1,@name,@company,'Y' from toutlet", New SqlParameter("@name", TBChannelName.Text.Trim), New SqlParameter("@company", CInt(ComboBoxCO2.SelectedValue)))
+            MsgBox("Channel " & TBChannelName.Text.Trim & " Opened Successfully")
+            TBChannelName.Text = ""
             Exit Sub
         End If
         If TBChannelSHName.Text = "" Then

@@ -535,6 +535,7 @@ Partial Public Class HMSMain
             MsgBox("Contact JalleLin....This option is restricted to JalleLin only")
             Exit Sub
         End If
+        Frm_PhOutletOpen.TravelDesk = True
         LoadForm(Frm_PhOutletOpen)
     End Sub
 

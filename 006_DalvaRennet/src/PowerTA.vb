@@ -66,7 +66,12 @@ Public Class PowerTA
             MsgBox("Contact JalleLin....This option is restricted to JalleLin only")
             Exit Sub
         End If
+        Frm_PhOutletOpen.TravelDesk = True
         LoadForm(Frm_PhOutletOpen)
+    End Sub
+
+    Private Sub AccountSettingForTravelDeskVoucherPostingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AccountSettingForTravelDeskVoucherPostingToolStripMenuItem.Click
+        LoadForm(Frm_TravelDeskAccountSetting)
     End Sub
 
     Private Sub ABalanceInGLAccountsGroupWiseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ABalanceInGLAccountsGroupWiseToolStripMenuItem.Click

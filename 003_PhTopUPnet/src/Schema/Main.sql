@@ -487,7 +487,7 @@ CREATE TABLE chalan (
     [outlet] int NULL DEFAULT 0,
     [phone] varchar(100) NULL DEFAULT '',
     [stype] varchar(100) NULL DEFAULT '',
-    [travelagent] decimal(18,2) NULL DEFAULT 0,
+    [travelagent] int NULL DEFAULT 0,
     [tttype] varchar(100) NULL DEFAULT '',
     [finalamt] money NULL DEFAULT 0,
     [split] varchar(1) NULL DEFAULT '',
@@ -3499,37 +3499,38 @@ GO
 
 CREATE TABLE toutlet (
     [amt] money NULL DEFAULT 0,
+    [autono1] int NULL DEFAULT 0,
     [billposition1] varchar(100) NULL DEFAULT '',
     [bno] varchar(100) NULL DEFAULT '',
-    [cancellationchgspaidac] money NULL DEFAULT 0,
-    [cancellationchgsrecdac] money NULL DEFAULT 0,
+    [cancellationchgspaidac] int NULL DEFAULT 0,
+    [cancellationchgsrecdac] int NULL DEFAULT 0,
     [company] int NULL DEFAULT 0,
     [edof] varchar(100) NULL DEFAULT '',
     [ictrlno] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT '',
     [outlet] int NULL DEFAULT 0,
-    [purchase1] decimal(18,2) NULL DEFAULT 0,
-    [purchase2] decimal(18,2) NULL DEFAULT 0,
-    [purchase3] decimal(18,2) NULL DEFAULT 0,
-    [purchase5] decimal(18,2) NULL DEFAULT 0,
-    [purchase6] decimal(18,2) NULL DEFAULT 0,
-    [purchasereturn2] decimal(18,2) NULL DEFAULT 0,
-    [purchasereturn3] decimal(18,2) NULL DEFAULT 0,
-    [purchasereturn5] decimal(18,2) NULL DEFAULT 0,
-    [purchasereturn6] decimal(18,2) NULL DEFAULT 0,
-    [sales1] decimal(18,2) NULL DEFAULT 0,
-    [sales2] decimal(18,2) NULL DEFAULT 0,
-    [sales3] decimal(18,2) NULL DEFAULT 0,
-    [sales4] decimal(18,2) NULL DEFAULT 0,
-    [sales5] decimal(18,2) NULL DEFAULT 0,
-    [sales6] decimal(18,2) NULL DEFAULT 0,
-    [salesreturn2] decimal(18,2) NULL DEFAULT 0,
-    [salesreturn3] decimal(18,2) NULL DEFAULT 0,
-    [salesreturn5] decimal(18,2) NULL DEFAULT 0,
-    [salesreturn6] decimal(18,2) NULL DEFAULT 0,
+    [purchase1] int NULL DEFAULT 0,
+    [purchase2] int NULL DEFAULT 0,
+    [purchase3] int NULL DEFAULT 0,
+    [purchase5] int NULL DEFAULT 0,
+    [purchase6] int NULL DEFAULT 0,
+    [purchasereturn2] int NULL DEFAULT 0,
+    [purchasereturn3] int NULL DEFAULT 0,
+    [purchasereturn5] int NULL DEFAULT 0,
+    [purchasereturn6] int NULL DEFAULT 0,
+    [sales1] int NULL DEFAULT 0,
+    [sales2] int NULL DEFAULT 0,
+    [sales3] int NULL DEFAULT 0,
+    [sales4] int NULL DEFAULT 0,
+    [sales5] int NULL DEFAULT 0,
+    [sales6] int NULL DEFAULT 0,
+    [salesreturn2] int NULL DEFAULT 0,
+    [salesreturn3] int NULL DEFAULT 0,
+    [salesreturn5] int NULL DEFAULT 0,
+    [salesreturn6] int NULL DEFAULT 0,
     [selfdeal] varchar(100) NULL DEFAULT '',
-    [servicetaxac] money NULL DEFAULT 0,
-    [servicetaxreturnac] money NULL DEFAULT 0,
+    [servicetaxac] int NULL DEFAULT 0,
+    [servicetaxreturnac] int NULL DEFAULT 0,
     [txndt] datetime NULL
 )
 GO
@@ -3552,13 +3553,6 @@ CREATE TABLE travelirn (
     [irn] varchar(100) NULL DEFAULT '',
     [qrcode] varchar(100) NULL DEFAULT '',
     [response_data] varchar(500) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE tt_chalan_ol (
-    [chctrlno] int NULL DEFAULT 0,
-    [company] int NULL DEFAULT 0,
-    [logodata] image NULL
 )
 GO
 

@@ -133,6 +133,11 @@ CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
 FROM outlet o LEFT JOIN company c ON c.company = o.company LEFT JOIN restco r ON r.channel = o.channel
 GO
+-- tt_chalan_ol: each travel desk chalan with its desk (olname) and the desk's company (company, coname and its address, phone and GSTIN); read by the ticketing chalan's print (Frm_Chalan2).
+CREATE VIEW tt_chalan_ol AS
+SELECT c.*, o.[name] AS [olname], o.[company], co.[name] AS [coname], co.[add1] AS [coadd1], co.[add2] AS [coadd2], co.[add3] AS [coadd3], co.[city] AS [cocity], co.[phone] AS [cophone], co.[gstin] AS [cogstin]
+FROM chalan c JOIN toutlet o ON o.outlet = c.outlet LEFT JOIN company co ON co.company = o.company
+GO
 -- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.2 PrintAutoCutDMP, Module3.6, Module3dotnet, Module31DotNetKOT).
 CREATE VIEW kitsale31 AS
 SELECT k.[bno], k.[outlet], k.[sno], k.[txndt], k.[txntime], k.[tno], k.[ptype], k.[gno], k.[crname], k.[gstin], k.[wno], k.[pax], k.[roamt], k.[scamt], k.[servicetax], k.[cess], k.[ppcouponamt], k.[drate],
@@ -1240,8 +1245,8 @@ SET NOCOUNT ON
 UPDATE chalan SET notravelagent = @notravelagent, travelagent = @travelagent WHERE chctrlno = @chctrlno
 IF @@ROWCOUNT = 0 RAISERROR('Chalan not found', 16, 1)
 GO
--- sptt2: saves a travel desk ticket chalan (chalan: next chctrlno, the outlet's next chalan number unless one is given, address, details, mode, agent, GL account, amounts, guest) and returns its chctrlno as the return value; caller: Frm_Chalan2.vb (exec @ctrlno = sptt2 ...).
-CREATE PROCEDURE sptt2 @outlet int, @chldate datetime, @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @country varchar(100) = '', @p8 varchar(100) = '', @details varchar(500) = '', @mop int = 0, @ta int = 0, @gl int = 0,
+-- sptt2: saves a travel desk ticket chalan (chalan: next chctrlno, the outlet's next chalan number unless one is given, the guest's name and address, the ticket details as its purpose, mode, agent (notravelagent 1 through an agent, as the TT chalans keep it), amounts, guest; chalan type 2, ticketing, while TT chalans are 1) and returns its chctrlno as the return value; caller: Frm_Chalan2.vb (exec @ctrlno = sptt2 ...).
+CREATE PROCEDURE sptt2 @outlet int, @chldate datetime, @name varchar(500) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(100) = '', @city varchar(100) = '', @p8 varchar(100) = '', @details varchar(500) = '', @mop int = 0, @ta int = 0, @gl int = 0,
 @amt money = 0, @purchase money = 0, @servicetax money = 0, @discount money = 0, @servicechgs money = 0, @tt int = 0, @chlno int = 0, @gno int = 0, @tkttype int = 0, @tab int = 0, @itinerary int = 0, @cess money = 0, @phone varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1249,8 +1254,8 @@ DECLARE @chctrlno int
 SELECT @chctrlno = isnull(max(chctrlno), 0) + 1 FROM chalan
 IF isnull(@chlno, 0) = 0 SELECT @chlno = isnull(max(chlno), 0) + 1 FROM chalan WHERE outlet = @outlet
 INSERT INTO chalan (chctrlno, chlno, chldate, outlet, add1, add2, add3, city, destination, name, mop, travelagent, notravelagent, amt, finalbasic, finaltax, discount, otherchgs, finalamt, gno, stype, tttype, phone)
-VALUES (@chctrlno, @chlno, @chldate, @outlet, @add1, @add2, @add3, @city, @country, @details, @mop, @ta, CASE WHEN isnull(@ta, 0) = 0 THEN 1 ELSE 0 END, @amt, @purchase, @servicetax + isnull(@cess, 0), @discount, @servicechgs,
-@amt + @servicetax + isnull(@cess, 0) + @servicechgs - @discount, @gno, convert(varchar(10), @tkttype), convert(varchar(10), @tt), @phone)
+VALUES (@chctrlno, @chlno, @chldate, @outlet, @add1, @add2, @add3, @city, @details, @name, @mop, @ta, CASE WHEN isnull(@ta, 0) = 0 THEN 0 ELSE 1 END, @amt, @purchase, @servicetax + isnull(@cess, 0), @discount, @servicechgs,
+@amt + @servicetax + isnull(@cess, 0) + @servicechgs - @discount, @gno, '2', convert(varchar(10), @tt), @phone)
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in saving the Chalan', 16, 1)
