@@ -1465,12 +1465,12 @@ RETURN isnull((SELECT sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - is
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND (outlet = @outlet OR @opt <> 0)), 0)
 END
 GO
--- ttsttype: 1 when a travel desk chalan of the outlet was served through a travel agent (stype 1), 0 for the desk's own; caller: frm_mis2.vb.
+-- ttsttype: how the desk's tax goes on a chalan of the given type: for a TT chalan (stype 1) the method of the desk's cab tax setting (ta_servicetaxsetting, service type 0: 1 on the difference from the agent's amount, 0 on the full amount), 0 for the others; caller: frm_mis2.vb.
 CREATE FUNCTION ttsttype (@outlet int, @stype varchar(10))
 RETURNS int
 AS
 BEGIN
-RETURN CASE WHEN ltrim(rtrim(isnull(@stype, ''))) IN ('1', 'A', 'T') THEN 1 ELSE 0 END
+RETURN CASE WHEN ltrim(rtrim(isnull(@stype, ''))) = '1' THEN isnull((SELECT TOP 1 convert(int, method) FROM ta_servicetaxsetting WHERE outlet = @outlet AND servicetype = 0), 0) ELSE 0 END
 END
 GO
 -- The routines below take the parameters their callers pass and do nothing on purpose: saleadj* rewrite recorded cash sales with other items to lower the tax shown (Frm_SaleAdjust, Frm_SaleAdjust1) and spchnno/spchnnob renumber issued bills (Frm_KitRenumbering, Frm_BatchPosting); they are not written.
