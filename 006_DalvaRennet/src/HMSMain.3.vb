@@ -411,6 +411,7 @@ Partial Public Class HMSMain
             MsgBox("Contact JalleLin....This option is restricted to JalleLin only")
             Return
         End If
+        Frm_PhOutletOpen.TravelDesk = False
         LoadForm(Frm_PhOutletOpen)
     End Sub
 
