@@ -133,6 +133,11 @@ CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
 FROM outlet o LEFT JOIN company c ON c.company = o.company LEFT JOIN restco r ON r.channel = o.channel
 GO
+-- tt_chalan_ol: each travel desk chalan with its desk (olname) and the desk's company (company, coname and its address, phone and GSTIN); read by the ticketing chalan's print (Frm_Chalan2).
+CREATE VIEW tt_chalan_ol AS
+SELECT c.*, o.[name] AS [olname], o.[company], co.[name] AS [coname], co.[add1] AS [coadd1], co.[add2] AS [coadd2], co.[add3] AS [coadd3], co.[city] AS [cocity], co.[phone] AS [cophone], co.[gstin] AS [cogstin]
+FROM chalan c JOIN toutlet o ON o.outlet = c.outlet LEFT JOIN company co ON co.company = o.company
+GO
 -- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.2 PrintAutoCutDMP, Module3.6, Module3dotnet, Module31DotNetKOT).
 CREATE VIEW kitsale31 AS
 SELECT k.[bno], k.[outlet], k.[sno], k.[txndt], k.[txntime], k.[tno], k.[ptype], k.[gno], k.[crname], k.[gstin], k.[wno], k.[pax], k.[roamt], k.[scamt], k.[servicetax], k.[cess], k.[ppcouponamt], k.[drate],
@@ -1116,7 +1121,7 @@ INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, amttyp, adjust, 
 SELECT ctrlno, @b, qty, price, rate, 0, 'D', 'N', @txndt FROM storehist WHERE bctrlno = @bctrlno AND amttyp = 'C'
 UPDATE storeprimary SET balance = isnull(balance, 0) - isnull((SELECT sum(qty) FROM storehist h WHERE h.bctrlno = @bctrlno AND h.amttyp = 'C' AND h.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM storehist WHERE bctrlno = @bctrlno)
 GO
--- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...), the items' stock balances, and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
+-- spstpur: posts a store purchase (each line's price is its amount): a storebills row (next bctrlno, next challan number of the store's receipts, C, txntyp P) with the supplier, invoice and amounts, a storehist line (C) per line of the work table (a copy of DUMMYSP: ctrlno, qty in lowest units, price, damt, strate, saletax, ...) at its rate per higher unit (the reports value qty*rate/luperhu), the items' stock balances and their rate (the average of their purchases, which issues and stock values take), and, when the store posts to accounts (fa_posting Y), a voucher group (txntype SP): items' GL accounts, sale tax paid (54) and other charges (60) debited, discount (59) and the supplier's account for the year (cash 1 when bought for cash) credited; returns @bctrlno; caller: Frm_StorePurchase.vb.
 CREATE PROCEDURE spstpur @storeno int, @txndt datetime, @table varchar(100), @saletax money = 0, @gstregistered int = 0, @party int = 0, @supplier int = 0, @invoice varchar(100) = '', @usernm varchar(100) = '', @othercharges money = 0, @discount money = 0, @prate money = 0,
 @bctrlno numeric(18,0) = NULL OUTPUT, @credit int = 0, @tobecharged varchar(10) = 'N', @gstreglist int = 0, @sellername varchar(100) = '', @sellergstin varchar(100) = ''
 AS
@@ -1145,8 +1150,9 @@ SET @amount = @amount + isnull(@othercharges, 0) - isnull(@discount, 0)
 INSERT INTO storebills (bctrlno, storeno, chlno, txndt, amttyp, adjust, txntyp, supplier, invoice, usernm, saletax, othercharges, discount, amount, cashpurchase, gstregistered, sellername, sellergstin, tobecharged)
 VALUES (@bctrlno, @storeno, @chlno, @txndt, 'C', 'N', 'P', @supplier, ltrim(rtrim(@invoice)), @usernm, @saletax, @othercharges, @discount, @amount, CASE WHEN isnull(@credit, 0) = 0 THEN 'Y' ELSE 'N' END, @gstreglist, @sellername, @sellergstin, @tobecharged)
 INSERT INTO storehist (ctrlno, bctrlno, qty, price, rate, damt, strate, saletax, amttyp, adjust, txndt)
-SELECT ctrlno, @bctrlno, qty, price, price, damt, strate, saletax, 'C', 'N', @txndt FROM #l WHERE isnull(qty, 0) <> 0
+SELECT l.ctrlno, @bctrlno, l.qty, l.price, l.price * isnull(i.luperhu, 1) / l.qty, l.damt, l.strate, l.saletax, 'C', 'N', @txndt FROM #l l JOIN storeitems i ON i.ctrlno = l.ctrlno WHERE isnull(l.qty, 0) <> 0
 UPDATE storeprimary SET balance = isnull(balance, 0) + isnull((SELECT sum(qty) FROM #l WHERE #l.ctrlno = storeprimary.ictrlno), 0) WHERE fy = @fy AND ictrlno IN (SELECT ctrlno FROM #l)
+UPDATE storeitems SET rate = isnull((SELECT sum(h.qty * h.rate) / sum(h.qty) FROM storehist h JOIN storebills b ON b.bctrlno = h.bctrlno WHERE h.ctrlno = storeitems.ctrlno AND h.amttyp = 'C' AND b.txntyp = 'P' AND h.qty > 0), rate) WHERE ctrlno IN (SELECT ctrlno FROM #l)
 IF EXISTS (SELECT * FROM store WHERE storeno = @storeno AND fa_posting = 'Y')
 BEGIN
 SELECT @supgl = glactno FROM suppglac WHERE sid = @supplier AND fy = @fy
@@ -1184,7 +1190,7 @@ SET @first = 0
 SELECT @fy = min(fy) FROM storeprimary WHERE ictrlno = @ctrlno AND fy > @fy
 END
 GO
--- sptbbq: books a banquet: the banquet row (next booking number bnqno) with the party, function, dates, pax, rates, hall and contact, its instructions (first work table, a copy of DUMMYBNQ1: details, mode 0/1, gridno) into banquet1 and the food items chosen (second work table: the banqfood code in mode) into banquet2, and an advance (with its mode and card or cheque details) into banqadv; returns the banquet's ctrlno and bnqno; caller: Frm_BnqBooking.vb.
+-- sptbbq: books a banquet: the banquet row (bnqno the banquet master chosen, which the caller sends first; company that master's company) with the party, function, dates, pax, rates, hall and contact, its instructions (first work table, a copy of DUMMYBNQ1: details, mode 0/1, gridno) into banquet1 and the food items chosen (second work table: the banqfood code in mode) into banquet2, and an advance (with its mode and card or cheque details) into banqadv; returns the banquet's ctrlno and bnqno; caller: Frm_BnqBooking.vb.
 CREATE PROCEDURE sptbbq @company int, @gcompany int, @sdof varchar(50), @edof datetime, @ftype int, @minpax int, @maxpax int, @rate money, @hall decimal(18,2), @contactperson varchar(100), @contactno varchar(100),
 @table1 varchar(100), @table2 varchar(100), @advance money = 0, @mop int = 0, @x varchar(100) = '', @y varchar(100) = '', @z varchar(100) = '',
 @address varchar(50) = '', @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '', @foodrate money = 0, @gstin varchar(50) = '',
@@ -1192,9 +1198,9 @@ CREATE PROCEDURE sptbbq @company int, @gcompany int, @sdof varchar(50), @edof da
 AS
 SET NOCOUNT ON
 DECLARE @c varchar(20)
-SELECT @cnt = isnull(max(bnqno), 0) + 1 FROM banquet
+SET @cnt = @company
 INSERT INTO banquet (bnqno, company, gcompany, sdof, edof, ftype, minpax, maxpax, rate, hall, contactperson, contactno, address, name, add1, add2, add3, city, state, pin, phone, fax, email, foodrate, gstin, dob, status, mop)
-VALUES (@cnt, @company, @gcompany, @sdof, @edof, @ftype, @minpax, @maxpax, @rate, @hall, @contactperson, @contactno, @address, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @foodrate, @gstin, getdate(), '', @mop)
+VALUES (@cnt, isnull((SELECT TOP 1 company FROM banqmaster WHERE bnqno = @cnt), 1), @gcompany, @sdof, @edof, @ftype, @minpax, @maxpax, @rate, @hall, @contactperson, @contactno, @address, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @foodrate, @gstin, getdate(), '', @mop)
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in saving the Banquet booking', 16, 1)
@@ -1239,8 +1245,8 @@ SET NOCOUNT ON
 UPDATE chalan SET notravelagent = @notravelagent, travelagent = @travelagent WHERE chctrlno = @chctrlno
 IF @@ROWCOUNT = 0 RAISERROR('Chalan not found', 16, 1)
 GO
--- sptt2: saves a travel desk ticket chalan (chalan: next chctrlno, the outlet's next chalan number unless one is given, address, details, mode, agent, GL account, amounts, guest) and returns its chctrlno as the return value; caller: Frm_Chalan2.vb (exec @ctrlno = sptt2 ...).
-CREATE PROCEDURE sptt2 @outlet int, @chldate datetime, @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @country varchar(100) = '', @p8 varchar(100) = '', @details varchar(500) = '', @mop int = 0, @ta int = 0, @gl int = 0,
+-- sptt2: saves a travel desk ticket chalan (chalan: next chctrlno, the outlet's next chalan number unless one is given, the guest's name and address, the ticket details as its purpose, mode, agent (notravelagent 1 through an agent, as the TT chalans keep it), amounts, guest; chalan type 2, ticketing, while TT chalans are 1) and returns its chctrlno as the return value; caller: Frm_Chalan2.vb (exec @ctrlno = sptt2 ...).
+CREATE PROCEDURE sptt2 @outlet int, @chldate datetime, @name varchar(500) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(100) = '', @city varchar(100) = '', @p8 varchar(100) = '', @details varchar(500) = '', @mop int = 0, @ta int = 0, @gl int = 0,
 @amt money = 0, @purchase money = 0, @servicetax money = 0, @discount money = 0, @servicechgs money = 0, @tt int = 0, @chlno int = 0, @gno int = 0, @tkttype int = 0, @tab int = 0, @itinerary int = 0, @cess money = 0, @phone varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1248,8 +1254,8 @@ DECLARE @chctrlno int
 SELECT @chctrlno = isnull(max(chctrlno), 0) + 1 FROM chalan
 IF isnull(@chlno, 0) = 0 SELECT @chlno = isnull(max(chlno), 0) + 1 FROM chalan WHERE outlet = @outlet
 INSERT INTO chalan (chctrlno, chlno, chldate, outlet, add1, add2, add3, city, destination, name, mop, travelagent, notravelagent, amt, finalbasic, finaltax, discount, otherchgs, finalamt, gno, stype, tttype, phone)
-VALUES (@chctrlno, @chlno, @chldate, @outlet, @add1, @add2, @add3, @city, @country, @details, @mop, @ta, CASE WHEN isnull(@ta, 0) = 0 THEN 1 ELSE 0 END, @amt, @purchase, @servicetax + isnull(@cess, 0), @discount, @servicechgs,
-@amt + @servicetax + isnull(@cess, 0) + @servicechgs - @discount, @gno, convert(varchar(10), @tkttype), convert(varchar(10), @tt), @phone)
+VALUES (@chctrlno, @chlno, @chldate, @outlet, @add1, @add2, @add3, @city, @details, @name, @mop, @ta, CASE WHEN isnull(@ta, 0) = 0 THEN 0 ELSE 1 END, @amt, @purchase, @servicetax + isnull(@cess, 0), @discount, @servicechgs,
+@amt + @servicetax + isnull(@cess, 0) + @servicechgs - @discount, @gno, '2', convert(varchar(10), @tt), @phone)
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in saving the Chalan', 16, 1)
@@ -1459,12 +1465,12 @@ RETURN isnull((SELECT sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - is
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND (outlet = @outlet OR @opt <> 0)), 0)
 END
 GO
--- ttsttype: 1 when a travel desk chalan of the outlet was served through a travel agent (stype 1), 0 for the desk's own; caller: frm_mis2.vb.
+-- ttsttype: how the desk's tax goes on a chalan of the given type: for a TT chalan (stype 1) the method of the desk's cab tax setting (ta_servicetaxsetting, service type 0: 1 on the difference from the agent's amount, 0 on the full amount), 0 for the others; caller: frm_mis2.vb.
 CREATE FUNCTION ttsttype (@outlet int, @stype varchar(10))
 RETURNS int
 AS
 BEGIN
-RETURN CASE WHEN ltrim(rtrim(isnull(@stype, ''))) IN ('1', 'A', 'T') THEN 1 ELSE 0 END
+RETURN CASE WHEN ltrim(rtrim(isnull(@stype, ''))) = '1' THEN isnull((SELECT TOP 1 convert(int, method) FROM ta_servicetaxsetting WHERE outlet = @outlet AND servicetype = 0), 0) ELSE 0 END
 END
 GO
 -- The routines below take the parameters their callers pass and do nothing on purpose: saleadj* rewrite recorded cash sales with other items to lower the tax shown (Frm_SaleAdjust, Frm_SaleAdjust1) and spchnno/spchnnob renumber issued bills (Frm_KitRenumbering, Frm_BatchPosting); they are not written.
