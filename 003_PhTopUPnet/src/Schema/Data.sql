@@ -38,3 +38,8 @@ GO
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=10) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),10,999,'')
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=11) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),11,999,'')
 GO
+-- The GST tax name of company 1 that outlets and rooms start with (sttableno 0): RMS Configuration's outlet grid, the service
+-- channels and the company's commission tax pickers offer the names in sttablername, which no screen writes; the rates of
+-- table 0 are entered in "Service Tax Master Table" (sttabler).
+if not exists(select * from sttablername where company=1 and sttableno=0) insert into sttablername (company,servicename,sttableno) values (1,'GST',0)
+GO

@@ -2644,7 +2644,7 @@ CREATE TABLE setting (
     [g_billformat2] int NULL DEFAULT 0,
     [g_billheaderheight] int NULL DEFAULT 0,
     [g_billprefix] varchar(100) NULL DEFAULT '',
-    [g_billprinter] varchar(100) NULL DEFAULT '',
+    [g_billprinter] int NULL DEFAULT 0,
     [g_billtime] int NULL DEFAULT 0,
     [g_blockrooms] int NULL DEFAULT 0,
     [g_bno_generation] int NULL DEFAULT 0,
