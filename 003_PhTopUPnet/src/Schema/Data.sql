@@ -42,4 +42,11 @@ GO
 -- channels and the company's commission tax pickers offer the names in sttablername, which no screen writes; the rates of
 -- table 0 are entered in "Service Tax Master Table" (sttabler).
 if not exists(select * from sttablername where company=1 and sttableno=0) insert into sttablername (company,servicename,sttableno) values (1,'GST',0)
+-- The payment modes the program writes in pmode (phone, kithist1), named as dbo.getpmode names them.
+if not exists(select * from restpmode where pmode=1) insert into restpmode (pmode,name) values (1,'CASH')
+if not exists(select * from restpmode where pmode=2) insert into restpmode (pmode,name) values (2,'ROOM A/C')
+if not exists(select * from restpmode where pmode=3) insert into restpmode (pmode,name) values (3,'BILL RECEIVABLE')
+if not exists(select * from restpmode where pmode=4) insert into restpmode (pmode,name) values (4,'GL A/C')
+if not exists(select * from restpmode where pmode=5) insert into restpmode (pmode,name) values (5,'CREDIT CARD')
+if not exists(select * from restpmode where pmode=6) insert into restpmode (pmode,name) values (6,'COMPLEMENTARY')
 GO
