@@ -14,7 +14,7 @@ Public Class Frm_Complementary
     Public Function ReportTable() As DataTable
         Dim DT As New DataTable
         Using CN As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select kithist1.sno [Bill No.],kithist1.txndt [Date],kithist1.crname [Name],sum(kithist.qty*kithist.rate) [Amount] from kithist1 join kithist on kithist.bno=kithist1.bno where kithist1.outlet=@outlet and (kithist1.pmode=6 or kithist1.split='F') and datediff(d,@d1,kithist1.txndt)>=0 and datediff(d,kithist1.txndt,@d2)>=0 group by kithist1.sno,kithist1.txndt,kithist1.crname order by kithist1.txndt", CN)
+            Dim DA As New SqlDataAdapter("select kithist1.sno [Bill No.],kithist1.txndt [Date],kithist1.name [Name],sum(kithist.qty*kithist.rate) [Amount] from kithist1 join kithist on kithist.bno=kithist1.bno where kithist1.outlet=@outlet and (kithist1.pmode=6 or kithist1.split='F') and datediff(d,@d1,kithist1.txndt)>=0 and datediff(d,kithist1.txndt,@d2)>=0 group by kithist1.sno,kithist1.txndt,kithist1.name order by kithist1.txndt", CN)
             DA.SelectCommand.Parameters.AddWithValue("@outlet", ComboBoxOutlet.SelectedValue)
             DA.SelectCommand.Parameters.AddWithValue("@d1", ActiveDPNet1.DP1.Value.Date)
             DA.SelectCommand.Parameters.AddWithValue("@d2", ActiveDPNet1.DP2.Value.Date)

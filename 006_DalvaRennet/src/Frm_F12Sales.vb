@@ -168,7 +168,7 @@ Public Class Frm_F12Sales
             GrandGL = GrandGL + Val(GiveNull(Grid1(4, RowIndex).Value, 0, 0))
             GrandCC = GrandCC + Val(GiveNull(Grid1(5, RowIndex).Value, 0, 0))
             GrandComplementary = GrandComplementary + Val(GiveNull(Grid1(6, RowIndex).Value, 0, 0))
-            GrandCoupon = GrandCoupon + Val(GiveNull(Grid1(7, RowIndex).Value, 0, 0))
+            GrandCoupon = GrandCoupon + Val(GiveNull(Grid1(8, RowIndex).Value, 0, 0))
         Next
 
         Label1.Text = Format(GrandCash, "#0.00")

@@ -32,7 +32,7 @@ Public Class Frm_KOTEditMOP
         If ComboBoxMOP.SelectedIndex < 0 Then Exit Sub
         If ComboBoxMOP.SelectedIndex = 1 And IsNothing(ComboBoxRoom.SelectedValue) Then MsgBox("Select the room") : Exit Sub
         Using CN As New SqlConnection(CnString)
-            Dim CMD As New SqlCommand("update kithist1 set pmode=@pmode,gno=@gno,rno=@rno where bno=@bno", CN)
+            Dim CMD As New SqlCommand("update kithist1 set pmode=@pmode,gno=@gno,rno=@rno where bno=@bno exec serviceavouching @bno", CN)
             CMD.Parameters.AddWithValue("@pmode", MOPs(ComboBoxMOP.SelectedIndex))
             CMD.Parameters.AddWithValue("@gno", IIf(ComboBoxMOP.SelectedIndex = 1, ComboBoxRoom.SelectedValue, 0))
             CMD.Parameters.AddWithValue("@rno", IIf(ComboBoxMOP.SelectedIndex = 1, ComboBoxRoom.Text, ""))

@@ -26,8 +26,15 @@ Partial Public Class Frm_SelectKit
             .ValueMember = "channel"
         End With
         ExecuteSQLDs(DS, "select code,name,isnull(coname,0) coname,isnull(chname,0) chname,isnull(olname,0) olname,isnull(infoline,0) infoline,isnull(infolinedetail,'') infolinedetail," & _
-            "isnull(greetingline,'') greetingline,isnull(forstamp,0) forstamp,isnull(nokotaddress,0) nokotaddress,isnull(vatname,'') vatname,isnull(billprefix,'') billprefix,isnull(sac,'') sac,isnull(showsc,0) showsc,isnull(fssai,'') fssai from outlet order by name", "outlet", 10000000, 0, "org")
+            "isnull(greetingline,'') greetingline,isnull(forstamp,0) forstamp,isnull(nokotaddress,0) nokotaddress,isnull(vatname,'') vatname,isnull(billprefix,'') billprefix,isnull(sac,'') sac,isnull(showsc,0) showsc,isnull(fssai,'') fssai," & _
+            "isnull(saletaxno,'') saletaxno,isnull(autokot,'') autokot,isnull(stset,0) stset,isnull(scset,0) scset,isnull(lux,'') lux,isnull(scrate,0) scrate,isnull(sc_table,0) sc_table,isnull(sc_room,0) sc_room,isnull(sc_door,0) sc_door," & _
+            "isnull((select name from company where company=outlet.company),'') companyname,isnull((select name from restco where channel=outlet.channel),'') channelname from outlet order by name", "outlet", 10000000, 0, "org")
         With ComboBoxOutlet
+            .DataSource = DS.Tables("outlet").Copy
+            .DisplayMember = "name"
+            .ValueMember = "code"
+        End With
+        With ComboBoxOutletLogo
             .DataSource = DS.Tables("outlet").Copy
             .DisplayMember = "name"
             .ValueMember = "code"
@@ -42,14 +49,75 @@ Partial Public Class Frm_SelectKit
 
     Private Sub ComboBoxOutlet_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxOutlet.SelectedIndexChanged
         DRV = ComboBoxOutlet.SelectedItem
-        If DRV IsNot Nothing Then TBFSSAI.Text = DRV("fssai")
+        If DRV Is Nothing Then Exit Sub
+        TBFSSAI.Text = DRV("fssai")
+        TBOutletNewName.Text = Trim(DRV("name"))
+        TBSaleTaxNo.Text = Trim(DRV("saletaxno"))
+        LabelCompanyName.Text = Trim(DRV("companyname"))
+        LabelChannelName.Text = Trim(DRV("channelname"))
+        CheckBoxKOT.Checked = Trim(DRV("autokot")) = "Y"
+        CheckBoxST.Checked = DRV("stset") = 1
+        CheckBoxSC.Checked = DRV("scset") = 1
+        CheckBoxLT_Eligible.Checked = Trim(DRV("lux")) = "Y"
+        TBSC.Text = Format(DRV("scrate"), "#0.00")
+        CheckBoxTable.Checked = DRV("sc_table") = 1
+        CheckBoxRS.Checked = DRV("sc_room") = 1
+        CheckBoxDDLY.Checked = DRV("sc_door") = 1
     End Sub
 
     Private Sub ButtonUpdateOutletEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdateOutletEdit.Click
         If ComboBoxOutlet.SelectedValue Is Nothing Then Exit Sub
-        ExecuteSQLWithParams("update outlet set fssai=@fssai where code=@code", New SqlParameter("@fssai", Trim(TBFSSAI.Text)), New SqlParameter("@code", CInt(ComboBoxOutlet.SelectedValue)))
+        If Trim(TBOutletNewName.Text) = "" Then MsgBox("Enter the New Name") : TBOutletNewName.Focus() : Exit Sub
+        ExecuteSQLWithParams("update outlet set name=@name,saletaxno=@saletaxno,autokot=@autokot,stset=@stset,scset=@scset,lux=@lux,scrate=@scrate,sc_table=@sc_table,sc_room=@sc_room,sc_door=@sc_door,fssai=@fssai where code=@code", _
+            New SqlParameter("@name", Trim(TBOutletNewName.Text)), New SqlParameter("@saletaxno", Trim(TBSaleTaxNo.Text)), New SqlParameter("@autokot", IIf(CheckBoxKOT.Checked, "Y", "N")), _
+            New SqlParameter("@stset", IIf(CheckBoxST.Checked, 1, 0)), New SqlParameter("@scset", IIf(CheckBoxSC.Checked, 1, 0)), New SqlParameter("@lux", IIf(CheckBoxLT_Eligible.Checked, "Y", "N")), _
+            New SqlParameter("@scrate", CDec(Val(TBSC.Text))), New SqlParameter("@sc_table", IIf(CheckBoxTable.Checked, 1, 0)), New SqlParameter("@sc_room", IIf(CheckBoxRS.Checked, 1, 0)), _
+            New SqlParameter("@sc_door", IIf(CheckBoxDDLY.Checked, 1, 0)), New SqlParameter("@fssai", Trim(TBFSSAI.Text)), New SqlParameter("@code", CInt(ComboBoxOutlet.SelectedValue)))
         MsgBox("Outlet Details Updated")
         UpdateLists()
+    End Sub
+
+    Private Sub ButtonInfoDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfoDetail.Click
+        DGV1.EndEdit()
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
+        ExecuteSQLWithParams("update outlet set infolinedetail=@infolinedetail", New SqlParameter("@infolinedetail", Trim(DGV1.CurrentRow.Cells("infolinedetail").Value & "")))
+        MsgBox("Bill Print Setting Updated")
+        UpdateLists()
+    End Sub
+
+    Private Sub ComboBoxOutletLogo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxOutletLogo.SelectedIndexChanged
+        DRV = ComboBoxOutletLogo.SelectedItem
+        If DRV Is Nothing Then Exit Sub
+        LabelCompany.Text = Trim(DRV("companyname"))
+        LabelChannel.Text = Trim(DRV("channelname"))
+        Dim DR As DataRow = GetDRParams("select logo from outletlogo where outlet=@outlet", New SqlParameter("@outlet", CInt(DRV("code"))))
+        If IsNothing(DR) OrElse IsDBNull(DR("logo")) Then
+            PictureBox1.Image = Nothing
+        Else
+            PictureBox1.Image = Image.FromStream(New IO.MemoryStream(CType(DR("logo"), Byte())))
+        End If
+    End Sub
+
+    Private Sub ButtonLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLogo.Click
+        OFD1.Filter = "Picture Files | *.jpg;*.bmp;*.gif;*.png;*.ico"
+        OFD1.ShowDialog()
+    End Sub
+
+    Private Sub OFD1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OFD1.FileOk
+        If OFD1.FileName = "" Then
+            e.Cancel = True
+        Else
+            Label15.Text = OFD1.FileName
+            PictureBox1.Image = System.Drawing.Bitmap.FromFile(Label15.Text)
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If ComboBoxOutletLogo.SelectedValue Is Nothing Or PictureBox1.Image Is Nothing Then Exit Sub
+        Image2Byte(PictureBox1.Image, aByte)
+        ExecuteSQLWithParams("if not exists (select * from outletlogo where outlet=@outlet) insert into outletlogo (outlet) values (@outlet) update outletlogo set logo=@pic where outlet=@outlet", _
+            New SqlParameter("@outlet", CInt(ComboBoxOutletLogo.SelectedValue)), New SqlParameter("@pic", SqlDbType.Image) With {.Value = aByte})
+        MsgBox("Logo Picture Saved to DataBase Successfully")
     End Sub
 
     Private Sub ButtonReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReset.Click
@@ -129,6 +197,8 @@ Partial Public Class Frm_SelectKit
             New SqlParameter("@lux", IIf(CheckBoxLT.Checked, "Y", "N")), New SqlParameter("@throco1", IIf(CheckBoxThroCo1.Checked, "Y", "N")), _
             New SqlParameter("@scwithhotelbill", IIf(CheckBoxSCwithHotelBill.Checked, "Y", "N")), New SqlParameter("@freefoodvouching", IIf(CheckBoxFreeFoodNotVouched.Checked, "N", "Y")), _
             New SqlParameter("@billprefix", Trim(TBBillPrefix.Text)), New SqlParameter("@sac", Trim(TBSACnew.Text)))
+        ' The first user gets the new outlet's permissions, as the starting rows give them for outlet 1.
+        ExecuteSQLWithParams("insert into servicepermission (userno,serviceno,outlet,outlettype,permission) select userno,serviceno,@code,1,permission from servicepermission where userno=1 and outlet=0 and outlettype=0", New SqlParameter("@code", Code))
         MsgBox("New Outlet Opened")
         TBOutletName.Text = ""
         TBOutletName.Focus()

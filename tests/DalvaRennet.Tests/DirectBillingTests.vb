@@ -8,7 +8,7 @@ Public Class DirectBillingTests
 
     Public Sub New()
         Harness.BehindLicence()
-        Harness.Scalar("insert into waiter (code,name) values (1,'RAJU') insert into outletcomputersetting (code,computer) values (1,upper(host_name())) " &
+        Harness.Scalar("set identity_insert waiter on insert into waiter (code,name) values (1,'RAJU') set identity_insert waiter off insert into outletcomputersetting (code,computer) values (1,upper(host_name())) " &
             "update outlet set servicetax='Y',g_staxincl='N',roundoff='N',sttableno=1,olname=1 " &
             "insert into sttabler (sttableno,rate,samt,eamt,sdt,edt,taxname) values (1,5,0,99999999,'1 Jan 2000','31 Dec 2099','GST') " &
             "insert into kitgroup (code,name) values ('1','SOUPS') insert into kitprime (icode,name,grp,class,subclass,rcode,norate) values (10,'TOMATO SOUP',1,'0','0',1,'N') " &

@@ -12,7 +12,7 @@ Public Class OpenedFormsRestaurantTests
         User.OneTime = True
         Harness.Scalar("insert into kottable (tno) values ('5') insert into kitgroup (code,name) values ('1','SOUPS') " &
             "insert into kitprime (icode,name,grp,class,subclass,norate) values (10,'TOMATO SOUP',1,'0','0','N') " &
-            "insert into kitmast (code,icode,outlet,rate,status,norate) values (100,10,1,80,' ','N') insert into waiter (code,name) values (1,'RAJU')")
+            "insert into kitmast (code,icode,outlet,rate,status,norate) values (100,10,1,80,' ','N') set identity_insert waiter on insert into waiter (code,name) values (1,'RAJU') set identity_insert waiter off")
         ' Table 5 orders a soup on the touch screen.
         G_TouchMode = 1
         G_TouchCompany = 1

@@ -100,7 +100,7 @@ Public Class RestaurantFormsTests
 
     <Fact>
     Public Sub WaiterwiseSalesShowTheMonthsBillsInTheViewer()
-        Harness.Scalar("insert into waiter (code,name) values (3,'JOSE') " &
+        Harness.Scalar("set identity_insert waiter on insert into waiter (code,name) values (3,'JOSE') set identity_insert waiter off " &
             "insert into kithist1 (bno,sno,outlet,txndt,pmode,wno,finalamt) values (7,7,1,getdate(),1,3,300) " &
             "insert into kithist1 (bno,sno,outlet,txndt,pmode,wno,finalamt) values (8,8,1,getdate()-40,1,3,900)")
         Dim F As Frm_WaiterWiseSale = DalvaRen.net.My.MyProject.Forms.Frm_WaiterWiseSale

@@ -644,7 +644,7 @@ CREATE TABLE companylogo (
 GO
 
 CREATE TABLE comparty (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL,
     [name] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -1858,7 +1858,10 @@ CREATE TABLE kithist1 (
     [gno1] int NULL DEFAULT 0,
     [crname1] varchar(100) NULL DEFAULT '',
     [crnum1] varchar(100) NULL DEFAULT '',
-    [crbank1] varchar(100) NULL DEFAULT ''
+    [crbank1] varchar(100) NULL DEFAULT '',
+    [stset] decimal(18,2) NULL DEFAULT 0,
+    [vatonst] money NULL DEFAULT 0,
+    [vatonsc] money NULL DEFAULT 0
 )
 GO
 
@@ -2190,7 +2193,7 @@ GO
 CREATE TABLE outletlogo (
     [bno] int NULL DEFAULT 0,
     [einvoice] varchar(100) NULL DEFAULT '',
-    [logo] decimal(18,2) NULL DEFAULT 0,
+    [logo] image NULL,
     [outlet] int NULL DEFAULT 0
 )
 GO
@@ -3731,7 +3734,7 @@ CREATE TABLE vouhist (
 GO
 
 CREATE TABLE waiter (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL,
     [name] varchar(100) NULL DEFAULT '',
     [ocode] int NULL DEFAULT 0,
     [outlet] int NULL DEFAULT 0,

@@ -859,9 +859,9 @@ RAISERROR('There are no items in the bill', 16, 1)
 RETURN
 END
 SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, roamt, scrate, finalamt, split, pax, gl)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, crname, gstin, usernm, pmode, wno, packingchgs, ndiscount, ndiscgst, roamt, scrate, stset, finalamt, split, pax, gl)
 SELECT @bno, isnull((SELECT max(sno) FROM kithist1 WHERE outlet = @outlet), 0) + 1, @outlet, @dt, convert(varchar(8), @dt, 108), 0, @gno, @rno, @gname, @cname, @gstin, @usernm, @mop, @waiter, @packing, @ndiscount, @ndiscgst,
-@roff, @scrate,
+@roff, @scrate, @stset,
 sum(isnull(qty, 0) * isnull(orate, 0) + isnull(tax, 0) - isnull(disc1, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess2, 0)) + isnull(@roff, 0) + isnull(@packing, 0) - isnull(@ndiscount, 0),
 CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE 'N' END, @pax, CASE WHEN @mop = 4 THEN convert(varchar(100), @gno) ELSE '' END
 FROM #l
