@@ -36,7 +36,7 @@ Public Class RestaurantOutletsTests
     End Sub
 
     ' A group and an item at its rate in every outlet of the channel, then this computer's outlet settings saved.
-    Private Sub AddItemAndSettings(ByVal Name As String, ByVal Rate As String)
+    Private Sub AddItemAndSettings(ByVal Name As String, ByVal Rate As String, Optional ByVal FlexiRate As Boolean = False)
         Dim M = Open(Of Frm_MenuList)(Main.CreateEditMenuItemsToolStripMenuItem)
         M.TabControl1.SelectedIndex = 2
         M.TBGroup.Text = "SOUPS"
@@ -47,6 +47,7 @@ Public Class RestaurantOutletsTests
         M.ComboBoxGrp2.SelectedIndex = 0
         M.TBNewRate.Text = Rate
         M.CheckBoxAddAll.Checked = True
+        M.CheckBoxNewFlexiRate.Checked = FlexiRate
         M.ButtonUpdate3.PerformClick()
         M.Close()
         Dim S = Open(Of Frm_Settings)(Main.HMSConfigurationToolStripMenuItem)
@@ -206,5 +207,26 @@ Public Class RestaurantOutletsTests
         Dim C = Open(Of Frm_Complementary)(Main.DSalesReportComplementaryToolStripMenuItem)
         C.ComboBoxOutlet.SelectedValue = 1
         Assert.Equal("ABC CLUB", CStr(C.ReportTable().Rows(0)("Name")).Trim)
+    End Sub
+    <Fact>
+    Public Sub KOTWiseListsAFlexiRateBillWithItsMode()
+        AddWaiter("RAJU")
+        AddItemAndSettings("COFFEE", "0", True)
+        Dim F = Open(Of Frm_FlexiRateBillingNEW)(Main.BillingForFlexiRateItemsToolStripMenuItem)
+        F.ComboBox2.SelectedValue = 1
+        F.Grid1.CurrentCell = F.Grid1(0, F.Grid1.Rows.Add())
+        F.PBList1.TXTSelection.Text = ".COF"
+        Invoke(F, "PBList1_KeyDown1", F.PBList1, New KeyEventArgs(Keys.Enter))
+        F.Grid1.CurrentRow.Cells("Rate").Value = 150
+        F.Grid1.CurrentRow.Cells("qty").Value = 2
+        F.DoTotal()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.BtnGenerate.PerformClick()
+        Assert.Equal(300D, CDec(Harness.Scalar("select finalamt from kithist1")))
+        Dim K = Open(Of Frm_KOTWise)(Main.KOTWiseCheckingOfBillsToolStripMenuItem)
+        K.DTP1.Value = Today
+        Assert.Equal(1, K.Grid1.Rows.Count)
+        Assert.Equal("COFFEE", CStr(K.Grid1.Rows(0).Cells("Item Name").Value).Trim)
+        Assert.Equal("CASH", CStr(K.Grid1.Rows(0).Cells("Mode of Pymt").Value).Trim)
     End Sub
 End Class
