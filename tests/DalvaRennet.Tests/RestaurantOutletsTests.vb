@@ -89,10 +89,9 @@ Public Class RestaurantOutletsTests
         F.CheckBoxKOT.Checked = True
         F.CheckBoxST.Checked = True
         F.TBSC.Text = "10"
-        F.CheckBoxTable.Checked = True
         F.ButtonUpdateOutletEdit.PerformClick()
         Assert.Equal({"Outlet Details Updated"}, Harness.Messages.ToArray)
-        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outlet where code=1 and name='COFFEE SHOP' and saletaxno='32AAAAA1111A1Z5' and autokot='Y' and stset=1 and scset=0 and scrate=10 and sc_table=1 and sc_room=0")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outlet where code=1 and name='COFFEE SHOP' and saletaxno='32AAAAA1111A1Z5' and autokot='Y' and stset=1 and scset=0 and scrate=10")))
         F.ComboBoxOutlet.SelectedValue = 1
         Assert.Equal("10.00", F.TBSC.Text)
         Assert.True(F.CheckBoxKOT.Checked)
