@@ -202,6 +202,10 @@ if not exists(select * from glgroup where code=7) insert into glgroup (code,name
 if not exists(select * from glgroup where code=8) insert into glgroup (code,name) values (8,'FIXED ASSETS')
 if not exists(select * from glgroup where code=9) insert into glgroup (code,name) values (9,'FURNITURES & FIXTURES')
 if not exists(select * from glgroup where code=11) insert into glgroup (code,name) values (11,'CONTROL ACCOUNTS')
+-- The GST tax name of company 1 that outlets and rooms start with (sttableno 0): RMS Configuration's outlet grid, the service
+-- channels and the company's commission tax pickers offer the names in sttablername, which no screen writes; the rates of
+-- table 0 are entered in "Service Tax Master Table" (sttabler).
+if not exists(select * from sttablername where company=1 and sttableno=0) insert into sttablername (company,servicename,sttableno) values (1,'GST',0)
 -- The payment modes the program writes in pmode (phone, kithist1), named as dbo.getpmode names them.
 if not exists(select * from restpmode where pmode=1) insert into restpmode (pmode,name) values (1,'CASH')
 if not exists(select * from restpmode where pmode=2) insert into restpmode (pmode,name) values (2,'ROOM A/C')

@@ -647,7 +647,7 @@ CREATE TABLE companylogo (
 GO
 
 CREATE TABLE comparty (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL,
     [name] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -1860,7 +1860,10 @@ CREATE TABLE kithist1 (
     [gno1] int NULL DEFAULT 0,
     [crname1] varchar(100) NULL DEFAULT '',
     [crnum1] varchar(100) NULL DEFAULT '',
-    [crbank1] varchar(100) NULL DEFAULT ''
+    [crbank1] varchar(100) NULL DEFAULT '',
+    [stset] decimal(18,2) NULL DEFAULT 0,
+    [vatonst] money NULL DEFAULT 0,
+    [vatonsc] money NULL DEFAULT 0
 )
 GO
 
@@ -2192,7 +2195,7 @@ GO
 CREATE TABLE outletlogo (
     [bno] int NULL DEFAULT 0,
     [einvoice] varchar(100) NULL DEFAULT '',
-    [logo] decimal(18,2) NULL DEFAULT 0,
+    [logo] image NULL,
     [outlet] int NULL DEFAULT 0
 )
 GO
@@ -2652,7 +2655,7 @@ CREATE TABLE setting (
     [g_billformat2] int NULL DEFAULT 0,
     [g_billheaderheight] int NULL DEFAULT 0,
     [g_billprefix] varchar(100) NULL DEFAULT '',
-    [g_billprinter] varchar(100) NULL DEFAULT '',
+    [g_billprinter] int NULL DEFAULT 0,
     [g_billtime] int NULL DEFAULT 0,
     [g_blockrooms] int NULL DEFAULT 0,
     [g_bno_generation] int NULL DEFAULT 0,
@@ -3730,7 +3733,7 @@ CREATE TABLE vouhist (
 GO
 
 CREATE TABLE waiter (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL,
     [name] varchar(100) NULL DEFAULT '',
     [ocode] int NULL DEFAULT 0,
     [outlet] int NULL DEFAULT 0,
