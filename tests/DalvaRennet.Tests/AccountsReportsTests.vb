@@ -43,4 +43,22 @@ Public Class AccountsReportsTests
         F.ComboBoxBank.SelectedValue = Bank
         Assert.Equal("STATE BANK", F.ComboBoxBank.Text)
     End Sub
+    <Fact>
+    Public Sub TwoProfitAndLossSubGroupsTakeTheirAccounts()
+        Dim F As Frm_PLGroup = DalvaRen.net.My.MyProject.Forms.Frm_PLGroup
+        LoadForm(F)
+        For Each Name As String In {"ROOMS DIVISION", "F&B DIVISION"}
+            F.TbNumber1.Text = Name
+            F.ButtonADD.PerformClick()
+        Next
+        Dim Handler = GetType(Frm_PLGroup).GetMethod("DGV1_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each Pair As String() In {New String() {"MISCELLANEOUS EXPENSES", "ROOMS DIVISION"}, New String() {"F&B VEGETABLES", "F&B DIVISION"}}
+            Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells("title").Value) = Pair(0))
+            F.DGV1.CurrentCell = R.Cells("subgrp")
+            R.Cells("subgrp").Value = Pair(1)
+            Handler.Invoke(F, {F.DGV1, New DataGridViewCellEventArgs(R.Cells("subgrp").ColumnIndex, R.Index)})
+        Next
+        Assert.Equal("ROOMS DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=31 and g.fy=" & FY)))
+        Assert.Equal("F&B DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=3 and g.fy=" & FY)))
+    End Sub
 End Class

@@ -38,3 +38,6 @@ GO
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=10) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),10,999,'')
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=11) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),11,999,'')
 GO
+-- The P/L sub-group 0 that every account starts in (glprimld.subgrp defaults to 0): Frm_PLGroup and the cash flow join each account to its sub-group.
+if not exists(select * from glsubgrp where code=0) begin set identity_insert glsubgrp on insert into glsubgrp (code,name) values (0,'GENERAL') set identity_insert glsubgrp off end
+GO

@@ -1380,7 +1380,7 @@ CREATE TABLE glprimld (
     [st_actnum] decimal(18,2) NULL DEFAULT 0,
     [status] varchar(100) NULL DEFAULT '',
     [sttableno] int NULL DEFAULT 0,
-    [subgrp] varchar(100) NULL DEFAULT '',
+    [subgrp] int NULL DEFAULT 0,
     [tdno] int NULL DEFAULT 0,
     [txnglno] varchar(100) NULL DEFAULT '',
     [txnno] int NULL DEFAULT 0,
@@ -1389,7 +1389,7 @@ CREATE TABLE glprimld (
 GO
 
 CREATE TABLE glsubgrp (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT ''
 )
 GO
