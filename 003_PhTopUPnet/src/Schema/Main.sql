@@ -451,13 +451,6 @@ CREATE TABLE cashboxuser (
 )
 GO
 
-CREATE TABLE cashflow (
-    [company] int NULL DEFAULT 0,
-    [fy] int NULL DEFAULT 0,
-    [grp] int NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE chalan (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [add1] varchar(500) NULL DEFAULT '',

@@ -57,7 +57,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 lic3 FROM companylic WHERE company = @company AND fromdate <= @dt ORDER BY fromdate DESC), '')
 END
 GO
--- updtbal: keeps glprimld.balance and ltxndt for the accounts that vouchers are posted to, removed from or changed on; Main1 refuses to start without it.
+-- updtbal: keeps glprimld.balance, ltxndt and the monthly debits and credits (debit1..12, credit1..12 by the month of txndt) for the accounts that vouchers are posted to, removed from or changed on; Main1 refuses to start without it.
 CREATE TRIGGER updtbal ON vouchers AFTER INSERT, UPDATE, DELETE
 AS
 SET NOCOUNT ON
@@ -66,6 +66,17 @@ WHERE EXISTS (SELECT * FROM deleted d WHERE d.company = glprimld.company AND d.f
 UPDATE glprimld SET balance = balance + isnull((SELECT sum(CASE WHEN i.amttyp = 'C' THEN i.amt ELSE -i.amt END) FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno), 0),
 ltxndt = (SELECT max(i.txndt) FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
 WHERE EXISTS (SELECT * FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
+IF object_id('tempdb..#flow') IS NOT NULL DROP TABLE #flow
+SELECT company, fy, actnum, month(txndt) AS m, CASE WHEN amttyp = 'C' THEN 0 ELSE amt END AS dr, CASE WHEN amttyp = 'C' THEN amt ELSE 0 END AS cr INTO #flow FROM inserted
+INSERT INTO #flow SELECT company, fy, actnum, month(txndt), CASE WHEN amttyp = 'C' THEN 0 ELSE -amt END, CASE WHEN amttyp = 'C' THEN -amt ELSE 0 END FROM deleted
+UPDATE glprimld SET debit1 = isnull(debit1, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 1 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit1 = isnull(credit1, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 1 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit2 = isnull(debit2, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 2 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit2 = isnull(credit2, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 2 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit3 = isnull(debit3, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 3 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit3 = isnull(credit3, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 3 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit4 = isnull(debit4, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 4 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit4 = isnull(credit4, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 4 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit5 = isnull(debit5, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 5 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit5 = isnull(credit5, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 5 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit6 = isnull(debit6, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 6 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit6 = isnull(credit6, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 6 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit7 = isnull(debit7, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 7 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit7 = isnull(credit7, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 7 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit8 = isnull(debit8, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 8 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit8 = isnull(credit8, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 8 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit9 = isnull(debit9, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 9 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit9 = isnull(credit9, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 9 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit10 = isnull(debit10, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 10 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit10 = isnull(credit10, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 10 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit11 = isnull(debit11, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 11 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit11 = isnull(credit11, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 11 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit12 = isnull(debit12, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 12 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit12 = isnull(credit12, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 12 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0)
+WHERE EXISTS (SELECT * FROM #flow f WHERE f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno)
+DROP TABLE #flow
 GO
 -- spcu: brings the chart entry of an account (or the whole chart, called without one) into glprimld for every company and financial year: adds the missing ledger and renews its description and flags; callers: Form1.UpDtChart (003), Frm_Chart.vb:195.
 CREATE PROCEDURE spcu @actno int = NULL
@@ -947,6 +958,14 @@ SELECT 16 AS a, @sales AS v, 'C' AS t UNION ALL SELECT 55, @tax, 'C'
 UNION ALL SELECT CASE @pmode WHEN 1 THEN 1 WHEN 5 THEN 22 WHEN 3 THEN 23 WHEN 4 THEN CASE WHEN isnumeric(@gl) = 1 THEN convert(int, @gl) ELSE 23 END WHEN 2 THEN 24 WHEN 6 THEN 26 ELSE 1 END, @amt, 'D') x
 WHERE v <> 0
 IF @@ERROR <> 0 RAISERROR('Error in posting the Restaurant Bill', 16, 1)
+GO
+-- cashflow: each account of a company's year with its group, category and P/L sub-group names and its flow of each calendar month (credit minus debit); read by Frm_CashFlow.
+CREATE VIEW cashflow AS
+SELECT g.[company], g.[fy], g.[grp], g.[flag], isnull(r.[name], '') AS [grpname], isnull(f.[name], '') AS [flgname], isnull(s.[name], '') AS [sgrpname], g.[cgp_desc] AS [Title of Account], isnull(g.[opgbal], 0) AS [opgbal], isnull(g.[balance], 0) AS [balance],
+isnull(g.[credit1], 0) - isnull(g.[debit1], 0) AS [January], isnull(g.[credit2], 0) - isnull(g.[debit2], 0) AS [February], isnull(g.[credit3], 0) - isnull(g.[debit3], 0) AS [March], isnull(g.[credit4], 0) - isnull(g.[debit4], 0) AS [April],
+isnull(g.[credit5], 0) - isnull(g.[debit5], 0) AS [May], isnull(g.[credit6], 0) - isnull(g.[debit6], 0) AS [June], isnull(g.[credit7], 0) - isnull(g.[debit7], 0) AS [July], isnull(g.[credit8], 0) - isnull(g.[debit8], 0) AS [August],
+isnull(g.[credit9], 0) - isnull(g.[debit9], 0) AS [September], isnull(g.[credit10], 0) - isnull(g.[debit10], 0) AS [October], isnull(g.[credit11], 0) - isnull(g.[debit11], 0) AS [November], isnull(g.[credit12], 0) - isnull(g.[debit12], 0) AS [December]
+FROM glprimld g LEFT JOIN glgroup r ON r.code = g.grp LEFT JOIN glflag f ON f.code = g.flag LEFT JOIN glsubgrp s ON s.code = g.subgrp
 GO
 -- shiftf12: fills temps12 with the accounts of the first company for the financial year of a date and their balances split as debit and credit (only the accounts linked across companies in linker when @linked is 1); caller: Frm_ShiftF12.vb (select * from temps12).
 CREATE PROCEDURE shiftf12 @dt datetime, @linked int = 0
