@@ -20,7 +20,10 @@ Module ModulePOSTING
         Return BOFYFY(FY).AddYears(1).AddSeconds(-1)
     End Function
 
+    ' A date of the year is refused up to the year's block date (finyear.blockdate, set by Frm_BlockFY).
     Public Function ChkDate(ByVal TxnDate As Date, ByVal Company As Integer, ByVal FY As Integer) As Boolean
+        Dim DR As DataRow = GetDRParams("select blockdate from finyear where company=@company and fy=@fy", New SqlParameter("@company", Company), New SqlParameter("@fy", FY))
+        If Not IsNothing(DR) AndAlso Not IsDBNull(DR("blockdate")) AndAlso TxnDate.Date <= CDate(DR("blockdate")).Date Then Return False
         Return GetFY(Company, TxnDate) = FY
     End Function
 

@@ -61,4 +61,38 @@ Public Class AccountsReportsTests
         Assert.Equal("ROOMS DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=31 and g.fy=" & FY)))
         Assert.Equal("F&B DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=3 and g.fy=" & FY)))
     End Sub
+    <Fact>
+    Public Sub CashFlowStatementShowsTheMonthsFlows()
+        Dim D As Date = BOFYFY(FY).AddMonths(2)
+        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
+        LoadForm(R)
+        R.ComboBoxParty.SelectedValue = 23
+        R.ComboBoxCash.SelectedValue = 1
+        R.DateTimePicker1.Value = D
+        R.TBAmount.Text = "400"
+        R.ButtonSave.PerformClick()
+        Dim F As Frm_CashFlow = DalvaRen.net.My.MyProject.Forms.Frm_CashFlow
+        LoadForm(F)
+        F.ButtonGenerate.PerformClick()
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
+        Dim Cash As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells("Title of Account").Value) = "CASH")
+        Assert.Equal(-400D, CDec(Cash.Cells(Format(D, "MMMM")).Value))
+        Assert.Equal(0D, CDec(Cash.Cells(Format(D.AddMonths(1), "MMMM")).Value))
+    End Sub
+    <Fact>
+    Public Sub AVoucherDatedBeforeTheBlockIsRefused()
+        Dim B As Frm_BlockFY = DalvaRen.net.My.MyProject.Forms.Frm_BlockFY
+        LoadForm(B)
+        B.DateTimePicker1.Value = BOFYFY(FY).AddMonths(3)
+        B.ButtonBlock.PerformClick()
+        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
+        LoadForm(R)
+        R.ComboBoxParty.SelectedValue = 23
+        R.ComboBoxCash.SelectedValue = 1
+        R.DateTimePicker1.Value = BOFYFY(FY).AddMonths(2)
+        R.TBAmount.Text = "400"
+        R.ButtonSave.PerformClick()
+        Assert.Contains("Transaction Date beyond the Financial Year", Harness.Messages)
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers")))
+    End Sub
 End Class
