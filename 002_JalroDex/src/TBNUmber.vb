@@ -136,7 +136,7 @@ Public Class TBNUmber
         AUTO = 0
         Null = 0
         Open = 0
-        Textcase = 0
+        Textcase = 1
         Case_as_typed = 1
         Unchanged = 1
         NoChange = 1

@@ -95,4 +95,26 @@ Public Class AccountsReportsTests
         Assert.Contains("Transaction Date beyond the Financial Year", Harness.Messages)
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers")))
     End Sub
+    <Fact>
+    Public Sub ExportWritesTheChosenRowsToAnExcelFile()
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath, "export" & Guid.NewGuid.ToString("N") & ".xlsx")
+        Dim F As Frm_Export2Excel = DalvaRen.net.My.MyProject.Forms.Frm_Export2Excel
+        LoadForm(F)
+        F.ComboBoxTABLES.SelectedValue = "glflag"
+        F.ButtonGETField.PerformClick()
+        For I As Integer = 0 To F.CLB1.Items.Count - 1
+            If {"code", "name"}.Contains(CStr(F.CLB1.Items(I)("name"))) Then F.CLB1.SetItemChecked(I, True)
+        Next
+        F.TBNumber2.Text = "code in (1,29)"
+        F.TbnUmber3.Text = "code"
+        F.TbnUmber1.Text = File
+        F.Button1.PerformClick()
+        Assert.Contains(">>>>>> Export Completed <<<<<<", Harness.Messages)
+        Using Z As New IO.Compression.ZipArchive(IO.File.OpenRead(File))
+            Dim Strings As String = New IO.StreamReader(Z.GetEntry("xl/sharedStrings.xml").Open).ReadToEnd
+            Assert.Contains("CASH", Strings)
+            Assert.Contains("BANK ACCOUNTS", Strings)
+            Assert.DoesNotContain("SUNDRY DEBTORS", Strings)
+        End Using
+    End Sub
 End Class
