@@ -190,6 +190,7 @@ GO
 -- The first user may post and edit vouchers in company 1 (outlet type 5, as Frm_VPost_New and Frm_VCH_Edit check).
 if not exists(select * from servicepermission where userno=1 and serviceno=26 and outlet=1 and outlettype=5) insert into servicepermission (userno,serviceno,outlet,outlettype,permission) values (1,26,1,5,'Y')
 if not exists(select * from servicepermission where userno=1 and serviceno=144 and outlet=1 and outlettype=5) insert into servicepermission (userno,serviceno,outlet,outlettype,permission) values (1,144,1,5,'Y')
+GO
 -- The P/L sub-group 0 that every account starts in (glprimld.subgrp defaults to 0): Frm_PLGroup and the cash flow join each account to its sub-group.
 if not exists(select * from glsubgrp where code=0) begin set identity_insert glsubgrp on insert into glsubgrp (code,name) values (0,'GENERAL') set identity_insert glsubgrp off end
 GO
