@@ -193,4 +193,15 @@ if not exists(select * from servicepermission where userno=1 and serviceno=144 a
 GO
 -- The P/L sub-group 0 that every account starts in (glprimld.subgrp defaults to 0): Frm_PLGroup and the cash flow join each account to its sub-group.
 if not exists(select * from glsubgrp where code=0) begin set identity_insert glsubgrp on insert into glsubgrp (code,name) values (0,'GENERAL') set identity_insert glsubgrp off end
+-- The account groups that the categories (glflag.[group]) and the balance sheet (Frm_BS) use; group 7 is the profit & loss.
+if not exists(select * from glgroup where code=1) insert into glgroup (code,name) values (1,'CAPITAL ACCOUNTS')
+if not exists(select * from glgroup where code=2) insert into glgroup (code,name) values (2,'CURRENT ASSETS')
+if not exists(select * from glgroup where code=3) insert into glgroup (code,name) values (3,'CURRENT LIABILITIES')
+if not exists(select * from glgroup where code=4) insert into glgroup (code,name) values (4,'LONG TERM ASSETS')
+if not exists(select * from glgroup where code=5) insert into glgroup (code,name) values (5,'LONG TERM LIABILITIES')
+if not exists(select * from glgroup where code=6) insert into glgroup (code,name) values (6,'STOCK IN HAND')
+if not exists(select * from glgroup where code=7) insert into glgroup (code,name) values (7,'PROFIT & LOSS')
+if not exists(select * from glgroup where code=8) insert into glgroup (code,name) values (8,'FIXED ASSETS')
+if not exists(select * from glgroup where code=9) insert into glgroup (code,name) values (9,'FURNITURES & FIXTURES')
+if not exists(select * from glgroup where code=11) insert into glgroup (code,name) values (11,'CONTROL ACCOUNTS')
 GO
