@@ -118,7 +118,13 @@ Partial Public Class Frm_VPost_New
                                     cm.Parameters.AddWithValue("@SELLER", "" & GiveNull(Grid1.Rows(r).Cells("SELLER").Value, 0, 0))
                                     cm.Parameters.AddWithValue("@BILLNO", "" & GiveNull(Grid1.Rows(r).Cells("BILLNO").Value, "", 0))
                                     cm.Parameters.AddWithValue("@BILLDATE", "" & GiveNull(Grid1.Rows(r).Cells("BILLDATE").Value, "", 0))
-                                    cm.Parameters.AddWithValue("@TOTAMT", "" & GiveNull(Grid1.Rows(r).Cells("TOTAMT").Value, 0, 0))
+                                    ' A debtor's or creditor's line (asset D or C) stays open for its amount, unless the GST/TDS
+                                    ' dialogs gave its bill total or it settles a bill (rtxnno, which pbpv1u reduces).
+                                    If Val(GiveNull(Grid1.Rows(r).Cells("TOTAMT").Value, 0, 0)) = 0 And Val(GiveNull(Grid1.Rows(r).Cells("rtxnno").Value, 0, 0)) = 0 And InStr("DC", Strings.Left(GiveNull(Grid1.Rows(r).Cells("asset").Value, "", 0).ToString.Trim & "N", 1)) > 0 Then
+                                        cm.Parameters.AddWithValue("@TOTAMT", "" & Grid1.Rows(r).Cells("amount").Value)
+                                    Else
+                                        cm.Parameters.AddWithValue("@TOTAMT", "" & GiveNull(Grid1.Rows(r).Cells("TOTAMT").Value, 0, 0))
+                                    End If
                                     cm.Parameters.AddWithValue("@PERCENTAGE", "" & GiveNull(Grid1.Rows(r).Cells("PERCENTAGE").Value, 0, 0))
                                     cm.Parameters.AddWithValue("@ACTNO", "" & GiveNull(Grid1.Rows(r).Cells("ACTNO").Value, "", 0))
                                     cm.Parameters.AddWithValue("@gstin", "" & GiveNull(Grid1.Rows(r).Cells("GSTIN").Value, "", 0))

@@ -117,4 +117,56 @@ Public Class AccountsReportsTests
             Assert.DoesNotContain("SUNDRY DEBTORS", Strings)
         End Using
     End Sub
+    ' A journal from Voucher Posting (opened from the accounts window's toolbar) dated D: each line is the account picked
+    ' from the form's account list, Debit or Credit, its narration and amount; a line with a bill number settles that
+    ' bill, picked in the bill-to-bill list the form opens on the line's narration.
+    Private Sub PostJournal(ByVal D As Date, ByVal ParamArray Lines()() As Object)
+        Dim Main As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
+        User.OneTime = True
+        Main.Show()
+        Main.PrintToolStripButton.PerformClick()
+        Dim F As Frm_VPost_New = DalvaRen.net.My.MyProject.Forms.Frm_VPost_New
+        F.ComboBoxType.SelectedIndex = 2
+        F.DateTimePicker1.Value = D
+        For Row As Integer = 0 To Lines.Length - 1
+            Do While F.Grid1.Rows.Count <= Row
+                F.Grid1.Rows.Add()
+            Loop
+            F.Grid1(0, Row).Value = Lines(Row)(0)
+            F.Grid1.CurrentCell = F.Grid1(1, Row)
+            F.PbList1.TXTSelection.Text = "." & CStr(Lines(Row)(1))
+            Assert.Equal("." & CStr(Lines(Row)(1)) & ".", F.PbList1.LSTWords.Text)
+            GetType(Frm_VPost_New).GetMethod("PbList1_KeyDown1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.PbList1, New KeyEventArgs(Keys.Enter)})
+            If Lines(Row).Length > 4 Then
+                F.Grid1.CurrentCell = F.Grid1(3, Row)
+                Dim Bill As Integer = Lines(Row)(4)
+                F.BeginInvoke(New MethodInvoker(Sub()
+                                                    Dim B As Frm_Bill2BillNew = DalvaRen.net.My.MyProject.Forms.Frm_Bill2BillNew
+                                                    B.ListViewSubGL.Items(Bill).Selected = True
+                                                    B.ButtonOK.PerformClick()
+                                                End Sub))
+                F.GetPayee(0)
+            End If
+            F.Grid1.Rows(Row).Cells("narration").Value = Lines(Row)(2)
+            F.Grid1.Rows(Row).Cells("amount").Value = CDec(Lines(Row)(3))
+        Next
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonSave.PerformClick()
+        Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Vouchers Posted Successfully"))
+        Harness.Messages.Clear()
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ABillToADebtorIsOutstandingUntilAReceiptAgainstItReducesIt()
+        OpenAccount("ABC TRAVELS", 3, 1, 2)
+        Dim D As Date = BOFYFY(FY).AddMonths(2)
+        PostJournal(D, New Object() {"Debit", "ABC TRAVELS", "BILL 101", 5000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL 101", 5000})
+        PostJournal(D.AddDays(5), New Object() {"Credit", "ABC TRAVELS", "CHEQUE", 4000, 0}, New Object() {"Debit", "CASH", "CHEQUE", 4000})
+        Dim F As FRM_SundryCreditors = DalvaRen.net.My.MyProject.Forms.FRM_SundryCreditors
+        LoadForm(F)
+        F.ComboBoxType.SelectedIndex = 0
+        Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells("Account").Value) = "ABC TRAVELS")
+        Assert.Equal(1000D, CDec(R.Cells("Outstanding").Value))
+    End Sub
 End Class

@@ -179,7 +179,7 @@ INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, 
 VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
--- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0; updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
+-- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
 CREATE PROCEDURE pbpv1u @table varchar(100), @channelcode varchar(50) = '', @grno int = 0, @ogrno numeric(18,0) = NULL OUTPUT, @mvchno int = 0, @txntype varchar(10) = '', @user varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -191,11 +191,16 @@ SET @sql = 'insert into vouchers (company,fy,grno,mvchno,channelcode,[user],tmst
 + 'case when ''' + replace(isnull(@txntype, ''), '''', '''''') + '''='''' then txntyp else ''' + replace(isnull(@txntype, ''), '''', '''''') + ''' end from ' + ltrim(rtrim(@table))
 EXEC (@sql)
 IF @@ERROR <> 0 RAISERROR('Error in posting Vouchers', 16, 1)
+UPDATE vouchers SET txnno = ctrlno WHERE grno = @grno AND isnull(txnno, 0) = 0
+UPDATE vouchers SET totamt_balance = isnull(totamt_balance, 0) - isnull((SELECT sum(p.amt) FROM vouchers p WHERE p.grno = @grno AND p.chlno_rtxnno = vouchers.txnno AND p.actnum = vouchers.actnum), 0)
+WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE grno = @grno AND isnull(chlno_rtxnno, 0) <> 0)
 GO
--- delgrno: removes a posted voucher group of a company and year (updtbal takes its amounts off the balances) and returns how many lines went; caller: Frm_VCH_Edit.vb (delete, and edit before pbpv1u posts again).
+-- delgrno: removes a posted voucher group of a company and year (updtbal takes its amounts off the balances, the bills it settled are open again) and returns how many lines went; caller: Frm_VCH_Edit.vb (delete, and edit before pbpv1u posts again).
 CREATE PROCEDURE delgrno @company int, @fy int, @grno int, @txndt datetime, @out int = NULL OUTPUT
 AS
 SET NOCOUNT ON
+UPDATE vouchers SET totamt_balance = isnull(totamt_balance, 0) + isnull((SELECT sum(p.amt) FROM vouchers p WHERE p.company = @company AND p.fy = @fy AND p.grno = @grno AND p.chlno_rtxnno = vouchers.txnno AND p.actnum = vouchers.actnum), 0)
+WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno AND isnull(chlno_rtxnno, 0) <> 0)
 DELETE FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno
 SET @out = @@ROWCOUNT
 GO
