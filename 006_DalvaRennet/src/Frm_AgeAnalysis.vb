@@ -70,10 +70,10 @@ Public Class Frm_AgeAnalysis
             " ( SELECT MIN(COMPANY) COMPANY,MIN(ACTNUM) CGP_aCTNO, MIN(CGP_DESC) CGP_DESC,ONAC=MIN(ONAC),CR=SUM(CR),MIN(BALANCE) BALANCE," & _
             " SUM(D30) D30,SUM(D60) D60 ,SUM(D90) D90,SUM(A90) A90,  SUM(TB) TB,MIN(TXNNO) TXNNO FROM  " & _
             "(select VOUCHERS.COMPANY,txnno,cgp_desc,txndt,totamt_balance,actnum,A.ONAC,B.balance,  " & _
-            "case when datediff(d,'1/1/2000',txndt) <=30 and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d30," & _
-            "case when datediff(d,'1/1/2000',txndt) between 31 and 60  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d60," & _
-            "case when datediff(d,'1/1/2000',txndt) between 61 and 90  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d90," & _
-            "case when datediff(d,'1/1/2000',txndt) > 90 and amttyp='" & M_ASSET & "'  then totamt_balance else 0 end a90," & _
+            "case when datediff(d,txndt,getdate()) <=30 and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d30," & _
+            "case when datediff(d,txndt,getdate()) between 31 and 60  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d60," & _
+            "case when datediff(d,txndt,getdate()) between 61 and 90  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d90," & _
+            "case when datediff(d,txndt,getdate()) > 90 and amttyp='" & M_ASSET & "'  then totamt_balance else 0 end a90," & _
             "case when amttyp='" & M_ASSET & "' then totamt_balance else 0 end TB," & _
             "case when amttyp='" & M_CREDITTYPE & "' then totamt_balance else 0 end Cr from vouchers " & _
             "join (select distinct company,cgp_Actno,cgp_Desc,ONAC from glprimld where flag = " & bb & " and asset='" & M_ASSET & "' and company=" & PBCBCOMPANY.SelectedValue & ") a JOIN (SELECT BALANCE,COMPANY,CGP_ACTNO,FY FROM GLPRIMLD) B ON B.COMPANY=A.COMPANY AND B.CGP_aCTNO=A.CGP_ACTNO AND FY=(SELECT MAX(FY) FROM FINYEAR WHERE COMPANY=A.COMPANY) on a.cgp_actno=vouchers.actnum and a.company=vouchers.company  where totamt_balance<>0) C WHERE TB<>0 OR BALANCE<>0 OR CR<>0 GROUP BY COMPANY,ACTNUM  ) AB ORDER BY [TITLE OF THE ACCOUNT]"
@@ -88,10 +88,10 @@ Public Class Frm_AgeAnalysis
             " ( SELECT MIN(COMPANY) COMPANY,MIN(ACTNUM) CGP_aCTNO, MIN(CGP_DESC) CGP_DESC,ONAC=MIN(ONAC),CR=SUM(CR),MIN(BALANCE) BALANCE," & _
             " SUM(D30) D30,SUM(D60) D60 ,SUM(D90) D90,SUM(A90) A90,  SUM(TB) TB,MIN(TXNNO) TXNNO FROM  " & _
             "(select VOUCHERS.COMPANY,txnno,cgp_desc,txndt,totamt_balance,actnum,A.ONAC,B.balance,  " & _
-            "case when datediff(d,'1/1/2000',txndt) <=30 and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d30," & _
-            "case when datediff(d,'1/1/2000',txndt) between 31 and 60  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d60," & _
-            "case when datediff(d,'1/1/2000',txndt) between 61 and 90  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d90," & _
-            "case when datediff(d,'1/1/2000',txndt) > 90 and amttyp='" & M_ASSET & "'  then totamt_balance else 0 end a90," & _
+            "case when datediff(d,txndt,getdate()) <=30 and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d30," & _
+            "case when datediff(d,txndt,getdate()) between 31 and 60  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d60," & _
+            "case when datediff(d,txndt,getdate()) between 61 and 90  and amttyp='" & M_ASSET & "' then totamt_balance else 0 end d90," & _
+            "case when datediff(d,txndt,getdate()) > 90 and amttyp='" & M_ASSET & "'  then totamt_balance else 0 end a90," & _
             "case when amttyp='" & M_ASSET & "' then totamt_balance else 0 end TB," & _
             "case when amttyp='" & M_CREDITTYPE & "' then totamt_balance else 0 end Cr from vouchers " & _
             "join (select distinct company,cgp_Actno,cgp_Desc,ONAC from glprimld where asset='" & M_ASSET & "' and company=" & PBCBCOMPANY.SelectedValue & ") a JOIN (SELECT BALANCE,COMPANY,CGP_ACTNO,FY FROM GLPRIMLD) B ON B.COMPANY=A.COMPANY AND B.CGP_aCTNO=A.CGP_ACTNO AND FY=(SELECT MAX(FY) FROM FINYEAR WHERE COMPANY=A.COMPANY) on a.cgp_actno=vouchers.actnum and a.company=vouchers.company  where totamt_balance<>0) C WHERE TB<>0 OR BALANCE<>0 OR CR<>0 GROUP BY COMPANY,ACTNUM  ) AB ORDER BY cgp_desc"

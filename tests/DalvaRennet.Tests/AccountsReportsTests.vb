@@ -169,4 +169,17 @@ Public Class AccountsReportsTests
         Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells("Account").Value) = "ABC TRAVELS")
         Assert.Equal(1000D, CDec(R.Cells("Outstanding").Value))
     End Sub
+    <Fact>
+    Public Sub AgeAnalysisPutsEachBillInTheBandOfItsDays()
+        OpenAccount("CITY TOURS", 3, 1, 2)
+        For Each Bill As Integer() In {New Integer() {10, 5000}, New Integer() {120, 2000}, New Integer() {45, 3000}}
+            PostJournal(Today.AddDays(-Bill(0)), New Object() {"Debit", "CITY TOURS", "BILL", Bill(1)}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL", Bill(1)})
+        Next
+        Dim F As Frm_AgeAnalysis = DalvaRen.net.My.MyProject.Forms.Frm_AgeAnalysis
+        LoadForm(F)
+        F.CB1.SelectedIndex = 0
+        F.ButtonRefresh.PerformClick()
+        Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) "" & X.Cells("TITLE OF THE ACCOUNT").Value = "CITY TOURS")
+        Assert.Equal({5000D, 3000D, 0D, 2000D}, {"LESS THAN 30 DAYS", "Between 31 to 60 days", "Between 61 to 90 days", "above 91 days"}.Select(Function(C) CDec(R.Cells(C).Value)).ToArray)
+    End Sub
 End Class
