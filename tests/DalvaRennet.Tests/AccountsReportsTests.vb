@@ -182,4 +182,14 @@ Public Class AccountsReportsTests
         Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) "" & X.Cells("TITLE OF THE ACCOUNT").Value = "CITY TOURS")
         Assert.Equal({5000D, 3000D, 0D, 2000D}, {"LESS THAN 30 DAYS", "Between 31 to 60 days", "Between 61 to 90 days", "above 91 days"}.Select(Function(C) CDec(R.Cells(C).Value)).ToArray)
     End Sub
+    <Fact>
+    Public Sub CollectiveDuesListTheSundryDebtorsWithTheirBalances()
+        OpenAccount("ABC TRAVELS", 3, 1, 2)
+        OpenAccount("CITY TOURS", 3, 1, 2)
+        PostJournal(BOFYFY(FY).AddMonths(2), New Object() {"Debit", "ABC TRAVELS", "BILL", 5000}, New Object() {"Debit", "CITY TOURS", "BILL", 1200}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILLS", 6200})
+        Dim F As Frm_ShiftF12 = DalvaRen.net.My.MyProject.Forms.Frm_ShiftF12
+        LoadForm(F)
+        Dim Shown = F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) ("" & R.Cells(0).Value).Trim & " " & ("" & R.Cells(1).Value).Trim).ToArray
+        Assert.Equal({"ABC TRAVELS 5000.00 Dr", "CITY TOURS 1200.00 Dr", "Total 6200.00 Dr"}, Shown)
+    End Sub
 End Class

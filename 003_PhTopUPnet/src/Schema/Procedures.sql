@@ -972,14 +972,30 @@ isnull(g.[credit5], 0) - isnull(g.[debit5], 0) AS [May], isnull(g.[credit6], 0) 
 isnull(g.[credit9], 0) - isnull(g.[debit9], 0) AS [September], isnull(g.[credit10], 0) - isnull(g.[debit10], 0) AS [October], isnull(g.[credit11], 0) - isnull(g.[debit11], 0) AS [November], isnull(g.[credit12], 0) - isnull(g.[debit12], 0) AS [December]
 FROM glprimld g LEFT JOIN glgroup r ON r.code = g.grp LEFT JOIN glflag f ON f.code = g.flag LEFT JOIN glsubgrp s ON s.code = g.subgrp
 GO
--- shiftf12: fills temps12 with the accounts of the first company for the financial year of a date and their balances split as debit and credit (only the accounts linked across companies in linker when @linked is 1); caller: Frm_ShiftF12.vb (select * from temps12).
+-- shiftf12: fills temps12 with the sundry debtors (flag 3) of the first company for the financial year of a date: the name (aname), the net due over the linked companies as debit (negative) or credit balance, then a block per company (company 1 and each company marked link='Y', by number) of the link to its ledger (hyperN, 'shiftf12?fy=..&actno=..'), its balance (balance + company number), year (fy, fyN) and number (coN), and last the account's linkid in linker; a debtor whose companies' balances net to zero is kept only when @linked is 1; caller: Frm_ShiftF12.vb (select * from temps12).
 CREATE PROCEDURE shiftf12 @dt datetime, @linked int = 0
 AS
 SET NOCOUNT ON
 IF object_id('temps12') IS NOT NULL DROP TABLE temps12
-SELECT cgp_desc, CASE WHEN isnull(balance, 0) < 0 THEN -balance ELSE 0 END AS debitbal, CASE WHEN isnull(balance, 0) > 0 THEN balance ELSE 0 END AS creditbal, cgp_actno
-INTO temps12 FROM glprimld WHERE company = 1 AND fy = dbo.findfy(1, @dt) AND isnull(balance, 0) <> 0 AND (@linked = 0 OR cgp_actno IN (SELECT actnum FROM linker WHERE company = 1))
-ORDER BY cgp_desc
+DECLARE @d varchar(30), @co int, @n int, @bal varchar(1000), @cols varchar(4000), @sum varchar(1000), @any varchar(1000), @sql varchar(8000)
+SELECT @d = '''' + convert(varchar(30), @dt, 106) + '''', @co = 1, @n = 1, @sum = 'balance1', @any = 'balance1 <> 0'
+SET @cols = '''shiftf12?fy='' + ltrim(str(g.fy)) + ''&actno='' + ltrim(str(g.cgp_actno)) AS hyper1, isnull(g.balance, 0) AS balance1, g.fy AS fy, 1 AS co1'
+WHILE 1 = 1
+BEGIN
+SET @co = (SELECT min(company) FROM company WHERE link = 'Y' AND company > @co)
+IF @co IS NULL BREAK
+SET @n = @n + 1
+SET @bal = '(SELECT isnull(sum(g2.balance), 0) FROM linker l1 JOIN linker l2 ON l2.linkid = l1.linkid JOIN glprimld g2 ON g2.company = l2.company AND g2.cgp_actno = l2.actnum WHERE l1.company = 1 AND l1.actnum = g.cgp_actno AND l2.company = ' + ltrim(str(@co)) + ' AND g2.fy = dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + '))'
+SET @cols = @cols + ', ''shiftf12?fy='' + ltrim(str(dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + '))) + ''&actno='' + ltrim(str(isnull((SELECT TOP 1 l2.actnum FROM linker l1 JOIN linker l2 ON l2.linkid = l1.linkid WHERE l1.company = 1 AND l1.actnum = g.cgp_actno AND l2.company = ' + ltrim(str(@co)) + '), 0))) AS hyper' + ltrim(str(@n))
++ ', ' + @bal + ' AS balance' + ltrim(str(@co)) + ', dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + ') AS fy' + ltrim(str(@n)) + ', ' + ltrim(str(@co)) + ' AS co' + ltrim(str(@n))
+SELECT @sum = @sum + ' + balance' + ltrim(str(@co)), @any = @any + ' OR balance' + ltrim(str(@co)) + ' <> 0'
+END
+SET @sql = 'SELECT g.cgp_desc AS aname, convert(money, 0) AS debitbal, convert(money, 0) AS creditbal, ' + @cols + ', (SELECT TOP 1 linkid FROM linker WHERE company = 1 AND actnum = g.cgp_actno) AS linkid INTO temps12 FROM glprimld g WHERE g.company = 1 AND g.fy = dbo.findfy(1, ' + @d + ') AND g.flag = 3 ORDER BY g.cgp_desc'
+EXEC (@sql)
+SET @sql = 'DELETE FROM temps12 WHERE NOT (' + @any + ')' + CASE WHEN @linked = 1 THEN '' ELSE ' OR ' + @sum + ' = 0' END
+EXEC (@sql)
+SET @sql = 'UPDATE temps12 SET debitbal = CASE WHEN ' + @sum + ' < 0 THEN ' + @sum + ' ELSE 0 END, creditbal = CASE WHEN ' + @sum + ' > 0 THEN ' + @sum + ' ELSE 0 END'
+EXEC (@sql)
 GO
 -- smsinfo: the day's figures for the owner's SMS: rooms occupied, cash received (restaurant cash bills and cash advances), rent charged and banquet advances; caller: ModuleSMS.vb.
 CREATE PROCEDURE smsinfo @dt datetime, @rooms numeric(18,0) = NULL OUTPUT, @cash money = NULL OUTPUT, @rent money = NULL OUTPUT, @banquet money = NULL OUTPUT
