@@ -77,11 +77,11 @@ Public Class Frm_Suppliers
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
         If Trim(TBName.Text) = "" Then MsgBox("Supplier Name cannot be blank") : TBName.Focus() : Exit Sub
         If ComboBoxGL.SelectedIndex < 0 Then MsgBox("Select the GL Account of the Supplier") : ComboBoxGL.Focus() : Exit Sub
-        ' A new supplier takes the next sid and is a credit supplier (stmode 1); the GL account is
+        ' A new supplier is numbered by suppliers' identity (sid) and is a credit supplier (stmode 1); the GL account is
         ' kept per financial year in suppglac.
         Try
             ExecuteSQLWithParams("set xact_abort on begin tran declare @sid int set @sid=@osid " & _
-                "if @sid=0 begin select @sid=isnull(max(sid),0)+1 from suppliers with (tablockx) insert into suppliers (sid,name,stmode) values (@sid,@name,1) end else update suppliers set name=@name where sid=@sid " & _
+                "if @sid=0 begin insert into suppliers (name,stmode) values (@name,1) set @sid=scope_identity() end else update suppliers set name=@name where sid=@sid " & _
                 "delete from suppglac where supplier=@sid and fy=@fy insert into suppglac (sid,supplier,fy,glactno) values (@sid,@sid,@fy,@glactno) commit", _
                 New SqlClient.SqlParameter("@osid", m_Sid), New SqlClient.SqlParameter("@name", TBName.Text), New SqlClient.SqlParameter("@fy", m_FY), New SqlClient.SqlParameter("@glactno", ComboBoxGL.SelectedValue))
         Catch ex As Exception

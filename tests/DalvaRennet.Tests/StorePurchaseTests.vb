@@ -14,7 +14,7 @@ Public Class StorePurchaseTests
             "insert into storeitems (iname,storeno,luname,huname,luperhu,rate,strate,hsn,glactno) values ('RICE',1,'KG','BAG',10,500,0,'1006','') " &
             "insert into storeitems (iname,storeno,luname,huname,luperhu,rate,strate,hsn,glactno) values ('SUGAR',1,'KG','BAG',5,200,0,'1701','') " &
             "insert into storeprimary (ictrlno,fy,opgbal,balance) select ctrlno,(select fy from finyear where company=1),0,0 from storeitems " &
-            "insert into suppliers (sid,name,stmode) values (1,'FRESH FOODS',1) " &
+            "set identity_insert suppliers on insert into suppliers (sid,name,stmode) values (1,'FRESH FOODS',1) set identity_insert suppliers off " &
             "insert into suppglac (sid,supplier,fy,glactno) select 1,1,fy,901 from finyear where company=1")
         ' The bill's print preview is closed as soon as it shows.
         AddHandler Closer.Tick, Sub()

@@ -71,7 +71,7 @@ Public Class StoresFormsTests
     <Fact>
     Public Sub NewSupplierTakesTheNextNumberAndItsGLAccountForTheYear()
         Dim FY As Integer = GetFY(1, Now)
-        Harness.Scalar("insert into glprimld (fy,cgp_actno,cgp_desc) values (" & FY & ",501,'SUNDRY CREDITORS') insert into suppliers (sid,name,stmode) values (3,'OLD TRADERS',1)")
+        Harness.Scalar("insert into glprimld (fy,cgp_actno,cgp_desc) values (" & FY & ",501,'SUNDRY CREDITORS') set identity_insert suppliers on insert into suppliers (sid,name,stmode) values (3,'OLD TRADERS',1) set identity_insert suppliers off")
         Dim F As Frm_Suppliers = DalvaRen.net.My.MyProject.Forms.Frm_Suppliers
         F.Show()
         F.ButtonSave.PerformClick()

@@ -3295,7 +3295,7 @@ GO
 
 CREATE TABLE suppliers (
     [name] varchar(100) NULL DEFAULT '',
-    [sid] int NULL DEFAULT 0,
+    [sid] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [stmode] int NULL DEFAULT 0
 )
 GO
