@@ -20,6 +20,8 @@ Partial Public Class Frm_VPost_New
         Try
             ' A denied permission stops here, before any database work.
             If PWCheck1(26, m_Company, 5, 0) = False Then MsgBox("You are not permitted for voucher posting in this Company Account") : Exit Sub
+            ' A date the year's block (Frm_BlockFY) covers is refused, as the other voucher screens refuse it.
+            If ChkDate(DateTimePicker1.Value, m_Company, m_FY) = False Then MsgBox("Transaction Date beyond the Financial Year") : Exit Sub
             Dim xtype, ytype As String : xtype = "" : ytype = ""
 
             ' Index 2 is contra. A row counts only when its amount is non-zero and it has an

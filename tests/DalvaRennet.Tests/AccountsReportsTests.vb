@@ -80,18 +80,12 @@ Public Class AccountsReportsTests
         Assert.Equal(0D, CDec(Cash.Cells(Format(D.AddMonths(1), "MMMM")).Value))
     End Sub
     <Fact>
-    Public Sub AVoucherDatedBeforeTheBlockIsRefused()
+    Public Sub AJournalDatedBeforeTheBlockIsRefused()
         Dim B As Frm_BlockFY = DalvaRen.net.My.MyProject.Forms.Frm_BlockFY
         LoadForm(B)
         B.DateTimePicker1.Value = BOFYFY(FY).AddMonths(3)
         B.ButtonBlock.PerformClick()
-        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
-        LoadForm(R)
-        R.ComboBoxParty.SelectedValue = 23
-        R.ComboBoxCash.SelectedValue = 1
-        R.DateTimePicker1.Value = BOFYFY(FY).AddMonths(2)
-        R.TBAmount.Text = "400"
-        R.ButtonSave.PerformClick()
+        Assert.False(PostJournal(BOFYFY(FY).AddMonths(2), New Object() {"Debit", "MISCELLANEOUS EXPENSES", "TEA", 400}, New Object() {"Credit", "CASH", "TEA", 400}))
         Assert.Contains("Transaction Date beyond the Financial Year", Harness.Messages)
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers")))
     End Sub
@@ -119,8 +113,8 @@ Public Class AccountsReportsTests
     End Sub
     ' A journal from Voucher Posting (opened from the accounts window's toolbar) dated D: each line is the account picked
     ' from the form's account list, Debit or Credit, its narration and amount; a line with a bill number settles that
-    ' bill, picked in the bill-to-bill list the form opens on the line's narration.
-    Private Sub PostJournal(ByVal D As Date, ByVal ParamArray Lines()() As Object)
+    ' bill, picked in the bill-to-bill list the form opens on the line's narration. True when it is posted.
+    Private Function PostJournal(ByVal D As Date, ByVal ParamArray Lines()() As Object) As Boolean
         Dim Main As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
         User.OneTime = True
         Main.Show()
@@ -150,19 +144,19 @@ Public Class AccountsReportsTests
             F.Grid1.Rows(Row).Cells("narration").Value = Lines(Row)(2)
             F.Grid1.Rows(Row).Cells("amount").Value = CDec(Lines(Row)(3))
         Next
+        Harness.Messages.Clear()
         Harness.Answers.Enqueue(DialogResult.Yes)
         F.ButtonSave.PerformClick()
-        Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Vouchers Posted Successfully"))
-        Harness.Messages.Clear()
         F.Close()
-    End Sub
+        Return Harness.Messages.Any(Function(M) M.StartsWith("Vouchers Posted Successfully"))
+    End Function
 
     <Fact>
     Public Sub ABillToADebtorIsOutstandingUntilAReceiptAgainstItReducesIt()
         OpenAccount("ABC TRAVELS", 3, 1, 2)
         Dim D As Date = BOFYFY(FY).AddMonths(2)
-        PostJournal(D, New Object() {"Debit", "ABC TRAVELS", "BILL 101", 5000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL 101", 5000})
-        PostJournal(D.AddDays(5), New Object() {"Credit", "ABC TRAVELS", "CHEQUE", 4000, 0}, New Object() {"Debit", "CASH", "CHEQUE", 4000})
+        Assert.True(PostJournal(D, New Object() {"Debit", "ABC TRAVELS", "BILL 101", 5000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL 101", 5000}))
+        Assert.True(PostJournal(D.AddDays(5), New Object() {"Credit", "ABC TRAVELS", "CHEQUE", 4000, 0}, New Object() {"Debit", "CASH", "CHEQUE", 4000}))
         Dim F As FRM_SundryCreditors = DalvaRen.net.My.MyProject.Forms.FRM_SundryCreditors
         LoadForm(F)
         F.ComboBoxType.SelectedIndex = 0
@@ -173,7 +167,7 @@ Public Class AccountsReportsTests
     Public Sub AgeAnalysisPutsEachBillInTheBandOfItsDays()
         OpenAccount("CITY TOURS", 3, 1, 2)
         For Each Bill As Integer() In {New Integer() {10, 5000}, New Integer() {120, 2000}, New Integer() {45, 3000}}
-            PostJournal(Today.AddDays(-Bill(0)), New Object() {"Debit", "CITY TOURS", "BILL", Bill(1)}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL", Bill(1)})
+            Assert.True(PostJournal(Today.AddDays(-Bill(0)), New Object() {"Debit", "CITY TOURS", "BILL", Bill(1)}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL", Bill(1)}))
         Next
         Dim F As Frm_AgeAnalysis = DalvaRen.net.My.MyProject.Forms.Frm_AgeAnalysis
         LoadForm(F)
@@ -186,7 +180,7 @@ Public Class AccountsReportsTests
     Public Sub CollectiveDuesListTheSundryDebtorsWithTheirBalances()
         OpenAccount("ABC TRAVELS", 3, 1, 2)
         OpenAccount("CITY TOURS", 3, 1, 2)
-        PostJournal(BOFYFY(FY).AddMonths(2), New Object() {"Debit", "ABC TRAVELS", "BILL", 5000}, New Object() {"Debit", "CITY TOURS", "BILL", 1200}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILLS", 6200})
+        Assert.True(PostJournal(BOFYFY(FY).AddMonths(2), New Object() {"Debit", "ABC TRAVELS", "BILL", 5000}, New Object() {"Debit", "CITY TOURS", "BILL", 1200}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILLS", 6200}))
         Dim F As Frm_ShiftF12 = DalvaRen.net.My.MyProject.Forms.Frm_ShiftF12
         LoadForm(F)
         Dim Shown = F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) ("" & R.Cells(0).Value).Trim & " " & ("" & R.Cells(1).Value).Trim).ToArray
