@@ -36,12 +36,19 @@ Public Class AccountsReportsTests
     End Function
 
     <Fact>
-    Public Sub ABankOpenedAsABankIsListedForReconciliation()
+    Public Sub ABankOpenedAsABankIsListedAndItsEntriesReconcile()
         Dim Bank As Integer = OpenAccount("STATE BANK", 29)
+        Dim D As Date = BOFYFY(FY).AddMonths(2)
+        Assert.True(PostJournal(D, New Object() {"Debit", "STATE BANK", "CHEQUE 1234", 4000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "CHEQUE 1234", 4000}))
         Dim F As Frm_Recon = DalvaRen.net.My.MyProject.Forms.Frm_Recon
         LoadForm(F)
         F.ComboBoxBank.SelectedValue = Bank
         Assert.Equal("STATE BANK", F.ComboBoxBank.Text)
+        F.CheckBoxPending.Checked = True
+        F.DGV1.Rows(0).Cells("Cleared On").Value = D.AddDays(3)
+        F.ButtonSave.PerformClick()
+        Assert.Equal("Y", CStr(Harness.Scalar("select recon from vouchers where actnum=" & Bank)))
+        Assert.Contains("Balance as per bank 4000.00 Dr", F.LabelBal.Text)
     End Sub
     <Fact>
     Public Sub TwoProfitAndLossSubGroupsTakeTheirAccounts()
