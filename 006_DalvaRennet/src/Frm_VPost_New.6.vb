@@ -138,6 +138,7 @@ Partial Public Class Frm_VPost_New
                                         cm.Parameters("@ACTNUM").Value = "1"
                                         cm.Parameters("@AMTTYP").Value = IIf(xtype = "D", "C", "D")
                                         cm.Parameters("@payee").Value = ""
+                                        cm.Parameters("@TOTAMT").Value = "0"
                                         cm.ExecuteNonQuery()
                                     End If
 
