@@ -50,6 +50,7 @@ Public Class AccountsReportsTests
         Assert.Equal("Y", CStr(Harness.Scalar("select recon from vouchers where actnum=" & Bank)))
         Assert.Contains("Balance as per bank 4000.00 Dr", F.LabelBal.Text)
     End Sub
+
     <Fact>
     Public Sub TwoProfitAndLossSubGroupsTakeTheirAccounts()
         Dim F As Frm_PLGroup = DalvaRen.net.My.MyProject.Forms.Frm_PLGroup
@@ -68,6 +69,7 @@ Public Class AccountsReportsTests
         Assert.Equal("ROOMS DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=31 and g.fy=" & FY)))
         Assert.Equal("F&B DIVISION", CStr(Harness.Scalar("select s.name from glprimld g join glsubgrp s on s.code=g.subgrp where g.cgp_actno=3 and g.fy=" & FY)))
     End Sub
+
     <Fact>
     Public Sub CashFlowStatementShowsTheMonthsFlows()
         Dim D As Date = BOFYFY(FY).AddMonths(2)
@@ -86,6 +88,7 @@ Public Class AccountsReportsTests
         Assert.Equal(-400D, CDec(Cash.Cells(Format(D, "MMMM")).Value))
         Assert.Equal(0D, CDec(Cash.Cells(Format(D.AddMonths(1), "MMMM")).Value))
     End Sub
+
     <Fact>
     Public Sub AJournalDatedBeforeTheBlockIsRefused()
         Dim B As Frm_BlockFY = DalvaRen.net.My.MyProject.Forms.Frm_BlockFY
@@ -96,6 +99,7 @@ Public Class AccountsReportsTests
         Assert.Contains("Transaction Date beyond the Financial Year", Harness.Messages)
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers")))
     End Sub
+
     <Fact>
     Public Sub ExportWritesTheChosenRowsToAnExcelFile()
         Dim File As String = IO.Path.Combine(IO.Path.GetTempPath, "export" & Guid.NewGuid.ToString("N") & ".xlsx")
@@ -118,6 +122,7 @@ Public Class AccountsReportsTests
             Assert.DoesNotContain("SUNDRY DEBTORS", Strings)
         End Using
     End Sub
+
     ' A journal from Voucher Posting (opened from the accounts window's toolbar) dated D: each line is the account picked
     ' from the form's account list, Debit or Credit, its narration and amount; a line with a bill number settles that
     ' bill, picked in the bill-to-bill list the form opens on the line's narration. True when it is posted.
@@ -170,6 +175,7 @@ Public Class AccountsReportsTests
         Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells("Account").Value) = "ABC TRAVELS")
         Assert.Equal(1000D, CDec(R.Cells("Outstanding").Value))
     End Sub
+
     <Fact>
     Public Sub AgeAnalysisPutsEachBillInTheBandOfItsDays()
         OpenAccount("CITY TOURS", 3, 1, 2)
@@ -183,6 +189,7 @@ Public Class AccountsReportsTests
         Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) "" & X.Cells("TITLE OF THE ACCOUNT").Value = "CITY TOURS")
         Assert.Equal({5000D, 3000D, 0D, 2000D}, {"LESS THAN 30 DAYS", "Between 31 to 60 days", "Between 61 to 90 days", "above 91 days"}.Select(Function(C) CDec(R.Cells(C).Value)).ToArray)
     End Sub
+
     <Fact>
     Public Sub CollectiveDuesListTheSundryDebtorsWithTheirBalances()
         OpenAccount("ABC TRAVELS", 3, 1, 2)
