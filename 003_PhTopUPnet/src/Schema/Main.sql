@@ -454,13 +454,6 @@ CREATE TABLE cashboxuser (
 )
 GO
 
-CREATE TABLE cashflow (
-    [company] int NULL DEFAULT 0,
-    [fy] int NULL DEFAULT 0,
-    [grp] int NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE chalan (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [add1] varchar(500) NULL DEFAULT '',
@@ -1383,7 +1376,7 @@ CREATE TABLE glprimld (
     [st_actnum] decimal(18,2) NULL DEFAULT 0,
     [status] varchar(100) NULL DEFAULT '',
     [sttableno] int NULL DEFAULT 0,
-    [subgrp] varchar(100) NULL DEFAULT '',
+    [subgrp] int NULL DEFAULT 0,
     [tdno] int NULL DEFAULT 0,
     [txnglno] varchar(100) NULL DEFAULT '',
     [txnno] int NULL DEFAULT 0,
@@ -1392,7 +1385,7 @@ CREATE TABLE glprimld (
 GO
 
 CREATE TABLE glsubgrp (
-    [code] int NULL DEFAULT 0,
+    [code] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [name] varchar(100) NULL DEFAULT ''
 )
 GO
@@ -3314,7 +3307,7 @@ GO
 
 CREATE TABLE suppliers (
     [name] varchar(100) NULL DEFAULT '',
-    [sid] int NULL DEFAULT 0,
+    [sid] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [stmode] int NULL DEFAULT 0
 )
 GO

@@ -57,7 +57,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 lic3 FROM companylic WHERE company = @company AND fromdate <= @dt ORDER BY fromdate DESC), '')
 END
 GO
--- updtbal: keeps glprimld.balance and ltxndt for the accounts that vouchers are posted to, removed from or changed on; Main1 refuses to start without it.
+-- updtbal: keeps glprimld.balance, ltxndt and the monthly debits and credits (debit1..12, credit1..12 by the month of txndt) for the accounts that vouchers are posted to, removed from or changed on; Main1 refuses to start without it.
 CREATE TRIGGER updtbal ON vouchers AFTER INSERT, UPDATE, DELETE
 AS
 SET NOCOUNT ON
@@ -66,6 +66,17 @@ WHERE EXISTS (SELECT * FROM deleted d WHERE d.company = glprimld.company AND d.f
 UPDATE glprimld SET balance = balance + isnull((SELECT sum(CASE WHEN i.amttyp = 'C' THEN i.amt ELSE -i.amt END) FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno), 0),
 ltxndt = (SELECT max(i.txndt) FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
 WHERE EXISTS (SELECT * FROM inserted i WHERE i.company = glprimld.company AND i.fy = glprimld.fy AND i.actnum = glprimld.cgp_actno)
+IF object_id('tempdb..#flow') IS NOT NULL DROP TABLE #flow
+SELECT company, fy, actnum, month(txndt) AS m, CASE WHEN amttyp = 'C' THEN 0 ELSE amt END AS dr, CASE WHEN amttyp = 'C' THEN amt ELSE 0 END AS cr INTO #flow FROM inserted
+INSERT INTO #flow SELECT company, fy, actnum, month(txndt), CASE WHEN amttyp = 'C' THEN 0 ELSE -amt END, CASE WHEN amttyp = 'C' THEN -amt ELSE 0 END FROM deleted
+UPDATE glprimld SET debit1 = isnull(debit1, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 1 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit1 = isnull(credit1, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 1 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit2 = isnull(debit2, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 2 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit2 = isnull(credit2, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 2 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit3 = isnull(debit3, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 3 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit3 = isnull(credit3, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 3 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit4 = isnull(debit4, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 4 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit4 = isnull(credit4, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 4 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit5 = isnull(debit5, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 5 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit5 = isnull(credit5, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 5 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit6 = isnull(debit6, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 6 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit6 = isnull(credit6, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 6 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit7 = isnull(debit7, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 7 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit7 = isnull(credit7, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 7 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit8 = isnull(debit8, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 8 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit8 = isnull(credit8, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 8 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit9 = isnull(debit9, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 9 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit9 = isnull(credit9, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 9 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit10 = isnull(debit10, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 10 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit10 = isnull(credit10, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 10 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0),
+debit11 = isnull(debit11, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 11 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit11 = isnull(credit11, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 11 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), debit12 = isnull(debit12, 0) + isnull((SELECT sum(dr) FROM #flow f WHERE f.m = 12 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0), credit12 = isnull(credit12, 0) + isnull((SELECT sum(cr) FROM #flow f WHERE f.m = 12 AND f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno), 0)
+WHERE EXISTS (SELECT * FROM #flow f WHERE f.company = glprimld.company AND f.fy = glprimld.fy AND f.actnum = glprimld.cgp_actno)
+DROP TABLE #flow
 GO
 -- spcu: brings the chart entry of an account (or the whole chart, called without one) into glprimld for every company and financial year: adds the missing ledger and renews its description and flags (group 7, profit & loss, is a revenue account: al 'Z'); callers: Form1.UpDtChart (003), Frm_Chart.vb:195.
 CREATE PROCEDURE spcu @actno int = NULL
@@ -173,7 +184,7 @@ INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, 
 VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
--- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0; updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
+-- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
 CREATE PROCEDURE pbpv1u @table varchar(100), @channelcode varchar(50) = '', @grno int = 0, @ogrno numeric(18,0) = NULL OUTPUT, @mvchno int = 0, @txntype varchar(10) = '', @user varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -185,11 +196,16 @@ SET @sql = 'insert into vouchers (company,fy,grno,mvchno,channelcode,[user],tmst
 + 'case when ''' + replace(isnull(@txntype, ''), '''', '''''') + '''='''' then txntyp else ''' + replace(isnull(@txntype, ''), '''', '''''') + ''' end from ' + ltrim(rtrim(@table))
 EXEC (@sql)
 IF @@ERROR <> 0 RAISERROR('Error in posting Vouchers', 16, 1)
+UPDATE vouchers SET txnno = ctrlno WHERE grno = @grno AND isnull(txnno, 0) = 0
+UPDATE vouchers SET totamt_balance = isnull(totamt_balance, 0) - isnull((SELECT sum(p.amt) FROM vouchers p WHERE p.grno = @grno AND p.chlno_rtxnno = vouchers.txnno AND p.actnum = vouchers.actnum), 0)
+WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE grno = @grno AND isnull(chlno_rtxnno, 0) <> 0)
 GO
--- delgrno: removes a posted voucher group of a company and year (updtbal takes its amounts off the balances) and returns how many lines went; caller: Frm_VCH_Edit.vb (delete, and edit before pbpv1u posts again).
+-- delgrno: removes a posted voucher group of a company and year (updtbal takes its amounts off the balances, the bills it settled are open again) and returns how many lines went; caller: Frm_VCH_Edit.vb (delete, and edit before pbpv1u posts again).
 CREATE PROCEDURE delgrno @company int, @fy int, @grno int, @txndt datetime, @out int = NULL OUTPUT
 AS
 SET NOCOUNT ON
+UPDATE vouchers SET totamt_balance = isnull(totamt_balance, 0) + isnull((SELECT sum(p.amt) FROM vouchers p WHERE p.company = @company AND p.fy = @fy AND p.grno = @grno AND p.chlno_rtxnno = vouchers.txnno AND p.actnum = vouchers.actnum), 0)
+WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno AND isnull(chlno_rtxnno, 0) <> 0)
 DELETE FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno
 SET @out = @@ROWCOUNT
 GO
@@ -953,14 +969,38 @@ UNION ALL SELECT CASE @pmode WHEN 1 THEN 1 WHEN 5 THEN 22 WHEN 3 THEN 23 WHEN 4 
 WHERE v <> 0
 IF @@ERROR <> 0 RAISERROR('Error in posting the Restaurant Bill', 16, 1)
 GO
--- shiftf12: fills temps12 with the accounts of the first company for the financial year of a date and their balances split as debit and credit (only the accounts linked across companies in linker when @linked is 1); caller: Frm_ShiftF12.vb (select * from temps12).
+-- cashflow: each account of a company's year with its group, category and P/L sub-group names and its flow of each calendar month (credit minus debit); read by Frm_CashFlow.
+CREATE VIEW cashflow AS
+SELECT g.[company], g.[fy], g.[grp], g.[flag], isnull(r.[name], '') AS [grpname], isnull(f.[name], '') AS [flgname], isnull(s.[name], '') AS [sgrpname], g.[cgp_desc] AS [Title of Account], isnull(g.[opgbal], 0) AS [opgbal], isnull(g.[balance], 0) AS [balance],
+isnull(g.[credit1], 0) - isnull(g.[debit1], 0) AS [January], isnull(g.[credit2], 0) - isnull(g.[debit2], 0) AS [February], isnull(g.[credit3], 0) - isnull(g.[debit3], 0) AS [March], isnull(g.[credit4], 0) - isnull(g.[debit4], 0) AS [April],
+isnull(g.[credit5], 0) - isnull(g.[debit5], 0) AS [May], isnull(g.[credit6], 0) - isnull(g.[debit6], 0) AS [June], isnull(g.[credit7], 0) - isnull(g.[debit7], 0) AS [July], isnull(g.[credit8], 0) - isnull(g.[debit8], 0) AS [August],
+isnull(g.[credit9], 0) - isnull(g.[debit9], 0) AS [September], isnull(g.[credit10], 0) - isnull(g.[debit10], 0) AS [October], isnull(g.[credit11], 0) - isnull(g.[debit11], 0) AS [November], isnull(g.[credit12], 0) - isnull(g.[debit12], 0) AS [December]
+FROM glprimld g LEFT JOIN glgroup r ON r.code = g.grp LEFT JOIN glflag f ON f.code = g.flag LEFT JOIN glsubgrp s ON s.code = g.subgrp
+GO
+-- shiftf12: fills temps12 with the sundry debtors (flag 3) of the first company for the financial year of a date: the name (aname), the net due over the linked companies as debit (negative) or credit balance, then a block per company (company 1 and each company marked link='Y', by number) of the link to its ledger (hyperN, 'shiftf12?fy=..&actno=..'), its balance (balance + company number), year (fy, fyN) and number (coN), and last the account's linkid in linker; a debtor whose companies' balances net to zero is kept only when @linked is 1; caller: Frm_ShiftF12.vb (select * from temps12).
 CREATE PROCEDURE shiftf12 @dt datetime, @linked int = 0
 AS
 SET NOCOUNT ON
 IF object_id('temps12') IS NOT NULL DROP TABLE temps12
-SELECT cgp_desc, CASE WHEN isnull(balance, 0) < 0 THEN -balance ELSE 0 END AS debitbal, CASE WHEN isnull(balance, 0) > 0 THEN balance ELSE 0 END AS creditbal, cgp_actno
-INTO temps12 FROM glprimld WHERE company = 1 AND fy = dbo.findfy(1, @dt) AND isnull(balance, 0) <> 0 AND (@linked = 0 OR cgp_actno IN (SELECT actnum FROM linker WHERE company = 1))
-ORDER BY cgp_desc
+DECLARE @d varchar(30), @co int, @n int, @bal varchar(1000), @cols varchar(4000), @sum varchar(1000), @any varchar(1000), @sql varchar(8000)
+SELECT @d = '''' + convert(varchar(30), @dt, 106) + '''', @co = 1, @n = 1, @sum = 'balance1', @any = 'balance1 <> 0'
+SET @cols = '''shiftf12?fy='' + ltrim(str(g.fy)) + ''&actno='' + ltrim(str(g.cgp_actno)) AS hyper1, isnull(g.balance, 0) AS balance1, g.fy AS fy, 1 AS co1'
+WHILE 1 = 1
+BEGIN
+SET @co = (SELECT min(company) FROM company WHERE link = 'Y' AND company > @co)
+IF @co IS NULL BREAK
+SET @n = @n + 1
+SET @bal = '(SELECT isnull(sum(g2.balance), 0) FROM linker l1 JOIN linker l2 ON l2.linkid = l1.linkid JOIN glprimld g2 ON g2.company = l2.company AND g2.cgp_actno = l2.actnum WHERE l1.company = 1 AND l1.actnum = g.cgp_actno AND l2.company = ' + ltrim(str(@co)) + ' AND g2.fy = dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + '))'
+SET @cols = @cols + ', ''shiftf12?fy='' + ltrim(str(dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + '))) + ''&actno='' + ltrim(str(isnull((SELECT TOP 1 l2.actnum FROM linker l1 JOIN linker l2 ON l2.linkid = l1.linkid WHERE l1.company = 1 AND l1.actnum = g.cgp_actno AND l2.company = ' + ltrim(str(@co)) + '), 0))) AS hyper' + ltrim(str(@n))
++ ', ' + @bal + ' AS balance' + ltrim(str(@co)) + ', dbo.findfy(' + ltrim(str(@co)) + ', ' + @d + ') AS fy' + ltrim(str(@n)) + ', ' + ltrim(str(@co)) + ' AS co' + ltrim(str(@n))
+SELECT @sum = @sum + ' + balance' + ltrim(str(@co)), @any = @any + ' OR balance' + ltrim(str(@co)) + ' <> 0'
+END
+SET @sql = 'SELECT g.cgp_desc AS aname, convert(money, 0) AS debitbal, convert(money, 0) AS creditbal, ' + @cols + ', (SELECT TOP 1 linkid FROM linker WHERE company = 1 AND actnum = g.cgp_actno) AS linkid INTO temps12 FROM glprimld g WHERE g.company = 1 AND g.fy = dbo.findfy(1, ' + @d + ') AND g.flag = 3 ORDER BY g.cgp_desc'
+EXEC (@sql)
+SET @sql = 'DELETE FROM temps12 WHERE NOT (' + @any + ')' + CASE WHEN @linked = 1 THEN '' ELSE ' OR ' + @sum + ' = 0' END
+EXEC (@sql)
+SET @sql = 'UPDATE temps12 SET debitbal = CASE WHEN ' + @sum + ' < 0 THEN ' + @sum + ' ELSE 0 END, creditbal = CASE WHEN ' + @sum + ' > 0 THEN ' + @sum + ' ELSE 0 END'
+EXEC (@sql)
 GO
 -- smsinfo: the day's figures for the owner's SMS: rooms occupied, cash received (restaurant cash bills and cash advances), rent charged and banquet advances; caller: ModuleSMS.vb.
 CREATE PROCEDURE smsinfo @dt datetime, @rooms numeric(18,0) = NULL OUTPUT, @cash money = NULL OUTPUT, @rent money = NULL OUTPUT, @banquet money = NULL OUTPUT
