@@ -32,6 +32,86 @@ Public Class RunningOrderTests
         Return S
     End Function
 
+    ' What a new restaurant enters before its first order, each from its own screen: this computer's outlet with GST and
+    ' round-off, GST at 5 % in the tax table the outlet takes, a waiter, table 5, a soup at 105.50 and a soda at 60.
+    Private Sub SetUpRestaurant()
+        SaveOutletSettings()
+        Main.ServiceTaxMasterTableToolStripMenuItem.PerformClick()
+        Dim T As Frm_STTableR = DalvaRen.net.My.MyProject.Forms.Frm_STTableR
+        Dim GST As DataTable = CType(T.DGV1.DataSource, DataTable)
+        Dim R As DataRow = GST.NewRow
+        R("company") = 1 : R("sttableno") = 0 : R("taxname") = "GST" : R("rate") = 5 : R("samt") = 0 : R("eamt") = 9999999
+        R("sdt") = Now.Date.AddYears(-1) : R("edt") = Now.Date.AddYears(5)
+        GST.Rows.Add(R)
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        T.ButtonUpdate.PerformClick()
+        Main.WaiterListToolStripMenuItem.PerformClick()
+        Dim W As Frm_Waiter = DalvaRen.net.My.MyProject.Forms.Frm_Waiter
+        W.ButtonNew.PerformClick()
+        W.TbNumber1.Text = "RAJU"
+        W.ButtonSave.PerformClick()
+        W.Close()
+        Main.TableListToolStripMenuItem.PerformClick()
+        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("5")
+        Tb.ButtonSave.PerformClick()
+        Tb.Close()
+        Main.CreateEditItemsToolStripMenuItem.PerformClick()
+        Dim M As Frm_MenuList = DalvaRen.net.My.MyProject.Forms.Frm_MenuList
+        M.TabControl1.SelectedIndex = 2
+        M.TBGroup.Text = "SOUPS"
+        M.Button1.PerformClick()
+        For Each Item In {Tuple.Create("TOMATO SOUP", "105.50"), Tuple.Create("LIME SODA", "60")}
+            M.TabControl1.SelectedIndex = 1
+            M.TBName2.Text = Item.Item1
+            M.ComboBoxGrp2.SelectedIndex = 0
+            M.TBNewRate.Text = Item.Item2
+            M.TBNewTax.Text = "0"
+            M.CheckBoxAddAll.Checked = True
+            M.ButtonUpdate3.PerformClick()
+        Next
+        M.Close()
+        ' "3-Running Orders" takes this computer's orders for outlet 1 (its outlets' dialog), then opens again with its items.
+        Main.ToolStripMenuItem7.PerformClick()
+        Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
+        K.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim D As Frm_SelectMultiOutlet = DalvaRen.net.My.MyProject.Forms.Frm_SelectMultiOutlet
+                                            D.ListView1.Items(0).Checked = True
+                                            D.ButtonUpdate.PerformClick()
+                                            D.Close()
+                                        End Sub))
+        K.Button1.PerformClick()
+        K.Close()
+        Harness.Messages.Clear()
+    End Sub
+
+    ' An order of the table's items, picked in the item list of the grid's rows, with their quantities.
+    Private Sub Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer))
+        Main.ToolStripMenuItem7.PerformClick()
+        Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
+        K.ComboServiceType.SelectedIndex = 0
+        K.TBTABLENO.txtSelection.Text = Table
+        For I As Integer = 0 To Items.Length - 1
+            If I > 0 Then K.Grid1.Rows.Add(1)
+            K.Grid1.CurrentCell = K.Grid1(0, I)
+            K.PBList1.txtSelection.Text = ""
+            K.PBList1.txtSelection.Text = "." & Items(I).Item1
+            K.Grid1(2, I).Value = Items(I).Item2
+        Next
+        K.Button2.PerformClick()
+        K.KOTText.Text = Kot
+        K.ButtonUpdate.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ARunningOrderIsSavedForThePickedTable()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Assert.DoesNotContain("Select the Table Service", Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1 and pend_code='5' and bno=0 and waiter=(select code from waiter where name='RAJU')")))
+        Assert.Equal(271D, CDec(Harness.Scalar("select sum(qty*rate) from currentkot")))
+    End Sub
+
     <Fact>
     Public Sub RMSConfigurationSavesThisComputersOutletWithItsGST()
         SaveOutletSettings()
