@@ -53,7 +53,9 @@ Public Class RunningOrderTests
         W.Close()
         Main.TableListToolStripMenuItem.PerformClick()
         Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        ' Mono's grid shows a row added to its table once the next one is added.
         CType(Tb.DGV1.DataSource, DataTable).Rows.Add("5")
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
         Tb.ButtonSave.PerformClick()
         Tb.Close()
         Main.CreateEditItemsToolStripMenuItem.PerformClick()
