@@ -22,7 +22,6 @@ Public Class Frm_STTableR
         For Each C As DataColumn In DT.Columns
             If Not C.AutoIncrement Then Cols.Add(C.ColumnName)
         Next
-        Dim SQL As String = "insert into " & TableName & " ([" & String.Join("],[", Cols) & "]) values (@p" & String.Join(",@p", Enumerable.Range(0, Cols.Count)) & ")"
         Using Cn As New SqlConnection(CnString)
             Cn.Open()
             Dim Tr As SqlTransaction = Cn.BeginTransaction
@@ -31,9 +30,11 @@ Public Class Frm_STTableR
                 Cmd.ExecuteNonQuery()
                 For Each R As DataRow In DT.Rows
                     If R.RowState = DataRowState.Deleted Then Continue For
-                    Cmd = New SqlCommand(SQL, Cn, Tr)
-                    For I As Integer = 0 To Cols.Count - 1
-                        Cmd.Parameters.AddWithValue("@p" & I, R(Cols(I)))
+                    ' A cell left empty takes the column's default, as the readers of the table expect a value.
+                    Dim Given As List(Of String) = Cols.Where(Function(C) Not IsDBNull(R(C))).ToList
+                    Cmd = New SqlCommand("insert into " & TableName & " ([" & String.Join("],[", Given) & "]) values (@p" & String.Join(",@p", Enumerable.Range(0, Given.Count)) & ")", Cn, Tr)
+                    For I As Integer = 0 To Given.Count - 1
+                        Cmd.Parameters.AddWithValue("@p" & I, R(Given(I)))
                     Next
                     Cmd.ExecuteNonQuery()
                 Next

@@ -112,7 +112,8 @@ Public Class Frm_TouchTable
                 CMD.Parameters.AddWithValue("@outlet", G_TouchOutlet)
                 m_KOT = CMD.ExecuteScalar
             End If
-            CMD = New SqlCommand("insert into currentkot (outlet,kot,code,qty,rate,pend_type,pend_code,bno,waiter,txndt) values (@outlet,@kot,@code,1,@rate,@ptype,@pcode,0,0,getdate())", CN)
+            ' The item's VAT rate and amount as the touch bill works them out (kitmast.tax), and the first waiter as the order screen's default.
+            CMD = New SqlCommand("insert into currentkot (outlet,kot,code,qty,rate,strate,tax,pend_type,pend_code,bno,waiter,txndt) select @outlet,@kot,@code,1,@rate,isnull(tax,0),round(@rate*isnull(tax,0)/100,2),@ptype,@pcode,0,1,getdate() from kitmast where code=@code", CN)
             CMD.Parameters.AddWithValue("@outlet", G_TouchOutlet)
             CMD.Parameters.AddWithValue("@kot", m_KOT)
             CMD.Parameters.AddWithValue("@code", Code)

@@ -73,6 +73,12 @@ Public Class RunningOrderTests
             M.ButtonUpdate3.PerformClick()
         Next
         M.Close()
+        ' The outlets billed on this computer.
+        Main.ToolStripMenuItem5.PerformClick()
+        Dim A As Frm_OutletAllow = DalvaRen.net.My.MyProject.Forms.Frm_OutletAllow
+        A.ListView1.Items(0).Checked = True
+        A.ButtonSave.PerformClick()
+        A.Close()
         ' "3-Running Orders" takes this computer's orders for outlet 1 (its outlets' dialog), then opens again with its items.
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
@@ -112,6 +118,31 @@ Public Class RunningOrderTests
         Assert.DoesNotContain("Select the Table Service", Harness.Messages)
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1 and pend_code='5' and bno=0 and waiter=(select code from waiter where name='RAJU')")))
         Assert.Equal(271D, CDec(Harness.Scalar("select sum(qty*rate) from currentkot")))
+    End Sub
+
+    ' "4-Running Order - Billing": the table's bill, for two.
+    Private Function Bill(ByVal Table As String) As Frm_KOT_Final
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        Dim R As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = Table)
+        F.Grid1.CurrentCell = R.Cells("pend_code")
+        R.Cells("check").Value = True
+        F.TBPax.Text = "2"
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonUpdate.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub ARunningOrdersBillCarriesItsGSTAndRoundOffAndPrints()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Conversion")))
+        ' 211 + 60 with GST at 5 % (10.55 + 3.00) is 284.55, rounded to 285.00.
+        Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
+        Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
+        Assert.Equal(0.45D, CDec(Harness.Scalar("select roamt from kithist1")))
     End Sub
 
     <Fact>

@@ -995,11 +995,12 @@ FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
 WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
 ) x GROUP BY hsn, description, rate ORDER BY hsn, rate
 GO
--- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it) and the bill's round-off (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
 CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
 AS
 SET NOCOUNT ON
-DECLARE @outlet int, @bno int, @sno int, @disc money, @coupon money, @sql varchar(1000)
+DECLARE @outlet int, @bno int, @sno int, @disc money, @coupon money, @sql varchar(1000), @k int, @amt money, @dt datetime, @st decimal(14,2), @cs decimal(14,2), @cs2 money, @tot money, @ro money
+SET @dt = getdate()
 CREATE TABLE #d (outlet int, discount money, couponamt money)
 IF rtrim(isnull(@disctable, '')) <> '' EXEC ('insert into #d (outlet,discount,couponamt) select outlet,discount,couponamt from ' + @disctable)
 CREATE TABLE #c (outlet int, amt money)
@@ -1014,6 +1015,19 @@ SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
 SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
 UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
+UPDATE currentkot SET tax = round(isnull(qty, 0) * isnull(rate, 0) * isnull(strate, 0) / 100, 2), st1 = 0, cess1 = 0, cess21 = 0 WHERE bno = @bno
+SET @k = 0
+WHILE EXISTS (SELECT * FROM outlet WHERE code = @outlet AND servicetax = 'Y') AND EXISTS (SELECT * FROM currentkot WHERE bno = @bno AND kotctrlno > @k)
+BEGIN
+SELECT @k = min(kotctrlno) FROM currentkot WHERE bno = @bno AND kotctrlno > @k
+SELECT @amt = isnull(qty, 0) * isnull(rate, 0) FROM currentkot WHERE kotctrlno = @k
+EXEC getservicetaxr @amt, @dt, @st OUTPUT, @cs OUTPUT, @outlet, 1000, @cs2 OUTPUT
+UPDATE currentkot SET st1 = @st, cess1 = @cs, cess21 = @cs2 WHERE kotctrlno = @k
+END
+SELECT @tot = sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + @packing - @coupon FROM currentkot WHERE bno = @bno
+SET @ro = 0
+IF EXISTS (SELECT * FROM outlet WHERE code = @outlet AND roundoff = 'Y') SET @ro = CASE WHEN @tot - floor(@tot) > 0.5 OR (@tot - floor(@tot) = 0.5 AND isnull((SELECT TOP 1 g_kitroff FROM setting), 0) = 1) THEN ceiling(@tot) - @tot ELSE floor(@tot) - @tot END
+UPDATE currentkot SET roamt = @ro WHERE bno = @bno
 INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax)
 SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
 CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
