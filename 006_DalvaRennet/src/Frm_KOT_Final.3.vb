@@ -223,7 +223,7 @@ Partial Public Class Frm_KOT_Final
 
             If OFRDSI < Grid2.Rows.Count Then
                 Grid2.FirstDisplayedScrollingRowIndex = OFRDSI
-                If OCIX < Grid2.Rows.Count Then Grid2.CurrentCell = Grid2(Grid2.FirstDisplayedCell.ColumnIndex, OCIX)
+                If OCIX < Grid2.Rows.Count Then Grid2.CurrentCell = Grid2(If(Grid2.FirstDisplayedCell Is Nothing, 0, Grid2.FirstDisplayedCell.ColumnIndex), OCIX)
             End If
         End If
         ' Only door-delivery orders carry a GSTIN, read from doorcust.

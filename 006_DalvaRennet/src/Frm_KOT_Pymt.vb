@@ -26,14 +26,14 @@ Public Class Frm_KOT_Pymt
             RowID = DGV1.CurrentRow.Index
             SRowID = DGV1.FirstDisplayedScrollingRowIndex
         End If
-        P1 = Grid1.CurrentRow.Cells("pend_code").Value
+        P1 = Grid1.CurrentRow.Cells("pend_Code").Value
         P2 = Grid1.CurrentRow.Cells("pend_type").Value
         SQL = "select name,qty,rate,qty*rate amt,tax,damt,scamt,st1+cess1+cess21 st,(rate*qty)+tax+scamt-damt+sc1+st1+cess1+cess21 amount,kotctrlno,kotconstant " _
         & " from currentkot_v11 where pend_code='" & P1 & "' and pend_type=" & P2
         ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
         SQL = "select max(isnull(roamt,0)) roamt,sum(isnull(servicetax,0)) servicetax,sum(isnull(cess,0)) cess " _
         & "from (select min(roamt) roamt,min(servicetax) servicetax,min(cess) cess from currentkot_v11" _
-        & " where pend_code='" & Grid1.CurrentRow.Cells("pend_code").Value _
+        & " where pend_code='" & Grid1.CurrentRow.Cells("pend_Code").Value _
         & "' and pend_type=" & Grid1.CurrentRow.Cells("pend_type").Value & " group by outlet) a"
         R = GetDR(SQL, 0, 1000000)
         T = GiveNull(DS.Tables("1").Compute("sum([amount])", ""), 0, 0)
@@ -136,7 +136,7 @@ Public Class Frm_KOT_Pymt
             If SRowID < DGV1.Rows.Count Then
                 DGV1.FirstDisplayedScrollingRowIndex = SRowID
                 If RowID < DGV1.Rows.Count Then
-                    DGV1.CurrentCell = DGV1(DGV1.FirstDisplayedCell.ColumnIndex, RowID)
+                    DGV1.CurrentCell = DGV1(If(DGV1.FirstDisplayedCell Is Nothing, 0, DGV1.FirstDisplayedCell.ColumnIndex), RowID)
                 End If
             End If
         End If
@@ -168,9 +168,9 @@ Public Class Frm_KOT_Pymt
         DGV2.DataSource = Nothing
         ExecuteSQLDs(DS, SQL, "grid1", 10000000, 0, "org")
         Grid1.DataSource = DS.Tables("grid1")
-        Grid1.Columns("pend_code").Width = 0
+        Grid1.Columns("pend_Code").Width = 0
         Grid1.Columns("pend_code1").Width = 60
-        Grid1.Columns("bILL No.").Width = 60
+        Grid1.Columns("Bill No.").Width = 60
         Grid1.Columns("Total Amount").Width = 70
 
         Grid1.Columns("Total Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -179,7 +179,7 @@ Public Class Frm_KOT_Pymt
         Grid1.Columns("pend_type").Visible = False
         Grid1.Columns("ctrlno").Visible = False
         Grid1.Columns("bno").Visible = False
-        Grid1.Columns("pend_Code1").HeaderText = "Table/Rno"
+        Grid1.Columns("pend_code1").HeaderText = "Table/Rno"
         Grid1.Columns("pend_code1").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
     End Sub
 
@@ -407,13 +407,13 @@ Public Class Frm_KOT_Pymt
             End If
             Dim RowNO As Integer
             RowNO = Grid1.CurrentRow.Index
-            ExecuteSQLDs(DS, "select bno from currentkot where pend_code='" & Grid1.Rows(RowNO).Cells("pend_code").Value & "' and pend_type=" _
+            ExecuteSQLDs(DS, "select bno from currentkot where pend_code='" & Grid1.Rows(RowNO).Cells("pend_Code").Value & "' and pend_type=" _
             & Grid1.Rows(RowNO).Cells("pend_type").Value & " group by bno", "bills", 10000000, 0, "org")
             Using cn As New SqlConnection(CnString)
                 cn.Open()
                 Dim cmd As New SqlCommand("exec spkblp @pcode,@out,@gno,@p1,@p2,@p3,@ptype,'',0,@pamt,@rname,@rnum,@rtype,@gnomop,@mop,@gstin", cn)
                 cmd.CommandTimeout = 0
-                cmd.Parameters.AddWithValue("@pcode", CStr(Grid1.Rows(RowNO).Cells("pend_code").Value))
+                cmd.Parameters.AddWithValue("@pcode", CStr(Grid1.Rows(RowNO).Cells("pend_Code").Value))
                 cmd.Parameters.AddWithValue("@out", OUT)
                 cmd.Parameters.AddWithValue("@gno", gno)
                 cmd.Parameters.AddWithValue("@p1", If(P1, ""))
@@ -615,7 +615,7 @@ L0:
         Using cn As New SqlConnection(CnString)
             cn.Open()
             Dim cmd As New SqlCommand(SQL, cn)
-            cmd.Parameters.AddWithValue("@pcode", CStr(Grid1.CurrentRow.Cells("pend_code").Value))
+            cmd.Parameters.AddWithValue("@pcode", CStr(Grid1.CurrentRow.Cells("pend_Code").Value))
             Dim reader As SqlDataReader = cmd.ExecuteReader()
             If reader.Read() Then
                 KType = reader("cnt")
@@ -703,7 +703,7 @@ L0:
         DeleteItem()
     End Sub
     Sub DeleteItem()
-        Dim PCODE As String = Grid1.CurrentRow.Cells("pend_code").Value
+        Dim PCODE As String = Grid1.CurrentRow.Cells("pend_Code").Value
         If MsgBox("A r e    y o u    s u r e", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete the selected Item from pend_Code " & PCODE) _
         <> MsgBoxResult.Yes Then Exit Sub
         SQL = "insert into currentkotdeleted select * from currentkot where kotctrlno=@kotctrlno" _

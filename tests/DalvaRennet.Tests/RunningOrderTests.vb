@@ -146,6 +146,42 @@ Public Class RunningOrderTests
     End Sub
 
     <Fact>
+    Public Sub ABilledRunningOrderIsListedAndSettledInCash()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Main.ToolStripMenuItem8.PerformClick()
+        Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
+        ' The list is filled as the window is activated (no window manager activates it here).
+        GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
+        Dim R As DataGridViewRow = P.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code1").Value).Trim = "5")
+        Assert.Equal("285.00", CStr(R.Cells("Total Amount").Value).Trim)
+        P.Grid1.CurrentCell = R.Cells("pend_code1")
+        P.ComboPaymentMode.SelectedIndex = 0
+        P.ButtonUpdate.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        P.ButtonGenerate.PerformClick()
+        Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Error")))
+        Assert.Equal(1, CInt(Harness.Scalar("select pmode from kithist1")))
+    End Sub
+
+    ' '+' on an item of the table's running order (Frm_KOT_Final) raises its quantity and the order is shown again.
+    <Fact>
+    Public Sub ARunningOrdersQuantityIsRaisedWithPlus()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        F.Grid1.CurrentCell = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = "5").Cells("pend_code")
+        Dim R As DataGridViewRow = F.Grid2.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Name").Value).Trim = "TOMATO SOUP")
+        F.Grid2.CurrentCell = R.Cells("Name")
+        GetType(Frm_KOT_Final).GetMethod("Grid2_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Grid2, New DataGridViewCellEventArgs(7, R.Index)})
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(3, CInt(Harness.Scalar("select qty from currentkot where code=(select min(code) from kitmast where icode=(select icode from kitprime where name='TOMATO SOUP'))")))
+        Assert.Equal("3", CStr(F.Grid2.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Name").Value).Trim = "TOMATO SOUP").Cells("Qty").Value))
+    End Sub
+
+    <Fact>
     Public Sub RMSConfigurationSavesThisComputersOutletWithItsGST()
         SaveOutletSettings()
         Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Changes Effected Successfully"))
