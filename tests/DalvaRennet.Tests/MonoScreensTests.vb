@@ -1,0 +1,107 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 28: Windows Forms behaviours under Mono that many screens meet (modal dialogs, lists, grid editors, grid refresh).
+Public Class MonoScreensTests
+    Implements IDisposable
+
+    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+    Private Stuck As Boolean
+
+    Public Sub New()
+        Harness.BehindLicence()
+        User.OneTime = True
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F IsNot Main Then F.Close()
+        Next
+        Main.Starttimers(False)
+        Main.Timer2.Enabled = False
+        Main.Dispose()
+    End Sub
+
+    ' Drives the dialog of type T once it is shown; a dialog whose ShowDialog hasn't returned 5 seconds later is
+    ' recorded as stuck and its modal loop is ended, so that the test fails instead of hanging.
+    Private Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
+        Dim Started As DateTime = Now
+        Dim Done As Boolean
+        Dim Tm As New Timer With {.Interval = 200}
+        AddHandler Tm.Tick, Sub()
+                                If Not Done Then
+                                    Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                    If F IsNot Nothing AndAlso F.Visible Then Done = True : Act(F)
+                                ElseIf (Now - Started).TotalSeconds > 5 Then
+                                    Tm.Stop()
+                                    Stuck = True
+                                    Type.GetType("System.Windows.Forms.XplatUI, System.Windows.Forms").GetMethod("PostQuitMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {0})
+                                End If
+                            End Sub
+        Tm.Start()
+    End Sub
+
+    <Fact>
+    Public Sub TwoCarsAreSavedOneAfterTheOther()
+        WhenShown(Of Frm_TDCarsANDDrivers)(Sub(F)
+                                               F.ButtonNew.PerformClick()
+                                               For Each Car In {"INDICA|KL07 1111", "INNOVA|KL07 2222"}
+                                                   F.TBName.Text = Car.Split("|")(0)
+                                                   F.TBNumber.Text = Car.Split("|")(1)
+                                                   F.ButtonSave.PerformClick()
+                                               Next
+                                               F.ButtonClose.PerformClick()
+                                           End Sub)
+        Main.CarsMasterOWNToolStripMenuItem.PerformClick()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from tdcars")))
+    End Sub
+
+    <Fact>
+    Public Sub QuantityIsTypedInThePurchaseGrid()
+        Main.StoreItemsPurchaseToolStripMenuItem.PerformClick()
+        Dim F = DalvaRen.net.My.MyProject.Forms.Frm_StorePurchase
+        Application.DoEvents()
+        F.Grid1.Rows.Add()
+        F.Grid1.CurrentCell = F.Grid1(4, 0)
+        F.Grid1.BeginEdit(True)
+        F.Grid1.EditingControl.Text = "12.5"
+        F.Grid1.EndEdit()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal("12.5", F.Grid1(4, 0).Value)
+    End Sub
+
+    <Fact>
+    Public Sub GLActivationShowsTheOnlyCompanysYears()
+        Main.ToolStripMenuItem20.PerformClick()
+        Dim F = DalvaRen.net.My.MyProject.Forms.Frm_ActivateGL
+        Assert.Equal(Scalar("select fy from finyear where company=1"), F.ComboBoxFY.SelectedValue)
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowAndChartAreEnabledAfterAGroupIdIsGiven()
+        Harness.Scalar("insert into wings (description,name) values ('DELUXE','DELUXE') " &
+            "insert into room (rno,rnoa,roomwing,roomtype,gno,status,code,capacity) values (103,'103',1,'DELUXE',7,' ','000103',2) " &
+            "insert into guest (gno,rno,name,city,ci_date,expecteddep,male,female,child,rent,nettrent,company,lttype,cno,eno) " &
+            "values (7,103,'ANIL MENON','KOCHI',getdate()-1,getdate(),1,1,0,2000,2000,0,0,0,5) " &
+            "insert into occupancy (c1,c2) values (null,'103') update setting set g_occcols=2,netwidth=60,netheight=40")
+        Main1()
+        Main.OccupancyChartToolStripMenuItem.PerformClick()
+        Dim Chart = DalvaRen.net.My.MyProject.Forms.Frm_Occupancy
+        Application.DoEvents()
+        Chart.Grid1.CurrentCell = Chart.Grid1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).First(Function(C) CStr(C.Value) = "103")
+        WhenShown(Of Frm_GroupName)(Sub(F)
+                                        F.ComboBoxGrpName.Text = "TOUR1"
+                                        F.ButtonUpdate.PerformClick()
+                                    End Sub)
+        Chart.IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Assert.False(Stuck)
+        Assert.Equal("TOUR1", Harness.Scalar("select grpname from room where rno=103"))
+        Assert.True(Main.Enabled And Chart.Enabled)
+    End Sub
+End Class
