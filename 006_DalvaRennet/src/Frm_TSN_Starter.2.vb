@@ -58,7 +58,7 @@ Partial Public Class Frm_TSN_Starter
         End If
     End Sub
 
-    Private Sub ButtonBill_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonBill_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonBill.Click
         ' G_Touch is set even when nothing is selected and the handler exits.
         G_Touch = 2
         ' The caption decides the dialog. Any text other than "Generate Bill" opens settlement.

@@ -230,6 +230,52 @@ Partial Public Class Frm_TSN_Starter
         LVI.Selected = True
     End Sub
 
+    ' The items put in the KOT list go to the kitchen as one KOT of the chosen table, room or delivery customer.
+    Private Sub ButtonGenerateKOT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerateKOT.Click
+        If LVKOT.Items.Count = 0 Then Exit Sub
+        If G_TouchTNO = 0 Then MsgBox("Please select a table") : Exit Sub
+        Dim PendCode As String = IIf(mPendType = 1, Trim("" & m_Table), G_TouchTNO.ToString)
+        Dim KOTConst As Integer
+        Using CN As New SqlConnection(CnString)
+            CN.Open()
+            Dim TR As SqlTransaction = CN.BeginTransaction
+            Dim CMD As New SqlCommand("select isnull(max(kotconstant),0)+1 from currentkot", CN, TR)
+            KOTConst = CMD.ExecuteScalar
+            CMD.CommandText = "insert into currentkot (outlet,kot,code,qty,rate,strate,tax,pend_type,pend_code,bno,waiter,ratetype,txndt,kotconstant) " & _
+                "select outlet,(select isnull(max(kot),0)+1 from currentkot where outlet=kitmast.outlet),code,@qty,@rate,@strate,round(@qty*@rate*@strate/100,2),@pendtype,@pendcode,0,1,@ratetype,getdate(),@kotconstant from kitmast where code=@code"
+            For Each LVI As ListViewItem In LVKOT.Items
+                CMD.Parameters.Clear()
+                CMD.Parameters.AddWithValue("@code", CInt(LVI.SubItems(4).Text))
+                CMD.Parameters.AddWithValue("@qty", CDec(Val(LVI.SubItems(2).Text)))
+                CMD.Parameters.AddWithValue("@rate", CDec(Val(LVI.SubItems(3).Text)))
+                CMD.Parameters.AddWithValue("@strate", CDec(Val(LVI.SubItems(5).Text)))
+                CMD.Parameters.AddWithValue("@pendtype", mPendType)
+                CMD.Parameters.AddWithValue("@pendcode", PendCode)
+                CMD.Parameters.AddWithValue("@ratetype", G_RateType + 1)
+                CMD.Parameters.AddWithValue("@kotconstant", KOTConst)
+                CMD.ExecuteNonQuery()
+            Next
+            TR.Commit()
+        End Using
+        PrintKOT(KOTConst)
+        LVKOT.Items.Clear()
+        LoadTables()
+        LoadBill()
+    End Sub
+
+    ' The bills raised for the chosen table, room or delivery customer are printed again.
+    Private Sub ButtonKOT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKOT.Click
+        Dim DS As New DataSet
+        Using da As New SqlDataAdapter("select distinct bno from currentkot where pend_type=@pendtype and pend_code=@pendcode and bno<>0", CnString)
+            da.SelectCommand.Parameters.AddWithValue("@pendtype", mPendType)
+            da.SelectCommand.Parameters.AddWithValue("@pendcode", IIf(mPendType = 1, Trim("" & m_Table), G_TouchTNO.ToString))
+            da.Fill(DS, "b")
+        End Using
+        For Each R As DataRow In DS.Tables("b").Rows
+            PrintKit(R("bno"), 0, 0, 0, 1)
+        Next
+    End Sub
+
     Private Sub LV_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawListViewItemEventArgs) Handles LVTables.DrawItem, LVRooms.DrawItem, LVDDLY.DrawItem, _
         LVGroup.DrawItem, LVClass.DrawItem, LVSubClass.DrawItem, LVItems.DrawItem
         e.DrawDefault = True

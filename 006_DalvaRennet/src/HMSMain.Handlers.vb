@@ -538,8 +538,10 @@ Partial Public Class HMSMain
         LoadForm(Frm_PhOutletOpen)
     End Sub
 
+    ' The touch screen's tables, KOTs, bills and settlement (Frm_TouchFinal and Frm_TouchSettle return to it).
     Private Sub TSBTouchScreen_Click(sender As Object, e As EventArgs) Handles TSBTouchScreen.Click
-        RMSMain.StartTocuhScreenKOT()
+        If CheckWaiter() = False Then MsgBox("Please Update Waiter List") : Exit Sub
+        LoadForm(Frm_TSN_Starter)
     End Sub
 
     Private Sub MasterFilesUpdationsToolStripMenuItem_DropDownOpening(sender As Object, e As EventArgs) Handles MasterFilesUpdationsToolStripMenuItem.DropDownOpening

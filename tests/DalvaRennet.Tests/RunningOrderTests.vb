@@ -6,7 +6,11 @@ Imports Xunit
 Public Class RunningOrderTests
     Implements IDisposable
 
-    Private ReadOnly Main As RMSMain = DalvaRen.net.My.MyProject.Forms.RMSMain
+    Private Shared ReadOnly Property Main As RMSMain
+        Get
+            Return DalvaRen.net.My.MyProject.Forms.RMSMain
+        End Get
+    End Property
 
     Public Sub New()
         Harness.BehindLicence()
@@ -22,7 +26,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' RMS Configuration: this computer's settings of outlet 1, with GST and round-off.
-    Private Function SaveOutletSettings() As Frm_Settings
+    Private Shared Function SaveOutletSettings() As Frm_Settings
         Main.RMSConfigurationToolStripMenuItem.PerformClick()
         Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
         Dim R As DataGridViewRow = S.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("outlet").Value) = "RESTAURANT")
@@ -34,7 +38,7 @@ Public Class RunningOrderTests
 
     ' What a new restaurant enters before its first order, each from its own screen: this computer's outlet with GST and
     ' round-off, GST at 5 % in the tax table the outlet takes, a waiter, table 5, a soup at 105.50 and a soda at 60.
-    Private Sub SetUpRestaurant()
+    Friend Shared Sub SetUpRestaurant()
         SaveOutletSettings()
         Main.ServiceTaxMasterTableToolStripMenuItem.PerformClick()
         Dim T As Frm_STTableR = DalvaRen.net.My.MyProject.Forms.Frm_STTableR

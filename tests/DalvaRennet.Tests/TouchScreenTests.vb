@@ -1,0 +1,75 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 40: the touch screen (Frm_TSN_Starter, the hotel window's "Touch Screen" button): a table's KOT, its bill
+' (Frm_TouchFinal) and its settlement (Frm_TouchSettle).
+Public Class TouchScreenTests
+    Implements IDisposable
+
+    Public Sub New()
+        Harness.BehindLicence()
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        User.OneTime = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is RMSMain AndAlso Not TypeOf F Is HMSMain Then F.Close()
+        Next
+    End Sub
+
+    ' Table 5 orders two soups and a soda on the touch screen and sends them to the kitchen.
+    Private Function OrderAtTable5() As Frm_TSN_Starter
+        RunningOrderTests.SetUpRestaurant()
+        DalvaRen.net.My.MyProject.Forms.HMSMain.TSBTouchScreen.PerformClick()
+        Dim T As Frm_TSN_Starter = DalvaRen.net.My.MyProject.Forms.Frm_TSN_Starter
+        T.LVTables.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "5").Selected = True
+        T.Button7.PerformClick()
+        For Each Item In {Tuple.Create("TOMATO SOUP", "2"), Tuple.Create("LIME SODA", "1")}
+            T.LVItems.Items.Cast(Of ListViewItem).First(Function(I) I.Text = Item.Item1).Selected = True
+            T.TBQty.Text = Item.Item2
+            T.ButtonEnter.PerformClick()
+        Next
+        T.ButtonGenerateKOT.PerformClick()
+        Return T
+    End Function
+
+    ' "Generate Bill" opens the bill of the table, which is raised for two.
+    Private Sub GenerateBill(ByVal T As Frm_TSN_Starter)
+        T.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
+                                            F.TBPax.Text = "2"
+                                            F.ButtonGenerate.PerformClick()
+                                            If F.Visible Then F.Close()
+                                        End Sub))
+        T.ButtonBill.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ATouchOrderIsBilledAndSettledInCash()
+        Dim T = OrderAtTable5()
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1 and pend_code='5' and bno=0")))
+        GenerateBill(T)
+        Assert.Equal("Settle Bill", T.ButtonBill.Text)
+        T.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim S As Frm_TouchSettle = DalvaRen.net.My.MyProject.Forms.Frm_TouchSettle
+                                            S.TabControl1.SelectedIndex = 0
+                                                                                Harness.Answers.Enqueue(DialogResult.Yes)
+                                            S.Button2.PerformClick()
+                                            If Not S.IsDisposed AndAlso S.Visible Then S.Close()
+                                        End Sub))
+        T.ButtonBill.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select pmode from kithist1")))
+    End Sub
+
+    <Fact>
+    Public Sub ATouchBillCarriesItsGSTAndRoundOff()
+        Dim T = OrderAtTable5()
+        GenerateBill(T)
+        Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Conversion")))
+        ' 211 + 60 with GST at 5 % (10.55 + 3.00) is 284.55, rounded to 285.00.
+        Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
+        Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
+    End Sub
+End Class
