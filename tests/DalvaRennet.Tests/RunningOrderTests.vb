@@ -97,7 +97,7 @@ Public Class RunningOrderTests
         Harness.Messages.Clear()
     End Sub
 
-    ' An order of the table's items, picked in the item list of the grid's rows, with their quantities.
+    ' An order of the table's items, picked in the item list of the grid's rows, with their quantities typed in.
     Private Sub Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer))
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
@@ -108,7 +108,9 @@ Public Class RunningOrderTests
             K.Grid1.CurrentCell = K.Grid1(0, I)
             K.PBList1.txtSelection.Text = ""
             K.PBList1.txtSelection.Text = "." & Items(I).Item1
-            K.Grid1(2, I).Value = Items(I).Item2
+            K.Grid1.CurrentCell = K.Grid1(2, I)
+            K.Grid1.EditingControl.Text = Items(I).Item2.ToString
+            K.Grid1.EndEdit()
         Next
         K.Button2.PerformClick()
         K.KOTText.Text = Kot
