@@ -168,7 +168,7 @@ Public Class Frm_KOT_Pymt
         DGV2.DataSource = Nothing
         ExecuteSQLDs(DS, SQL, "grid1", 10000000, 0, "org")
         Grid1.DataSource = DS.Tables("grid1")
-        Grid1.Columns("pend_Code").Width = 0
+        Grid1.Columns("pend_Code").Visible = False
         Grid1.Columns("pend_code1").Width = 60
         Grid1.Columns("Bill No.").Width = 60
         Grid1.Columns("Total Amount").Width = 70

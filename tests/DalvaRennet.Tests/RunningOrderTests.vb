@@ -152,7 +152,7 @@ Public Class RunningOrderTests
     End Sub
 
     <Fact>
-    Public Sub ABilledRunningOrderIsListedAndSettledInCash()
+    Public Sub ABilledRunningOrderIsSettledInCashAndInTheDailySales()
         SetUpRestaurant()
         Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
         Bill("5")
@@ -167,8 +167,11 @@ Public Class RunningOrderTests
         P.ButtonUpdate.PerformClick()
         Harness.Answers.Enqueue(DialogResult.Yes)
         P.ButtonGenerate.PerformClick()
-        Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Error")))
+        Assert.Equal({"Can this Bill be entered"}, Harness.Messages.Skip(2).ToArray)
         Assert.Equal(1, CInt(Harness.Scalar("select pmode from kithist1")))
+        Main.DailySalesReportOutletwiseToolStripMenuItem.PerformClick()
+        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
+        Assert.Equal(285D, CDec(S.Grid1.Rows(0).Cells("Cash Sales").Value))
     End Sub
 
     ' '+' on an item of the table's running order (Frm_KOT_Final) raises its quantity and the order is shown again.
