@@ -1015,7 +1015,7 @@ SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
 SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
 UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
-UPDATE currentkot SET tax = round(isnull(qty, 0) * isnull(rate, 0) * isnull(strate, 0) / 100, 2), st1 = 0, cess1 = 0, cess21 = 0 WHERE bno = @bno
+UPDATE currentkot SET tax = round(isnull(qty, 0) * isnull(rate, 0) * isnull(strate, 0) / 100, 2) WHERE bno = @bno
 SET @k = 0
 WHILE EXISTS (SELECT * FROM outlet WHERE code = @outlet AND servicetax = 'Y') AND EXISTS (SELECT * FROM currentkot WHERE bno = @bno AND kotctrlno > @k)
 BEGIN
