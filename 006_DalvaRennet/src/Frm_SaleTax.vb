@@ -184,8 +184,8 @@ Public Class Frm_SaleTax
 
         '==================GST================================
 
-        Grid1.Columns("service tax").HeaderText = GetTaxNameR(Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy"), 0, "sttabler")
-        Grid1.Columns.Item("cess").HeaderText = GetCessNameR(Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy"), 0)
+        Grid1.Columns("Service Tax").HeaderText = GetTaxNameR(Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy"), 0, "sttabler")
+        Grid1.Columns.Item("CESS").HeaderText = GetCessNameR(Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy"), 0)
         Cursor = Cursors.Default
     End Sub
     Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click

@@ -98,7 +98,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' An order of the table's items, picked in the item list of the grid's rows, with their quantities typed in.
-    Private Sub Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer))
+    Friend Shared Sub Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer))
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
         K.ComboServiceType.SelectedIndex = 0
@@ -127,7 +127,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' "4-Running Order - Billing": the table's bill, for two.
-    Private Function Bill(ByVal Table As String) As Frm_KOT_Final
+    Friend Shared Function Bill(ByVal Table As String) As Frm_KOT_Final
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
         Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
         Dim R As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = Table)
@@ -188,6 +188,20 @@ Public Class RunningOrderTests
         Assert.Empty(Harness.Messages)
         Assert.Equal(3, CInt(Harness.Scalar("select qty from currentkot where code=(select min(code) from kitmast where icode=(select icode from kitprime where name='TOMATO SOUP'))")))
         Assert.Equal("3", CStr(F.Grid2.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Name").Value).Trim = "TOMATO SOUP").Cells("Qty").Value))
+    End Sub
+
+    <Fact>
+    Public Sub TheSaleTaxReportShowsARunningOrdersBillWithItsGST()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Main.SaleTaxReportToolStripMenuItem.PerformClick()
+        Dim S As Frm_SaleTax = DalvaRen.net.My.MyProject.Forms.Frm_SaleTax
+        S.ButtonGenerate.PerformClick()
+        Dim Total As DataGridViewRow = S.Grid1.Rows(S.Grid1.Rows.Count - 1)
+        Assert.Equal(13.55D, CDec(Total.Cells("Service Tax").Value))
+        Assert.Equal(0.45D, CDec(Total.Cells("Round Off").Value))
+        Assert.Equal(285D, CDec(Total.Cells("Final Amount").Value))
     End Sub
 
     <Fact>

@@ -1858,7 +1858,10 @@ CREATE TABLE kithist1 (
     [gno1] int NULL DEFAULT 0,
     [crname1] varchar(100) NULL DEFAULT '',
     [crnum1] varchar(100) NULL DEFAULT '',
-    [crbank1] varchar(100) NULL DEFAULT ''
+    [crbank1] varchar(100) NULL DEFAULT '',
+    [stset] decimal(18,2) NULL DEFAULT 0,
+    [vatonst] money NULL DEFAULT 0,
+    [vatonsc] int NULL DEFAULT 0
 )
 GO
 
