@@ -995,7 +995,7 @@ FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
 WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
 ) x GROUP BY hsn, description, rate ORDER BY hsn, rate
 GO
--- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
 CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1030,12 +1030,12 @@ SELECT @tot = sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(dam
 SET @ro = 0
 IF EXISTS (SELECT * FROM outlet WHERE code = @outlet AND roundoff = 'Y') SET @ro = CASE WHEN @tot - floor(@tot) > 0.5 OR (@tot - floor(@tot) = 0.5 AND isnull((SELECT TOP 1 g_kitroff FROM setting), 0) = 1) THEN ceiling(@tot) - @tot ELSE floor(@tot) - @tot END
 UPDATE currentkot SET roamt = @ro WHERE bno = @bno
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax, stset, vatonst)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax, stset, vatonst, wno)
 SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
 CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
 @guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, max(isnull(roamt, 0)),
 sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + max(isnull(roamt, 0)) + @packing - @coupon,
-CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax, (SELECT TOP 1 isnull(stset, 0) FROM outlet WHERE code = @outlet), (SELECT TOP 1 isnull(vatonst, 0) FROM outlet WHERE code = @outlet)
+CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax, (SELECT TOP 1 isnull(stset, 0) FROM outlet WHERE code = @outlet), (SELECT TOP 1 isnull(vatonst, 0) FROM outlet WHERE code = @outlet), max(isnull(waiter, 0))
 FROM currentkot WHERE bno = @bno
 INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot, preference)
 SELECT bno, code, name, qty, rate, tax, damt, st1, cess1, cess21, sc1, strate, kot, preference FROM currentkot WHERE bno = @bno
