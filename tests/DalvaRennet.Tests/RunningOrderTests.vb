@@ -98,7 +98,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' An order of the table's items, picked in the item list of the grid's rows, with their quantities typed in.
-    Friend Shared Sub Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer))
+    Friend Shared Function Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer)) As Frm_Kitchen_KOT
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
         K.ComboServiceType.SelectedIndex = 0
@@ -115,7 +115,8 @@ Public Class RunningOrderTests
         K.Button2.PerformClick()
         K.KOTText.Text = Kot
         K.ButtonUpdate.PerformClick()
-    End Sub
+        Return K
+    End Function
 
     <Fact>
     Public Sub ARunningOrderIsSavedForThePickedTable()
@@ -142,9 +143,11 @@ Public Class RunningOrderTests
     <Fact>
     Public Sub ARunningOrdersBillCarriesItsGSTAndRoundOffAndPrints()
         SetUpRestaurant()
-        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Dim K = Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
         Bill("5")
         Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Conversion")))
+        ' The bill is what the order screen showed.
+        Assert.Equal({"13.55", "0.45", "285.00"}, {K.Labelst.Text, K.Label25.Text, K.Label20.Text})
         ' 211 + 60 with GST at 5 % (10.55 + 3.00) is 284.55, rounded to 285.00.
         Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
         Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
