@@ -15,6 +15,15 @@ Partial Public Class Frm_TSN_Starter
         PbList1.SQL = "select name,add1,area,phone,ctrlno from doorcust order by name"
         PbList1.DPMember = "name"
         PbList1.VALMember = "ctrlno"
+        ' The lists' panels keep their design-time sizes in the designer: each fills the middle of the screen, its list under its title.
+        For Each P As Panel In {PanelTable, PanelRooms, PanelDDLY, PanelGroup, PanelClass, PanelSubClass, PanelItems}
+            P.Dock = DockStyle.Fill
+        Next
+        For Each LV As ListView In {LVTables, LVRooms, LVGroup, LVClass, LVSubClass, LVItems}
+            LV.Parent.Controls(0).Dock = DockStyle.Top
+            LV.Dock = DockStyle.Fill
+            LV.BringToFront()
+        Next
         Started = True
         BService1_Click(BService1, e)
     End Sub
