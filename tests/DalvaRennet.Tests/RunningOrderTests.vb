@@ -6,7 +6,11 @@ Imports Xunit
 Public Class RunningOrderTests
     Implements IDisposable
 
-    Private ReadOnly Main As RMSMain = DalvaRen.net.My.MyProject.Forms.RMSMain
+    Private Shared ReadOnly Property Main As RMSMain
+        Get
+            Return DalvaRen.net.My.MyProject.Forms.RMSMain
+        End Get
+    End Property
 
     Public Sub New()
         Harness.BehindLicence()
@@ -22,7 +26,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' RMS Configuration: this computer's settings of outlet 1, with GST and round-off.
-    Private Function SaveOutletSettings() As Frm_Settings
+    Private Shared Function SaveOutletSettings() As Frm_Settings
         Main.RMSConfigurationToolStripMenuItem.PerformClick()
         Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
         Dim R As DataGridViewRow = S.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("outlet").Value) = "RESTAURANT")
@@ -31,6 +35,177 @@ Public Class RunningOrderTests
         S.ButtonUpdate.PerformClick()
         Return S
     End Function
+
+    ' What a new restaurant enters before its first order, each from its own screen: this computer's outlet with GST and
+    ' round-off, GST at 5 % in the tax table the outlet takes, a waiter, table 5, a soup at 105.50 and a soda at 60.
+    Friend Shared Sub SetUpRestaurant()
+        SaveOutletSettings()
+        Main.ServiceTaxMasterTableToolStripMenuItem.PerformClick()
+        Dim T As Frm_STTableR = DalvaRen.net.My.MyProject.Forms.Frm_STTableR
+        Dim GST As DataTable = CType(T.DGV1.DataSource, DataTable)
+        Dim R As DataRow = GST.NewRow
+        R("company") = 1 : R("sttableno") = 0 : R("taxname") = "GST" : R("rate") = 5 : R("samt") = 0 : R("eamt") = 9999999
+        R("sdt") = Now.Date.AddYears(-1) : R("edt") = Now.Date.AddYears(5)
+        GST.Rows.Add(R)
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        T.ButtonUpdate.PerformClick()
+        Main.WaiterListToolStripMenuItem.PerformClick()
+        Dim W As Frm_Waiter = DalvaRen.net.My.MyProject.Forms.Frm_Waiter
+        W.ButtonNew.PerformClick()
+        W.TbNumber1.Text = "RAJU"
+        W.ButtonSave.PerformClick()
+        W.Close()
+        Main.TableListToolStripMenuItem.PerformClick()
+        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        ' Mono's grid shows a row added to its table once the next one is added.
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("5")
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
+        Tb.ButtonSave.PerformClick()
+        Tb.Close()
+        Main.CreateEditItemsToolStripMenuItem.PerformClick()
+        Dim M As Frm_MenuList = DalvaRen.net.My.MyProject.Forms.Frm_MenuList
+        M.TabControl1.SelectedIndex = 2
+        M.TBGroup.Text = "SOUPS"
+        M.Button1.PerformClick()
+        For Each Item In {Tuple.Create("TOMATO SOUP", "105.50"), Tuple.Create("LIME SODA", "60")}
+            M.TabControl1.SelectedIndex = 1
+            M.TBName2.Text = Item.Item1
+            M.ComboBoxGrp2.SelectedIndex = 0
+            M.TBNewRate.Text = Item.Item2
+            M.TBNewTax.Text = "0"
+            M.CheckBoxAddAll.Checked = True
+            M.ButtonUpdate3.PerformClick()
+        Next
+        M.Close()
+        ' The outlets billed on this computer.
+        Main.ToolStripMenuItem5.PerformClick()
+        Dim A As Frm_OutletAllow = DalvaRen.net.My.MyProject.Forms.Frm_OutletAllow
+        A.ListView1.Items(0).Checked = True
+        A.ButtonSave.PerformClick()
+        A.Close()
+        ' "3-Running Orders" takes this computer's orders for outlet 1 (its outlets' dialog), then opens again with its items.
+        Main.ToolStripMenuItem7.PerformClick()
+        Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
+        K.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim D As Frm_SelectMultiOutlet = DalvaRen.net.My.MyProject.Forms.Frm_SelectMultiOutlet
+                                            D.ListView1.Items(0).Checked = True
+                                            D.ButtonUpdate.PerformClick()
+                                            D.Close()
+                                        End Sub))
+        K.Button1.PerformClick()
+        K.Close()
+        Harness.Messages.Clear()
+    End Sub
+
+    ' An order of the table's items, picked in the item list of the grid's rows, with their quantities typed in.
+    Friend Shared Function Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer)) As Frm_Kitchen_KOT
+        Main.ToolStripMenuItem7.PerformClick()
+        Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
+        K.ComboServiceType.SelectedIndex = 0
+        K.TBTABLENO.txtSelection.Text = Table
+        For I As Integer = 0 To Items.Length - 1
+            If I > 0 Then K.Grid1.Rows.Add(1)
+            K.Grid1.CurrentCell = K.Grid1(0, I)
+            K.PBList1.txtSelection.Text = ""
+            K.PBList1.txtSelection.Text = "." & Items(I).Item1
+            K.Grid1.CurrentCell = K.Grid1(2, I)
+            K.Grid1.EditingControl.Text = Items(I).Item2.ToString
+            K.Grid1.EndEdit()
+        Next
+        K.Button2.PerformClick()
+        K.KOTText.Text = Kot
+        K.ButtonUpdate.PerformClick()
+        Return K
+    End Function
+
+    <Fact>
+    Public Sub ARunningOrderIsSavedForThePickedTable()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Assert.DoesNotContain("Select the Table Service", Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1 and pend_code='5' and bno=0 and waiter=(select code from waiter where name='RAJU')")))
+        Assert.Equal(271D, CDec(Harness.Scalar("select sum(qty*rate) from currentkot")))
+    End Sub
+
+    ' "4-Running Order - Billing": the table's bill, for two.
+    Friend Shared Function Bill(ByVal Table As String) As Frm_KOT_Final
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        Dim R As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = Table)
+        F.Grid1.CurrentCell = R.Cells("pend_code")
+        R.Cells("check").Value = True
+        F.TBPax.Text = "2"
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonUpdate.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub ARunningOrdersBillCarriesItsGSTAndRoundOffAndPrints()
+        SetUpRestaurant()
+        Dim K = Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception") Or M.StartsWith("Conversion")))
+        ' The bill is what the order screen showed.
+        Assert.Equal({"13.55", "0.45", "285.00"}, {K.Labelst.Text, K.Label25.Text, K.Label20.Text})
+        ' 211 + 60 with GST at 5 % (10.55 + 3.00) is 284.55, rounded to 285.00.
+        Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
+        Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
+        Assert.Equal(0.45D, CDec(Harness.Scalar("select roamt from kithist1")))
+    End Sub
+
+    <Fact>
+    Public Sub ABilledRunningOrderIsSettledInCashAndInTheDailySales()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Main.ToolStripMenuItem8.PerformClick()
+        Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
+        ' The list is filled as the window is activated (no window manager activates it here).
+        GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
+        Dim R As DataGridViewRow = P.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code1").Value).Trim = "5")
+        Assert.Equal("285.00", CStr(R.Cells("Total Amount").Value).Trim)
+        P.Grid1.CurrentCell = R.Cells("pend_code1")
+        P.ComboPaymentMode.SelectedIndex = 0
+        P.ButtonUpdate.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        P.ButtonGenerate.PerformClick()
+        Assert.Equal({"Can this Bill be entered"}, Harness.Messages.Skip(2).ToArray)
+        Assert.Equal(1, CInt(Harness.Scalar("select pmode from kithist1")))
+        Main.DailySalesReportOutletwiseToolStripMenuItem.PerformClick()
+        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
+        Assert.Equal(285D, CDec(S.Grid1.Rows(0).Cells("Cash Sales").Value))
+    End Sub
+
+    ' '+' on an item of the table's running order (Frm_KOT_Final) raises its quantity and the order is shown again.
+    <Fact>
+    Public Sub ARunningOrdersQuantityIsRaisedWithPlus()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        F.Grid1.CurrentCell = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = "5").Cells("pend_code")
+        Dim R As DataGridViewRow = F.Grid2.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Name").Value).Trim = "TOMATO SOUP")
+        F.Grid2.CurrentCell = R.Cells("Name")
+        GetType(Frm_KOT_Final).GetMethod("Grid2_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Grid2, New DataGridViewCellEventArgs(7, R.Index)})
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(3, CInt(Harness.Scalar("select qty from currentkot where code=(select min(code) from kitmast where icode=(select icode from kitprime where name='TOMATO SOUP'))")))
+        Assert.Equal("3", CStr(F.Grid2.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Name").Value).Trim = "TOMATO SOUP").Cells("Qty").Value))
+    End Sub
+
+    <Fact>
+    Public Sub TheSaleTaxReportShowsARunningOrdersBillWithItsGST()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Main.SaleTaxReportToolStripMenuItem.PerformClick()
+        Dim S As Frm_SaleTax = DalvaRen.net.My.MyProject.Forms.Frm_SaleTax
+        S.ButtonGenerate.PerformClick()
+        Dim Total As DataGridViewRow = S.Grid1.Rows(S.Grid1.Rows.Count - 1)
+        Assert.Equal(13.55D, CDec(Total.Cells("Service Tax").Value))
+        Assert.Equal(0.45D, CDec(Total.Cells("Round Off").Value))
+        Assert.Equal(285D, CDec(Total.Cells("Final Amount").Value))
+    End Sub
 
     <Fact>
     Public Sub RMSConfigurationSavesThisComputersOutletWithItsGST()

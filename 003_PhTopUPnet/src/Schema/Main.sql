@@ -733,7 +733,7 @@ CREATE TABLE currentkot (
     [sc1] money NULL DEFAULT 0,
     [scamt] money NULL DEFAULT 0,
     [scrate] money NULL DEFAULT 0,
-    [servicetax] varchar(100) NULL DEFAULT '',
+    [servicetax] money NULL DEFAULT 0,
     [sno] int NULL DEFAULT 0,
     [sqno] int NULL DEFAULT 0,
     [st1] money NULL DEFAULT 0,
@@ -784,7 +784,7 @@ CREATE TABLE currentkotdeleted (
     [sc1] money NULL DEFAULT 0,
     [scamt] money NULL DEFAULT 0,
     [scrate] money NULL DEFAULT 0,
-    [servicetax] varchar(100) NULL DEFAULT '',
+    [servicetax] money NULL DEFAULT 0,
     [sno] int NULL DEFAULT 0,
     [sqno] int NULL DEFAULT 0,
     [st1] money NULL DEFAULT 0,
@@ -1856,7 +1856,7 @@ CREATE TABLE kithist1 (
     [crbank1] varchar(100) NULL DEFAULT '',
     [stset] decimal(18,2) NULL DEFAULT 0,
     [vatonst] money NULL DEFAULT 0,
-    [vatonsc] money NULL DEFAULT 0
+    [vatonsc] int NULL DEFAULT 0
 )
 GO
 
