@@ -203,17 +203,13 @@ Partial Public Class Frm_FinalPayment
                         Advance += CMD.ExecuteScalar
                     Next
                     CMD.Parameters("@gno").Value = Gnos(0)
-                    CMD.CommandText = "insert into billhist1 (cno,bno,brno,gno,rno,rnoa,name,eno,ci_date,co_date,txndt,company,split,mop,crname,crnum,crdetail,glactno,advance,spldiscount,foodbill,total1,narration) " &
-                        "values (@cno,@bno,@brno,@gno,@rno,@rnoa,@name,@eno,@ci_date,@co_date,@txndt,@company,@split,@mop,@crname,@crnum,@crdetail,@glactno,@advance,@spldiscount,@foodbill,@total1,@narration)"
+                    CMD.CommandText = "insert into billhist1 (cno,bno,brno,rno,rnoa,txndt,company,split,mop,crname,crnum,crdetail,glactno,advance,spldiscount,foodbill,total1,narration) " &
+                        "values (@cno,@bno,@brno,@rno,@rnoa,@txndt,@company,@split,@mop,@crname,@crnum,@crdetail,@glactno,@advance,@spldiscount,@foodbill,@total1,@narration)"
                     CMD.Parameters.AddWithValue("@cno", Cno)
                     CMD.Parameters.AddWithValue("@bno", Bno.ToString)
                     CMD.Parameters.AddWithValue("@brno", BRNo)
                     CMD.Parameters.AddWithValue("@rno", HR("rno"))
                     CMD.Parameters.AddWithValue("@rnoa", Trim(HR("rnoa")))
-                    CMD.Parameters.AddWithValue("@name", GiveNull(HR("name"), "", 0).ToString.Trim)
-                    CMD.Parameters.AddWithValue("@eno", GiveNull(HR("eno"), 0, 0))
-                    CMD.Parameters.AddWithValue("@ci_date", HR("ci_date"))
-                    CMD.Parameters.AddWithValue("@co_date", Format(CODate, "dd/MM/yyyy HH:mm"))
                     CMD.Parameters.AddWithValue("@txndt", CODate)
                     CMD.Parameters.AddWithValue("@mop", CInt(Val(Co_Array(IJ, 2))))
                     CMD.Parameters.AddWithValue("@crname", Trim(Co_Array(IJ, 3)))

@@ -60,7 +60,7 @@ Public Class BillFormat3Tests
         ' V - Bils 3 with the checked-out guest still chosen lists the bill and its totals by kind.
         DalvaRen.net.My.MyProject.Forms.HMSMain.VBils3ToolStripMenuItem.PerformClick()
         Dim F As Frm_BillFormat3 = Application.OpenForms.OfType(Of Frm_BillFormat3).Single
-        Assert.Equal(CInt(Harness.Scalar("select cno from billhist1 where gno=1 and split='N'")), CInt(F.ComboBoxBillCo.SelectedValue))
+        Assert.Equal(CInt(Harness.Scalar("select cno from billhist1 where brno=(select brno from guest where gno=1) and split='N'")), CInt(F.ComboBoxBillCo.SelectedValue))
         Dim Lines = CType(F.DGV1.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) CStr(R("Description")), Function(R) CDec(R("Amount")))
         Assert.Equal(2000D, Lines("Room Rent"))
         Assert.Equal(200D, Lines("Other Room Dues"))

@@ -53,9 +53,9 @@ Public Class BillingTests
                         P.ButtonCheckOut.PerformClick()
                     End Sub)
         Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
-        Assert.Equal(1, CInt(Harness.Scalar("select mop from billhist1 where gno=1")))
-        Assert.Equal("4111-2222-3333-4444", CStr(Harness.Scalar("select crnum from billhist1 where gno=1")).Trim)
-        Assert.Equal(2000D, CDec(Harness.Scalar("select sum(total) from billhist where cno=(select cno from billhist1 where gno=1)")))
+        Assert.Equal(1, CInt(Harness.Scalar("select mop from billhist1 where brno=(select brno from guest where gno=1)")))
+        Assert.Equal("4111-2222-3333-4444", CStr(Harness.Scalar("select crnum from billhist1 where brno=(select brno from guest where gno=1)")).Trim)
+        Assert.Equal(2000D, CDec(Harness.Scalar("select sum(total) from billhist where cno=(select cno from billhist1 where brno=(select brno from guest where gno=1))")))
         Assert.Equal(0, CInt(Harness.Scalar("select gno from room where rno=101")))
         Assert.NotNull(Harness.Scalar("select co_date from guest where gno=1 and brno>0"))
     End Sub
@@ -81,7 +81,7 @@ Public Class BillingTests
                         P.ComboBoxRno.SelectedValue = 2
                         P.ButtonCheckOut.PerformClick()
                     End Sub)
-        Assert.Equal(4, CInt(Harness.Scalar("select mop from billhist1 where gno=1")))
+        Assert.Equal(4, CInt(Harness.Scalar("select mop from billhist1 where brno=(select brno from guest where gno=1)")))
         Assert.Equal(2000D, CDec(Harness.Scalar("select sum(amount) from roomdues where gno=2")))
     End Sub
 
@@ -101,8 +101,8 @@ Public Class BillingTests
         Dim CO As String = Format(Now.Date.AddHours(10), "dd MMM yyyy HH:mm")
         Harness.Scalar("insert into guest (gno,eno,rno,name,city,ci_date,co_date,rent,brno) values (3,3,103,'SUNIL DAS','KOCHI','" & CO & "','" & CO & "',1000,1) " &
             "insert into guest (gno,eno,rno,name,city,ci_date,co_date,rent,brno) values (4,4,103,'MARY JOSEPH','CHENNAI','" & CO & "','" & CO & "',1000,2) " &
-            "insert into billhist1 (cno,bno,brno,gno,company,split,mop,txndt) values (1,'11',1,3,1,'N',0,'" & CO & "') " &
-            "insert into billhist1 (cno,bno,brno,gno,company,split,mop,txndt) values (2,'12',2,4,1,'N',1,'" & CO & "')")
+            "insert into billhist1 (cno,bno,brno,company,split,mop,txndt) values (1,'11',1,1,'N',0,'" & CO & "') " &
+            "insert into billhist1 (cno,bno,brno,company,split,mop,txndt) values (2,'12',2,1,'N',1,'" & CO & "')")
         Dim F As Frm_Browse = DalvaRen.net.My.MyProject.Forms.Frm_Browse
         LoadForm(F)
         F.ButtonDefault.PerformClick()
@@ -148,7 +148,7 @@ Public Class BillingTests
     Private Function OpenBillModify() As Frm_BillModify4
         Dim CO As String = Format(Now.Date.AddHours(10), "dd MMM yyyy HH:mm")
         Harness.Scalar("insert into guest (gno,eno,rno,name,ci_date,co_date,rent,male,brno) values (3,3,103,'SUNIL DAS','" & Format(Now.Date.AddDays(-2), "dd MMM yyyy") & "','" & CO & "',1000,1,1) " &
-            "insert into billhist1 (cno,bno,brno,gno,company,split,mop,txndt,foodbill,spldiscount) values (1,'11',1,3,1,'N',0,'" & CO & "',0,0) " &
+            "insert into billhist1 (cno,bno,brno,company,split,mop,txndt,foodbill,spldiscount) values (1,'11',1,1,'N',0,'" & CO & "',0,0) " &
             "insert into billhist (cno,gno,rno,txndt,rent,total) values (1,3,103,'" & Format(Now.Date.AddDays(-2), "dd MMM yyyy") & "',1000,1000) " &
             "insert into billhist (cno,gno,rno,txndt,rent,total) values (1,3,103,'" & Format(Now.Date.AddDays(-1), "dd MMM yyyy") & "',1000,1000)")
         Dim F As Frm_BillModify4 = DalvaRen.net.My.MyProject.Forms.Frm_BillModify4
@@ -197,8 +197,8 @@ Public Class BillingTests
         Dim CO As String = Format(Now.Date.AddHours(10), "dd MMM yyyy HH:mm")
         Harness.Scalar("insert into guest (gno,eno,rno,name,ci_date,co_date,rent,brno) values (3,3,103,'SUNIL DAS','" & CO & "','" & CO & "',1000,1) " &
             "insert into guest (gno,eno,rno,name,ci_date,co_date,rent,brno) values (4,4,103,'MARY JOSEPH','" & CO & "','" & CO & "',1000,2) " &
-            "insert into billhist1 (cno,bno,brno,gno,company,split,mop,txndt,advance,spldiscount) values (1,'11',1,3,1,'N',0,'" & CO & "',0,0) " &
-            "insert into billhist1 (cno,bno,brno,gno,company,split,mop,txndt,advance,spldiscount) values (2,'12',2,4,1,'N',1,'" & CO & "',0,20) " &
+            "insert into billhist1 (cno,bno,brno,company,split,mop,txndt,advance,spldiscount) values (1,'11',1,1,'N',0,'" & CO & "',0,0) " &
+            "insert into billhist1 (cno,bno,brno,company,split,mop,txndt,advance,spldiscount) values (2,'12',2,1,'N',1,'" & CO & "',0,20) " &
             "insert into billhist (cno,gno,rno,txndt,rent,total) values (1,3,103,'" & CO & "',1000,1000) " &
             "insert into billhist (cno,gno,rno,txndt,rent,total) values (2,4,103,'" & CO & "',1500,1500)")
         Dim F As Frm_MIS = DalvaRen.net.My.MyProject.Forms.Frm_MIS

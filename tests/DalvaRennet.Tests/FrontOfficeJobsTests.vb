@@ -90,6 +90,34 @@ Public Class FrontOfficeJobsTests
         F.ButtonFinish.PerformClick()
     End Sub
 
+    ' Check-out of the room's guest from the chart's menu, settled in cash or by card.
+    Public Shared Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim C = Application.OpenForms.OfType(Of Frm_Checkout).FirstOrDefault
+                               If C Is Nothing OrElse Not C.Visible Then Exit Sub
+                               T.Stop()
+                               C.DateTimePicker1.Value = Now.AddMinutes(30)
+                               C.BeginInvoke(New MethodInvoker(Sub()
+                                                                   Dim P = DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment
+                                                                   If Card Then
+                                                                       P.GridMOP.CurrentCell = P.GridMOP(0, 1)
+                                                                       P.TabControl1.SelectedIndex = 1
+                                                                       P.CrCardNum.Text = "4111222233334444"
+                                                                       P.CrCardHolder.Text = "ANIL MENON"
+                                                                       P.CrcardType.Text = "VISA"
+                                                                   End If
+                                                                   P.ButtonCheckOut.PerformClick()
+                                                                   If P.Visible Then P.Close()
+                                                               End Sub))
+                               C.ButtonOK.PerformClick()
+                               If C.Visible Then C.Close()
+                           End Sub
+        T.Start()
+        ChartAt(Rno).TSMCheckout.PerformClick()
+        T.Stop()
+    End Sub
+
     <Fact>
     Public Sub RoomsEnteredFromTheirMenusAppearOnTheChart()
         EnterRooms()

@@ -38,4 +38,52 @@ Public Class HotelReportsTests
         Assert.Equal("9847111111", CStr(Harness.Scalar("select phone1 from teledir where name='RAVI KUMAR'")))
         Assert.Equal("9847000000", CStr(Harness.Scalar("select phone1 from teledir where name='ANIL MENON'")))
     End Sub
+
+    ' The cells of the report the next modal report window shows, then closes it.
+    Private Function NextReport(ByVal Open As Action) As List(Of String)
+        Dim Cells As New List(Of String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim V = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault
+                               If V Is Nothing OrElse Not V.Visible Then Exit Sub
+                               T.Stop()
+                               Application.DoEvents()
+                               Dim Stack As New Stack(Of Control)
+                               Stack.Push(V.CRV1)
+                               While Stack.Count > 0
+                                   Dim C As Control = Stack.Pop
+                                   If TypeOf C Is DataGridView Then
+                                       For Each R As DataGridViewRow In CType(C, DataGridView).Rows
+                                           For Each Cell As DataGridViewCell In R.Cells
+                                               Cells.Add(Convert.ToString(Cell.Value).Trim)
+                                           Next
+                                       Next
+                                   End If
+                                   For Each Child As Control In C.Controls
+                                       Stack.Push(Child)
+                                   Next
+                               End While
+                               V.Close()
+                           End Sub
+        T.Start()
+        Open()
+        T.Stop()
+        Return Cells
+    End Function
+
+    <Fact>
+    Public Sub GuestRegisterListsTheCheckedOutGuests()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
+        Main.IGuestRegisterToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GuestRegister).Single
+        F.RadioButton2.Checked = True
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        Dim Cells = NextReport(Sub() F.ButtonProcess.PerformClick())
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Ambiguous"))
+        Assert.Contains("Ravi Kumar", Cells)
+    End Sub
 End Class

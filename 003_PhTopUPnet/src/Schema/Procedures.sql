@@ -125,7 +125,7 @@ FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.compa
 GO
 -- billview: each room bill (billhist1) with its bill register number (brno, as guest.brno) and its company's name (compname); read by Frm_BillFormat3 (the bills of the chosen guest, by cno).
 CREATE VIEW billview AS
-SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], h.[gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
+SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], (SELECT TOP 1 g.[gno] FROM guest g WHERE g.brno = h.brno) AS [gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
 FROM billhist1 h LEFT JOIN company c ON c.company = h.company
 GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
