@@ -147,4 +147,17 @@ Public Class FrontOfficeJobsTests
         Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
         Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Lock No. : 000000" & vbCr))
     End Sub
+
+    <Fact>
+    Public Sub DaysCollectionsShowTheCardBill()
+        EnterRooms()
+        QuickCheckIn("101", "ANIL MENON")
+        CheckOut("101", True)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.MISReportsToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
+        F.ComboBoxReportType.SelectedIndex = 1
+        Dim Cells = F.Grid1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).Select(Function(C) Convert.ToString(C.Value)).ToList
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Conversion failed"))
+        Assert.Contains(Cells, Function(C) C.StartsWith("4111-2222-3333-4444 ANIL MENON"))
+    End Sub
 End Class

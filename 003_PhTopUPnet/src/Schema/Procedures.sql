@@ -118,9 +118,9 @@ CREATE VIEW co_rest_ol AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], o.[channel] AS [rcode], o.[kotdate] AS [billdate], o.[code], o.[name], o.[company], o.[channel], o.[autokot], o.[billprefix], o.[comno], o.[directtokitchen], o.[duplicate], o.[g_autobilloutlet], o.[g_cutter], o.[g_staxincl], o.[norate], o.[onepercent], o.[roundoff], o.[saletaxno], o.[sc_door], o.[sc_room], o.[sc_table], o.[scrate], o.[scset], o.[servicetax], o.[stset], o.[sttableno], o.[vatname], o.[vatonst], o.[sac], o.[lux], o.[throco1], o.[scwithhotelbill], o.[freefoodvouching], o.[guestdetails]
 FROM outlet o
 GO
--- guest_view_adv: each advance receipt with its guest (name, eno, room) and company name (coname); read by Frm_AdvInd and Frm_AdvRegister.
+-- guest_view_adv: each advance receipt with its guest (name, eno, room), company name (coname) and card details; read by Frm_AdvInd, Frm_AdvRegister and the MIS collections.
 CREATE VIEW guest_view_adv AS
-SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
+SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno], a.[crcardnum], a.[crcardname], a.[crcardbank]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
 GO
 -- billview: each room bill (billhist1) with its bill register number (brno, as guest.brno) and its company's name (compname); read by Frm_BillFormat3 (the bills of the chosen guest, by cno).
