@@ -38,6 +38,20 @@ GO
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=10) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),10,999,'')
 if not exists(select * from settingcatelog where computername=upper(host_name()) and formname='frm_settings' and controlno=11) insert into settingcatelog (formname,computername,controlno,controlvalue,ccontrolvalue) values ('frm_settings',upper(host_name()),11,999,'')
 GO
+-- The payment modes the program writes in pmode (phone, kithist1), named as dbo.getpmode names them.
+if not exists(select * from restpmode where pmode=1) insert into restpmode (pmode,name) values (1,'CASH')
+if not exists(select * from restpmode where pmode=2) insert into restpmode (pmode,name) values (2,'ROOM A/C')
+if not exists(select * from restpmode where pmode=3) insert into restpmode (pmode,name) values (3,'BILL RECEIVABLE')
+if not exists(select * from restpmode where pmode=4) insert into restpmode (pmode,name) values (4,'GL A/C')
+if not exists(select * from restpmode where pmode=5) insert into restpmode (pmode,name) values (5,'CREDIT CARD')
+if not exists(select * from restpmode where pmode=6) insert into restpmode (pmode,name) values (6,'COMPLEMENTARY')
+GO
+-- The billing periods of clients (Frm_CreateClients asks for one; Frm_Billing lists and bills clients by them).
+if not exists(select * from period where description='Monthly') insert into period (description) values ('Monthly')
+if not exists(select * from period where description='Quarterly') insert into period (description) values ('Quarterly')
+if not exists(select * from period where description='Half Yearly') insert into period (description) values ('Half Yearly')
+if not exists(select * from period where description='Yearly') insert into period (description) values ('Yearly')
+GO
 -- The states, named with their GST state code first (the code the settings' GST state and a GSTIN start with).
 if not exists(select * from states where name='01-JAMMU AND KASHMIR') insert into states (name) values ('01-JAMMU AND KASHMIR')
 if not exists(select * from states where name='02-HIMACHAL PRADESH') insert into states (name) values ('02-HIMACHAL PRADESH')

@@ -1,0 +1,139 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 38: masters and clients (marketing managers, access log, LT tables, block conflicts, client billing, coupon details).
+Public Class MastersClientsTests
+    Implements IDisposable
+
+    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+
+    Public Sub New()
+        Harness.BehindLicence()
+        User.OneTime = True
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            ' Closing the accounts window ends the program (End in its FormClosed).
+            If TypeOf F Is PbAccMain Then F.Dispose() : Continue For
+            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close()
+        Next
+        Main.Starttimers(False)
+        Main.Timer2.Enabled = False
+        Main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub EditingOneMarketingManagerKeepsTheOther()
+        Main.MarketingManagerMasterToolStripMenuItem.PerformClick()
+        Dim F As Frm_MktMGR = DalvaRen.net.My.MyProject.Forms.Frm_MktMGR
+        F.ButtonNew.PerformClick()
+        F.TBName.Text = "VINOD"
+        F.ButtonSave.PerformClick()
+        F.TBName.Text = "SUNIL"
+        F.ButtonSave.PerformClick()
+        F.ButtonCancel.PerformClick()
+        F.MyDGV1.CurrentCell = F.MyDGV1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("MGRName").Value) = "Vinod").Cells("MGRName")
+        F.ButtonEdit.PerformClick()
+        F.TBName.Text = "VINOD KUMAR"
+        F.ButtonUpdate.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from mktmgr where name='SUNIL'")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from mktmgr where name='VINOD KUMAR'")))
+    End Sub
+    <Fact>
+    Public Sub SettingsChangeShowsInTheAccessLogWithDateComputerAndUser()
+        Main.HMSConfigurationToolStripMenuItem.PerformClick()
+        Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
+        S.text9.Text = CStr(Val(S.text9.Text) + 5)
+        S.ButtonUpdate.PerformClick()
+        S.Close()
+        Main.AccessLogAnalysisToolStripMenuItem.PerformClick()
+        Dim F As Frm_AcclogReader = DalvaRen.net.My.MyProject.Forms.Frm_AcclogReader
+        F.ButtonRefresh.PerformClick()
+        Dim R = F.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Details").Value).StartsWith("Configuration Settings Changed"))
+        Assert.Equal("ADMIN", CStr(R.Cells("User Name").Value).Trim)
+        Assert.StartsWith(Format(Now, "dd MMM yyyy"), CStr(R.Cells("Date/Time").Value))
+        Assert.Contains(F.ListView2.Items.Cast(Of ListViewItem), Function(I) I.Text.Trim.ToUpper = ThisComputerName)
+    End Sub
+    <Fact>
+    Public Sub FirstLTTableGetsItsSlabsAtCreation()
+        Main.LTTableMasterCreationToolStripMenuItem.PerformClick()
+        Dim F As Frm_LT = DalvaRen.net.My.MyProject.Forms.Frm_LT
+        F.ButtonNewTable.PerformClick()
+        F.TBLTName.Text = "LUXURY TAX"
+        F.TBLTSHname.Text = "LT"
+        Dim Slabs As DataTable = F.DGV2.DataSource
+        Slabs.BeginLoadData()
+        Slabs.Rows.Add(0, 999, 0, 0)
+        Slabs.Rows.Add(1000, 99999, 0, 10)
+        Slabs.EndLoadData()
+        F.DGV2.DataSource = Nothing : F.DGV2.DataSource = Slabs
+        F.ButtonUpdate.PerformClick()
+        Dim Tno As Integer = CInt(Harness.Scalar("select tno from ltmaster where ltname='LUXURY TAX'"))
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from lttable where tno=" & Tno)))
+    End Sub
+    <Fact>
+    Public Sub OverlappingBlocksOfOneRoomShowAsAConflict()
+        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
+        Dim R As Frm_OccStructure = DalvaRen.net.My.MyProject.Forms.Frm_OccStructure
+        Dim Rooms As DataTable = R.DGV1.DataSource
+        Rooms.Rows.Add(101, "101")
+        R.ButtonSave.PerformClick()
+        ' Two reservations blocked room 101 for stays that came to overlap (the second's dates moved after blocking).
+        For Each Stay In {"0,3", "2,4"}
+            Harness.Scalar("insert into sptbrs (name,arrivaldate,departuredate) values ('GUEST',dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(0) & ",0),dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(1) & ",0)) " &
+                "insert into sptbrs1 (ctrlno,roomtype,noofrooms) values (@@identity,'DELUXE',1) insert into sptbrooms (myctrlno,rno,status1) values (@@identity,101,'N')")
+        Next
+        Main.CheckForBlockConflictsToolStripMenuItem.PerformClick()
+        Dim F As Frm_FindClash1 = DalvaRen.net.My.MyProject.Forms.Frm_FindClash1
+        Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(X) Not X.IsNewRow AndAlso CInt(X.Cells("rno").Value) = 101).Count)
+    End Sub
+    <Fact>
+    Public Sub ClientsCreatedFromTheScreenAreBilled()
+        Dim P As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
+        P.Show()
+        For Each Client In {"ACME LTD", "BETA TRADERS"}
+            P.BeginInvoke(New MethodInvoker(Sub()
+                                                Dim C As Frm_CreateClients = DalvaRen.net.My.MyProject.Forms.Frm_CreateClients
+                                                C.TB_name.Text = Client
+                                                C.TB_amount.Text = "1000"
+                                                C.ButtonUpdate.PerformClick()
+                                            End Sub))
+            P.SaveToolStripButton.PerformClick()
+        Next
+        P.NewToolStripMenuItem.PerformClick()
+        Dim F As Frm_Billing = DalvaRen.net.My.MyProject.Forms.Frm_Billing
+        Assert.Equal(2, F.ListView1.Items.Count)
+        For Each I As ListViewItem In F.ListView1.Items
+            I.Checked = True
+        Next
+        ' Mono's grid keeps no value the code sets in its new row, so the AMC line is a row as a user's typing makes it.
+        F.MyDGV1.Rows.Add()
+        F.CheckBox1.Checked = True
+        F.ButtonGenerate.PerformClick()
+        Assert.Contains("Process Completed", Harness.Messages)
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from bills")))
+    End Sub
+    <Fact>
+    Public Sub CouponDetailsShowACompanysCouponBooks()
+        Main.NewAccountOpeningToolStripMenuItem.PerformClick()
+        Dim A As Frm_CouponPrePaidNewAccount = DalvaRen.net.My.MyProject.Forms.Frm_CouponPrePaidNewAccount
+        A.RadioButton1.Checked = True
+        A.TBName.Text = "ACME TRAVELS"
+        A.TBEmail.Text = "acme@example.com"
+        A.ButtonRegister.PerformClick()
+        A.Close()
+        ' A coupon book sold to the company.
+        Harness.Scalar("insert into prepaidcoupons (cno,fromno,tono,sdt,edt,denomination,finalamount) select ctrlno,101,150,getdate(),dateadd(m,6,getdate()),'100',5000 from prepaidcouponmaster where name='ACME TRAVELS'")
+        Main.UpdatePrePaidCouponDetailsToolStripMenuItem.PerformClick()
+        Dim F As Frm_CouponStock = DalvaRen.net.My.MyProject.Forms.Frm_CouponStock
+        F.ComboBoxClient.SelectedIndex = F.ComboBoxClient.FindStringExact("ACME TRAVELS")
+        F.Button1.PerformClick()
+        Dim R = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) Not X.IsNewRow)
+        Assert.Equal(50, CInt(R.Cells("Quantity").Value))
+    End Sub
+End Class
