@@ -61,6 +61,16 @@ Public Class Frm_Checkout
                 DT.Rows.Add("Room Dues", 0, 0, 0, 0, 0, Dues)
                 Tot += Dues
             End If
+            ' The restaurant and Service B bills and the calls put on the room, by outlet.
+            Dim DA As New SqlDataAdapter("select name,sum(qtyrate+tax+scamt+roamt) amt from kit_room1 where gno=@gno and split not in ('F','C') group by name " &
+                "union all select name,sum(amt) from ph_room1 where gno=@gno and split not in ('F','C') group by name", CN)
+            DA.SelectCommand.Parameters.AddWithValue("@gno", G_CO_GNo)
+            Dim Bills As New DataTable
+            DA.Fill(Bills)
+            For Each B As DataRow In Bills.Rows
+                DT.Rows.Add(Trim(GiveNull(B("name"), "", 0)), 0, 0, 0, 0, 0, B("amt"))
+                Tot += B("amt")
+            Next
         End Using
         LabelTotal.Text = Format(Tot, "#0.00")
         Return Tot

@@ -19,10 +19,11 @@ Public Class Frm_GuestDues2
         DT.Columns.Add("Check In", GetType(Date))
         DT.Columns.Add("Room Charges", GetType(Decimal))
         DT.Columns.Add("Room Dues", GetType(Decimal))
+        DT.Columns.Add("Bills on Room", GetType(Decimal))
         DT.Columns.Add("Advance", GetType(Decimal))
         DT.Columns.Add("Balance", GetType(Decimal))
         CODateGuestDue2 = DateTimePicker1.Value
-        ExecuteSQLDs(DS, "select room.rnoa,guest.gno,guest.name,guest.ci_date,dues=isnull((select sum(amount) from roomdues where roomdues.gno=guest.gno),0),adv=isnull((select sum(amount) from advance where advance.gno=guest.gno),0) from guest join room on room.gno=guest.gno order by room.rno", "g", 10000000, 0, "org")
+        ExecuteSQLDs(DS, "select room.rnoa,guest.gno,guest.name,guest.ci_date,dues=isnull((select sum(amount) from roomdues where roomdues.gno=guest.gno),0),bills=isnull((select sum(qtyrate+tax+scamt+roamt) from kit_room1 where kit_room1.gno=guest.gno and split not in ('F','C')),0)+isnull((select sum(amt) from ph_room1 where ph_room1.gno=guest.gno and split not in ('F','C')),0),adv=isnull((select sum(amount) from advance where advance.gno=guest.gno),0) from guest join room on room.gno=guest.gno order by room.rno", "g", 10000000, 0, "org")
         For Each R As DataRow In DS.Tables("g").Rows
             Dim Amt As Decimal = 0
             Dim Arr As Object = ChkOut1by1(R("gno"), 3, ComboBox1.SelectedIndex)
@@ -33,7 +34,7 @@ Public Class Frm_GuestDues2
                     End If
                 Next
             End If
-            DT.Rows.Add(Trim(R("rnoa")), Trim(GiveNull(R("name"), "", 0)), R("ci_date"), Amt, R("dues"), R("adv"), Amt + R("dues") - R("adv"))
+            DT.Rows.Add(Trim(R("rnoa")), Trim(GiveNull(R("name"), "", 0)), R("ci_date"), Amt, R("dues"), R("bills"), R("adv"), Amt + R("dues") + R("bills") - R("adv"))
         Next
         DGV1.DataSource = DT
         LabelTotal.Text = "Total Balance " & Format(GiveNull(DT.Compute("sum(Balance)", ""), 0, 0), "#0.00")

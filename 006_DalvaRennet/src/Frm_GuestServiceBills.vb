@@ -7,7 +7,9 @@ Public Class Frm_GuestServiceBills
     Public Sub FillGrid()
         Dim DT As New DataTable
         Using CN As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select kithist1.bno,kithist1.sno [Bill No.],kithist1.txndt [Date],(select name from outlet where code=kithist1.outlet) [Outlet],kithist1.finalamt [Amount] from kithist1 where kithist1.gno=@gno and kithist1.pmode=2 order by kithist1.txndt", CN)
+            Dim DA As New SqlDataAdapter("select kithist1.bno,kithist1.sno [Bill No.],kithist1.txndt [Date],(select name from outlet where code=kithist1.outlet) [Outlet],kithist1.finalamt [Amount] from kithist1 where kithist1.gno=@gno and kithist1.pmode=2 " &
+                "union all select 0,phone.sno,phone.txndt,(select name from phoutlet where outlet=phone.outlet),phone.finalamt from phone where phone.gno=@gno and phone.pmode=2 " &
+                "union all select 0,epbx.ctrlno,null,'TELEPHONE',epbx.amount from epbx where epbx.gno=@gno order by 3", CN)
             DA.SelectCommand.Parameters.AddWithValue("@gno", G_CO_GNo)
             DA.Fill(DT)
             Dim CMD As New SqlCommand("select name from guest where gno=@gno", CN)

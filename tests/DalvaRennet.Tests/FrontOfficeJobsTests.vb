@@ -14,7 +14,8 @@ Public Class FrontOfficeJobsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" Then F.Close()
+            ' A closed chart isn't disposed, and would be shown again on the next database.
+            If F.GetType.Name <> "MessageBoxForm" Then F.Close() : F.Dispose()
         Next
         DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
     End Sub
@@ -159,5 +160,51 @@ Public Class FrontOfficeJobsTests
         Dim Cells = F.Grid1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).Select(Function(C) Convert.ToString(C.Value)).ToList
         Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Conversion failed"))
         Assert.Contains(Cells, Function(C) C.StartsWith("4111-2222-3333-4444 ANIL MENON"))
+    End Sub
+
+    ' A laundry bill (Service B) to the room from its screen, and a call from the exchange put on the room from the call list.
+    Public Shared Sub ChargeRoom(ByVal Rno As String)
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Main.MnAddChannel2.PerformClick()
+        Dim O As Frm_PhOutletOpen = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
+        O.TBSTName.Text = "GST"
+        O.TBSTRate.Text = "0"
+        O.ButtonLocal.PerformClick()
+        O.Close()
+        Main.TSMServiceBBilling.PerformClick()
+        Dim P As Frm_Phone = Application.OpenForms.OfType(Of Frm_Phone).Single
+        P.ComboBoxMOP.SelectedIndex = 1
+        P.ComboBoxRoom.SelectedIndex = P.ComboBoxRoom.FindStringExact(Rno)
+        CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 250)
+        P.SaveBill()
+        P.Close()
+        ' Calls come from the exchange, not from a screen.
+        Harness.Scalar("insert into epbx (phone_num,e_extn,amount) values ('9876543210','" & Rno & "',12)")
+        Main.EPBXCallDetailsToolStripMenuItem.PerformClick()
+        Dim E As Frm_EPBX = Application.OpenForms.OfType(Of Frm_EPBX).Single
+        E.DGV1.CurrentCell = E.DGV1.Rows(0).Cells("ctrlno")
+        E.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim V = DalvaRen.net.My.MyProject.Forms.Frm_EPBXVou
+                                            V.CBRoom.SelectedIndex = V.CBRoom.FindStringExact(Rno)
+                                            V.ButtonUpdate1.PerformClick()
+                                        End Sub))
+        E.GetType.GetMethod("DGV1_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(E, {E.DGV1, New DataGridViewCellEventArgs(0, 0)})
+        E.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ChargesOnTheRoomReachGuestDuesAndTheCheckOutBill()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        ChargeRoom("101")
+        DalvaRen.net.My.MyProject.Forms.HMSMain.FGuestDuesNewToolStripMenuItem.PerformClick()
+        Dim D = Application.OpenForms.OfType(Of Frm_GuestDues2).Single
+        Dim R = D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101")
+        Assert.Equal(262D, CDec(R.Cells("Bills on Room").Value))
+        Dim Rent As Decimal = CDec(R.Cells("Room Charges").Value)
+        D.Close()
+        CheckOut("101", False)
+        Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
+        Assert.Equal(Rent + 262D, CDec(Harness.Scalar("select total1 from billhist1")))
     End Sub
 End Class

@@ -16,7 +16,8 @@ Public Class HotelReportsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" Then F.Close()
+            ' A closed chart isn't disposed, and would be shown again on the next database.
+            If F.GetType.Name <> "MessageBoxForm" Then F.Close() : F.Dispose()
         Next
         Main.Dispose()
     End Sub
@@ -85,5 +86,35 @@ Public Class HotelReportsTests
         Dim Cells = NextReport(Sub() F.ButtonProcess.PerformClick())
         Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Ambiguous"))
         Assert.Contains("Ravi Kumar", Cells)
+    End Sub
+
+    ' Puts the room's guest into the group from the chart's "Include/Exclude/Change Group ID".
+    Private Sub Group(ByVal Rno As String, ByVal Name As String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim G = Application.OpenForms.OfType(Of Frm_GroupName).FirstOrDefault
+                               If G Is Nothing OrElse Not G.Visible Then Exit Sub
+                               T.Stop()
+                               G.ComboBoxGrpName.Text = Name
+                               G.ButtonUpdate.PerformClick()
+                           End Sub
+        T.Start()
+        FrontOfficeJobsTests.ChartAt(Rno).IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
+        T.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub GroupExtrasListTheGroupedRoomsCharges()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
+        Group("101", "TOUR")
+        Group("102", "TOUR")
+        FrontOfficeJobsTests.ChargeRoom("101")
+        FrontOfficeJobsTests.ChartAt("102").ExtrasGroupRoomsToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GrpExtras).Single
+        Dim Amounts = F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value) & "=" & Convert.ToString(R.Cells("Amount").Value)).ToList
+        Assert.Contains("LOCAL CALLS=250.00", Amounts)
+        Assert.Contains("TELEPHONE=12.00", Amounts)
     End Sub
 End Class

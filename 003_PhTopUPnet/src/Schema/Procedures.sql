@@ -123,6 +123,16 @@ CREATE VIEW guest_view_adv AS
 SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno], a.[crcardnum], a.[crcardname], a.[crcardbank]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
 GO
+-- kit_room1: the restaurant bills put on a room (kithist1, pmode 2) by outlet, their amount split into items (qtyrate), taxes, service charge and round off; read by Frm_GrpExtras, Frm_Checkout, Frm_GuestDues2.
+CREATE VIEW kit_room1 AS
+SELECT k.[gno], o.[name], isnull(k.[finalamt], 0) - isnull(k.[servicetax], 0) - isnull(k.[cess], 0) - isnull(k.[scamt], 0) - isnull(k.[roamt], 0) AS [qtyrate], isnull(k.[servicetax], 0) + isnull(k.[cess], 0) AS [tax], isnull(k.[scamt], 0) AS [scamt], isnull(k.[roamt], 0) AS [roamt], k.[split]
+FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2
+GO
+-- ph_room1: the Service B bills put on a room (phone, pmode 2) by outlet, and the exchange's calls put on a room (epbx.gno) as TELEPHONE; read by Frm_GrpExtras, Frm_Checkout, Frm_GuestDues2.
+CREATE VIEW ph_room1 AS
+SELECT p.[gno], o.[name], isnull(p.[finalamt], 0) AS [amt], p.[split] FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet WHERE p.pmode = 2
+UNION ALL SELECT e.[gno], 'TELEPHONE', isnull(e.[amount], 0), 'N' FROM epbx e WHERE isnull(e.[gno], 0) <> 0
+GO
 -- billview: each room bill (billhist1) with its bill register number (brno, as guest.brno) and its company's name (compname); read by Frm_BillFormat3 (the bills of the chosen guest, by cno).
 CREATE VIEW billview AS
 SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], (SELECT TOP 1 g.[gno] FROM guest g WHERE g.brno = h.brno) AS [gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
