@@ -134,11 +134,14 @@ Partial Public Class Frm_BillModify4
 
     Sub SaveLine(ByVal CtrlNo As Object)
         ExecuteSQLWithParams("update billhist set rent=@rent,discount=@discount,extrabed=@extrabed,food=@food,lt=@lt,sc=@sc,exbedgst=@exbedgst,foodgst=@foodgst," &
-            "total=@total+isnull(st,0)+isnull(otherchgs,0) where ctrlno=@ctrlno",
+            "total=@total+isnull(st,0)+isnull(otherchgs,0) where ctrlno=@ctrlno " &
+            "update billhist1 set total1=isnull(total1,0)+(select isnull(sum(total),0) from billhist where cno=@cno)-@lines where cno=@cno",
             New SqlParameter("@rent", Val(LabelNettRent.Text)), New SqlParameter("@discount", Val(TBDiscAmt.Text)), New SqlParameter("@extrabed", Val(TBExtraBED.Text)),
             New SqlParameter("@food", Val(TBFood.Text)), New SqlParameter("@lt", Val(TBLTAmt.Text)), New SqlParameter("@sc", Val(TbSCAmt.Text)),
             New SqlParameter("@exbedgst", Val(TBGSTEXBED.Text)), New SqlParameter("@foodgst", Val(TBGSTFood.Text)),
-            New SqlParameter("@total", Val(LabelModifiedamt.Text) + Val(TBGSTEXBED.Text) + Val(TBGSTFood.Text)), New SqlParameter("@ctrlno", CtrlNo))
+            New SqlParameter("@total", Val(LabelModifiedamt.Text) + Val(TBGSTEXBED.Text) + Val(TBGSTFood.Text)), New SqlParameter("@ctrlno", CtrlNo),
+            New SqlParameter("@cno", M_Cno), New SqlParameter("@lines", M_Lines))
+        M_Lines = GiveNull(GetDRParams("select isnull(sum(total),0) t from billhist where cno=@cno", New SqlParameter("@cno", M_Cno))("t"), 0, 0)
     End Sub
 
     Sub RefreshBill()
@@ -168,7 +171,7 @@ Partial Public Class Frm_BillModify4
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If M_Cno = 0 Then MsgBox("Retrieve the bill first") : Exit Sub
-        ExecuteSQLWithParams("update billhist1 set foodbill=@foodbill,spldiscount=@spldiscount where cno=@cno",
+        ExecuteSQLWithParams("update billhist1 set total1=isnull(total1,0)+@foodbill-isnull(foodbill,0)-@spldiscount+isnull(spldiscount,0),foodbill=@foodbill,spldiscount=@spldiscount where cno=@cno",
             New SqlParameter("@foodbill", Val(TBFoodBill.Text)), New SqlParameter("@spldiscount", Val(TBSplDiscount.Text)), New SqlParameter("@cno", M_Cno))
         MsgBox("Bill No. " & b_bno & " modified")
     End Sub

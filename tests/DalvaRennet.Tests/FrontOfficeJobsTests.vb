@@ -207,4 +207,20 @@ Public Class FrontOfficeJobsTests
         Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
         Assert.Equal(Rent + 262D, CDec(Harness.Scalar("select total1 from billhist1")))
     End Sub
+
+    <Fact>
+    Public Sub ModifiedBillKeepsItsNewTotal()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        CheckOut("101", False)
+        Dim Before As Decimal = CDec(Harness.Scalar("select total1 from billhist1"))
+        DalvaRen.net.My.MyProject.Forms.HMSMain.UBills4ToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_BillModify4).Single
+        F.TBBNO.Text = CStr(Harness.Scalar("select bno from billhist1")).Trim
+        F.ButtonSubmit.PerformClick()
+        F.TBFoodBill.Text = "300"
+        F.Button1.PerformClick()
+        Assert.Equal(Before + 300D, CDec(Harness.Scalar("select total1 from billhist1")))
+        Assert.Equal(300D, CDec(Harness.Scalar("select foodbill from billhist1")))
+    End Sub
 End Class
