@@ -117,4 +117,21 @@ Public Class HotelReportsTests
         Assert.Contains("LOCAL CALLS=250.00", Amounts)
         Assert.Contains("TELEPHONE=12.00", Amounts)
     End Sub
+
+    <Fact>
+    Public Sub RevenueReports2TotalsThePeriodsBills()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Main.RevenueReports2ToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_revenue2).Single
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        F.ButtonRefresh.PerformClick()
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("aggregate"))
+        Dim Last = F.DGV1.Rows(F.DGV1.Rows.Count - 1)
+        Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), CDec(Last.Cells("Total").Value))
+        Assert.True(F.ButtonPrint.Enabled)
+        Assert.Equal("RESTAURANT", F.DGV1.Columns(12).HeaderText)
+    End Sub
 End Class

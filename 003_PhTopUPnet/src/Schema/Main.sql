@@ -2464,7 +2464,7 @@ CREATE TABLE room_guest (
 GO
 
 CREATE TABLE roomdues (
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [company] int NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
     [txndt] datetime NULL
