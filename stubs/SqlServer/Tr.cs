@@ -50,6 +50,7 @@ class Tr
             if (q.UniqueRowFilter == UniqueRowFilter.Distinct) sb.Append("DISTINCT ");
             var cols = new List<(string, string)>();
             var parts = new List<string>();
+            var exprs = new List<(string E, string Alias)>();
             int n = 0;
             foreach (var el in q.SelectElements)
             {
@@ -64,6 +65,7 @@ class Tr
                         {
                             string name = se.ColumnName?.Value ?? (se.Expression is ColumnReferenceExpression cr && cr.ColumnType == ColumnType.Regular ? cr.MultiPartIdentifier.Identifiers.Last().Value : "");
                             parts.Add(Expr(se.Expression) + " AS " + Q(name == "" ? "__c" + n : name));
+                            exprs.Add((Expr(se.Expression), Q(name == "" ? "__c" + n : name)));
                             cols.Add((name, TypeOf(se.Expression)));
                             break;
                         }
@@ -74,6 +76,7 @@ class Tr
                 }
             }
             if (top && Cols == null) Cols = cols;
+            if (q.GroupByClause != null && q.GroupByClause.GroupByOption != GroupByOption.None) return GroupingSets(q, exprs, from);
             sb.Append(string.Join(", ", parts)).Append(from);
             if (q.WhereClause?.SearchCondition != null) sb.Append(" WHERE ").Append(Bool(q.WhereClause.SearchCondition));
             if (q.GroupByClause != null)
@@ -85,6 +88,33 @@ class Tr
             return sb.ToString();
         }
         finally { scopes.RemoveAt(scopes.Count - 1); }
+    }
+
+    // GROUP BY ... WITH CUBE / WITH ROLLUP: the grouped rows, then the rows of each shorter grouping (cube: every subset of
+    // the keys, rollup: each leading part), the keys left out reading NULL, down to the grand total; ORDER BY over them all.
+    string GroupingSets(QuerySpecification q, List<(string E, string Alias)> exprs, string from)
+    {
+        var keys = q.GroupByClause.GroupingSpecifications.Select(g => g is ExpressionGroupingSpecification eg ? Expr(eg.Expression) : throw new SqlError(50000, "Unsupported GROUP BY")).ToList();
+        string where = q.WhereClause?.SearchCondition != null ? " WHERE " + Bool(q.WhereClause.SearchCondition) : "";
+        string having = q.HavingClause != null ? " HAVING " + Bool(q.HavingClause.SearchCondition) : "";
+        var sets = new List<string>();
+        bool cube = q.GroupByClause.GroupByOption == GroupByOption.Cube;
+        for (int m = (1 << keys.Count) - 1; m >= 0; m--)
+        {
+            var kept = keys.Where((k, i) => (m & (1 << i)) != 0).ToList();
+            if (!cube && m != (1 << kept.Count) - 1) continue;
+            sets.Add("SELECT " + string.Join(", ", exprs.Select(x => (keys.Contains(x.E) && !kept.Contains(x.E) ? "NULL" : x.E) + " AS " + x.Alias)) + from + where
+                + (kept.Count > 0 ? " GROUP BY " + string.Join(", ", kept) : "") + having);
+        }
+        var sql = "SELECT * FROM (" + string.Join(" UNION ALL ", sets) + ")";
+        if (q.OrderByClause != null)
+            sql += " ORDER BY " + string.Join(", ", q.OrderByClause.OrderByElements.Select(e =>
+            {
+                var x = Expr(e.Expression);
+                var a = exprs.FirstOrDefault(c => c.E == x).Alias;
+                return (a ?? (e.Expression is ColumnReferenceExpression c ? Q(c.MultiPartIdentifier.Identifiers.Last().Value) : x)) + (e.SortOrder == SortOrder.Descending ? " DESC" : "");
+            }));
+        return sql;
     }
 
     string OrderBy(OrderByClause o, bool compound) => " ORDER BY " + string.Join(", ", o.OrderByElements.Select(e =>

@@ -17,8 +17,9 @@ Public Class HotelReportsTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             ' A closed chart isn't disposed, and would be shown again on the next database.
-            If F.GetType.Name <> "MessageBoxForm" Then F.Close() : F.Dispose()
+            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close() : F.Dispose()
         Next
+        Main.Starttimers(False)
         Main.Dispose()
     End Sub
 
@@ -133,5 +134,25 @@ Public Class HotelReportsTests
         Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), CDec(Last.Cells("Total").Value))
         Assert.True(F.ButtonPrint.Enabled)
         Assert.Equal("RESTAURANT", F.DGV1.Columns(12).HeaderText)
+    End Sub
+
+    <Fact>
+    Public Sub RoomOccupancyRateEndsWithTheTotalOfAllRooms()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        FrontOfficeJobsTests.CheckOut("102", False)
+        ' The report fills its rooms in house on its first activation, as a child of the shown main window.
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+        Main.RoomOccupancyRateToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Dim F = Application.OpenForms.OfType(Of Frm_RoomFrequency).Single
+        F.ButtonRefresh.PerformClick()
+        Dim Rows = F.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells(0).Value).Trim & "=" & Convert.ToString(R.Cells(1).Value)).ToList
+        Assert.Equal({"101=1", "102=1", "Total=2"}, Rows)
     End Sub
 End Class
