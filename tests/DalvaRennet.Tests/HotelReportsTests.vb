@@ -155,4 +155,19 @@ Public Class HotelReportsTests
         Dim Rows = F.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells(0).Value).Trim & "=" & Convert.ToString(R.Cells(1).Value)).ToList
         Assert.Equal({"101=1", "102=1", "Total=2"}, Rows)
     End Sub
+
+    <Fact>
+    Public Sub GSTAddonListsTheBillsOfThePeriod()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Main.OGSTAddonReportToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GST1Addon).Single
+        F.RBB2C.Checked = True
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        Dim Cells = NextReport(Sub() F.Button1.PerformClick())
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Ambiguous"))
+        Assert.Contains(CDec(Harness.Scalar("select total1 from billhist1")).ToString("0.00"), Cells.Select(Function(C) If(IsNumeric(C), CDec(C).ToString("0.00"), C)))
+    End Sub
 End Class
