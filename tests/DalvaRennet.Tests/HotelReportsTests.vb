@@ -16,8 +16,10 @@ Public Class HotelReportsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" Then F.Close()
+            ' A closed chart isn't disposed, and would be shown again on the next database.
+            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close() : F.Dispose()
         Next
+        Main.Starttimers(False)
         Main.Dispose()
     End Sub
 
@@ -37,5 +39,135 @@ Public Class HotelReportsTests
         F.BT_Update.PerformClick()
         Assert.Equal("9847111111", CStr(Harness.Scalar("select phone1 from teledir where name='RAVI KUMAR'")))
         Assert.Equal("9847000000", CStr(Harness.Scalar("select phone1 from teledir where name='ANIL MENON'")))
+    End Sub
+
+    ' The cells of the report the next modal report window shows, then closes it.
+    Private Function NextReport(ByVal Open As Action) As List(Of String)
+        Dim Cells As New List(Of String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim V = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault
+                               If V Is Nothing OrElse Not V.Visible Then Exit Sub
+                               T.Stop()
+                               Application.DoEvents()
+                               Dim Stack As New Stack(Of Control)
+                               Stack.Push(V.CRV1)
+                               While Stack.Count > 0
+                                   Dim C As Control = Stack.Pop
+                                   If TypeOf C Is DataGridView Then
+                                       For Each R As DataGridViewRow In CType(C, DataGridView).Rows
+                                           For Each Cell As DataGridViewCell In R.Cells
+                                               Cells.Add(Convert.ToString(Cell.Value).Trim)
+                                           Next
+                                       Next
+                                   End If
+                                   For Each Child As Control In C.Controls
+                                       Stack.Push(Child)
+                                   Next
+                               End While
+                               V.Close()
+                           End Sub
+        T.Start()
+        Open()
+        T.Stop()
+        Return Cells
+    End Function
+
+    <Fact>
+    Public Sub GuestRegisterListsTheCheckedOutGuests()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
+        Main.IGuestRegisterToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GuestRegister).Single
+        F.RadioButton2.Checked = True
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        Dim Cells = NextReport(Sub() F.ButtonProcess.PerformClick())
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Ambiguous"))
+        Assert.Contains("Ravi Kumar", Cells)
+    End Sub
+
+    ' Puts the room's guest into the group from the chart's "Include/Exclude/Change Group ID".
+    Private Sub Group(ByVal Rno As String, ByVal Name As String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim G = Application.OpenForms.OfType(Of Frm_GroupName).FirstOrDefault
+                               If G Is Nothing OrElse Not G.Visible Then Exit Sub
+                               T.Stop()
+                               G.ComboBoxGrpName.Text = Name
+                               G.ButtonUpdate.PerformClick()
+                           End Sub
+        T.Start()
+        FrontOfficeJobsTests.ChartAt(Rno).IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
+        T.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub GroupExtrasListTheGroupedRoomsCharges()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
+        Group("101", "TOUR")
+        Group("102", "TOUR")
+        FrontOfficeJobsTests.ChargeRoom("101")
+        FrontOfficeJobsTests.ChartAt("102").ExtrasGroupRoomsToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GrpExtras).Single
+        Dim Amounts = F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value) & "=" & Convert.ToString(R.Cells("Amount").Value)).ToList
+        Assert.Contains("LOCAL CALLS=250.00", Amounts)
+        Assert.Contains("TELEPHONE=12.00", Amounts)
+    End Sub
+
+    <Fact>
+    Public Sub RevenueReports2TotalsThePeriodsBills()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Main.RevenueReports2ToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_revenue2).Single
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        F.ButtonRefresh.PerformClick()
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("aggregate"))
+        Dim Last = F.DGV1.Rows(F.DGV1.Rows.Count - 1)
+        Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), CDec(Last.Cells("Total").Value))
+        Assert.True(F.ButtonPrint.Enabled)
+        Assert.Equal("RESTAURANT", F.DGV1.Columns(12).HeaderText)
+    End Sub
+
+    <Fact>
+    Public Sub RoomOccupancyRateEndsWithTheTotalOfAllRooms()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        FrontOfficeJobsTests.CheckOut("102", False)
+        ' The report fills its rooms in house on its first activation, as a child of the shown main window.
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+        Main.RoomOccupancyRateToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Dim F = Application.OpenForms.OfType(Of Frm_RoomFrequency).Single
+        F.ButtonRefresh.PerformClick()
+        Dim Rows = F.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(R) Convert.ToString(R.Cells(0).Value).Trim & "=" & Convert.ToString(R.Cells(1).Value)).ToList
+        Assert.Equal({"101=1", "102=1", "Total=2"}, Rows)
+    End Sub
+
+    <Fact>
+    Public Sub GSTAddonListsTheBillsOfThePeriod()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeJobsTests.CheckOut("101", False)
+        Main.OGSTAddonReportToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GST1Addon).Single
+        F.RBB2C.Checked = True
+        F.ActiveDPNet1.DP1.Value = Now.Date
+        F.ActiveDPNet1.DP2.Value = Now.Date.AddDays(1)
+        Dim Cells = NextReport(Sub() F.Button1.PerformClick())
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.Contains("Ambiguous"))
+        Assert.Contains(CDec(Harness.Scalar("select total1 from billhist1")).ToString("0.00"), Cells.Select(Function(C) If(IsNumeric(C), CDec(C).ToString("0.00"), C)))
     End Sub
 End Class

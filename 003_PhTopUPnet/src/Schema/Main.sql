@@ -1,7 +1,7 @@
 -- Main database of the suite. Tables, columns and types are inferred from 006's SQL: FROM/JOIN/INTO/UPDATE names, INSERT column lists, UPDATE SETs, single-table SELECT lists and WHERE terms, and DataRow reads (dr("col"), rs!col, RSSETTING("col")) after a select * of the table.
 -- Types: compared with quoted text -> varchar; with numbers -> int/money/decimal; names of dates and getdate() values -> datetime; ctrlno -> IDENTITY where the code never inserts it.
 -- DUMMY* tables are the templates 006 copies with SELECT INTO; their columns come from the inserts into the copies (positional inserts keep the order the code writes).
--- Views the code reads as tables (guest_view1, kitmast_v, kit_room1, roomduesvcon, ...) are kept as tables with the columns read from them; sptbrs_v1 and sptbrooms_v are views (Procedures.sql).
+-- Views the code reads as tables (guest_view1, kitmast_v, roomduesvcon, ...) are kept as tables with the columns read from them; sptbrs_v1, sptbrooms_v, kit_room1 and ph_room1 are views (Procedures.sql).
 -- gimages is in both databases: ModuleBill2.vb reads its empty layout from the main one, the photos live in the images one.
 -- vouchers: the posted voucher lines (actnum, amt, amttyp D/C, company, fy, grno); columns also from DUMMYVCH and the vouhist union in Frm_VouHist.vb.
 GO
@@ -313,22 +313,17 @@ CREATE TABLE billhist1 (
     [advance] money NULL DEFAULT 0,
     [bno] varchar(100) NULL DEFAULT '',
     [brno] varchar(100) NULL DEFAULT '',
-    [ci_date] datetime NULL,
     [cno] int NULL DEFAULT 0,
-    [co_date] varchar(100) NULL DEFAULT '',
     [company] int NULL DEFAULT 0,
     [crdetail] varchar(500) NULL DEFAULT '',
     [crname] varchar(100) NULL DEFAULT '',
     [crnum] varchar(100) NULL DEFAULT '',
-    [crtype] int NULL DEFAULT 0,
-    [eno] int NULL DEFAULT 0,
-    [foodbill] varchar(100) NULL DEFAULT '',
+    [crtype] varchar(100) NULL DEFAULT '',
+    [foodbill] money NULL DEFAULT 0,
     [glactno] varchar(100) NULL DEFAULT '',
-    [gno] int NULL DEFAULT 0,
     [gstin] varchar(100) NULL DEFAULT '',
     [irnsuppress] decimal(18,2) NULL DEFAULT 0,
     [mop] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
     [narration] varchar(500) NULL DEFAULT '',
     [nogroupname] varchar(100) NULL DEFAULT '',
     [rno] int NULL DEFAULT 0,
@@ -1744,17 +1739,6 @@ CREATE TABLE keycardmodel (
 )
 GO
 
-CREATE TABLE kit_room1 (
-    [gno] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [qtyrate] money NULL DEFAULT 0,
-    [tax] money NULL DEFAULT 0,
-    [scamt] money NULL DEFAULT 0,
-    [roamt] money NULL DEFAULT 0,
-    [split] varchar(1) NULL DEFAULT ''
-)
-GO
-
 CREATE TABLE kitclass (
     [code] int NULL DEFAULT 0,
     [name] varchar(100) NULL DEFAULT ''
@@ -2209,14 +2193,6 @@ CREATE TABLE ph_mis (
 )
 GO
 
-CREATE TABLE ph_room1 (
-    [gno] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [amt] money NULL DEFAULT 0,
-    [split] varchar(1) NULL DEFAULT ''
-)
-GO
-
 CREATE TABLE phhist (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [amount] money NULL DEFAULT 0,
@@ -2483,7 +2459,7 @@ CREATE TABLE room_guest (
 GO
 
 CREATE TABLE roomdues (
-    [amount] varchar(100) NULL DEFAULT '',
+    [amount] money NULL DEFAULT 0,
     [company] int NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
     [txndt] datetime NULL

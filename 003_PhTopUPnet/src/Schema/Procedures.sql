@@ -129,14 +129,24 @@ CREATE VIEW co_rest_ol AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], o.[channel] AS [rcode], o.[kotdate] AS [billdate], o.[code], o.[name], o.[company], o.[channel], o.[autokot], o.[billprefix], o.[comno], o.[directtokitchen], o.[duplicate], o.[g_autobilloutlet], o.[g_cutter], o.[g_staxincl], o.[norate], o.[onepercent], o.[roundoff], o.[saletaxno], o.[sc_door], o.[sc_room], o.[sc_table], o.[scrate], o.[scset], o.[servicetax], o.[stset], o.[sttableno], o.[vatname], o.[vatonst], o.[sac], o.[lux], o.[throco1], o.[scwithhotelbill], o.[freefoodvouching], o.[guestdetails]
 FROM outlet o
 GO
--- guest_view_adv: each advance receipt with its guest (name, eno, room) and company name (coname); read by Frm_AdvInd and Frm_AdvRegister.
+-- guest_view_adv: each advance receipt with its guest (name, eno, room), company name (coname) and card details; read by Frm_AdvInd, Frm_AdvRegister and the MIS collections.
 CREATE VIEW guest_view_adv AS
-SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno]
+SELECT a.[cno], a.[company], a.[gno], a.[narration], g.[rno], a.[split], a.[txndt], c.[name] AS [coname], a.[ano], a.[amount], a.[mop], a.[usernm], g.[name], g.[eno], a.[crcardnum], a.[crcardname], a.[crcardbank]
 FROM advance a LEFT JOIN guest g ON g.gno = a.gno LEFT JOIN company c ON c.company = a.company
+GO
+-- kit_room1: the restaurant bills put on a room (kithist1, pmode 2) by outlet, their amount split into items (qtyrate), taxes, service charge and round off; read by Frm_GrpExtras, Frm_Checkout, Frm_GuestDues2.
+CREATE VIEW kit_room1 AS
+SELECT k.[gno], o.[name], isnull(k.[finalamt], 0) - isnull(k.[servicetax], 0) - isnull(k.[cess], 0) - isnull(k.[scamt], 0) - isnull(k.[roamt], 0) AS [qtyrate], isnull(k.[servicetax], 0) + isnull(k.[cess], 0) AS [tax], isnull(k.[scamt], 0) AS [scamt], isnull(k.[roamt], 0) AS [roamt], k.[split]
+FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2
+GO
+-- ph_room1: the Service B bills put on a room (phone, pmode 2) by outlet, and the exchange's calls put on a room (epbx.gno) as TELEPHONE; read by Frm_GrpExtras, Frm_Checkout, Frm_GuestDues2.
+CREATE VIEW ph_room1 AS
+SELECT p.[gno], o.[name], isnull(p.[finalamt], 0) AS [amt], p.[split] FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet WHERE p.pmode = 2
+UNION ALL SELECT e.[gno], 'TELEPHONE', isnull(e.[amount], 0), 'N' FROM epbx e WHERE isnull(e.[gno], 0) <> 0
 GO
 -- billview: each room bill (billhist1) with its bill register number (brno, as guest.brno) and its company's name (compname); read by Frm_BillFormat3 (the bills of the chosen guest, by cno).
 CREATE VIEW billview AS
-SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], h.[gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
+SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], (SELECT TOP 1 g.[gno] FROM guest g WHERE g.brno = h.brno) AS [gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
 FROM billhist1 h LEFT JOIN company c ON c.company = h.company
 GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
