@@ -75,9 +75,9 @@ Public Class HotelReportsTests
 
     <Fact>
     Public Sub GuestRegisterListsTheCheckedOutGuests()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
-        FrontOfficeJobsTests.CheckOut("101", False)
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.CheckOut("101", False)
         Assert.Contains(Harness.Messages, Function(M) M.Contains("Bill posted"))
         Main.IGuestRegisterToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_GuestRegister).Single
@@ -100,19 +100,19 @@ Public Class HotelReportsTests
                                G.ButtonUpdate.PerformClick()
                            End Sub
         T.Start()
-        FrontOfficeJobsTests.ChartAt(Rno).IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
+        FrontOfficeSteps.ChartAt(Rno).IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
         T.Stop()
     End Sub
 
     <Fact>
     Public Sub GroupExtrasListTheGroupedRoomsCharges()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
-        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.QuickCheckIn("102", "ANIL MENON")
         Group("101", "TOUR")
         Group("102", "TOUR")
-        FrontOfficeJobsTests.ChargeRoom("101")
-        FrontOfficeJobsTests.ChartAt("102").ExtrasGroupRoomsToolStripMenuItem.PerformClick()
+        FrontOfficeSteps.ChargeRoom("101")
+        FrontOfficeSteps.ChartAt("102").ExtrasGroupRoomsToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_GrpExtras).Single
         Dim Amounts = F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value) & "=" & Convert.ToString(R.Cells("Amount").Value)).ToList
         Assert.Contains("LOCAL CALLS=250.00", Amounts)
@@ -121,9 +121,9 @@ Public Class HotelReportsTests
 
     <Fact>
     Public Sub RevenueReports2TotalsThePeriodsBills()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
-        FrontOfficeJobsTests.CheckOut("101", False)
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.CheckOut("101", False)
         Main.RevenueReports2ToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_revenue2).Single
         F.ActiveDPNet1.DP1.Value = Now.Date
@@ -138,11 +138,11 @@ Public Class HotelReportsTests
 
     <Fact>
     Public Sub RoomOccupancyRateEndsWithTheTotalOfAllRooms()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
-        FrontOfficeJobsTests.QuickCheckIn("102", "ANIL MENON")
-        FrontOfficeJobsTests.CheckOut("101", False)
-        FrontOfficeJobsTests.CheckOut("102", False)
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.QuickCheckIn("102", "ANIL MENON")
+        FrontOfficeSteps.CheckOut("101", False)
+        FrontOfficeSteps.CheckOut("102", False)
         ' The report fills its rooms in house on its first activation, as a child of the shown main window.
         G_IdleTime = 999 : G_AutoLogoutTime = 999
         Main.Show()
@@ -158,9 +158,9 @@ Public Class HotelReportsTests
 
     <Fact>
     Public Sub GSTAddonListsTheBillsOfThePeriod()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
-        FrontOfficeJobsTests.CheckOut("101", False)
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.CheckOut("101", False)
         Main.OGSTAddonReportToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_GST1Addon).Single
         F.RBB2C.Checked = True

@@ -86,16 +86,9 @@ Public Class MonoScreensTests
 
     <Fact>
     Public Sub MainWindowAndChartAreEnabledAfterAGroupIdIsGiven()
-        Harness.Scalar("insert into wings (description,name) values ('DELUXE','DELUXE') " &
-            "insert into room (rno,rnoa,roomwing,roomtype,gno,status,code,capacity) values (103,'103',1,'DELUXE',7,' ','000103',2) " &
-            "insert into guest (gno,rno,name,city,ci_date,expecteddep,male,female,child,rent,nettrent,company,lttype,cno,eno) " &
-            "values (7,103,'ANIL MENON','KOCHI',getdate()-1,getdate(),1,1,0,2000,2000,0,0,0,5) " &
-            "insert into occupancy (c1,c2) values (null,'103') update setting set g_occcols=2,netwidth=60,netheight=40")
-        Main1()
-        Main.OccupancyChartToolStripMenuItem.PerformClick()
-        Dim Chart = DalvaRen.net.My.MyProject.Forms.Frm_Occupancy
-        Application.DoEvents()
-        Chart.Grid1.CurrentCell = Chart.Grid1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).First(Function(C) CStr(C.Value) = "103")
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "ANIL MENON")
+        Dim Chart = FrontOfficeSteps.ChartAt("101")
         WhenShown(Of Frm_GroupName)(Sub(F)
                                         F.ComboBoxGrpName.Text = "TOUR1"
                                         F.ButtonUpdate.PerformClick()
@@ -103,7 +96,7 @@ Public Class MonoScreensTests
         Chart.IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Assert.False(Stuck)
-        Assert.Equal("TOUR1", Harness.Scalar("select grpname from room where rno=103"))
+        Assert.Equal("TOUR1", Harness.Scalar("select grpname from room where rno=101"))
         Assert.True(Main.Enabled And Chart.Enabled)
     End Sub
 End Class

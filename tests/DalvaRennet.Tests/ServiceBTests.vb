@@ -96,16 +96,13 @@ Public Class ServiceBTests
     End Sub
     <Fact>
     Public Sub DeadLockListShowsOnlyRoomsWhoseGuestHasLeft()
-        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
-        Dim S As Frm_OccStructure = DalvaRen.net.My.MyProject.Forms.Frm_OccStructure
-        Dim Rooms As DataTable = S.DGV1.DataSource
-        Rooms.Rows.Add(101, "101")
-        Rooms.Rows.Add(102, "102")
-        S.ButtonSave.PerformClick()
-        S.Close()
-        ' Both guests were checked in (check-in gives each a bill number); the one in 102 has checked out, its room still held.
-        Harness.Scalar("insert into guest (gno,eno,brno,rno,name,ci_date) values (1,1,1,101,'RAVI',getdate()-1) update room set gno=1 where rno=101 " &
-            "insert into guest (gno,eno,brno,rno,name,ci_date,co_date) values (2,2,2,102,'ANIL',getdate()-2,getdate()) update room set gno=2 where rno=102")
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.QuickCheckIn("102", "ANIL MENON")
+        Dim Gno As Integer = CInt(Harness.Scalar("select gno from room where rno=102"))
+        FrontOfficeSteps.CheckOut("102", False)
+        ' No screen leaves a checked-out guest's number on its room: a check-out cut short does.
+        Harness.Scalar("update room set gno=" & Gno & " where rno=102")
         Dim Listed As New List(Of String)
         Main.BeginInvoke(New MethodInvoker(Sub()
                                                Dim F As Frm_RelRooms = DalvaRen.net.My.MyProject.Forms.Frm_RelRooms
@@ -118,15 +115,15 @@ Public Class ServiceBTests
                                            End Sub))
         Main.ReleasingDeadLockToolStripMenuItem.PerformClick()
         Assert.Equal({"102"}, Listed.ToArray)
-        Assert.Equal(1, CInt(Harness.Scalar("select gno from room where rno=101")))
+        Assert.NotEqual(0, CInt(Harness.Scalar("select gno from room where rno=101")))
         Assert.Equal(0, CInt(Harness.Scalar("select gno from room where rno=102")))
     End Sub
     <Fact>
     Public Sub GuestRatesOfTwoRentTypesBothStay()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         Harness.Answers.Enqueue(DialogResult.Yes)
-        FrontOfficeJobsTests.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
+        FrontOfficeSteps.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
         Main.RentTypeTableToolStripMenuItem.PerformClick()
         Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
         CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "CORPORATE")

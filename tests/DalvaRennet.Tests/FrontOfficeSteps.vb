@@ -1,0 +1,133 @@
+Imports DalvaRen.net
+
+' The front office steps that job tests share, each driven from the program's own menus and screens.
+Public Module FrontOfficeSteps
+    ' A room type from "Room Types Setting" and rooms 101 and 102 of that type from "Room Structure Edit/Create".
+    Public Sub EnterRooms()
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim W = Application.OpenForms.OfType(Of Frm_Wings).FirstOrDefault
+                               If W Is Nothing OrElse Not W.Visible Then Exit Sub
+                               T.Stop()
+                               CType(W.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "DELUXE")
+                               W.ButtonSave.PerformClick()
+                               W.Close()
+                           End Sub
+        T.Start()
+        Main.RoomTypesSettingToolStripMenuItem.PerformClick()
+        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
+        Dim S = Application.OpenForms.OfType(Of Frm_OccStructure).Single
+        Dim DT = CType(S.DGV1.DataSource, DataTable)
+        Dim Wing As Integer = CInt(Harness.Scalar("select wingno from wings where description='DELUXE'"))
+        DT.Rows.Add(101, "101", Wing, 0)
+        DT.Rows.Add(102, "102", Wing, 0)
+        S.ButtonSave.PerformClick()
+        S.Close()
+        ' Their rents from the room master, a rent type, and its first period (to a month ahead) from the rent tables.
+        Main.RoomMasterUpdationToolStripMenuItem.PerformClick()
+        Dim RM = Application.OpenForms.OfType(Of Frm_RoomMaster).Single
+        For Each R As DataRow In CType(RM.DGV1.DataSource, DataTable).Rows
+            R("rent1") = 1500 : R("rent2") = 1800
+        Next
+        RM.ButtonSave.PerformClick()
+        RM.Close()
+        Main.RentTypeTableToolStripMenuItem.PerformClick()
+        Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
+        CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "RACK")
+        RT.ButtonSave.PerformClick()
+        RT.Close()
+        Main.RentPeriodTableToolStripMenuItem.PerformClick()
+        Dim RP = Application.OpenForms.OfType(Of Frm_RentPeriod).Single
+        RP.ButtonNew.PerformClick()
+        RP.DateTimePicker2.Value = Now.Date.AddDays(30)
+        RP.ButtonSave.PerformClick()
+        RP.Close()
+    End Sub
+
+    ' The occupancy chart from its menu, on the given room.
+    Public Function ChartAt(ByVal Rno As String) As Frm_Occupancy
+        DalvaRen.net.My.MyProject.Forms.HMSMain.OccupancyChartToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_Occupancy).Single
+        Application.DoEvents()
+        For Each R As DataGridViewRow In F.Grid1.Rows
+            For Each C As DataGridViewCell In R.Cells
+                If CStr(C.Value) = Rno Then F.Grid1.CurrentCell = C
+            Next
+        Next
+        Return F
+    End Function
+
+    ' Quick check-in of a new guest from the chart's menu on the room.
+    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String)
+        ChartAt(Rno).QuickCheckInToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
+        F.TbNumberNGName.Text = Name
+        F.TbNumberNGCity.Text = "KOCHI"
+        F.ButtonNGNext1.PerformClick()
+        F.TbNumber2Male.Text = "1"
+        F.TbNumber2ArrivedFrom.Text = "CHENNAI"
+        F.TbNumber2StayPeriodinDays.Text = "2"
+        F.Button2Next.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonFinish.PerformClick()
+    End Sub
+
+    ' Check-out of the room's guest from the chart's menu, settled in cash or by card.
+    Public Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim C = Application.OpenForms.OfType(Of Frm_Checkout).FirstOrDefault
+                               If C Is Nothing OrElse Not C.Visible Then Exit Sub
+                               T.Stop()
+                               C.DateTimePicker1.Value = Now.AddMinutes(30)
+                               C.BeginInvoke(New MethodInvoker(Sub()
+                                                                   Dim P = DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment
+                                                                   If Card Then
+                                                                       P.GridMOP.CurrentCell = P.GridMOP(0, 1)
+                                                                       P.TabControl1.SelectedIndex = 1
+                                                                       P.CrCardNum.Text = "4111222233334444"
+                                                                       P.CrCardHolder.Text = "ANIL MENON"
+                                                                       P.CrcardType.Text = "VISA"
+                                                                   End If
+                                                                   P.ButtonCheckOut.PerformClick()
+                                                                   If P.Visible Then P.Close()
+                                                               End Sub))
+                               C.ButtonOK.PerformClick()
+                               If C.Visible Then C.Close()
+                           End Sub
+        T.Start()
+        ChartAt(Rno).TSMCheckout.PerformClick()
+        T.Stop()
+    End Sub
+
+    ' A laundry bill (Service B) to the room from its screen, and a call from the exchange put on the room from the call list.
+    Public Sub ChargeRoom(ByVal Rno As String)
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Main.MnAddChannel2.PerformClick()
+        Dim O As Frm_PhOutletOpen = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
+        O.TBSTName.Text = "GST"
+        O.TBSTRate.Text = "0"
+        O.ButtonLocal.PerformClick()
+        O.Close()
+        Main.TSMServiceBBilling.PerformClick()
+        Dim P As Frm_Phone = Application.OpenForms.OfType(Of Frm_Phone).Single
+        P.ComboBoxMOP.SelectedIndex = 1
+        P.ComboBoxRoom.SelectedIndex = P.ComboBoxRoom.FindStringExact(Rno)
+        CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 250)
+        P.SaveBill()
+        P.Close()
+        ' Calls come from the exchange, not from a screen.
+        Harness.Scalar("insert into epbx (phone_num,e_extn,amount) values ('9876543210','" & Rno & "',12)")
+        Main.EPBXCallDetailsToolStripMenuItem.PerformClick()
+        Dim E As Frm_EPBX = Application.OpenForms.OfType(Of Frm_EPBX).Single
+        E.DGV1.CurrentCell = E.DGV1.Rows(0).Cells("ctrlno")
+        E.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim V = DalvaRen.net.My.MyProject.Forms.Frm_EPBXVou
+                                            V.CBRoom.SelectedIndex = V.CBRoom.FindStringExact(Rno)
+                                            V.ButtonUpdate1.PerformClick()
+                                        End Sub))
+        E.GetType.GetMethod("DGV1_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(E, {E.DGV1, New DataGridViewCellEventArgs(0, 0)})
+        E.Close()
+    End Sub
+End Module
