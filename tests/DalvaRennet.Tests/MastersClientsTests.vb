@@ -79,16 +79,49 @@ Public Class MastersClientsTests
     End Sub
     <Fact>
     Public Sub OverlappingBlocksOfOneRoomShowAsAConflict()
-        Main.RoomStructureEditCreateToolStripMenuItem.PerformClick()
-        Dim R As Frm_OccStructure = DalvaRen.net.My.MyProject.Forms.Frm_OccStructure
-        Dim Rooms As DataTable = R.DGV1.DataSource
-        Rooms.Rows.Add(101, "101")
-        R.ButtonSave.PerformClick()
-        ' Two reservations blocked room 101 for stays that came to overlap (the second's dates moved after blocking).
-        For Each Stay In {"0,3", "2,4"}
-            Harness.Scalar("insert into sptbrs (name,arrivaldate,departuredate) values ('GUEST',dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(0) & ",0),dateadd(d,datediff(d,0,getdate())+" & Stay.Split(","c)(1) & ",0)) " &
-                "insert into sptbrs1 (ctrlno,roomtype,noofrooms) values (@@identity,'DELUXE',1) insert into sptbrooms (myctrlno,rno,status1) values (@@identity,101,'N')")
+        FrontOfficeSteps.EnterRooms()
+        ' Two reservations block room 101 for stays one after the other; the second's arrival is then moved a day earlier.
+        For Each Arrival In {0, 3}
+            Main.ReservationsToolStripMenuItem.PerformClick()
+            Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
+            N.TbNumberNGName.Text = "GUEST"
+            N.Button1Next.PerformClick()
+            N.DateTimePicker1.Value = Now.Date.AddDays(Arrival).AddHours(12)
+            N.TbNumberDays.Text = "3"
+            N.TbNumberBookedBy.Text = "PHONE"
+            N.Button2Next.PerformClick()
+            N.ButtonNew.PerformClick()
+            N.ComboBoxRoomType.Text = "DELUXE"
+            N.ComboBoxFoodPlan.Text = "EP"
+            N.TbNumberNOR.Text = "1"
+            N.TbNumberRent1.Text = "1500"
+            N.ButtonUpdateR.PerformClick()
+            N.Button3Next.PerformClick()
+            N.Button4Next.PerformClick()
+            N.GridBlock.CurrentCell = N.GridBlock.Rows(0).Cells(0)
+            GetType(Frm_Reservation).GetMethod("GridBlock_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(N, {N.GridBlock, EventArgs.Empty})
+            N.ListView1.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = "101").Checked = True
+            Harness.Answers.Enqueue(DialogResult.Yes)
+            N.ButtonUpdate.PerformClick()
+            N.Close()
         Next
+        Main.ReservationsRegisterToolStripMenuItem.PerformClick()
+        Dim G As Frm_Reserve_Reg = DalvaRen.net.My.MyProject.Forms.Frm_Reserve_Reg
+        For Each D In {1, 2, 3}
+            G.ButtonGoForward.PerformClick()
+        Next
+        Dim Second As Integer = CInt(Harness.Scalar("select max(ctrlno) from sptbrs"))
+        G.DGV1.CurrentCell = G.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) Not X.IsNewRow AndAlso CInt(X.Cells("Control No.").Value) = Second).Cells("Control No.")
+        G.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim E As Frm_ReserveEdit = DalvaRen.net.My.MyProject.Forms.Frm_ReserveEdit
+                                            E.DateTimePicker1.Value = E.DateTimePicker1.Value.AddDays(-1)
+                                            E.TabControl1.SelectedIndex = 4
+                                            Harness.Answers.Enqueue(DialogResult.Yes)
+                                            E.ButtonUpdate.PerformClick()
+                                            If E.Visible Then E.Close()
+                                        End Sub))
+        G.EditDetailsToolStripMenuItem.PerformClick()
+        G.Close()
         Main.CheckForBlockConflictsToolStripMenuItem.PerformClick()
         Dim F As Frm_FindClash1 = DalvaRen.net.My.MyProject.Forms.Frm_FindClash1
         Assert.Equal(2, F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(X) Not X.IsNewRow AndAlso CInt(X.Cells("rno").Value) = 101).Count)
