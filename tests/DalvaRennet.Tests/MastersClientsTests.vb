@@ -107,6 +107,7 @@ Public Class MastersClientsTests
         Next
         Main.ReservationsRegisterToolStripMenuItem.PerformClick()
         Dim G As Frm_Reserve_Reg = DalvaRen.net.My.MyProject.Forms.Frm_Reserve_Reg
+        ' The register on the second's arrival day, and its "Edit Details" on the second.
         For Each D In {1, 2, 3}
             G.ButtonGoForward.PerformClick()
         Next
