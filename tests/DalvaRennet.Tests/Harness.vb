@@ -80,7 +80,17 @@ Public Module Harness
                                                                         If Answer <> DialogResult.None Then F.DialogResult = Answer Else F.Close()
                                                                     End Sub))
                                 Next
+                                ' Mono's modal loop looks whether its dialog has closed only after the next message: one is posted
+                                ' each round, so a dialog that a test's handler closes ends without a user's mouse or keys.
+                                Try
+                                    Dim First As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.IsHandleCreated)
+                                    If First IsNot Nothing Then First.BeginInvoke(New MethodInvoker(AddressOf Wake))
+                                Catch
+                                End Try
                             End Sub, Nothing, 200, 200)
+    End Sub
+
+    Private Sub Wake()
     End Sub
 
     ' Runs a scalar query on the program's database.
