@@ -7,16 +7,11 @@ Public Class FrontOfficeJobsTests
     Implements IDisposable
 
     Public Sub New()
-        Harness.BehindLicence()
-        ' Logged in once, as the login (PW) leaves the user: the menus don't ask again.
-        User.OneTime = True
+        Screens.LoggedInOnce()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            ' A closed chart isn't disposed, and would be shown again on the next database.
-            If F.GetType.Name <> "MessageBoxForm" Then F.Close() : F.Dispose()
-        Next
+        Screens.DisposeForms()
         DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
     End Sub
 

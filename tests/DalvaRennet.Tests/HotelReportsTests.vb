@@ -9,16 +9,11 @@ Public Class HotelReportsTests
     Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
 
     Public Sub New()
-        Harness.BehindLicence()
-        ' Logged in once, as the login (PW) leaves the user: the menus don't ask again.
-        User.OneTime = True
+        Screens.LoggedInOnce()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            ' A closed chart isn't disposed, and would be shown again on the next database.
-            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close() : F.Dispose()
-        Next
+        Screens.DisposeForms(GetType(HMSMain))
         Main.Starttimers(False)
         Main.Dispose()
     End Sub
@@ -40,38 +35,6 @@ Public Class HotelReportsTests
         Assert.Equal("9847111111", CStr(Harness.Scalar("select phone1 from teledir where name='RAVI KUMAR'")))
         Assert.Equal("9847000000", CStr(Harness.Scalar("select phone1 from teledir where name='ANIL MENON'")))
     End Sub
-
-    ' The cells of the report the next modal report window shows, then closes it.
-    Private Function NextReport(ByVal Open As Action) As List(Of String)
-        Dim Cells As New List(Of String)
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               Dim V = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault
-                               If V Is Nothing OrElse Not V.Visible Then Exit Sub
-                               T.Stop()
-                               Application.DoEvents()
-                               Dim Stack As New Stack(Of Control)
-                               Stack.Push(V.CRV1)
-                               While Stack.Count > 0
-                                   Dim C As Control = Stack.Pop
-                                   If TypeOf C Is DataGridView Then
-                                       For Each R As DataGridViewRow In CType(C, DataGridView).Rows
-                                           For Each Cell As DataGridViewCell In R.Cells
-                                               Cells.Add(Convert.ToString(Cell.Value).Trim)
-                                           Next
-                                       Next
-                                   End If
-                                   For Each Child As Control In C.Controls
-                                       Stack.Push(Child)
-                                   Next
-                               End While
-                               V.Close()
-                           End Sub
-        T.Start()
-        Open()
-        T.Stop()
-        Return Cells
-    End Function
 
     <Fact>
     Public Sub GuestRegisterListsTheCheckedOutGuests()

@@ -3,29 +3,7 @@ Imports Xunit
 
 ' Issue 38: masters and clients (marketing managers, access log, LT tables, block conflicts, client billing, coupon details).
 Public Class MastersClientsTests
-    Implements IDisposable
-
-    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-
-    Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        Main.Show()
-        Application.DoEvents()
-        Main.Starttimers(False)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            ' Closing the accounts window ends the program (End in its FormClosed).
-            If TypeOf F Is PbAccMain Then F.Dispose() : Continue For
-            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close()
-        Next
-        Main.Starttimers(False)
-        Main.Timer2.Enabled = False
-        Main.Dispose()
-    End Sub
+    Inherits HotelWindowTest
 
     <Fact>
     Public Sub EditingOneMarketingManagerKeepsTheOther()

@@ -3,28 +3,9 @@ Imports Xunit
 
 ' Issue 28: Windows Forms behaviours under Mono that many screens meet (modal dialogs, lists, grid editors, grid refresh).
 Public Class MonoScreensTests
-    Implements IDisposable
+    Inherits HotelWindowTest
 
-    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
     Private Stuck As Boolean
-
-    Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        Main.Show()
-        Application.DoEvents()
-        Main.Starttimers(False)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F IsNot Main Then F.Close()
-        Next
-        Main.Starttimers(False)
-        Main.Timer2.Enabled = False
-        Main.Dispose()
-    End Sub
 
     ' Drives the dialog of type T once it is shown; a dialog still open 5 seconds later is recorded as stuck and
     ' its modal loop is ended, so that the test fails instead of hanging.

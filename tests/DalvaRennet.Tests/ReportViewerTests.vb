@@ -17,22 +17,7 @@ Public Class ReportViewerTests
         Dim F As New Frm_Cry_ReportViewer
         F.Show()
         Application.DoEvents()
-        Dim Cells As New List(Of String)
-        Dim Stack As New Stack(Of Control)
-        Stack.Push(F.CRV1)
-        While Stack.Count > 0
-            Dim C As Control = Stack.Pop
-            If TypeOf C Is DataGridView Then
-                For Each R As DataGridViewRow In CType(C, DataGridView).Rows
-                    For Each Cell As DataGridViewCell In R.Cells
-                        Cells.Add(Convert.ToString(Cell.Value).Trim)
-                    Next
-                Next
-            End If
-            For Each Child As Control In C.Controls
-                Stack.Push(Child)
-            Next
-        End While
+        Dim Cells As List(Of String) = Screens.ReportCells(F)
         F.Close()
         Return Cells
     End Function

@@ -4,27 +4,11 @@ Imports Xunit
 ' Issue 33: reports that run their callers' SQL, the daily info SMS, and permissions for a new user, from the hotel's
 ' main window behind the licence check with the first user (ADMIN) logged in.
 Public Class ReportsPermissionsTests
-    Implements IDisposable
+    Inherits HotelWindowTest
 
-    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-
-    Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        Main.Show()
-        Application.DoEvents()
-        Main.Starttimers(False)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         User.Number = 1 : User.Name = "ADMIN"
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name.StartsWith("Frm_") Then F.Close()
-        Next
-        Main.Starttimers(False)
-        Main.Timer2.Enabled = False
-        Main.Dispose()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
@@ -51,36 +35,6 @@ Public Class ReportsPermissionsTests
         Assert.DoesNotContain(Main.MdiChildren, Function(C) TypeOf C Is Frm_Trial11)
         Assert.Contains("Service No.30", Assert.Single(Harness.Messages))
     End Sub
-    ' The cells the report window shows when it opens as a dialog from Action; the window is closed once read.
-    Private Function Report(ByVal Action As Action) As List(Of String)
-        Dim Cells As New List(Of String)
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               Dim V As Frm_Cry_ReportViewer = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault(Function(X) X.Visible)
-                               If V Is Nothing Then Exit Sub
-                               T.Stop()
-                               Dim Stack As New Stack(Of Control)
-                               Stack.Push(V.CRV1)
-                               While Stack.Count > 0
-                                   Dim C As Control = Stack.Pop
-                                   If TypeOf C Is DataGridView Then
-                                       For Each R As DataGridViewRow In CType(C, DataGridView).Rows
-                                           For Each Cell As DataGridViewCell In R.Cells
-                                               Cells.Add(Convert.ToString(Cell.Value).Trim)
-                                           Next
-                                       Next
-                                   End If
-                                   For Each Child As Control In C.Controls
-                                       Stack.Push(Child)
-                                   Next
-                               End While
-                               V.Close()
-                           End Sub
-        T.Start()
-        Action()
-        Return Cells
-    End Function
-
     <Fact>
     Public Sub LedgerAndOnAccountRegisterReportsShowTwoReceipts()
         Main.TSMOnAcReceipt.PerformClick()
@@ -95,12 +49,12 @@ Public Class ReportsPermissionsTests
         Main.LedgersToolStripMenuItem.PerformClick()
         Dim L As Frm_Ledger = DalvaRen.net.My.MyProject.Forms.Frm_Ledger
         L.ComboBoxAccount.SelectedValue = 23
-        Dim Cells As List(Of String) = Report(Sub() L.ButtonPrint.PerformClick())
+        Dim Cells As List(Of String) = NextReport(Sub() L.ButtonPrint.PerformClick())
         Assert.Contains("400.0000", Cells)
         Assert.Contains("250.0000", Cells)
         Main.TSMOnACRegister.PerformClick()
         Dim G As Frm_OnAcReg = DalvaRen.net.My.MyProject.Forms.Frm_OnAcReg
-        Cells = Report(Sub() G.ButtonPrint.PerformClick())
+        Cells = NextReport(Sub() G.ButtonPrint.PerformClick())
         Assert.Contains("400.0000", Cells)
         Assert.Contains("250.0000", Cells)
     End Sub

@@ -11,15 +11,11 @@ Public Class RestaurantOutletsTests
     Private Item As String
 
     Public Sub New()
-        Harness.BehindLicence()
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        User.OneTime = True
+        Screens.LoggedIn()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close()
-        Next
+        Screens.CloseForms(GetType(HMSMain))
     End Sub
 
     Private Function Open(Of T As Form)(ByVal Item As ToolStripItem) As T

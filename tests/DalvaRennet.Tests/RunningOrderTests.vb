@@ -13,16 +13,14 @@ Public Class RunningOrderTests
     End Property
 
     Public Sub New()
-        Harness.BehindLicence()
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        User.OneTime = True
+        Screens.LoggedIn()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf F Is Frm_KOT_Final Then CType(F, Frm_KOT_Final).Grid1.DataSource = Nothing
-            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is RMSMain AndAlso Not TypeOf F Is HMSMain Then F.Close()
+        For Each F As Frm_KOT_Final In Application.OpenForms.OfType(Of Frm_KOT_Final).ToList
+            F.Grid1.DataSource = Nothing
         Next
+        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
     End Sub
 
     ' RMS Configuration: this computer's settings of outlet 1, with GST and round-off.

@@ -4,29 +4,7 @@ Imports Xunit
 ' Issues 39 and 40: Service B outlets and bills, the narration list, the EPBX voucher; travel rate periods, dead-lock release,
 ' guest rate settings.
 Public Class ServiceBTests
-    Implements IDisposable
-
-    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-
-    Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        Main.Show()
-        Application.DoEvents()
-        Main.Starttimers(False)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            ' Closing the travel desk window ends the program (End in its FormClosed).
-            If TypeOf F Is PowerTA Then F.Dispose() : Continue For
-            If F.GetType.Name <> "MessageBoxForm" AndAlso F IsNot Main Then F.Close()
-        Next
-        Main.Starttimers(False)
-        Main.Timer2.Enabled = False
-        Main.Dispose()
-    End Sub
+    Inherits HotelWindowTest
 
     ' The local and STD/ISD call outlets, opened from "Service B Outlet Opening".
     Private Sub OpenCallOutlets()

@@ -7,37 +7,20 @@ Imports Xunit
 Public Class StoresBanquetJobsTests
     Implements IDisposable
 
-    Private ReadOnly Closer As New Windows.Forms.Timer With {.Interval = 200}
+    Private ReadOnly Closer As Timer
     Private Main As Form
 
     Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        ' Print previews and report windows are closed as soon as they show.
-        AddHandler Closer.Tick, Sub()
-                                    For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                        If TypeOf F Is PrintPreviewDialog Or TypeOf F Is Frm_Cry_ReportViewer Then F.Close()
-                                    Next
-                                End Sub
-        Closer.Start()
+        Screens.LoggedIn()
+        Closer = Screens.PreviewCloser()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Closer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F IsNot Main AndAlso F.GetType.Name <> "MessageBoxForm" Then F.Close()
-        Next
+        Screens.CloseForms(If(Main Is Nothing, New Type() {}, {Main.GetType}))
         If TypeOf Main Is HMSMain Then CType(Main, HMSMain).Starttimers(False) : CType(Main, HMSMain).Timer2.Enabled = False
         Main?.Dispose()
     End Sub
-
-    ' Clicks a main window's menu item and returns the form it opened.
-    Private Function Open(Of T As Form)(ByVal Item As ToolStripMenuItem) As T
-        Item.PerformClick()
-        Application.DoEvents()
-        Return Main.MdiChildren.OfType(Of T).Single
-    End Function
 
     Private Function Stores() As RMSMain
         Dim R As RMSMain = DalvaRen.net.My.MyProject.Forms.RMSMain

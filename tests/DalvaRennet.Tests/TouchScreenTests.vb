@@ -7,15 +7,11 @@ Public Class TouchScreenTests
     Implements IDisposable
 
     Public Sub New()
-        Harness.BehindLicence()
-        G_IdleTime = 999 : G_AutoLogoutTime = 999
-        User.OneTime = True
+        Screens.LoggedIn()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is RMSMain AndAlso Not TypeOf F Is HMSMain Then F.Close()
-        Next
+        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
     End Sub
 
     ' Table 5 orders two soups and a soda on the touch screen and sends them to the kitchen.

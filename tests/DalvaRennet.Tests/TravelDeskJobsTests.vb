@@ -12,26 +12,11 @@ Public Class TravelDeskJobsTests
     Private ReadOnly Printed As New List(Of String)
 
     Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
+        Screens.LoggedInOnce()
         ' A report window is read and closed as soon as it shows.
         AddHandler Closer.Tick, Sub()
                                     For Each F As Frm_Cry_ReportViewer In Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).ToList
-                                        Dim Stack As New Stack(Of Control)
-                                        Stack.Push(F.CRV1)
-                                        While Stack.Count > 0
-                                            Dim C As Control = Stack.Pop
-                                            If TypeOf C Is DataGridView Then
-                                                For Each R As DataGridViewRow In CType(C, DataGridView).Rows
-                                                    For Each Cell As DataGridViewCell In R.Cells
-                                                        Printed.Add(Convert.ToString(Cell.Value).Trim)
-                                                    Next
-                                                Next
-                                            End If
-                                            For Each Child As Control In C.Controls
-                                                Stack.Push(Child)
-                                            Next
-                                        End While
+                                        Printed.AddRange(Screens.ReportCells(F))
                                         F.Close()
                                     Next
                                 End Sub
@@ -47,12 +32,6 @@ Public Class TravelDeskJobsTests
         Next
         TA.Dispose()
     End Sub
-
-    Private Function Open(Of T As Form)(ByVal Item As ToolStripMenuItem) As T
-        Item.PerformClick()
-        Application.DoEvents()
-        Return TA.MdiChildren.OfType(Of T).Single
-    End Function
 
     Private Sub Agent(ByVal Name As String)
         Dim F = Open(Of Frm_TravelAgents)(TA.ToolStripMenuItem11)

@@ -10,8 +10,7 @@ Public Class VoucherPostingTests
     Dim FY As Integer
 
     Public Sub New()
-        Harness.BehindLicence()
-        User.OneTime = True
+        Screens.LoggedInOnce()
         FY = Harness.Scalar("select max(fy) from finyear where company=1")
         Main.Show()
         Application.DoEvents()

@@ -1,0 +1,131 @@
+Imports DalvaRen.net
+
+' What the test classes share around the program's windows: the hotel's window opened behind the licence check, the
+' forms closed after each test, a menu item's form, and what a report window shows.
+Public Module Screens
+
+    ' Behind the licence check, logged in once as the login (PW) leaves the user: the menus don't ask again.
+    Public Sub LoggedInOnce()
+        Harness.BehindLicence()
+        User.OneTime = True
+    End Sub
+
+    ' As LoggedInOnce, with the idle logout out of reach.
+    Public Sub LoggedIn()
+        LoggedInOnce()
+        G_IdleTime = 999 : G_AutoLogoutTime = 999
+    End Sub
+
+    ' As LoggedIn, with the hotel's main window shown and its timers stopped.
+    Public Sub ShowBehindLicence(ByVal Main As HMSMain)
+        LoggedIn()
+        Main.Show()
+        Application.DoEvents()
+        Main.Starttimers(False)
+    End Sub
+
+    ' Closes every open form but the message boxes (the watcher answers those) and the windows of the types kept.
+    ' The accounts and travel desk windows are disposed instead: closing them ends the program (End in their FormClosed).
+    Public Sub CloseForms(ByVal ParamArray Keep() As Type)
+        Shut(False, Keep)
+    End Sub
+
+    ' As CloseForms, each closed form disposed too: a closed chart isn't disposed, and would be shown again on the next database.
+    Public Sub DisposeForms(ByVal ParamArray Keep() As Type)
+        Shut(True, Keep)
+    End Sub
+
+    Private Sub Shut(ByVal AndDispose As Boolean, ByVal Keep() As Type)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name = "MessageBoxForm" OrElse Keep.Contains(F.GetType) Then Continue For
+            If TypeOf F Is PbAccMain OrElse TypeOf F Is PowerTA Then F.Dispose() : Continue For
+            F.Close()
+            If AndDispose Then F.Dispose()
+        Next
+    End Sub
+
+    ' Closes every other form, then stops the hotel's window's timers and disposes it.
+    Public Sub CloseHotel(ByVal Main As HMSMain)
+        CloseForms(GetType(HMSMain))
+        Main.Starttimers(False)
+        Main.Timer2.Enabled = False
+        Main.Dispose()
+    End Sub
+
+    ' Clicks a main window's menu item and returns the form of type T it opened among that window's children.
+    Public Function Open(Of T As Form)(ByVal Item As ToolStripItem) As T
+        Item.PerformClick()
+        Application.DoEvents()
+        Dim Top As ToolStripItem = Item
+        While Top.OwnerItem IsNot Nothing
+            Top = Top.OwnerItem
+        End While
+        Return Top.Owner.FindForm.MdiChildren.OfType(Of T).Single
+    End Function
+
+    ' A timer, started, that closes each print preview and report window as soon as it shows.
+    Public Function PreviewCloser() As Timer
+        Dim Closer As New Timer With {.Interval = 200}
+        AddHandler Closer.Tick, Sub()
+                                    For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        If TypeOf F Is PrintPreviewDialog Or TypeOf F Is Frm_Cry_ReportViewer Then F.Close()
+                                    Next
+                                End Sub
+        Closer.Start()
+        Return Closer
+    End Function
+
+    ' The cells of every grid the report window's viewer shows, row by row.
+    Public Function ReportCells(ByVal V As Frm_Cry_ReportViewer) As List(Of String)
+        Dim Cells As New List(Of String)
+        Dim Stack As New Stack(Of Control)
+        Stack.Push(V.CRV1)
+        While Stack.Count > 0
+            Dim C As Control = Stack.Pop
+            If TypeOf C Is DataGridView Then
+                For Each R As DataGridViewRow In CType(C, DataGridView).Rows
+                    For Each Cell As DataGridViewCell In R.Cells
+                        Cells.Add(Convert.ToString(Cell.Value).Trim)
+                    Next
+                Next
+            End If
+            For Each Child As Control In C.Controls
+                Stack.Push(Child)
+            Next
+        End While
+        Return Cells
+    End Function
+
+    ' The cells of the report the next report window shows (modal or not) once Open has run; the window is closed once read.
+    Public Function NextReport(ByVal Open As Action) As List(Of String)
+        Dim Cells As New List(Of String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim V = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault(Function(X) X.Visible)
+                               If V Is Nothing Then Exit Sub
+                               T.Stop()
+                               Application.DoEvents()
+                               Cells.AddRange(ReportCells(V))
+                               V.Close()
+                           End Sub
+        T.Start()
+        Open()
+        T.Stop()
+        Return Cells
+    End Function
+End Module
+
+' A test class on the hotel's main window: shown behind the licence check before each test, closed with its forms after.
+Public MustInherit Class HotelWindowTest
+    Implements IDisposable
+
+    Protected ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+
+    Public Sub New()
+        Screens.ShowBehindLicence(Main)
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Screens.CloseHotel(Main)
+    End Sub
+End Class
