@@ -133,6 +133,9 @@ Public Class MastersClientsTests
         P.SaveToolStripMenuItem.PerformClick()
         Dim B As Frm_BillsShow = DalvaRen.net.My.MyProject.Forms.Frm_BillsShow
         Assert.Equal({"ACME LTD", "BETA TRADERS"}, B.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Client").Value).Trim).OrderBy(Function(N) N).ToArray)
+        P.GSTExportToolStripMenuItem.PerformClick()
+        Dim G As Frm_PBACCGST = DalvaRen.net.My.MyProject.Forms.Frm_PBACCGST
+        Assert.Equal({"ACME LTD", "BETA TRADERS"}, CType(G.DGV1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Client")).Trim).OrderBy(Function(N) N).ToArray)
     End Sub
     <Fact>
     Public Sub CouponDetailsShowACompanysCouponBooks()
