@@ -214,4 +214,85 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outletcomputersetting where code=1 and computer=upper(host_name())")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outlet where code=1 and servicetax='Y' and roundoff='Y' and sttableno=0")))
     End Sub
+    ' "5-Running Order - Settlement": the table's bill, in the mode picked (the list is filled as the window is activated).
+    Private Shared Function Settle(ByVal Table As String, ByVal Mode As Integer) As Frm_KOT_Pymt
+        Main.ToolStripMenuItem8.PerformClick()
+        Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
+        GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
+        P.Grid1.CurrentCell = P.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code1").Value).Trim = Table).Cells("pend_code1")
+        P.ComboPaymentMode.SelectedIndex = Mode
+        P.ButtonUpdate.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        Return P
+    End Function
+
+    <Fact>
+    Public Sub ARunningOrdersBillIsSettledByCard()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Dim P = Settle("5", 4)
+        P.CrCardNo.Text = "4111222233334444"
+        P.CrCardHolder.Text = "ANIL MENON"
+        P.CrCardType.Text = "VISA"
+        P.ButtonGenerate.PerformClick()
+        ' The bill keeps the holder that its print shows, is posted to the card account and leaves the list.
+        Assert.Equal("ANIL MENON", CStr(Harness.Scalar("select crname from kithist1 where pmode=5")).Trim)
+        Assert.Equal(285D, CDec(Harness.Scalar("select amt from vouchers where actnum=22 and amttyp='D'")))
+        Assert.Equal(0, P.Grid1.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ARunningOrdersBillIsSettledToACheckedInGuestsRoom()
+        FrontOfficeJobsTests.EnterRooms()
+        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
+        Next
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Dim P = Settle("5", 1)
+        P.RoomCombo.SelectedIndex = P.RoomCombo.FindStringExact("101")
+        P.ButtonGenerate.PerformClick()
+        Assert.Equal(285D, CDec(Harness.Scalar("select amt from vouchers where actnum=24 and amttyp='D'")))
+        Assert.Equal(0, P.Grid1.Rows.Count)
+        ' The bill is the guest's: it shows in Guest Dues.
+        DalvaRen.net.My.MyProject.Forms.HMSMain.FGuestDuesNewToolStripMenuItem.PerformClick()
+        Dim D = Application.OpenForms.OfType(Of Frm_GuestDues2).Single
+        Assert.Equal(285D, CDec(D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101").Cells("Bills on Room").Value))
+    End Sub
+
+    ' With VAT on for the outlet (its VAT table), a cold coffee at 60 with VAT 12 %, ordered twice and raised to three
+    ' with '+', is billed with the VAT of three: 180 + 21.60 + GST 9.00 = 210.60, rounded to 211.
+    <Fact>
+    Public Sub ARaisedQuantityIsBilledWithItsVAT()
+        SetUpRestaurant()
+        Main.BVATTableSettingToolStripMenuItem.PerformClick()
+        Dim V As Frm_VATTABLER = DalvaRen.net.My.MyProject.Forms.Frm_VATTABLER
+        V.ButtonNEW.PerformClick()
+        V.DateTimePicker2.Value = Now.Date.AddYears(1)
+        V.ComboBoxVAT.SelectedIndex = 1
+        V.ButtonSAVE.PerformClick()
+        V.Close()
+        Main.CreateEditItemsToolStripMenuItem.PerformClick()
+        Dim M As Frm_MenuList = DalvaRen.net.My.MyProject.Forms.Frm_MenuList
+        M.TabControl1.SelectedIndex = 1
+        M.TBName2.Text = "COLD COFFEE"
+        M.ComboBoxGrp2.SelectedIndex = 0
+        M.TBNewRate.Text = "60"
+        M.TBNewTax.Text = "12"
+        M.CheckBoxAddAll.Checked = True
+        M.ButtonUpdate3.PerformClick()
+        M.Close()
+        Order("5", "1", Tuple.Create("COLD COFFEE", 2))
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        F.Grid1.CurrentCell = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = "5").Cells("pend_code")
+        F.Grid2.CurrentCell = F.Grid2.Rows(0).Cells("Name")
+        GetType(Frm_KOT_Final).GetMethod("Grid2_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Grid2, New DataGridViewCellEventArgs(7, 0)})
+        Bill("5")
+        Assert.Equal(21.6D, CDec(Harness.Scalar("select tax from kithist where qty=3")))
+        Assert.Equal(211D, CDec(Harness.Scalar("select finalamt from kithist1")))
+    End Sub
 End Class

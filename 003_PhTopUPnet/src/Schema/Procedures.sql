@@ -1098,7 +1098,7 @@ SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,pa
 IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
 END
 GO
--- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card or account details, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching); callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
 CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
 @crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -1119,7 +1119,7 @@ RETURN
 END
 UPDATE kithist1 SET pmode = @pmode, pmode1 = @partmop, partpayment = isnull(@partamt, 0),
 gno = CASE WHEN @pmode = 2 THEN @gno ELSE gno END, rno = CASE WHEN @pmode = 2 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = @gno), rno) ELSE rno END,
-crname = CASE WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 4 THEN CASE WHEN isnull(@gno, 0) <> 0 THEN convert(varchar(100), @gno) ELSE @billagainst END ELSE gl END,
+crname = CASE WHEN @pmode <> 2 AND rtrim(isnull(@billagainst, '')) <> '' THEN @billagainst WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 4 THEN CASE WHEN isnull(@gno, 0) <> 0 THEN convert(varchar(100), @gno) ELSE @billagainst END ELSE gl END,
 gstin = CASE WHEN rtrim(isnull(@gstin, '')) <> '' THEN @gstin ELSE gstin END, split = CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE split END
 WHERE bno IN (SELECT bno FROM #b)
 SET @b = 0
@@ -1128,6 +1128,7 @@ BEGIN
 SELECT @b = min(bno) FROM #b WHERE bno > @b
 EXEC serviceavouching @b
 END
+DELETE FROM currentkot WHERE bno IN (SELECT bno FROM #b)
 GO
 -- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.2.vb.
 CREATE PROCEDURE spltp @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
