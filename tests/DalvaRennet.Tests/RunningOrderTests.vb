@@ -242,8 +242,8 @@ Public Class RunningOrderTests
 
     <Fact>
     Public Sub ARunningOrdersBillIsSettledToACheckedInGuestsRoom()
-        FrontOfficeJobsTests.EnterRooms()
-        FrontOfficeJobsTests.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
         Next
