@@ -134,7 +134,7 @@ Partial Public Class Frm_BillModify4
 
     Sub SaveLine(ByVal CtrlNo As Object)
         ExecuteSQLWithParams("update billhist set rent=@rent,discount=@discount,extrabed=@extrabed,food=@food,lt=@lt,sc=@sc,exbedgst=@exbedgst,foodgst=@foodgst," &
-            "total=@total+isnull(st,0)+isnull(otherchgs,0) where ctrlno=@ctrlno " &
+            "total=@total+isnull(st,0)+isnull(otherchgs,0)+isnull(item1,0)+isnull(item2,0)+isnull(item3,0)+isnull(item4,0)+isnull(item5,0)+isnull(item6,0)+isnull(item7,0)+isnull(item8,0)+isnull(item9,0)+isnull(item10,0) where ctrlno=@ctrlno " &
             "update billhist1 set total1=isnull(total1,0)+(select isnull(sum(total),0) from billhist where cno=@cno)-@lines where cno=@cno",
             New SqlParameter("@rent", Val(LabelNettRent.Text)), New SqlParameter("@discount", Val(TBDiscAmt.Text)), New SqlParameter("@extrabed", Val(TBExtraBED.Text)),
             New SqlParameter("@food", Val(TBFood.Text)), New SqlParameter("@lt", Val(TBLTAmt.Text)), New SqlParameter("@sc", Val(TbSCAmt.Text)),

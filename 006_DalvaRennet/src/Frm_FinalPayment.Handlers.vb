@@ -172,6 +172,8 @@ Partial Public Class Frm_FinalPayment
             Lines.Add(ChkOut1by1(Gno, G_Cry.CryNo))
         Next
         Dim MainCno As Integer = 0
+        ' The bills and calls put on the room go into the bill lines' item1..item10, item k for the k-th outlet as MIS (1) heads them.
+        Dim Outlets() As String = GetOutlets(1)
         Try
             Using CN As New SqlConnection(CnString)
                 CN.Open()
@@ -233,6 +235,17 @@ Partial Public Class Frm_FinalPayment
                 For I As Integer = 0 To Gnos.Count - 1
                     Dim Arr As Object = Lines(I)
                     If IsNothing(Arr) Then Continue For
+                    ' The guest's charges on the room, as the check-out adds them, by outlet (past the tenth outlet in item10), on the guest's first line.
+                    Dim Items(10) As Decimal, Bills As New DataTable
+                    CMD.Parameters.Clear()
+                    CMD.CommandText = "select name,sum(qtyrate+tax+scamt+roamt) amt from kit_room1 where gno=@gno and split not in ('F','C') group by name " &
+                        "union all select name,sum(amt) from ph_room1 where gno=@gno and split not in ('F','C') group by name"
+                    CMD.Parameters.AddWithValue("@gno", Gnos(I))
+                    DA.Fill(Bills)
+                    For Each B As DataRow In Bills.Rows
+                        Dim K As Integer = Array.IndexOf(Outlets, Trim(GiveNull(B("name"), "", 0)))
+                        Items(IIf(K < 1, 10, K)) += GiveNull(B("amt"), 0, 0)
+                    Next
                     For L As Integer = 0 To Arr.GetUpperBound(0) - 1
                         If IsNothing(Arr(L)) Then Continue For
                         Dim Rent As Decimal = Val(GiveNull(Arr(L)(1), 0, 0))
@@ -241,7 +254,7 @@ Partial Public Class Frm_FinalPayment
                         Dim Disc As Decimal = Val(GiveNull(Arr(L)(7), 0, 0))
                         Dim SC As Decimal = Val(GiveNull(Arr(L)(15), 0, 0))
                         CMD.Parameters.Clear()
-                        CMD.CommandText = "insert into billhist (cno,gno,rno,txndt,rent,extrabed,food,discount,sc,total) values (@cno,@gno,@rno,@txndt,@rent,@extrabed,@food,@discount,@sc,@total)"
+                        CMD.CommandText = "insert into billhist (cno,gno,rno,txndt,rent,extrabed,food,discount,sc,total,item1,item2,item3,item4,item5,item6,item7,item8,item9,item10) values (@cno,@gno,@rno,@txndt,@rent,@extrabed,@food,@discount,@sc,@total,@item1,@item2,@item3,@item4,@item5,@item6,@item7,@item8,@item9,@item10)"
                         CMD.Parameters.AddWithValue("@cno", MainCno)
                         CMD.Parameters.AddWithValue("@gno", Gnos(I))
                         CMD.Parameters.AddWithValue("@rno", CInt(Val(GiveNull(Arr(L)(18), 0, 0))))
@@ -251,8 +264,12 @@ Partial Public Class Frm_FinalPayment
                         CMD.Parameters.AddWithValue("@food", Food)
                         CMD.Parameters.AddWithValue("@discount", Disc)
                         CMD.Parameters.AddWithValue("@sc", SC)
-                        CMD.Parameters.AddWithValue("@total", Rent + ExBed + Food + SC - Disc)
+                        For K As Integer = 1 To 10
+                            CMD.Parameters.AddWithValue("@item" & K, Items(K))
+                        Next
+                        CMD.Parameters.AddWithValue("@total", Rent + ExBed + Food + SC - Disc + Items.Sum)
                         CMD.ExecuteNonQuery()
+                        Items = New Decimal(10) {}
                     Next
                 Next
                 For Each Gno As Integer In Gnos

@@ -61,7 +61,9 @@ Module ModuleKIT
         For I As Integer = 0 To 11
             Names(I) = ""
         Next
-        Using da As New SqlDataAdapter("select top 10 outlet.name from outlet join co_rest_ol on co_rest_ol.ocode=outlet.code where co_rest_ol.cocode=@company order by outlet.code", CnString)
+        ' The outlets whose bills go on the room, as the check-out writes them into the bill lines' items: the restaurant's, Service B's, then the exchange's calls.
+        Using da As New SqlDataAdapter("select top 10 name from (select 1 t,outlet.code o,outlet.name from outlet join co_rest_ol on co_rest_ol.ocode=outlet.code where co_rest_ol.cocode=@company " &
+            "union all select 2,outlet,name from phoutlet where company=@company and outlet<>0 union all select 3,0,'TELEPHONE') a order by t,o", CnString)
             da.SelectCommand.Parameters.AddWithValue("@company", Company)
             da.Fill(DS, "ol")
         End Using

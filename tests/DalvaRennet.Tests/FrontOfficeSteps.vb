@@ -1,4 +1,5 @@
 Imports DalvaRen.net
+Imports Xunit
 
 ' The front office steps that job tests share, each driven from the program's own menus and screens.
 Public Module FrontOfficeSteps
@@ -117,8 +118,18 @@ Public Module FrontOfficeSteps
         CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 250)
         P.SaveBill()
         P.Close()
-        ' Calls come from the exchange, not from a screen.
-        Harness.Scalar("insert into epbx (phone_num,e_extn,amount) values ('9876543210','" & Rno & "',12)")
+        LogCall(Rno, 12)
+        CallToRoom(Rno)
+    End Sub
+
+    ' A call of the amount from the extension, written by the exchange's call logger (its stand-in), not from a screen.
+    Public Sub LogCall(ByVal Extn As String, ByVal Amount As Decimal)
+        Assert.Equal(0, EPBXLogger.Program.Main({Harness.Server, Database, Extn, "9876543210", Amount.ToString(Globalization.CultureInfo.InvariantCulture)}))
+    End Sub
+
+    ' The first call of "EPBX Calls" put on the room from its voucher.
+    Public Sub CallToRoom(ByVal Rno As String)
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
         Main.EPBXCallDetailsToolStripMenuItem.PerformClick()
         Dim E As Frm_EPBX = Application.OpenForms.OfType(Of Frm_EPBX).Single
         E.DGV1.CurrentCell = E.DGV1.Rows(0).Cells("ctrlno")
