@@ -18,7 +18,7 @@ Public Class Frm_CreateCo
         If MsgBox("Create company " & TB_name.Text.Trim & "?", vbYesNo, "Create Company") <> vbYes Then Exit Sub
         ExecuteSQLWithParams("declare @company int select @company=isnull(max(company),0)+1 from company " & _
             "insert into company (company,name,add1,add2,add3,city,phone,fax,email,website,gstin,billprefix) values (@company,@name,@add1,@add2,@add3,@city,@phone,@fax,@email,@website,@gstin,@billprefix) " & _
-            "insert into finyear (company,fy,[date]) select @company,isnull(max(fy),0)+1,@fydate from finyear", _
+            "insert into finyear (company,fy,[date],description) select @company,isnull(max(fy),0)+1,@fydate,@fydesc from finyear", _
             New SqlParameter("@name", TB_name.Text.Trim), _
             New SqlParameter("@add1", TB_add1.Text.Trim), _
             New SqlParameter("@add2", TB_add2.Text.Trim), _
@@ -30,7 +30,8 @@ Public Class Frm_CreateCo
             New SqlParameter("@website", TB_website.Text.Trim), _
             New SqlParameter("@gstin", TB_gstin.Text.Trim), _
             New SqlParameter("@billprefix", TB_billprefix.Text.Trim), _
-            New SqlParameter("@fydate", DTPFY.Value.Date))
+            New SqlParameter("@fydate", DTPFY.Value.Date), _
+            New SqlParameter("@fydesc", Format(DTPFY.Value, "yyyy") & "-" & Format(DTPFY.Value.AddYears(1), "yy")))
         Dim DR As DataRow = GetDRParams("select company from company where name=@name", New SqlParameter("@name", TB_name.Text.Trim))
         ACCLOG("Company " & TB_name.Text.Trim & " created", 24)
         MsgBox("Company created. Company No. " & DR("company"))

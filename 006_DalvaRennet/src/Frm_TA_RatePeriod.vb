@@ -185,7 +185,7 @@ Public Class Frm_TA_RatePeriod
 
     Private Sub Frm_TA_RatePeriod_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The Starting flag makes GetHotels, BRefresh and the combo change handlers return early
-        ' while the lists are being bound.
+        ' while the desk and city lists are being bound; the hotels are listed once both are.
         Starting = True
         ExecuteSQLDs(DS, "select * from toutlet", "outlet", 10000000, 0, "org")
         With ComboBoxOutlet
@@ -198,8 +198,8 @@ Public Class Frm_TA_RatePeriod
         SetIndex(ComboBoxOutlet, CInt(GetCatelog(Me, 1, 0)))
         GetCity()
         SetIndex(CB_City, CInt(GetCatelog(Me, 2, 0)))
-        GetHotels()
         Starting = False
+        GetHotels()
         BRefresh()
     End Sub
 

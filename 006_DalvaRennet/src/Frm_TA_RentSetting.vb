@@ -34,12 +34,11 @@ Public Class Frm_TA_RentSetting
         SetIndex(ComboBoxOutlet, GetCatelog(Me, 1, 0))
         GetCity()
         SetIndex(CB_City, GetCatelog(Me, 2, 0))
-        GetHotels()
         GetFoodPlan()
-        ' Starting is cleared before the two explicit refreshes. BRefresh1 loads the rate periods,
-        ' then BRefresh fills the rent grid for the current period.
+        ' Starting is cleared before the hotels are listed. GetHotels loads the rate periods
+        ' (BRefresh1), then BRefresh fills the rent grid for the current period.
         Starting = False
-        BRefresh1()
+        GetHotels()
         BRefresh()
     End Sub
 
