@@ -116,20 +116,20 @@ Partial Public Class Frm_Billing2E
         Grid1.Rows.RemoveAt(Grid1.CurrentRow.Index)
     End Sub
 
-    Private Sub Grid1_DblClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grid1_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid1.DoubleClick
         ButtonEdit_Click(sender, e)
     End Sub
 
     Private Sub Grid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub Frm_Billing2E_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Billing2E_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.WindowState = FormWindowState.Maximized
     End Sub
-    Private Sub Frm_Billing2E_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Billing2E_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
-    Private Sub Frm_Billing2E_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Billing2E_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Using con As New SqlConnection(CnString)
             con.Open()
             Dim da As New SqlDataAdapter("select * from address order by addr", con)

@@ -772,7 +772,7 @@ Public Class Frm_EditKOT
     End Sub
 
 
-    Private Sub Discount_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Discount_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Discount.GotFocus
         Discount.BackColor = Color.Cyan
         Discount.SelectionStart = 0
         Discount.Tag = 1
@@ -795,12 +795,12 @@ Public Class Frm_EditKOT
         End If
     End Sub
 
-    Private Sub Discount_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Discount_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Discount.LostFocus
         Discount.BackColor = Color.White
 
     End Sub
 
-    Private Sub ServiceCharges_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ServiceCharges_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ServiceCharges.GotFocus
         ServiceCharges.BackColor = Color.Cyan
         ServiceCharges.SelectionStart = 0
         ServiceCharges.Tag = 1
@@ -821,7 +821,7 @@ Public Class Frm_EditKOT
 
     End Sub
 
-    Private Sub ServiceCharges_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ServiceCharges_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ServiceCharges.LostFocus
         ServiceCharges.BackColor = Color.White
 
     End Sub

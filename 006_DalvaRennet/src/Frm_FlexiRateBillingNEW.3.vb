@@ -106,7 +106,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
         Close()
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
         'Standard code, moves window
         If e.Button = Windows.Forms.MouseButtons.Left And My.Computer.Keyboard.CtrlKeyDown Then
             ListBox1.Cursor = Cursors.SizeAll
@@ -119,7 +119,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
         End If
     End Sub
 
-    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.MouseLeave
         ' The position is saved each time the pointer leaves.
         My.Settings.FlexiRateBilling = ListBox1.Location
         ListBox1.Cursor = Cursors.Default
@@ -213,7 +213,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
 
     End Sub
 
-    Private Sub KitPayment1_ROOMChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KitPayment1_ROOMChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KitPayment1.ROOMChanged
 
         ' The stored values are refreshed before the two GSTIN fields are copied into the boxes.
         KitPayment1.StoreValues()

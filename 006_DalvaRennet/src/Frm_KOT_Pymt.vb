@@ -471,7 +471,7 @@ Public Class Frm_KOT_Pymt
         End Select
     End Sub
 
-    Private Sub RoomCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RoomCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RoomCombo.KeyDown
         If e.KeyCode = Keys.Enter Then
             CheckBoxFreeFood.Focus()
         End If
@@ -480,7 +480,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub CheckBoxFreeFood_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CheckBoxFreeFood_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CheckBoxFreeFood.KeyDown
         If e.KeyCode = Keys.Enter Then
             ButtonGenerate.Focus()
         End If
@@ -489,7 +489,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub BillRecText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub BillRecText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BillRecText.KeyDown
         If e.KeyCode = Keys.Enter Then
             ButtonGenerate.Focus()
         End If
@@ -498,7 +498,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub GLACCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GLACCombo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GLACCombo.KeyDown
         If e.KeyCode = Keys.Enter Then
             ButtonGenerate.Focus()
         End If
@@ -507,7 +507,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub CrCardNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CrCardNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CrCardNo.KeyDown
         If e.KeyCode = Keys.Enter Then
             CrCardHolder.Focus()
         End If
@@ -516,7 +516,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub CrCardType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CrCardType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CrCardType.KeyDown
         If e.KeyCode = Keys.Enter Then
             ButtonGenerate.Focus()
         End If
@@ -525,7 +525,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub CrCardHolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CrCardHolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CrCardHolder.KeyDown
         If e.KeyCode = Keys.Escape Then
             CrCardNo.Focus()
         End If
@@ -534,7 +534,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub ComParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ComParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComParty.KeyDown
         If e.KeyCode = Keys.Enter Then
             ButtonGenerate.Focus()
         End If
@@ -543,7 +543,7 @@ Public Class Frm_KOT_Pymt
         End If
     End Sub
 
-    Private Sub Btn_Del_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Del_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Del.Click
         Dim X As Long
         Using cn As New SqlConnection(CnString)
             cn.Open()
@@ -560,12 +560,12 @@ Public Class Frm_KOT_Pymt
         ComParty.Focus()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Panel7.Visible = True
         TBCompName.Focus()
     End Sub
 
-    Private Sub ButtonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdd.Click
         On Error GoTo L0
         If TBCompName.Text = "" Then
             MsgBox("Empty name not allowed")
@@ -579,6 +579,7 @@ Public Class Frm_KOT_Pymt
             cmd.Parameters.AddWithValue("@name", TBCompName.Text)
             cmd.ExecuteNonQuery()
         End Using
+        UpDtFree()
         TBCompName.Text = ""
         TBCompName.Focus()
         Exit Sub
@@ -586,7 +587,7 @@ L0:
         MsgBox(Mid(Err.Description, IIf(InStr(Err.Description, "[SQL Server]") <> 0, InStr(Err.Description, "[SQL Server]") + 12, 1)))
     End Sub
 
-    Private Sub ButtonHidePanel7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonHidePanel7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHidePanel7.Click
         Panel7.Visible = False
     End Sub
 

@@ -240,7 +240,7 @@ Partial Public Class Frm_KitchenNEW
             End If
         End If
     End Sub
-    Private Sub DiscountText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DiscountText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DiscountText.GotFocus
         DiscountText.BackColor = Color.Cyan
     End Sub
     Private Sub DiscountText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DiscountText.KeyDown
@@ -304,7 +304,7 @@ Partial Public Class Frm_KitchenNEW
     Private Sub BtnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGenerate.Click
         DoFinal()
     End Sub
-    Private Sub DiscountText_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DiscountText_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DiscountText.LostFocus
         DiscountText.BackColor = Color.White
     End Sub
     Private Sub MEB_Pax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MEB_Pax.LostFocus
@@ -320,7 +320,7 @@ Partial Public Class Frm_KitchenNEW
             DoTotal(1)
         End If
     End Sub
-    Private Sub DiscountText_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DiscountText_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DiscountText.VisibleChanged
         DiscountLabel.Visible = DiscountText.Visible
     End Sub
     Private Sub WaiterText_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WaiterText.VisibleChanged
@@ -331,7 +331,7 @@ Partial Public Class Frm_KitchenNEW
         KitPayment1.mAMT = Val(Label20.Text)
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
         ' Ctrl plus the left button drags the list box. Mouse capture is released, then the
         ' non-client button-down message (&HA1) is sent with the caption hit-test (2). Windows
         ' then moves the control as if its title bar were dragged.
@@ -342,7 +342,7 @@ Partial Public Class Frm_KitchenNEW
             Me.DefWndProc(m)
         End If
     End Sub
-    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.MouseLeave
         ListBox1.Cursor = Cursors.Default
         ' The position is saved on every mouse leave, so the list box reappears where it was left.
         My.Settings.KITCHENDIRECTLISTBOX1 = ListBox1.Location

@@ -459,7 +459,7 @@ Partial Public Class Frm_Kitchen_KOT
     End Sub
     Private Sub Grid1_EnterCell(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub Grid1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grid1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid1.GotFocus
         Opened = False
         ' FirstTime limits the EnterCell call to the grid's first focus.
         If FirstTime Then

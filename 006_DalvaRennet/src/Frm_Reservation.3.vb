@@ -303,7 +303,7 @@ Partial Public Class Frm_Reservation
     Private Sub TBExtraBed_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBExtraBed.TextChanged
     End Sub
 
-    Private Sub TBNumberAutoBillAmt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TBNumberAutoBillAmt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBNumberAutoBillAmt.KeyDown
         If e.KeyCode = Keys.Return Then ButtonUpdateR.Focus()
         If e.KeyCode = Keys.Escape Then TBExtraBed.Focus()
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class Frm_Reservation
     Private Sub GroupBoxOTA_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub CheckBoxOTACommission_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxOTACommission_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxOTACommission.CheckedChanged
         GroupBoxOTA.Visible = CheckBoxOTACommission.Checked
     End Sub
 

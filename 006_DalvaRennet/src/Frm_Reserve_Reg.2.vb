@@ -231,7 +231,7 @@ Partial Public Class Frm_Reserve_Reg
     Me.WindowState = FormWindowState.Maximized
   End Sub
 
-  Private Sub Frm_Reserve_Reg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+  Private Sub Frm_Reserve_Reg_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     Dispose()
   End Sub
   Private Sub Frm_Reserve_Reg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

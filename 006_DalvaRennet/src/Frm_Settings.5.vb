@@ -143,7 +143,7 @@ Partial Public Class Frm_Settings
         GroupBox5.Visible = Chk24Hours.Checked
     End Sub
 
-    Private Sub Check12Noon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Check12Noon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check12Noon.CheckedChanged
         Panel8.Visible = Check12Noon.Checked
     End Sub
 

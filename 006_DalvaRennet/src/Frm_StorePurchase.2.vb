@@ -212,7 +212,7 @@ Partial Public Class Frm_StorePurchase
             Me.TBInvoice.Focus()
         End If
     End Sub
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left And My.Computer.Keyboard.CtrlKeyDown Then
             ListBox1.Cursor = System.Windows.Forms.Cursors.SizeAll
             ' Capture must be released first, or the control keeps the mouse and the move never
@@ -224,7 +224,7 @@ Partial Public Class Frm_StorePurchase
             Me.DefWndProc(m)
         End If
     End Sub
-    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.MouseLeave
         ListBox1.Cursor = System.Windows.Forms.Cursors.Default
         ' The position is stored each time the pointer leaves, so the last drag position is kept.
         My.Settings.StorePurchase = ListBox1.Location

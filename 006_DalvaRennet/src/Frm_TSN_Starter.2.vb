@@ -103,7 +103,7 @@ Partial Public Class Frm_TSN_Starter
 
     End Sub
 
-    Private Sub LVBill_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LVBill_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LVBill.MouseMove
         Dim lvsi As ListViewItem.ListViewSubItem
         Dim lvhti As ListViewHitTestInfo
         lvhti = LVBill.HitTest(e.Location)
@@ -122,7 +122,7 @@ Partial Public Class Frm_TSN_Starter
 
 
 
-    Private Sub LVBill_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LVBill_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LVBill.MouseUp
         Dim lvi As ListViewItem
         Dim lvsi As ListViewItem.ListViewSubItem
         Dim lvhti As ListViewHitTestInfo
@@ -154,7 +154,7 @@ Partial Public Class Frm_TSN_Starter
     Private Sub LVKOT_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
     End Sub
-    Private Sub LVKOT_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LVKOT_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LVKOT.MouseMove
         Dim lvsi As ListViewItem.ListViewSubItem
         Dim lvhti As ListViewHitTestInfo
         lvhti = LVKOT.HitTest(e.Location)
@@ -171,7 +171,7 @@ Partial Public Class Frm_TSN_Starter
     End Sub
 
 
-    Private Sub LVKOT_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LVKOT_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LVKOT.MouseUp
         Dim lvi As ListViewItem
         Dim lvsi As ListViewItem.ListViewSubItem
         Dim lvhti As ListViewHitTestInfo

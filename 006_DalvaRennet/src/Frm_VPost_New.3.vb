@@ -390,7 +390,7 @@ Partial Public Class Frm_VPost_New
         Me.Show()
     End Sub
 
-    Private Sub PbList1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PbList1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbList1.GotFocus
         PbList1.TXTSelection.SelectionStart = 0
     End Sub
 

@@ -64,7 +64,7 @@ Partial Public Class HMSMain
         ' The scanner test button is shown only to user number 1.
         TSBScannerTest.Visible = (User.Number = 1)
     End Sub
-    Private Sub OccupancyChartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OccupancyChartToolStripMenuItem.Click
+    Private Sub OccupancyChartToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OccupancyChartToolStripMenuItem.Click, OccupancyChartToolStripMenuItem1.Click, TSBOccupancyChart.Click
         LoadForm(Frm_Occupancy)
     End Sub
     ''' <summary>
@@ -149,7 +149,7 @@ Partial Public Class HMSMain
         ' Stretch is set again on every resize.
         Me.BackgroundImageLayout = ImageLayout.Stretch
     End Sub
-    Private Sub TSBBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBBrowse.Click
+    Private Sub TSBBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBBrowse.Click, TSBRegisterBrowsing.Click
         'browse
         If PWCheck(18, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Browse)
@@ -289,7 +289,7 @@ Partial Public Class HMSMain
         If PWCheck(5, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_MIS)
     End Sub
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click, ExitToolStripMenuItem.Click
         ' Timer3 is stopped before closing so it cannot tick during shutdown.
         Timer3.Stop()
         Me.Close()
@@ -385,7 +385,7 @@ Partial Public Class HMSMain
         If PWCheck(15, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_SaleTax)
     End Sub
-    Private Sub DailySlaesReportOutletwiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailySlaesReportOutletwiseToolStripMenuItem.Click
+    Private Sub DailySlaesReportOutletwiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailySlaesReportOutletwiseToolStripMenuItem.Click, RestaurantSalesDailyToolStripMenuItem.Click
         If PWCheck(117, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_F12Sales)
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class HMSMain
         If PWCheck(106, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_GrantPermission)
     End Sub
-    Private Sub TelephoneIndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TelephoneIndexToolStripMenuItem.Click
+    Private Sub TelephoneIndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TelephoneIndexToolStripMenuItem.Click, TelephoneIndexBookToolStripMenuItem.Click
         LoadForm(Frm_TeleDir)
     End Sub
     Private Sub CreateCompanyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateCompanyToolStripMenuItem.Click
@@ -435,7 +435,7 @@ Partial Public Class HMSMain
         If PWCheck(28, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_GLTxn)
     End Sub
-    Private Sub HappyHourSettingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HappyHourSettingToolStripMenuItem.Click
+    Private Sub HappyHourSettingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HappyHourSettingToolStripMenuItem.Click, HappyHoursSettingToolStripMenuItem.Click
         LoadForm(Frm_HappyHours)
     End Sub
     Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click

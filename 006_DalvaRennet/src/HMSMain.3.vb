@@ -64,11 +64,11 @@ Partial Public Class HMSMain
         If Not PWCheck(29, 0, 0, "None", 0) Then Return
         LoadForm(Frm_CashBook)
     End Sub
-    Private Sub MnPettyCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnPettyCash.Click
+    Private Sub MnPettyCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnPettyCash.Click, PettyCashToolStripMenuItem.Click
         If Not PWCheck(101, 0, 0, "None", 0) Then Return
         LoadForm(Frm_PettyCash_New)
     End Sub
-    Private Sub VoucherPostingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoucherPostingToolStripMenuItem.Click
+    Private Sub VoucherPostingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoucherPostingToolStripMenuItem.Click, VoucherPostingToolStripMenuItem1.Click
         If Not PWCheck(26, 0, 0, "None", 0) Then Return
         LoadForm(Frm_VPost_New)
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_SetPrinter)
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click, TSMDirectBilling.Click
         If Not PWCheck(0, 0, 0, "None", 0) Then Return
         ' Billing cannot open without an up-to-date waiter list.
         If Not CheckWaiter() Then

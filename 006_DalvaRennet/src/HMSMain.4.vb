@@ -106,7 +106,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_GroupLinker)
     End Sub
 
-    Private Sub GroupCollectiveDuesReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GroupCollectiveDuesReportToolStripMenuItem.Click
+    Private Sub GroupCollectiveDuesReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GroupCollectiveDuesReportToolStripMenuItem.Click, HGroupSundryDebtorBalanceToolStripMenuItem.Click
         If PWCheck(710, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_GroupDues)
     End Sub
@@ -143,7 +143,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_SUBGL_Integrity)
     End Sub
 
-    Private Sub AutoReverseSUBGLOnAccountEntriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AutoReverseSUBGLOnAccountEntriesToolStripMenuItem.Click
+    Private Sub AutoReverseSUBGLOnAccountEntriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AutoReverseSUBGLOnAccountEntriesToolStripMenuItem.Click, TSMOnAcReverse.Click
         ' Reversal and revival share permission 41, so a user allowed one is allowed the other.
         If PWCheck(41, 0, 0, "None", 0) = False Then Exit Sub
         ' G_AgeWise is cleared before the reversal form opens. The revival handler below leaves it
@@ -152,7 +152,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_SUBGL_Reversal)
     End Sub
 
-    Private Sub SUBGLOnAccountEntriesRevivalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SUBGLOnAccountEntriesRevivalToolStripMenuItem.Click
+    Private Sub SUBGLOnAccountEntriesRevivalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SUBGLOnAccountEntriesRevivalToolStripMenuItem.Click, TSMOnAcRevive.Click
         If PWCheck(41, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_SUBGL_Revival)
     End Sub

@@ -106,7 +106,7 @@ Partial Public Class HMSMain
         LoadForm(Frm_CashBoxReview)
     End Sub
 
-    Private Sub ChangeDatabaseToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ChangeDatabaseToolStripMenuItem1.Click
+    Private Sub ChangeDatabaseToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ChangeDatabaseToolStripMenuItem1.Click, ChangeDatanaseToolStripMenuItem.Click
         Frm_Database.Show()
     End Sub
 

@@ -202,7 +202,7 @@ Public Class PbAccMain
         Call LoadForm(Frm_PL)
     End Sub
 
-    Private Sub TSBBillsClientWise_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBBillsClientWise.Click
+    Private Sub TSBBillsClientWise_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBBillsClientWise.Click, SaveAsToolStripMenuItem.Click
         Call LoadForm(Frm_BillClientWise)
     End Sub
 
@@ -210,7 +210,7 @@ Public Class PbAccMain
         Call LoadForm(Frm_GLOpen)
     End Sub
 
-    Private Sub TSBOnAcRc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSBOnAcRc.Click
+    Private Sub TSBOnAcRc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSBOnAcRc.Click, OnAccountReceiptToolStripMenuItem.Click
         If User.Number = 0 Then PWCheck(1, 0, 0, "None", 0)
         Call LoadForm(Frm_OnAcRc)
     End Sub
@@ -560,5 +560,19 @@ Public Class PbAccMain
 
     End Sub
 
+
+    Private Sub BAgewiseAnalysisOfSundryDebtorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAgewiseAnalysisOfSundryDebtorsToolStripMenuItem.Click
+        Call LoadForm(Frm_AgeAnalysis)
+    End Sub
+
+    Private Sub CCollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CCollectiveDuesOfSundryDebtorsToolStripMenuItem.Click
+        If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
+        Call LoadForm(Frm_ShiftF12)
+    End Sub
+
+    Private Sub DBillReceivableDueLetterPrintingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DBillReceivableDueLetterPrintingToolStripMenuItem.Click
+        If PWCheck(841, 0, 0, "None", 0) = False Then Exit Sub
+        Call LoadForm(Frm_BR)
+    End Sub
 
 End Class

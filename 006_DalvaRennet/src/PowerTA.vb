@@ -173,7 +173,7 @@ Public Class PowerTA
         LoadForm(Frm_Recon)
     End Sub
 
-    Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click, MnSundryDebtorsCollectiveDues.Click
+    Private Sub ECollectiveDuesOfSundryDebtorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ECollectiveDuesOfSundryDebtorsToolStripMenuItem.Click, MnSundryDebtorsCollectiveDues.Click, TSBSundryDR.Click
         If PWCheck(114, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_ShiftF12)
     End Sub
@@ -208,7 +208,7 @@ Public Class PowerTA
         LoadForm(Frm_Ledger_Total)
     End Sub
 
-    Private Sub GrantingPermissionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrantingPermissionToolStripMenuItem.Click
+    Private Sub GrantingPermissionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrantingPermissionToolStripMenuItem.Click, TSBGrandPermission.Click
         If PWCheck(106, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_GrantPermission)
     End Sub
@@ -218,7 +218,7 @@ Public Class PowerTA
         LoadForm(Frm_CashFlow)
     End Sub
 
-    Private Sub HMSConfigurationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HMSConfigurationToolStripMenuItem.Click
+    Private Sub HMSConfigurationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HMSConfigurationToolStripMenuItem.Click, TSBHMSConfoguration.Click
         If PWCheck(55, 0, 0, "None", 0) = False Then Exit Sub
         LoadForm(Frm_Settings)
     End Sub
@@ -329,7 +329,7 @@ Public Class PowerTA
         LoadForm(Frm_Chalan1)
     End Sub
 
-    Private Sub TelephoneIndexToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelephoneIndexToolStripMenuItem.Click
+    Private Sub TelephoneIndexToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelephoneIndexToolStripMenuItem.Click, TSBTeledir.Click
         LoadForm(Frm_TeleDir)
     End Sub
 
@@ -361,7 +361,7 @@ Public Class PowerTA
         LoadForm(Frm_InitFY)
     End Sub
 
-    Private Sub UserMaintanenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserMaintanenceToolStripMenuItem.Click
+    Private Sub UserMaintanenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserMaintanenceToolStripMenuItem.Click, TSBUsers.Click
         LoadForm(Frm_Users)
     End Sub
 
@@ -419,5 +419,28 @@ Public Class PowerTA
 
     Private Sub CityMasterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CityMasterToolStripMenuItem.Click
         LoadForm(Frm_TA_City)
+    End Sub
+
+    Private Sub ChangeDatabaseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeDatabaseToolStripMenuItem.Click
+        Frm_Database.Show()
+    End Sub
+
+    Private Sub ToolStripButton10_Click(sender As Object, e As EventArgs) Handles ToolStripButton10.Click
+        Frm_CALC.Show()
+    End Sub
+
+    Private Sub TSMOnAcReverse_Click(sender As Object, e As EventArgs) Handles TSMOnAcReverse.Click
+        If PWCheck(41, 0, 0, "None", 0) = False Then Exit Sub
+        G_AgeWise = 0
+        LoadForm(Frm_SUBGL_Reversal)
+    End Sub
+
+    Private Sub TSMOnAcRevive_Click(sender As Object, e As EventArgs) Handles TSMOnAcRevive.Click
+        If PWCheck(41, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_SUBGL_Revival)
+    End Sub
+
+    Private Sub TourRegisterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TourRegisterToolStripMenuItem.Click
+        LoadForm(Frm_TourRegister)
     End Sub
 End Class

@@ -100,7 +100,7 @@ Partial Public Class RMSMain
 
     End Sub
 
-    Private Sub DVAT31VATReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DVAT31VATReportToolStripMenuItem.Click
+    Private Sub DVAT31VATReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DVAT31VATReportToolStripMenuItem.Click, DDVAT31onSalesToolStripMenuItem.Click
         LoadForm(Frm_DVAT30)
 
     End Sub
@@ -587,5 +587,10 @@ Partial Public Class RMSMain
 
     Private Sub CheckSUBGLAccountOSEntriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckSUBGLAccountOSEntriesToolStripMenuItem.Click
         LoadForm(Frm_SUBGL_Integrity)
+    End Sub
+
+    Private Sub TrialBalanceDiffFormatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrialBalanceDiffFormatToolStripMenuItem.Click
+        If PWCheck(30, 0, 0, "None", 0) = False Then Exit Sub
+        LoadForm(Frm_BLSheet)
     End Sub
 End Class

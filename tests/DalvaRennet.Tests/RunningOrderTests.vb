@@ -213,7 +213,7 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from outlet where code=1 and servicetax='Y' and roundoff='Y' and sttableno=0")))
     End Sub
     ' "5-Running Order - Settlement": the table's bill, in the mode picked (the list is filled as the window is activated).
-    Private Shared Function Settle(ByVal Table As String, ByVal Mode As Integer) As Frm_KOT_Pymt
+    Friend Shared Function Settle(ByVal Table As String, ByVal Mode As Integer) As Frm_KOT_Pymt
         Main.ToolStripMenuItem8.PerformClick()
         Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
         GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
