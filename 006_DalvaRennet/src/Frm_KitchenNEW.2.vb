@@ -75,7 +75,7 @@ Partial Public Class Frm_KitchenNEW
         ' Single quotes in the computer name are doubled to keep the SQL literal intact.
         DrComp = GetDR("select * from outletcomputersetting where code=" & m_Outlet & " and computer='" & Replace(ThisComputerName, "'", "''") & "'", 0, 1000000)
 
-        GuestDetails = DrComp("guestdetails")
+        If IsNothing(DrComp) = False Then GuestDetails = DrComp("guestdetails") Else GuestDetails = False
         ' The running totals are cleared on every call so that repeated totals don't add up twice.
         m_SCAmt = 0
         m_ServiceTax = 0

@@ -37,7 +37,8 @@ Partial Public Class Frm_KitchenNEW
             Dim dr As DataRow
             dr = GetDR("select * from outletcomputersetting where code=" & m_Outlet & " and computer='" & ThisComputerName & "'", 0, 1000000)
 
-            G_Cutter = GiveNull(dr("g_cutter"), 0, 0)
+            ' Until HMS/RMS Configuration is saved this computer has no row for the outlet: no auto-cut, as GetDirectTOKitchen reads it.
+            If IsNothing(dr) = False Then G_Cutter = GiveNull(dr("g_cutter"), 0, 0) Else G_Cutter = 0
             Dim t1 As New DataSet, t As String
 
             t = "select * from outlet where code=" & m_Outlet
