@@ -6,7 +6,7 @@ Partial Public Class Frm_Kitchen_KOT
         Dim PendCode As String = ""
         Select Case PendType
             Case PERSON.TABLE
-                If Not IsNothing(TBTABLENO.DRV) Then PendCode = TBTABLENO.DRV("tno").ToString.Trim
+                If Not IsNothing(TBTABLENO.DRV) AndAlso TBTABLENO.txtSelection.Text.Trim <> "" Then PendCode = TBTABLENO.DRV("tno").ToString.Trim
             Case PERSON.GUEST
                 If Not IsNothing(PbList2.DRV) Then PendCode = PbList2.DRV("gno").ToString
             Case Else

@@ -299,7 +299,7 @@ Partial Module Module3dotnet
                     Print.Write("Order No :" & Trim(Str(gNo)))
                     Print.Write(pt & " No:" & Fname)
                     Print.Write("KOT:" & Trim(Str$(rsat("kot"))) & Space(4))
-                    Print.Write("Time :" & FormatDate(Now, "HH:mm tt") & " " & Format(rsat("TxnDT"), "dd/mm/yy"))
+                    Print.Write("Time :" & FormatDate(Now, "HH:mm tt") & " " & Format(rsat("TxnDT"), "dd/MM/yy"))
                     Print.Write("Waiter :" & rsat("wname").ToString.Trim)
                     Print.Write(replicate("-", 40))
                     Print.Write("Item Name              Quantity")

@@ -15,7 +15,7 @@ Public Class TouchScreenTests
     End Sub
 
     ' Table 5 orders two soups and a soda on the touch screen and sends them to the kitchen.
-    Private Function OrderAtTable5() As Frm_TSN_Starter
+    Friend Shared Function OrderAtTable5() As Frm_TSN_Starter
         RunningOrderTests.SetUpRestaurant()
         DalvaRen.net.My.MyProject.Forms.HMSMain.TSBTouchScreen.PerformClick()
         Dim T As Frm_TSN_Starter = DalvaRen.net.My.MyProject.Forms.Frm_TSN_Starter
@@ -31,7 +31,7 @@ Public Class TouchScreenTests
     End Function
 
     ' "Generate Bill" opens the bill of the table, which is raised for two.
-    Private Sub GenerateBill(ByVal T As Frm_TSN_Starter)
+    Friend Shared Sub GenerateBill(ByVal T As Frm_TSN_Starter)
         T.BeginInvoke(New MethodInvoker(Sub()
                                             Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
                                             F.TBPax.Text = "2"

@@ -171,13 +171,20 @@ CREATE VIEW kitmast_v AS
 SELECT kitmast.outlet, kitmast.code, kitmast.rate, kitmast.tax, kitmast.notaxcategory, kitmast.rate1, kitmast.rate2, kitmast.status, kitmast.icode, kitprime.name, kitprime.class, kitprime.grp, kitprime.rcode, kitprime.subclass, kitprime.norate, kitprime.shcode, kitprime.preference, kitprime.shcodeud, kitprime.hsn, kitprime.taxorgst
 FROM kitmast INNER JOIN kitprime ON kitmast.icode = kitprime.icode
 GO
--- currentkot_v11: each unbilled KOT line (currentkot; cur_bno is its interim bill) with its item's name, group and group name (kitmast, kitprime, kitgroup), its waiter's name (wname), its outlet's name (olname), print settings and company (cocode, coname, address) and channel (chname); read by Frm_KOT_Final (Grid2, Show Bill), Frm_KOT_Pymt, Frm_TouchSettle and the KOT and interim bill prints (Module3.2, Module3.6, Module31DotNetKOT, Module3dotnet).
+-- currentkot_v11: each unbilled KOT line (currentkot; cur_bno is its interim bill) with its item's name, group and group name (kitmast, kitprime, kitgroup), its waiter's name (waiter and wname, as kitsale31 gives it to the bill print; the code in wno), its outlet's name (olname), print settings and company (cocode, coname, address) and channel (chname); read by Frm_KOT_Final (Grid2, Show Bill), Frm_KOT_Pymt, Frm_TouchSettle and the KOT and interim bill prints (Module3.2, Module3.6, Module31DotNetKOT, Module3dotnet).
 CREATE VIEW currentkot_v11 AS
-SELECT c.[kotctrlno], c.[outlet], c.[kot], c.[code], c.[qty], c.[rate], c.[strate], c.[tax], c.[pend_type], c.[pend_code], c.[bno], c.[bno] AS [cur_bno], c.[billtime], c.[waiter], c.[waiter] AS [wno], c.[drate], c.[damt], c.[scrate], c.[scamt], c.[roamt], c.[ratetype], c.[sno], c.[sqno], c.[nett], c.[txndt], c.[preference], c.[servicetax], c.[cess], c.[cess1], c.[cess2], c.[cess21], c.[st1], c.[sc1], c.[ppcouponamt], c.[packingchgs], c.[kotconstant],
+SELECT c.[kotctrlno], c.[outlet], c.[kot], c.[code], c.[qty], c.[rate], c.[strate], c.[tax], c.[pend_type], c.[pend_code], c.[bno], c.[bno] AS [cur_bno], c.[billtime], (SELECT TOP 1 name FROM waiter WHERE code = c.waiter) AS [waiter], c.[waiter] AS [wno], c.[drate], c.[damt], c.[scrate], c.[scamt], c.[roamt], c.[ratetype], c.[sno], c.[sqno], c.[nett], c.[txndt], c.[preference], c.[servicetax], c.[cess], c.[cess1], c.[cess2], c.[cess21], c.[st1], c.[sc1], c.[ppcouponamt], c.[packingchgs], c.[kotconstant],
 p.[name], p.[name] AS [iname], p.[grp], g.[name] AS [grpname], (SELECT TOP 1 name FROM waiter WHERE code = c.waiter) AS [wname],
 o.[name] AS [olname], o.[sttableno], o.[infoline], o.[infolinedetail], o.[nokotaddress], o.[company] AS [cocode], co.[name] AS [coname], co.[add1], co.[add2], co.[city], co.[phone], (SELECT TOP 1 name FROM restco WHERE channel = o.channel) AS [chname]
 FROM currentkot c LEFT JOIN kitmast m ON m.code = c.code AND m.outlet = c.outlet LEFT JOIN kitprime p ON p.icode = m.icode LEFT JOIN kitgroup g ON g.code = p.grp
 LEFT JOIN outlet o ON o.code = c.outlet LEFT JOIN company co ON co.company = o.company
+GO
+-- currentkotname: each running-order line written (the order screen's DoFinal, the touch screens) takes its item's name as the KOT print shows it (kitprime by kitmast.icode), which spkblnew copies to the bill's lines (kithist) and Frm_TouchFinal's bill window lists.
+CREATE TRIGGER currentkotname ON currentkot AFTER INSERT
+AS
+SET NOCOUNT ON
+UPDATE currentkot SET name = isnull((SELECT TOP 1 p.name FROM kitmast m JOIN kitprime p ON p.icode = m.icode WHERE m.code = currentkot.code), '')
+WHERE kotctrlno IN (SELECT kotctrlno FROM inserted) AND rtrim(isnull(name, '')) = ''
 GO
 -- randfile: a fresh name for a work table, e.g. T1A2B3C4D; caller: ModuleJALLELIN.vb RandFile (declare @ret_val varchar(10) exec randfile @ret_val out).
 CREATE PROCEDURE randfile @ret_val varchar(10) OUTPUT
@@ -1050,7 +1057,7 @@ FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
 WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
 ) x GROUP BY hsn, description, rate ORDER BY hsn, rate
 GO
--- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet, kept on its KOT lines too as the settlement list shows it; split 'N', a bill to e-invoice), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
 CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1068,7 +1075,7 @@ SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
 SELECT @sno = isnull(max(sno), 0) + 1 FROM kithist1 WHERE outlet = @outlet
 SELECT @disc = isnull(max(discount), 0) FROM #d WHERE outlet = @outlet
 SELECT @coupon = isnull(sum(amt), 0) FROM #c WHERE outlet = @outlet
-UPDATE currentkot SET bno = @bno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
+UPDATE currentkot SET bno = @bno, sno = @sno, drate = @disc, damt = round(isnull(qty, 0) * isnull(rate, 0) * @disc / 100, 2), packingchgs = @packing, ppcouponamt = @coupon
 WHERE pend_type = @pendtype AND pend_code = @pcode AND isnull(bno, 0) = 0 AND outlet = @outlet
 UPDATE currentkot SET tax = round(isnull(qty, 0) * isnull(rate, 0) * isnull(strate, 0) / 100, 2) WHERE bno = @bno
 SET @k = 0
@@ -1085,12 +1092,12 @@ SELECT @tot = sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(dam
 SET @ro = 0
 IF EXISTS (SELECT * FROM outlet WHERE code = @outlet AND roundoff = 'Y') SET @ro = CASE WHEN @tot - floor(@tot) > 0.5 OR (@tot - floor(@tot) = 0.5 AND isnull((SELECT TOP 1 g_kitroff FROM setting), 0) = 1) THEN ceiling(@tot) - @tot ELSE floor(@tot) - @tot END
 UPDATE currentkot SET roamt = @ro WHERE bno = @bno
-INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax, stset, vatonst, wno)
+INSERT INTO kithist1 (bno, sno, outlet, txndt, txntime, ptype, gno, rno, name, guestname, gstin, usernm, pmode, packingchgs, ppcouponamt, roamt, finalamt, tno, pax, stset, vatonst, wno, split)
 SELECT @bno, @sno, @outlet, getdate(), convert(varchar(8), getdate(), 108), @pendtype, CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END,
 CASE WHEN @pendtype = 2 AND isnumeric(@pcode) = 1 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = convert(int, @pcode)), 0) ELSE 0 END,
 @guestname, @guestname, @gstin, @usernm, -1, @packing, @coupon, max(isnull(roamt, 0)),
 sum(isnull(qty, 0) * isnull(rate, 0) + isnull(tax, 0) - isnull(damt, 0) + isnull(st1, 0) + isnull(cess1, 0) + isnull(sc1, 0) + isnull(cess21, 0)) + max(isnull(roamt, 0)) + @packing - @coupon,
-CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax, (SELECT TOP 1 isnull(stset, 0) FROM outlet WHERE code = @outlet), (SELECT TOP 1 isnull(vatonst, 0) FROM outlet WHERE code = @outlet), max(isnull(waiter, 0))
+CASE WHEN @pendtype = 1 AND isnumeric(@pcode) = 1 THEN convert(int, @pcode) ELSE 0 END, @pax, (SELECT TOP 1 isnull(stset, 0) FROM outlet WHERE code = @outlet), (SELECT TOP 1 isnull(vatonst, 0) FROM outlet WHERE code = @outlet), max(isnull(waiter, 0)), 'N'
 FROM currentkot WHERE bno = @bno
 INSERT INTO kithist (bno, code, name, qty, rate, tax, discount, st, cess, cess2, sc, strate, kot, preference)
 SELECT bno, code, name, qty, rate, tax, damt, st1, cess1, cess21, sc1, strate, kot, preference FROM currentkot WHERE bno = @bno
@@ -1098,7 +1105,7 @@ SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,pa
 IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
 END
 GO
--- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it; a complimentary bill's party also in name, as the complimentary report reads it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
 CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
 @crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -1119,7 +1126,7 @@ RETURN
 END
 UPDATE kithist1 SET pmode = @pmode, pmode1 = @partmop, partpayment = isnull(@partamt, 0),
 gno = CASE WHEN @pmode = 2 THEN @gno ELSE gno END, rno = CASE WHEN @pmode = 2 THEN isnull((SELECT TOP 1 rno FROM guest WHERE gno = @gno), rno) ELSE rno END,
-crname = CASE WHEN @pmode <> 2 AND rtrim(isnull(@billagainst, '')) <> '' THEN @billagainst WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, gl = CASE WHEN @pmode = 4 THEN CASE WHEN isnull(@gno, 0) <> 0 THEN convert(varchar(100), @gno) ELSE @billagainst END ELSE gl END,
+crname = CASE WHEN @pmode <> 2 AND rtrim(isnull(@billagainst, '')) <> '' THEN @billagainst WHEN rtrim(isnull(@crname, '')) <> '' THEN @crname ELSE crname END, name = CASE WHEN @pmode = 6 AND rtrim(isnull(@billagainst, '')) <> '' THEN @billagainst ELSE name END, gl = CASE WHEN @pmode = 4 THEN CASE WHEN isnull(@gno, 0) <> 0 THEN convert(varchar(100), @gno) ELSE @billagainst END ELSE gl END,
 gstin = CASE WHEN rtrim(isnull(@gstin, '')) <> '' THEN @gstin ELSE gstin END, split = CASE WHEN rtrim(isnull(@gstinsplit, '')) <> '' THEN 'Y' ELSE split END
 WHERE bno IN (SELECT bno FROM #b)
 SET @b = 0
