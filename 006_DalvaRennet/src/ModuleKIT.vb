@@ -28,8 +28,9 @@ Module ModuleKIT
         Return GiveNull(DR("billprefix"), "").ToString.Trim
     End Function
 
+    ' The tax, cess and second cess on the amount, and in place 5 the tax's rate (the e-invoices' and service bills' GST %).
     Public Function GetServiceTax(ByVal TableName As String, ByVal Amount As Decimal, ByVal TxnDate As Date, ByVal STTableNo As Integer, Optional ByVal Opt1 As Integer = 0, Optional ByVal Opt2 As Integer = 0) As Object()
-        Dim ST() As Object = {0D, 0D, 0D}
+        Dim ST() As Object = {0D, 0D, 0D, 0D, 0D, 0D}
         Dim R As DataRow = GetDRParams("select top 1 * from " & TableName & " where sttableno=@sttableno and @amount between samt and eamt and @txndate between sdt and edt", _
             New SqlParameter("@sttableno", STTableNo), New SqlParameter("@amount", Amount), New SqlParameter("@txndate", TxnDate.Date))
         If IsNothing(R) Then Return ST
@@ -37,6 +38,7 @@ Module ModuleKIT
         ST(0) = Math.Round(Amount * mSTR / 100, 2)
         ST(1) = Math.Round(IIf(GiveNull(R("cessonwhat"), 0, 1) = 1, ST(0), Amount) * GiveNull(R("cess"), 0, 1) / 100, 2)
         ST(2) = Math.Round(IIf(GiveNull(R("cessonwhat2"), 0, 1) = 1, ST(0), Amount) * GiveNull(R("cess2"), 0, 1) / 100, 2)
+        ST(5) = mSTR
         Return ST
     End Function
 

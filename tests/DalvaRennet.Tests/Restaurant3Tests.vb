@@ -147,4 +147,53 @@ Public Class Restaurant3Tests
         Dim Cells = Screens.NextReport(Sub() C.ButtonShow.PerformClick())
         Assert.Contains("ROTARY CLUB", Cells)
     End Sub
+
+    ' Runs Fill on the next dialog of type T once it shows, then closes it.
+    Private Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
+        Dim Tm As New Timer With {.Interval = 100}
+        AddHandler Tm.Tick, Sub()
+                                Dim D = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(X) X.Visible)
+                                If D Is Nothing Then Exit Sub
+                                Tm.Stop()
+                                Fill(D)
+                                D.Close()
+                            End Sub
+        Tm.Start()
+    End Sub
+
+    ' With e-invoicing switched on for the company (the vendor does that: no screen writes einvoiceaccess, so it is set here
+    ' by SQL) against the e-invoice stand-in, its test API's header (E-invoice Header Editing) and the hotel's GSTIN (TAX
+    ' Nos. Update) entered, a running order's bill with the buyer's GSTIN gets its IRN from F12's "GENERATE E-INVOICE".
+    <Fact>
+    Public Sub ARunningOrdersBillWithAGstinIsEInvoicedFromF12()
+        RunningOrderTests.SetUpRestaurant()
+        EInvoiceTestAPI = "http://127.0.0.1:8091"
+        Harness.Scalar("update einvoiceaccess set access=1 where company=1")
+        ' The vendor's e-invoice template for a bill of one rate, which ships beside the program with e-invoicing, not in
+        ' the project: the placeholders the bill fills that the stand-in reads.
+        IO.File.WriteAllText(IO.Path.Combine(Application.StartupPath, "json1.json"),
+            "{""Version"":""1.1"",""DocDtls"":{""Typ"":""INV"",""No"":""BBBBBB"",""Dt"":""BDTBDTBDT""},""SellerDtls"":{""Gstin"":""MYGSTIN""},""BuyerDtls"":{""Gstin"":""HISGSTIN""},""ValDtls"":{""TotInvVal"":BILLVALUEBILLVALUEBILLVALUE}}")
+        OnDialog(Of Frm_LIC)(Sub(L)
+                                  L.TBLic1.Text = "32AAACH1234K1Z5"
+                                  L.ButtonUpdate.PerformClick()
+                              End Sub)
+        Main.TAXNosUpdateToolStripMenuItem.PerformClick()
+        OnDialog(Of Frm_einvoiceheader)(Sub(H)
+                                            H.ButtonNew.PerformClick()
+                                            H.TBSource.Text = "ERP" : H.TBGSTIN.Text = "32AAACH1234K1Z5" : H.TBUSERNAME.Text = "hotel" : H.TBPassword.Text = "pw"
+                                            H.TBCustomerID.Text = "c1" : H.TBAPIID.Text = "a1" : H.TBAPISecret.Text = "s1" : H.TBEncryption.Text = "N"
+                                            H.ButtonSave.PerformClick()
+                                        End Sub)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.LEinvoiceHeaderEditingToolStripMenuItem.PerformClick()
+        RunningOrderTests.Order("5", "1", Tuple.Create("TOMATO SOUP", 2))
+        RunningOrderTests.Bill("5", GSTIN:="32BBBCS5678L1Z2")
+        Harness.Messages.Clear()
+        F12().GENERATEEINVOICEToolStripMenuItem.PerformClick()
+        ' The program shows the API's answer.
+        Assert.Contains(Harness.Messages, Function(M) M.Contains("""Status_cd"":1"))
+        Dim Irn = BitConverter.ToString(Security.Cryptography.SHA256.Create.ComputeHash(Text.Encoding.UTF8.GetBytes("32AAACH1234K1Z5" & Now.Year & "INV" & CStr(Harness.Scalar("select dbo.getgstbillnoservice1(1,bno,txndt,1,outlet,1) from kithist1")).Trim))).Replace("-", "").ToLower
+        Assert.Equal(Irn, CStr(Harness.Scalar("select irn from kithistirn")))
+        Assert.Equal("Y", CStr(Harness.Scalar("select einvoice from kithist1")))
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "json1.json"))
+    End Sub
 End Class

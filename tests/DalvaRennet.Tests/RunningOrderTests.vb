@@ -125,14 +125,15 @@ Public Class RunningOrderTests
         Assert.Equal(271D, CDec(Harness.Scalar("select sum(qty*rate) from currentkot")))
     End Sub
 
-    ' "4-Running Order - Billing": the table's bill, for two (Printed: the printer is online when the print asks).
-    Friend Shared Function Bill(ByVal Table As String, Optional ByVal Printed As Boolean = False) As Frm_KOT_Final
+    ' "4-Running Order - Billing": the table's bill, for two (Printed: the printer is online when the print asks; GSTIN: the buyer's).
+    Friend Shared Function Bill(ByVal Table As String, Optional ByVal Printed As Boolean = False, Optional ByVal GSTIN As String = "") As Frm_KOT_Final
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
         Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
         Dim R As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = Table)
         F.Grid1.CurrentCell = R.Cells("pend_code")
         R.Cells("check").Value = True
         F.TBPax.Text = "2"
+        F.TBGSTIN.Text = GSTIN
         Harness.Answers.Enqueue(DialogResult.Yes)
         If Printed Then Harness.Answers.Enqueue(DialogResult.OK)
         F.ButtonUpdate.PerformClick()
