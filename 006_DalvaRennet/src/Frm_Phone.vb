@@ -4,7 +4,7 @@ Public Class Frm_Phone
     Dim DT As New DataTable
 
     Private Sub Frm_Phone_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ExecuteSQLDs(DS, "select outlet,name from phoutlet order by name", "o", 10000000, 0, "org")
+        ExecuteSQLDs(DS, "select outlet,name,strate from phoutlet order by name", "o", 10000000, 0, "org")
         ComboBoxOutlet.DataSource = DS.Tables("o")
         ComboBoxOutlet.DisplayMember = "name"
         ComboBoxOutlet.ValueMember = "outlet"
@@ -26,7 +26,24 @@ Public Class Frm_Phone
     End Sub
 
     Private Sub DGV1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellEndEdit
-        LabelTotal.Text = Format(GiveNull(DT.Compute("sum(Amount)", ""), 0, 0), "#0.00")
+        ShowTotal()
+    End Sub
+
+    Private Sub ComboBoxOutlet_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxOutlet.SelectedIndexChanged
+        ShowTotal()
+    End Sub
+
+    ' The bill's tax at the chosen outlet's GST rate (phoutlet.strate, given when the outlet is opened or edited), and its total with the tax.
+    Function TaxRate() As Decimal
+        If IsNothing(ComboBoxOutlet.SelectedItem) Then Return 0
+        Return GiveNull(CType(ComboBoxOutlet.SelectedItem, DataRowView)("strate"), 0, 0)
+    End Function
+
+    Sub ShowTotal()
+        If Not DT.Columns.Contains("Amount") Then Exit Sub
+        Dim Tot As Decimal = GiveNull(DT.Compute("sum(Amount)", ""), 0, 0)
+        Dim Tax As Decimal = Math.Round(Tot * TaxRate() / 100, 2)
+        LabelTotal.Text = "Tax " & Format(Tax, "#0.00") & "   Total " & Format(Tot + Tax, "#0.00")
     End Sub
 
     Private Sub ComboBoxOutlet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBoxOutlet.KeyDown
@@ -42,24 +59,28 @@ Public Class Frm_Phone
     End Sub
 
     ''' <summary>
-    ''' Saves the bill (phone) with its lines (phhist) under the outlet's next bill number and
-    ''' returns its cno.
+    ''' Saves the bill (phone) with its lines (phhist) and the outlet's tax on them under the outlet's next
+    ''' bill number and returns its cno. Its amount (finalamt) includes the tax, as ph_room1 and Guest Dues read it.
     ''' </summary>
     Public Function SaveBill() As Integer
         DGV1.EndEdit()
         Dim Tot As Decimal = GiveNull(DT.Compute("sum(Amount)", ""), 0, 0)
         If Tot = 0 Then MsgBox("Enter the particulars and amounts") : Return 0
         If ComboBoxMOP.SelectedIndex = 1 And IsNothing(ComboBoxRoom.SelectedValue) Then MsgBox("Select the room") : Return 0
+        Dim Rate As Decimal = TaxRate()
+        Dim Tax As Decimal = Math.Round(Tot * Rate / 100, 2)
         Dim Cno As Integer
         Using CN As New SqlConnection(CnString)
             CN.Open()
             Dim TR As SqlTransaction = CN.BeginTransaction
             Try
-                Dim CMD As New SqlCommand("insert into phone (outlet,sno,txndt,txntime,pmode,gno,rno,finalamt,stamt,usernm,split) select @outlet,isnull(max(sno),0)+1,getdate(),convert(varchar(8),getdate(),108),@pmode,@gno,isnull((select rno from guest where gno=@gno),0),@amt,0,@user,'N' from phone where outlet=@outlet select cno=@@identity", CN, TR)
+                Dim CMD As New SqlCommand("insert into phone (outlet,sno,txndt,txntime,pmode,gno,rno,finalamt,stamt,strate,usernm,split) select @outlet,isnull(max(sno),0)+1,getdate(),convert(varchar(8),getdate(),108),@pmode,@gno,isnull((select rno from guest where gno=@gno),0),@amt+@tax,@tax,@rate,@user,'N' from phone where outlet=@outlet select cno=@@identity", CN, TR)
                 CMD.Parameters.AddWithValue("@outlet", ComboBoxOutlet.SelectedValue)
                 CMD.Parameters.AddWithValue("@pmode", IIf(ComboBoxMOP.SelectedIndex = 1, 2, 1))
                 CMD.Parameters.AddWithValue("@gno", IIf(ComboBoxMOP.SelectedIndex = 1, ComboBoxRoom.SelectedValue, 0))
                 CMD.Parameters.AddWithValue("@amt", Tot)
+                CMD.Parameters.AddWithValue("@tax", Tax)
+                CMD.Parameters.AddWithValue("@rate", Rate)
                 CMD.Parameters.AddWithValue("@user", User.Name)
                 Cno = CMD.ExecuteScalar
                 For Each R As DataRow In DT.Rows
@@ -78,7 +99,7 @@ Public Class Frm_Phone
             End Try
         End Using
         DT.Rows.Clear()
-        LabelTotal.Text = "0.00"
+        ShowTotal()
         Return Cno
     End Function
 

@@ -116,7 +116,8 @@ Partial Public Class Frm_QCheckUNew
                     CMD.CommandText = "select * from guestad where cno=" & DRV("cno")
                     DSClear(DS, "rs11")
                     DA.Fill(DS, "rs11")
-                    CMD.CommandText = "select * from guestset where cno=" & DRV("cno") & " and roomtype=" & DR("roomwing") & " and fptype=" & PT
+                    ' A regular guest's rate matches on guest, room wing, food plan and rent type, as a company's does.
+                    CMD.CommandText = "select * from guestset where cno=" & DRV("cno") & " and roomtype=" & DR("roomwing") & " and fptype=" & PT & " and renttype1=" & ComboBoxRentType.SelectedValue
                     DSClear(DS, "rs22")
                     DA.Fill(DS, "rs22")
                     If DS.Tables("rs22").Rows.Count <= 0 Then

@@ -279,7 +279,7 @@ Public Class Frm_revenue2
 
         DGV1.Columns(CI).Frozen = True
         Dim TotalCell As Integer = DGV1.Columns("Total").Index
-        Dim AdvanceCell As Integer = DGV1.Columns("advance").Index
+        Dim AdvanceCell As Integer = DGV1.Columns("Advance").Index
 
         For i As Integer = 0 To CI
 

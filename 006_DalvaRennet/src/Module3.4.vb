@@ -122,10 +122,11 @@ Partial Module Module3
             If M_accrate <> 0 Then
             If DateDiff(DateInterval.Day, DateSerial(2017, 6, 30), dtxndt) > 0 Then
                     Dim gstamt As Decimal = 0, Gstrate As Decimal = 0
-                    ' The looked-up rate is halved so that CGST and SGST each show half. For
-                    ' example, a 5% rate and a tax of 10.00 print as CGST @2.50% 5.00 and SGST
-                    ' @2.50% 5.00.
-                    Gstrate = GetSTRPercentage(Format(dtxndt, "dd MMM yyyy"), 1, p_area, 1) / 2
+                    ' The bill's own rate (strate, the outlet's GST rate it was billed at), else the
+                    ' rate looked up in the outlet's tax table, is halved so that CGST and SGST each
+                    ' show half. For example, a 5% rate and a tax of 10.00 print as CGST @2.50% 5.00
+                    ' and SGST @2.50% 5.00.
+                    Gstrate = IIf(M_staxrate <> 0, M_staxrate, GetSTRPercentage(Format(dtxndt, "dd MMM yyyy"), 1, p_area, 1)) / 2
                     Print.Write(Space(5) + padR("CGST @" & Format(Gstrate, "0.00") & "%", 25, " ") + padL(Format(CDec(M_accrate) / 2, "0.00"), 10, " "))
                     Print.Write(Space(5) + padR("SGST @" & Format(Gstrate, "0.00") & "%", 25, " ") + padL(Format(CDec(M_accrate) / 2, "0.00"), 10, " "))
                 Else

@@ -378,9 +378,10 @@ Partial Module Module3
             If DateDiff(DateInterval.Day, DateSerial(2017, 6, 30), pph.Item("TXNDT")) > 0 Then
                 Dim c As Decimal
                 Dim p As Decimal
-                ' The tax rate for table STTableNo is halved for the CGST and SGST lines. A rate
-                ' of 5 prints CGST @ 2.50 and SGST @ 2.50, and IGST shows p * 2, which is 5.00.
-                p = GetSTRPercentage(Format(pph.Item("Txndt"), "dd MMM yyyy"), 1, pph.Item("STTableNo"), 1) / 2
+                ' The bill's own rate (strate), else the tax rate for table STTableNo, is halved for
+                ' the CGST and SGST lines. A rate of 5 prints CGST @ 2.50 and SGST @ 2.50, and IGST
+                ' shows p * 2, which is 5.00.
+                p = IIf(pph.Item("strate") <> 0, pph.Item("strate"), GetSTRPercentage(Format(pph.Item("Txndt"), "dd MMM yyyy"), 1, pph.Item("STTableNo"), 1)) / 2
                 If CH = 1 Then
                     ' SGST prints stamt - c rather than c, so the two halves add back to stamt.
                     c = stamt / 2

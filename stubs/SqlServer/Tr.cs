@@ -536,7 +536,9 @@ class Tr
                     switch (f.FunctionName.Value.ToLowerInvariant())
                     {
                         case "getdate": case "getutcdate": case "dateadd": case "eomonth": case "sysdatetime": return "datetime";
-                        case "isnull": case "max": case "min": return a.Count > 0 ? TypeOf(a[0]) ?? (a.Count > 1 ? TypeOf(a[1]) : null) : null;
+                        // ISNULL takes its first argument's type: the second's only stands for a plain NULL.
+                        case "isnull": return a.Count > 0 ? TypeOf(a[0]) ?? (a.Count > 1 && a[0] is NullLiteral ? TypeOf(a[1]) : null) : null;
+                        case "max": case "min": return a.Count > 0 ? TypeOf(a[0]) ?? (a.Count > 1 ? TypeOf(a[1]) : null) : null;
                         case "sum": { var t = a.Count > 0 ? TypeOf(a[0]) : null; return t == null ? null : IsInt(t) ? (t == "bigint" ? "bigint" : "int") : t.StartsWith("decimal") || t.StartsWith("numeric") ? "decimal(38," + Scale(t) + ")" : t; }
                         case "avg": { var t = a.Count > 0 ? TypeOf(a[0]) : null; return t == null ? null : IsInt(t) ? "int" : t.StartsWith("decimal") || t.StartsWith("numeric") ? "decimal(38,6)" : t; }
                         case "count": case "len": case "charindex": case "patindex": case "datediff": case "datepart": case "year": case "month": case "day": case "row_number":
@@ -580,7 +582,8 @@ class Tr
                 if (types != null) { if (types.TryGetValue(col, out var tt)) return tt; continue; }
                 var cols = s.ColumnsOf(table);
                 var ci = cols?.FirstOrDefault(x => x.Name.Equals(col, StringComparison.OrdinalIgnoreCase));
-                if (ci != null) return ci.Type;
+                // A view's computed column has no declared type: its values give it.
+                if (ci != null) return ci.Type == "" ? null : ci.Type;
             }
         }
         return null;

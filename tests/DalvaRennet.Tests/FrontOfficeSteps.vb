@@ -73,6 +73,32 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
+    ' The room's guest made a regular guest from the chart's menu, a CORPORATE rent type from the rent type table, and the
+    ' guest's EP rents under RACK and CORPORATE from "Guest Information Settings".
+    Public Sub RegularGuestRates(ByVal Rno As String, ByVal Name As String, ByVal Rack As String, ByVal Corporate As String)
+        Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        ChartAt(Rno).CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
+        Main.RentTypeTableToolStripMenuItem.PerformClick()
+        Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
+        CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "CORPORATE")
+        RT.ButtonSave.PerformClick()
+        RT.Close()
+        Main.ToolStripMenuItem2.PerformClick()
+        Dim F As FrmGuestSet1 = DalvaRen.net.My.MyProject.Forms.FrmGuestSet1
+        F.PbList1.LSTWords.SelectedIndex = F.PbList1.LSTWords.FindStringExact(Name)
+        F.ComboBoxFoodPlan.SelectedIndex = F.ComboBoxFoodPlan.FindStringExact("EP")
+        For Each Rent In {"RACK", "CORPORATE"}
+            F.ComboBoxRentType.SelectedIndex = F.ComboBoxRentType.FindStringExact(Rent)
+            F.ButtonEditRentSetting.PerformClick()
+            F.DGV1.Item(1, 0).Value = If(Rent = "RACK", Rack, Corporate)
+            Harness.Answers.Enqueue(DialogResult.Yes)
+            F.ButtonSaveToDatabase.PerformClick()
+            F.ButtonCancelEdit.PerformClick()
+        Next
+        F.Close()
+    End Sub
+
     ' Check-out of the room's guest from the chart's menu, settled in cash or by card.
     Public Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean)
         Dim T As New Timer With {.Interval = 100}

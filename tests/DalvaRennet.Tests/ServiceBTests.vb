@@ -100,25 +100,7 @@ Public Class ServiceBTests
     Public Sub GuestRatesOfTwoRentTypesBothStay()
         FrontOfficeSteps.EnterRooms()
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
-        Harness.Answers.Enqueue(DialogResult.Yes)
-        FrontOfficeSteps.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
-        Main.RentTypeTableToolStripMenuItem.PerformClick()
-        Dim RT = Application.OpenForms.OfType(Of Frm_RentType).Single
-        CType(RT.DGV1.DataSource, DataTable).Rows.Add(DBNull.Value, "CORPORATE")
-        RT.ButtonSave.PerformClick()
-        RT.Close()
-        Main.ToolStripMenuItem2.PerformClick()
-        Dim F As FrmGuestSet1 = DalvaRen.net.My.MyProject.Forms.FrmGuestSet1
-        F.PbList1.LSTWords.SelectedIndex = F.PbList1.LSTWords.FindStringExact("RAVI KUMAR")
-        F.ComboBoxFoodPlan.SelectedIndex = F.ComboBoxFoodPlan.FindStringExact("EP")
-        For Each Rent In {"RACK", "CORPORATE"}
-            F.ComboBoxRentType.SelectedIndex = F.ComboBoxRentType.FindStringExact(Rent)
-            F.ButtonEditRentSetting.PerformClick()
-            F.DGV1.Item(1, 0).Value = If(Rent = "RACK", "2000", "1500")
-            Harness.Answers.Enqueue(DialogResult.Yes)
-            F.ButtonSaveToDatabase.PerformClick()
-            F.ButtonCancelEdit.PerformClick()
-        Next
+        FrontOfficeSteps.RegularGuestRates("101", "RAVI KUMAR", "2000", "1500")
         Assert.Equal(2000D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='RACK'")))
         Assert.Equal(1500D, CDec(Harness.Scalar("select rent1 from guestset join renttype on renttype.ctrlno=guestset.renttype1 where renttype.name='CORPORATE'")))
     End Sub

@@ -1632,7 +1632,8 @@ CREATE TABLE guestad (
     [tkttaxrate] varchar(100) NULL DEFAULT '',
     [lastvisit] datetime NULL,
     [rent] money NULL DEFAULT 0,
-    [discount] money NULL DEFAULT 0
+    [discount] money NULL DEFAULT 0,
+    [sc] money NULL DEFAULT 0
 )
 GO
 
