@@ -1,0 +1,37 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' A Service B outlet's GST rate and name, changed on "Service B Outlet Opening"'s edit tab, reach its next bill.
+Public Class ServiceBOutletEditTests
+    Inherits HotelWindowTest
+
+    <Fact>
+    Public Sub EditedGSTRateReachesTheOutletsNextBill()
+        Main.MnAddChannel2.PerformClick()
+        Dim O = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
+        O.TabControl1.SelectedIndex = 1
+        O.TBChannelName.Text = "LAUNDRY"
+        O.TBChannelSHName.Text = "LAUNDRY"
+        O.TBBillPrefix.Text = "LDY"
+        O.TBSACnew.Text = "998412"
+        O.TBSTName2.Text = "GST"
+        O.TBSTRate2.Text = "12"
+        O.Button4.PerformClick()
+        O.TabControl1.SelectedIndex = 2
+        O.Button2.PerformClick()
+        O.ComboBoxPH.SelectedIndex = O.ComboBoxPH.FindStringExact("LAUNDRY")
+        O.TBNewName.Text = "LAUNDRY SERVICE"
+        O.TBStrate3.Text = "5"
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        O.ButtonSave3.PerformClick()
+        O.Close()
+        Assert.Equal({"Channel LAUNDRY Opened Successfully", "Can this changes be effected?", "Changes Effected successfully"}, Harness.Messages.ToArray)
+        Main.TSMServiceBBilling.PerformClick()
+        Dim P = Application.OpenForms.OfType(Of Frm_Phone).Single
+        P.ComboBoxOutlet.SelectedIndex = P.ComboBoxOutlet.FindStringExact("LAUNDRY SERVICE")
+        CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 40D)
+        P.SaveBill()
+        P.Close()
+        Assert.Equal(2D, CDec(Harness.Scalar("select stamt from phone")))
+    End Sub
+End Class
