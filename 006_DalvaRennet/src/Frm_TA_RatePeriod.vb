@@ -185,7 +185,7 @@ Public Class Frm_TA_RatePeriod
 
     Private Sub Frm_TA_RatePeriod_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The Starting flag makes GetHotels, BRefresh and the combo change handlers return early
-        ' while the desk and city lists are being bound; the hotels are listed once both are.
+        ' while the desk and city lists are being bound; the hotels are listed once both are (with a city to list them for).
         Starting = True
         ExecuteSQLDs(DS, "select * from toutlet", "outlet", 10000000, 0, "org")
         With ComboBoxOutlet
@@ -199,7 +199,7 @@ Public Class Frm_TA_RatePeriod
         GetCity()
         SetIndex(CB_City, CInt(GetCatelog(Me, 2, 0)))
         Starting = False
-        GetHotels()
+        If Not IsNothing(CB_City.SelectedValue) Then GetHotels()
         BRefresh()
     End Sub
 

@@ -35,10 +35,10 @@ Public Class Frm_TA_RentSetting
         GetCity()
         SetIndex(CB_City, GetCatelog(Me, 2, 0))
         GetFoodPlan()
-        ' Starting is cleared before the hotels are listed. GetHotels loads the rate periods
-        ' (BRefresh1), then BRefresh fills the rent grid for the current period.
+        ' Starting is cleared before the hotels of the city, if any, are listed. GetHotels loads the rate
+        ' periods (BRefresh1), then BRefresh fills the rent grid for the current period.
         Starting = False
-        GetHotels()
+        If Not IsNothing(CB_City.SelectedValue) Then GetHotels()
         BRefresh()
     End Sub
 
