@@ -169,10 +169,10 @@ Public Class Restaurant3Tests
         RunningOrderTests.SetUpRestaurant()
         EInvoiceTestAPI = "http://127.0.0.1:8091"
         Harness.Scalar("update einvoiceaccess set access=1 where company=1")
-        ' The vendor's e-invoice template for a bill of one rate, which ships beside the program with e-invoicing, not in
-        ' the project: the placeholders the bill fills that the stand-in reads.
-        IO.File.WriteAllText(IO.Path.Combine(Application.StartupPath, "json1.json"),
-            "{""Version"":""1.1"",""DocDtls"":{""Typ"":""INV"",""No"":""BBBBBB"",""Dt"":""BDTBDTBDT""},""SellerDtls"":{""Gstin"":""MYGSTIN""},""BuyerDtls"":{""Gstin"":""HISGSTIN""},""ValDtls"":{""TotInvVal"":BILLVALUEBILLVALUEBILLVALUE}}")
+        ' The e-invoice template for a bill of one rate ships beside the program (006's json1.json, which the build copies
+        ' beside this test); the program's folder here is the runner's.
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Restaurant3Tests).Assembly.Location), "json1.json"),
+                     IO.Path.Combine(Application.StartupPath, "json1.json"), True)
         OnDialog(Of Frm_LIC)(Sub(L)
                                   L.TBLic1.Text = "32AAACH1234K1Z5"
                                   L.ButtonUpdate.PerformClick()
