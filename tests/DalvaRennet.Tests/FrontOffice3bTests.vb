@@ -35,12 +35,7 @@ Public Class FrontOffice3bTests
 
     <Fact>
     Public Sub ServiceBBillCarriesItsOutletsGSTToItsPrintAndTheRoom()
-        Main.MnAddChannel2.PerformClick()
-        Dim O = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
-        O.TBSTName.Text = "GST"
-        O.TBSTRate.Text = "12"
-        O.ButtonLocal.PerformClick()
-        O.Close()
+        FrontOfficeSteps.OpenLocalCalls("12")
         FrontOfficeSteps.EnterRooms()
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         G_KOTBILLPRINTER = IO.Path.GetTempFileName

@@ -128,15 +128,20 @@ Public Module FrontOfficeSteps
         T.Stop()
     End Sub
 
+    ' The Local Calls outlet (Service B) opened from "Service B Outlet Opening" with the GST rate given.
+    Public Sub OpenLocalCalls(ByVal Rate As String)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.MnAddChannel2.PerformClick()
+        Dim O As Frm_PhOutletOpen = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
+        O.TBSTName.Text = "GST"
+        O.TBSTRate.Text = Rate
+        O.ButtonLocal.PerformClick()
+        O.Close()
+    End Sub
+
     ' A laundry bill (Service B) to the room from its screen, and a call from the exchange put on the room from the call list.
     Public Sub ChargeRoom(ByVal Rno As String)
         Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
-        Main.MnAddChannel2.PerformClick()
-        Dim O As Frm_PhOutletOpen = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
-        O.TBSTName.Text = "GST"
-        O.TBSTRate.Text = "0"
-        O.ButtonLocal.PerformClick()
-        O.Close()
+        OpenLocalCalls("0")
         Main.TSMServiceBBilling.PerformClick()
         Dim P As Frm_Phone = Application.OpenForms.OfType(Of Frm_Phone).Single
         P.ComboBoxMOP.SelectedIndex = 1

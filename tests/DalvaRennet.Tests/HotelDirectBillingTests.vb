@@ -49,15 +49,7 @@ End Class
 ' Issue 47: each running order (Frm_Kitchen_KOT) takes the next KOT order number (currentkot.kotconstant), by which its
 ' KOT is printed: numbers, so the eleventh order doesn't take the tenth's ("9" sorted above "10" as text).
 Public Class KotNumberTests
-    Implements IDisposable
-
-    Public Sub New()
-        Screens.LoggedIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
-    End Sub
+    Inherits RestaurantTest
 
     <Fact>
     Public Sub ElevenRunningOrdersTakeElevenKOTNumbers()

@@ -5,24 +5,13 @@ Imports Xunit
 ' (names on the lines, the KOT's date, the waiter, the serial in the settlement list), the e-invoice of a running order's
 ' bill from F12 and the complimentary report.
 Public Class Restaurant3Tests
-    Implements IDisposable
+    Inherits RestaurantTest
 
     Private Shared ReadOnly Property Main As RMSMain
         Get
             Return DalvaRen.net.My.MyProject.Forms.RMSMain
         End Get
     End Property
-
-    Public Sub New()
-        Screens.LoggedIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Frm_KOT_Final In Application.OpenForms.OfType(Of Frm_KOT_Final).ToList
-            F.Grid1.DataSource = Nothing
-        Next
-        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
-    End Sub
 
     ' "Daily Sales Report - Outletwise" (F12) with the day's only bill as the current row.
     Private Shared Function F12() As Frm_F12Sales

@@ -3,17 +3,9 @@ Imports Xunit
 
 ' Issue 47 (Restaurant (4)): a touch order's KOT and waiter.
 Public Class Restaurant4Tests
-    Implements IDisposable
+    Inherits RestaurantTest
 
     Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-
-    Public Sub New()
-        Screens.LoggedIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
-    End Sub
 
     <Fact>
     Public Sub ATouchOrderOfTwoItemsIsOneKOTWithNoWaiter()

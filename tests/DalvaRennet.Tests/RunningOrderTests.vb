@@ -4,24 +4,13 @@ Imports Xunit
 ' Issue 31: the restaurant's running orders from the restaurant's main window (RMSMain): this computer's outlet
 ' settings and GST (RMS Configuration), the order (Frm_Kitchen_KOT), its bill (Frm_KOT_Final) and settlement (Frm_KOT_Pymt).
 Public Class RunningOrderTests
-    Implements IDisposable
+    Inherits RestaurantTest
 
     Private Shared ReadOnly Property Main As RMSMain
         Get
             Return DalvaRen.net.My.MyProject.Forms.RMSMain
         End Get
     End Property
-
-    Public Sub New()
-        Screens.LoggedIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F As Frm_KOT_Final In Application.OpenForms.OfType(Of Frm_KOT_Final).ToList
-            F.Grid1.DataSource = Nothing
-        Next
-        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
-    End Sub
 
     ' RMS Configuration: this computer's settings of outlet 1, with GST and round-off.
     Private Shared Function SaveOutletSettings() As Frm_Settings

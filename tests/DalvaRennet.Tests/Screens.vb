@@ -129,3 +129,20 @@ Public MustInherit Class HotelWindowTest
         Screens.CloseHotel(Main)
     End Sub
 End Class
+
+' A test class on the restaurant's screens: behind the licence check before each test; after it, the bill windows' grids
+' let go of their data and every form but the main windows is closed.
+Public MustInherit Class RestaurantTest
+    Implements IDisposable
+
+    Public Sub New()
+        Screens.LoggedIn()
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Frm_KOT_Final In Application.OpenForms.OfType(Of Frm_KOT_Final).ToList
+            F.Grid1.DataSource = Nothing
+        Next
+        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
+    End Sub
+End Class

@@ -4,15 +4,7 @@ Imports Xunit
 ' Issue 40: the touch screen (Frm_TSN_Starter, the hotel window's "Touch Screen" button): a table's KOT, its bill
 ' (Frm_TouchFinal) and its settlement (Frm_TouchSettle).
 Public Class TouchScreenTests
-    Implements IDisposable
-
-    Public Sub New()
-        Screens.LoggedIn()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Screens.CloseForms(GetType(RMSMain), GetType(HMSMain))
-    End Sub
+    Inherits RestaurantTest
 
     ' Table 5 orders two soups and a soda on the touch screen and sends them to the kitchen.
     Friend Shared Function OrderAtTable5() As Frm_TSN_Starter
