@@ -30,10 +30,13 @@ Public Class BillFormat3Tests
         C.Show()
         C.DateTimePicker1.Value = Now.Date.AddHours(11)
         Dim Drawn As Exception = New Exception("no preview")
-        Dim Tick As New Timer With {.Interval = 100}
+        Dim Tick As New Timer With {.Interval = 100}, Seen As Boolean = False
         AddHandler Tick.Tick, Sub()
                                   Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
                                   If V Is Nothing OrElse Not V.Visible OrElse Application.OpenForms.Cast(Of Form).Any(Function(X) X.GetType.Name = "MessageBoxForm") Then Exit Sub
+                                  ' The viewer's Load pumps messages before its modal loop starts, and closing it there disposes it under
+                                  ' ShowDialog: it is drawn and closed at a later tick, from the loop.
+                                  If Not Seen Then Seen = True : Exit Sub
                                   Tick.Stop()
                                   Try
                                       Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
