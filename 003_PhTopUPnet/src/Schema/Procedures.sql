@@ -1029,11 +1029,11 @@ SELECT @cash = isnull((SELECT sum(finalamt) FROM kithist1 WHERE pmode = 1 AND da
 SELECT @rent = isnull(sum(rent), 0) FROM billhist WHERE datediff(d, txndt, @dt) = 0
 SELECT @banquet = isnull(sum(amount), 0) FROM banqadv WHERE datediff(d, txndt, @dt) = 0
 GO
--- speptr: puts a telephone call record (epbx) on a guest's account, or takes it off with guest 0; caller: Frm_EPBXVou.vb.
+-- speptr: puts a telephone call record (epbx) on a guest's account, or with guest 0 records it paid in cash; the guest's name or CASH goes in its name, as EPBX Call Details lists it; caller: Frm_EPBXVou.vb.
 CREATE PROCEDURE speptr @ctrlno int, @gno int = 0
 AS
 SET NOCOUNT ON
-UPDATE epbx SET gno = isnull(@gno, 0) WHERE ctrlno = @ctrlno
+UPDATE epbx SET gno = isnull(@gno, 0), name = CASE WHEN isnull(@gno, 0) = 0 THEN 'CASH' ELSE (SELECT name FROM guest WHERE gno = @gno) END WHERE ctrlno = @ctrlno
 GO
 -- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.3.vb (auto charges).
 CREATE PROCEDURE spexro @gno int, @dt datetime, @heads int, @rno int
