@@ -61,6 +61,12 @@ Public Class Frm_Checkout
                 DT.Rows.Add("Room Dues", 0, 0, 0, 0, 0, Dues)
                 Tot += Dues
             End If
+            CMD.CommandText = "select isnull(sum(amount),0) from advance where gno=@gno"
+            Dim Adv As Decimal = CMD.ExecuteScalar
+            If Adv <> 0 Then
+                DT.Rows.Add("Advance", 0, 0, 0, 0, 0, -Adv)
+                Tot -= Adv
+            End If
             ' The restaurant and Service B bills and the calls put on the room, by outlet.
             Dim DA As New SqlDataAdapter("select name,sum(qtyrate+tax+scamt+roamt) amt from kit_room1 where gno=@gno and split not in ('F','C') group by name " &
                 "union all select name,sum(amt) from ph_room1 where gno=@gno and split not in ('F','C') group by name", CN)

@@ -227,7 +227,7 @@ Partial Public Class Frm_FinalPayment
                     If Val(Co_Array(IJ, 2)) = 4 Then
                         CMD.CommandText = "insert into roomdues (gno,company,amount,txndt) values (@togno,@company,@amount,@txndt)"
                         CMD.Parameters.AddWithValue("@togno", CInt(Co_Array(IJ, 4)))
-                        CMD.Parameters.AddWithValue("@amount", Amount - Advance)
+                        CMD.Parameters.AddWithValue("@amount", Amount)
                         CMD.ExecuteNonQuery()
                     End If
                     If MainCno = 0 And Split = "N" Then MainCno = Cno

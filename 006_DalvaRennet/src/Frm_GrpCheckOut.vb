@@ -70,6 +70,8 @@ Public Class Frm_GrpCheckOut
                     Dim CMD As New SqlCommand("select isnull(sum(amount),0) from roomdues where gno=@gno", CN)
                     CMD.Parameters.AddWithValue("@gno", Gno)
                     Amt += CMD.ExecuteScalar
+                    CMD.CommandText = "select isnull(sum(amount),0) from advance where gno=@gno"
+                    Amt -= CMD.ExecuteScalar
                 End Using
                 LVI.SubItems(3).Text = Format(Amt, "#0.00")
                 Tot += Amt

@@ -34,7 +34,7 @@ Public Class CheckoutFormsTests
                                             DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment.Close()
                                         End Sub))
         F.ButtonOK.PerformClick()
-        Assert.Equal(2200D, CDec(Handed))
+        Assert.Equal(1700D, CDec(Handed))
         Assert.Equal("Y", F.CO_ARRAY(1, 8))
         Assert.Equal(0, G_Cry.CryNo)
     End Sub

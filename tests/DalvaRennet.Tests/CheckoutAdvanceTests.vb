@@ -1,0 +1,46 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 52: the check-out asks what the guest still owes, as Guest Dues shows it: the advance received is taken off.
+Public Class CheckoutAdvanceTests
+    Implements IDisposable
+
+    Public Sub New()
+        Screens.LoggedInOnce()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Screens.DisposeForms()
+        DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CheckOutAsksTheDuesLessTheAdvance()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        ' 1000 received from the chart's "11 - Advance > Receive Advance".
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim A = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault
+                               If A Is Nothing OrElse Not A.Visible Then Exit Sub
+                               T.Stop()
+                               A.TBAmount.Text = "1000"
+                               Harness.Answers.Enqueue(DialogResult.Yes)
+                               A.ButtonUpdate.PerformClick()
+                           End Sub
+        T.Start()
+        ChartAt("101").ReceiveAdvanceToolStripMenuItem.PerformClick()
+        T.Stop()
+        DalvaRen.net.My.MyProject.Forms.HMSMain.FGuestDuesNewToolStripMenuItem.PerformClick()
+        Dim D = Application.OpenForms.OfType(Of Frm_GuestDues2).Single
+        Dim Owed As Decimal = CDec(D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101").Cells("Balance").Value)
+        D.Close()
+        ' What the check-out and the settlement ask, as the settlement opens.
+        Dim P = DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment, Asked As New List(Of Decimal)
+        AddHandler P.Load, Sub() Asked.AddRange({CDec(DalvaRen.net.My.MyProject.Forms.Frm_Checkout.LabelTotal.Text), CDec(P.GridMOP(2, 1).Value)})
+        CheckOut("101", False)
+        Assert.Equal({Owed, Owed}, Asked)
+        Assert.Equal(1000D, CDec(Harness.Scalar("select advance from billhist1")))
+        Assert.Equal(Owed, CDec(Harness.Scalar("select total1 from billhist1")))
+    End Sub
+End Class
