@@ -251,11 +251,11 @@ Partial Public Class Frm_TSN_Starter
             Dim CMD As New SqlCommand("select isnull(max(kotconstant),0)+1 from currentkot", CN, TR)
             KOTConst = CMD.ExecuteScalar
             ' One order is one KOT: each line takes its outlet's next KOT number as it stood before the order's first line.
-            ' The touch screen has no waiter to choose, so the lines have none (waiter 0, as the reports take "not known").
+            ' The touch screen has no waiter to choose, so the lines take the waiter list's first waiter (the lowest code).
             CMD.CommandText = "select isnull(max(kotctrlno),0) from currentkot"
             Dim LastLine As Integer = CMD.ExecuteScalar
             CMD.CommandText = "insert into currentkot (outlet,kot,code,qty,rate,strate,tax,pend_type,pend_code,bno,waiter,ratetype,txndt,kotconstant) " & _
-                "select outlet,(select isnull(max(kot),0)+1 from currentkot where outlet=kitmast.outlet and kotctrlno<=@lastline),code,@qty,@rate,@strate,round(@qty*@rate*@strate/100,2),@pendtype,@pendcode,0,0,@ratetype,getdate(),@kotconstant from kitmast where code=@code"
+                "select outlet,(select isnull(max(kot),0)+1 from currentkot where outlet=kitmast.outlet and kotctrlno<=@lastline),code,@qty,@rate,@strate,round(@qty*@rate*@strate/100,2),@pendtype,@pendcode,0,(select min(code) from waiter),@ratetype,getdate(),@kotconstant from kitmast where code=@code"
             For Each LVI As ListViewItem In LVKOT.Items
                 CMD.Parameters.Clear()
                 CMD.Parameters.AddWithValue("@code", CInt(LVI.SubItems(4).Text))

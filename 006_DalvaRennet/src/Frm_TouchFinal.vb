@@ -61,7 +61,7 @@ Public Class Frm_TouchFinal
         mvatst = ""
         For i = 0 To ds.Tables("t").Rows.Count - 1
             indstax = ds.Tables("t").Rows(i)("g_staxincl").ToString
-            m_Rate = CInt(ds.Tables("t").Rows(i)("currentrate"))
+            m_Rate = ds.Tables("t").Rows(i)("currentrate")
             m_Qty = ds.Tables("t").Rows(i)("qty")
             m_Tax = ds.Tables("t").Rows(i)("tax")
             m_Outlet = ds.Tables("t").Rows(i)("outlet")

@@ -1,21 +1,20 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 47 (Restaurant (4)): a touch order's KOT and waiter.
+' Issue 47 (Restaurant (4)): a touch order's KOT and waiter (issue 51: the waiter list's first waiter).
 Public Class Restaurant4Tests
     Inherits RestaurantTest
 
     Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
 
     <Fact>
-    Public Sub ATouchOrderOfTwoItemsIsOneKOTWithNoWaiter()
+    Public Sub ATouchOrderOfTwoItemsIsOneKOTUnderTheFirstWaiter()
         Dim T = TouchScreenTests.OrderAtTable5()
         Assert.Equal(1, CInt(Harness.Scalar("select count(distinct kot) from currentkot where pend_type=1 and pend_code='5'")))
         TouchScreenTests.GenerateBill(T)
-        Assert.Equal(0, CInt(Harness.Scalar("select wno from kithist1")))
         Main.ESalesReportWaiterwiseToolStripMenuItem.PerformClick()
         Dim W As Frm_WaiterWiseSale = Application.OpenForms.OfType(Of Frm_WaiterWiseSale).First
         W.ComboBoxOutlet.SelectedValue = 1
-        Assert.Equal({"Not Known"}, W.ReportTable().Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Waiter")).Trim).ToArray)
+        Assert.Equal({"RAJU"}, W.ReportTable().Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Waiter")).Trim).ToArray)
     End Sub
 End Class

@@ -1,0 +1,45 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 51 (Restaurant (5)): a touch bill in the KOT-wise report and F12's printed sales, and the touch bill window's
+' totals for a rate with paise.
+Public Class Restaurant5Tests
+    Inherits RestaurantTest
+
+    ' The touch order's bill is listed under the waiter list's first waiter in the KOT-wise report, its print and F12's print.
+    <Fact>
+    Public Sub ATouchBillIsListedInTheKOTWiseReportAndF12sPrint()
+        Dim T = TouchScreenTests.OrderAtTable5()
+        TouchScreenTests.GenerateBill(T)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.KOTWiseCheckingOfBillsToolStripMenuItem.PerformClick()
+        Dim K As Frm_KOTWise = Application.OpenForms.OfType(Of Frm_KOTWise).First
+        K.DTP1.Value = Today
+        Assert.Equal({"RAJU", "RAJU"}, K.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Waiter").Value).Trim).ToArray)
+        Dim Printed = Screens.NextReport(Sub() K.ButtonPrint.PerformClick())
+        Assert.Contains("TOMATO SOUP", Printed)
+        Assert.Contains("RAJU", Printed)
+        DalvaRen.net.My.MyProject.Forms.RMSMain.DailySalesReportOutletwiseToolStripMenuItem.PerformClick()
+        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
+        Printed = Screens.NextReport(Sub() S.Btn_PrintWIN.PerformClick())
+        Assert.Contains("RAJU", Printed)
+    End Sub
+
+    ' 2 TOMATO SOUP at 105.50 and a LIME SODA at 60: the bill window shows the total and final amount of the bill it saves.
+    <Fact>
+    Public Sub TheTouchBillWindowShowsTheBillItSaves()
+        Dim T = TouchScreenTests.OrderAtTable5()
+        Dim Total As String = "", Final As String = ""
+        T.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
+                                            Total = F.LabelTotalAmount.Text
+                                            Final = F.LabelFinal.Text
+                                            F.TBPax.Text = "2"
+                                            F.ButtonGenerate.PerformClick()
+                                            If F.Visible Then F.Close()
+                                        End Sub))
+        T.ButtonBill.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("271.00", Total)
+        Assert.Equal(CDec(Harness.Scalar("select finalamt from kithist1")).ToString("0.00"), Final)
+    End Sub
+End Class
