@@ -24,13 +24,13 @@ Public Class Frm_BR
         Dim ds As New DataSet
         ExecuteSQLDs(ds, SQL, "1", 10000000, 0, "org")
         DGV1.AutoGenerateColumns = False
-        DGV1.DataSource = ds.Tables("1")
         DGV1.Columns("CName").DataPropertyName = "cgp_desc"
         DGV1.Columns("Email").DataPropertyName = "email"
         DGV1.Columns("cgp_actno").DataPropertyName = "cgp_actno"
         DGV1.Columns("linkid").DataPropertyName = "linkid"
 
         DGV1.Columns("fy").DataPropertyName = "fy"
+        DGV1.DataSource = ds.Tables("1")
     End Sub
 
     Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click

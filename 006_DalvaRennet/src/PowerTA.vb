@@ -4,6 +4,8 @@ Public Class PowerTA
 
     Private Sub PowerTA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Frm_Database.Hide()
+        ' Mono sizes an AutoSize MDI container down to its children, where Windows shows it maximised: there it keeps its own size.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then AutoSize = False
         Dim j As ToolStripItem
         For Each j In ToolStrip1.Items
             If j.Tag = "fa" Then j.Visible = P_FA

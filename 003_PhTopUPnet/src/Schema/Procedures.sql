@@ -192,13 +192,13 @@ AS
 SET @ret_val = 'T' + left(replace(convert(varchar(36), newid()), '-', ''), 9)
 GO
 -- spglno: opens a new ledger account (next number above the chart and every account opened so far) for a company and year and returns its number; an account of group 7 (profit & loss) is a revenue account (al 'Z'); callers: Frm_GCompany.vb, Frm_PhOutletOpen.vb, Frm_TA_RatePeriod.vb, Frm_CouponPrePaidNewAccount.vb.
-CREATE PROCEDURE spglno @company int, @fy int, @desc varchar(100) = '', @asset varchar(10) = '', @onac varchar(10) = '', @flag int = 0, @grp int = 0, @add1 varchar(500) = '', @add2 varchar(500) = '', @city varchar(100) = '', @phone varchar(100) = '', @p12 varchar(100) = '', @glactno numeric(18,0) = NULL OUTPUT, @permit varchar(10) = 'N', @gstin varchar(100) = ''
+CREATE PROCEDURE spglno @company int, @fy int, @desc varchar(100) = '', @asset varchar(10) = '', @onac varchar(10) = '', @flag int = 0, @grp int = 0, @add1 varchar(500) = '', @add2 varchar(500) = '', @city varchar(100) = '', @phone varchar(100) = '', @email varchar(100) = '', @glactno numeric(18,0) = NULL OUTPUT, @permit varchar(10) = 'N', @gstin varchar(100) = ''
 AS
 SET NOCOUNT ON
 SELECT @glactno = isnull(max(cgp_actno), 0) + 1 FROM glprimld
 IF @glactno < 1001 SET @glactno = 1001
-INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, al, add1, add2, city, phone, permit, gstin, opgbal, balance)
-VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @permit, @gstin, 0, 0)
+INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, al, add1, add2, city, phone, email, permit, gstin, opgbal, balance)
+VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @email, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
 -- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
