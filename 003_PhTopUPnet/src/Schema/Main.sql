@@ -241,12 +241,6 @@ CREATE TABLE basic (
 )
 GO
 
-CREATE TABLE bhtot (
-    [cno] int NULL DEFAULT 0,
-    [total] money NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE bill2 (
     [cess] money NULL DEFAULT 0,
     [cess2] money NULL DEFAULT 0,

@@ -149,6 +149,10 @@ CREATE VIEW billview AS
 SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], (SELECT TOP 1 g.[gno] FROM guest g WHERE g.brno = h.brno) AS [gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
 FROM billhist1 h LEFT JOIN company c ON c.company = h.company
 GO
+-- bhtot: each room bill (billhist1) with the total of its day lines (billhist, under the main bill's cno); read with billhist1 by Frm_GuestFrq and the bill prints (Module4.4, Modulenew, ModuleCreateBill).
+CREATE VIEW bhtot AS
+SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
@@ -765,9 +769,9 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant, counts the arrival on the reservation, and notes the rent in grent; callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest), and notes the rent in grent; callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
-@nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @reserve_ref int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
+@nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
 @fp_details varchar(500) = '', @arrivedfrom varchar(100) = '', @destination varchar(100) = '', @autobill varchar(10) = 'N', @autoamt money = 0, @autoitem varchar(100) = '', @autoqty varchar(100) = '', @memo varchar(500) = '', @voucherno varchar(100) = '',
 @idtype varchar(100) = '', @idno varchar(100) = '', @carno varchar(100) = '', @qcheck varchar(10) = 'N', @renttype int = 1, @lttype int = 0, @rent money = 0, @nrexst int = 0, @stopextra int = 0, @mktmgr int = 0, @st int = 0,
@@ -790,9 +794,9 @@ IF isnull(@eno, 0) = 0 SET @eno = @gno
 SELECT TOP 1 @brno = brno FROM guest WHERE eno = @eno AND co_date IS NULL AND isnull(brno, 0) <> 0
 SET @brno = isnull(@brno, @gno)
 SET @rent1 = CASE WHEN isnull(@rent, 0) = 0 THEN @nettrent ELSE @rent END
-INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, reserve_ref, ci_date, ci_time, male, female, child, nationality, address, foodplan,
+INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, cno, ci_date, ci_time, male, female, child, nationality, address, foodplan,
 expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, split, grpname, grpcounter)
-VALUES (@gno, @eno, @brno, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @reserve_ref, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
+VALUES (@gno, @eno, @brno, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @cno, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
 @expecteddep, @lt, @fp_details, @arrivedfrom, @destination, @autobill, @autoamt, @autoitem, @autoqty, @voucherno, @idtype, @idno, @carno, @qcheck, @renttype, @lttype, @nrexst, @stopextra, @mktmgr, @st, @extrabedcharges, @gstin, @extrabed, @food, @otacommctrlno, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), 'N',
 isnull((SELECT TOP 1 grpname FROM guest WHERE brno = @brno AND gno <> @gno), ''), (SELECT count(*) FROM guest WHERE brno = @brno))
 IF @@ERROR <> 0
@@ -802,8 +806,6 @@ RETURN
 END
 UPDATE room SET gno = @gno, guestname = @name WHERE rno = @rno
 INSERT INTO grent (gno, rno, rent, discount, nettrent, male, female, ci_date) VALUES (@gno, @rno, @rent1, @rent1 * isnull(@discrate, 0) / 100, @nettrent, @male, @female, isnull(@ci_date, getdate()))
-IF isnull(@reserve_ref, 0) <> 0
-UPDATE sptbrs1 SET arrivedrooms = isnull(arrivedrooms, 0) + 1 WHERE myctrlno = (SELECT TOP 1 myctrlno FROM sptbrs1 WHERE ctrlno = @reserve_ref AND isnull(noofrooms, 0) > isnull(arrivedrooms, 0) + isnull(cancelledrooms, 0))
 GO
 -- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
 CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL

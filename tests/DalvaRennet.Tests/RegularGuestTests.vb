@@ -1,0 +1,53 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 52 (2): a regular guest's quick check-in from the regular-guest tab is his visit (guest.cno), not another guest's
+' reservation arriving.
+Public Class RegularGuestTests
+    Inherits HotelWindowTest
+
+    <Fact>
+    Public Sub RegularGuestsCheckInIsHisVisitAndLeavesReservationsAlone()
+        FrontOfficeSteps.EnterRooms()
+        Main.ReservationsToolStripMenuItem.PerformClick()
+        Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
+        N.TbNumberNGName.Text = "ARJUN PILLAI"
+        N.Button1Next.PerformClick()
+        N.DateTimePicker1.Value = Now.Date.AddDays(3).AddHours(12)
+        N.TbNumberBookedBy.Text = "PHONE"
+        N.Button2Next.PerformClick()
+        N.ButtonNew.PerformClick()
+        N.ComboBoxRoomType.Text = "DELUXE"
+        N.ComboBoxFoodPlan.Text = "EP"
+        N.TbNumberNOR.Text = "1"
+        N.TbNumberRent1.Text = "1500"
+        N.ButtonUpdateR.PerformClick()
+        N.TabControl1.SelectedIndex = 4
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        N.ButtonUpdate.PerformClick()
+        N.Close()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        FrontOfficeSteps.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()
+        FrontOfficeSteps.ChartAt("102").QuickCheckInToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
+        F.TabControl2.SelectedIndex = 1
+        F.ButtonRefreshNGComboboxGuestName.PerformClick()
+        F.ComboBoxRGGuestNames.SelectedIndex = F.ComboBoxRGGuestNames.FindStringExact("RAVI KUMAR")
+        F.ButtonNGNext1.PerformClick()
+        F.TbNumber2Male.Text = "1"
+        F.TbNumber2ArrivedFrom.Text = "CHENNAI"
+        F.Button2Next.PerformClick()
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonFinish.PerformClick()
+        Dim Cno As Integer = CInt(Harness.Scalar("select cno from guestad where name='RAVI KUMAR'"))
+        Assert.Equal(Cno, CInt(Harness.Scalar("select cno from guest where rno=102")))
+        Assert.Equal(0, CInt(Harness.Scalar("select sum(isnull(arrivedrooms,0)) from sptbrs1")))
+        FrontOfficeSteps.CheckOut("102", False)
+        Dim Q = Screens.Open(Of Frm_GuestFrq)(Main.GuestVisitStatisticsToolStripMenuItem)
+        Q.ButtonRefresh.PerformClick()
+        Dim R = Q.Grid1.Rows.Cast(Of DataGridViewRow).Single(Function(X) Not X.IsNewRow)
+        Assert.Equal("Ravi Kumar", CStr(R.Cells("Name").Value).Trim)
+        Assert.Equal(1, CInt(R.Cells("Visits").Value))
+    End Sub
+End Class
