@@ -44,6 +44,14 @@ Public Module FrontOfficeSteps
         RP.DateTimePicker2.Value = Now.Date.AddDays(30)
         RP.ButtonSave.PerformClick()
         RP.Close()
+        ' The hotel's check-out hour from "HMS Configuration", half a day from now but never midnight's hour (quick check-in
+        ' departs at the minute before it), so that a stay checked in and out now never crosses it.
+        Main.HMSConfigurationToolStripMenuItem.PerformClick()
+        Dim C = Application.OpenForms.OfType(Of Frm_Settings).Single
+        C.Check12Noon.Checked = True
+        C.datetimepicker12Noon.Value = Now.AddHours(If(Now.Hour < 12, 12, -11))
+        C.ButtonUpdate.PerformClick()
+        C.Close()
     End Sub
 
     ' The occupancy chart from its menu, on the given room.
