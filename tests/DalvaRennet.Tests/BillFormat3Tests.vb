@@ -30,13 +30,14 @@ Public Class BillFormat3Tests
         C.Show()
         C.DateTimePicker1.Value = Now.Date.AddHours(11)
         Dim Drawn As Exception = New Exception("no preview")
-        Dim Tick As New Timer With {.Interval = 100}, Seen As Boolean = False
+        ' The viewer is drawn and closed from its own modal loop: not while its Load pumps messages (before Shown), nor while the
+        ' loop of a message box shown above it runs (Mono's preview says "No printers are installed."; that loop outlives the
+        ' answered box). Closed there, it is disposed where its ShowDialog never hears of it, and the check-out hangs.
+        Dim Tick As New Timer With {.Interval = 100}, Shown As Boolean = False
+        AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
         AddHandler Tick.Tick, Sub()
                                   Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
-                                  If V Is Nothing OrElse Not V.Visible OrElse Application.OpenForms.Cast(Of Form).Any(Function(X) X.GetType.Name = "MessageBoxForm") Then Exit Sub
-                                  ' The viewer's Load pumps messages before its modal loop starts, and closing it there disposes it under
-                                  ' ShowDialog: it is drawn and closed at a later tick, from the loop.
-                                  If Not Seen Then Seen = True : Exit Sub
+                                  If V Is Nothing OrElse Not Shown OrElse LoopForm() IsNot V Then Exit Sub
                                   Tick.Stop()
                                   Try
                                       Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
@@ -71,4 +72,12 @@ Public Class BillFormat3Tests
         Assert.Equal(1700D, Lines("Total Bill Amount"))
         Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
     End Sub
+
+    ' The form whose modal loop handles the messages now: Mono keeps it in the context of its UI thread.
+    Private Shared Function LoopForm() As Form
+        Dim T As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Application+MWFThread")
+        Dim Flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim Context As ApplicationContext = T.GetProperty("Context", Flags Or Reflection.BindingFlags.Instance).GetValue(T.GetProperty("Current", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        Return Context?.MainForm
+    End Function
 End Class
