@@ -37,7 +37,7 @@ Public Class BillFormat3Tests
         AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
         AddHandler Tick.Tick, Sub()
                                   Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
-                                  If V Is Nothing OrElse Not Shown OrElse LoopForm() IsNot V Then Exit Sub
+                                  If V Is Nothing OrElse Not Shown OrElse Screens.LoopForm() IsNot V Then Exit Sub
                                   Tick.Stop()
                                   Try
                                       Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
@@ -72,12 +72,4 @@ Public Class BillFormat3Tests
         Assert.Equal(1700D, Lines("Total Bill Amount"))
         Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Exception"))
     End Sub
-
-    ' The form whose modal loop handles the messages now: Mono keeps it in the context of its UI thread.
-    Private Shared Function LoopForm() As Form
-        Dim T As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Application+MWFThread")
-        Dim Flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
-        Dim Context As ApplicationContext = T.GetProperty("Context", Flags Or Reflection.BindingFlags.Instance).GetValue(T.GetProperty("Current", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
-        Return Context?.MainForm
-    End Function
 End Class

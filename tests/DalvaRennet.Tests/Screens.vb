@@ -52,6 +52,15 @@ Public Module Screens
         Main.Dispose()
     End Sub
 
+    ' The form whose modal loop handles the messages now (Mono keeps it in the context of its UI thread): a timer closes a
+    ' modal form from that form's own loop only, or its ShowDialog never hears that it closed.
+    Public Function LoopForm() As Form
+        Dim T As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Application+MWFThread")
+        Dim Flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim Context As ApplicationContext = T.GetProperty("Context", Flags Or Reflection.BindingFlags.Instance).GetValue(T.GetProperty("Current", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        Return Context?.MainForm
+    End Function
+
     ' Clicks a main window's menu item and returns the form of type T it opened among that window's children.
     Public Function Open(Of T As Form)(ByVal Item As ToolStripItem) As T
         Item.PerformClick()

@@ -181,6 +181,7 @@ Public Class StoresBanquetJobsTests
         Dim Canceller As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler Canceller.Tick, Sub()
                                        For Each C As Frm_BNQCancel In Application.OpenForms.OfType(Of Frm_BNQCancel).ToList
+                                           If Screens.LoopForm() IsNot C Then Exit For
                                            Canceller.Stop()
                                            C.TBReason.Text = "POSTPONED"
                                            C.ButtonUpdate.PerformClick()
