@@ -29,16 +29,10 @@ Public Class Restaurant5Tests
     Public Sub TheTouchBillWindowShowsTheBillItSaves()
         Dim T = TouchScreenTests.OrderAtTable5()
         Dim Total As String = "", Final As String = ""
-        T.BeginInvoke(New MethodInvoker(Sub()
-                                            Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
-                                            Total = F.LabelTotalAmount.Text
-                                            Final = F.LabelFinal.Text
-                                            F.TBPax.Text = "2"
-                                            F.ButtonGenerate.PerformClick()
-                                            If F.Visible Then F.Close()
-                                        End Sub))
-        T.ButtonBill.PerformClick()
-        Application.DoEvents()
+        TouchScreenTests.GenerateBill(T, Sub(F)
+                                             Total = F.LabelTotalAmount.Text
+                                             Final = F.LabelFinal.Text
+                                         End Sub)
         Assert.Equal("271.00", Total)
         Assert.Equal(CDec(Harness.Scalar("select finalamt from kithist1")).ToString("0.00"), Final)
     End Sub

@@ -22,10 +22,11 @@ Public Class TouchScreenTests
         Return T
     End Function
 
-    ' "Generate Bill" opens the bill of the table, which is raised for two.
-    Friend Shared Sub GenerateBill(ByVal T As Frm_TSN_Starter)
+    ' "Generate Bill" opens the bill of the table (shown to Seen as it opens), which is raised for two.
+    Friend Shared Sub GenerateBill(ByVal T As Frm_TSN_Starter, Optional ByVal Seen As Action(Of Frm_TouchFinal) = Nothing)
         T.BeginInvoke(New MethodInvoker(Sub()
                                             Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
+                                            Seen?.Invoke(F)
                                             F.TBPax.Text = "2"
                                             F.ButtonGenerate.PerformClick()
                                             If F.Visible Then F.Close()
