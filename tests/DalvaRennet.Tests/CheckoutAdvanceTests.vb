@@ -3,16 +3,7 @@ Imports Xunit
 
 ' Issue 52: the check-out asks what the guest still owes, as Guest Dues shows it: the advance received is taken off.
 Public Class CheckoutAdvanceTests
-    Implements IDisposable
-
-    Public Sub New()
-        Screens.LoggedInOnce()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Screens.DisposeForms()
-        DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
-    End Sub
+    Inherits HotelWindowTest
 
     <Fact>
     Public Sub CheckOutAsksTheDuesLessTheAdvance()
@@ -31,7 +22,7 @@ Public Class CheckoutAdvanceTests
         T.Start()
         ChartAt("101").ReceiveAdvanceToolStripMenuItem.PerformClick()
         T.Stop()
-        DalvaRen.net.My.MyProject.Forms.HMSMain.FGuestDuesNewToolStripMenuItem.PerformClick()
+        Main.FGuestDuesNewToolStripMenuItem.PerformClick()
         Dim D = Application.OpenForms.OfType(Of Frm_GuestDues2).Single
         Dim Owed As Decimal = CDec(D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101").Cells("Balance").Value)
         D.Close()
