@@ -17,18 +17,27 @@ Public Class Frm_GroupLinker
     End Sub
 
     ''' <summary>
-    ''' Links every account of the category in company 1 with the account of the same title in each
-    ''' linked company (company.link = 'Y').
+    ''' Links every account of the category in company 1 with the account of the same title in company 1 of each
+    ''' connected hotel (Add-Ins > Server Connection Details) into grouplinker, under the account's number as link id.
     ''' </summary>
     Private Sub ButtonLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLink.Click
         If ComboBoxFlag.SelectedIndex < 0 Then Exit Sub
-        Dim T As DataTable = Frm_Ledger.GetTable("select a.cgp_actno ac1,b.company co2,b.cgp_actno ac2 from glprimld a join glprimld b on b.cgp_desc=a.cgp_desc and b.company<>a.company and b.fy=(select max(fy) from finyear where company=b.company)" & _
-            " join company on company.company=b.company and company.link='Y' where a.company=1 and a.flag=@flag and a.fy=(select max(fy) from finyear where company=1)", New SqlParameter("@flag", ComboBoxFlag.SelectedValue))
+        Dim T As DataTable = Frm_Ledger.GetTable("select cgp_actno,cgp_desc from glprimld where company=1 and flag=@flag and fy=(select max(fy) from finyear where company=1)", New SqlParameter("@flag", ComboBoxFlag.SelectedValue))
+        Dim DS As New DataSet
+        Dim N As Integer = 0
         Try
-            For Each R As DataRow In T.Rows
-                Frm_Linker.LinkAccounts(1, R("ac1"), R("co2"), R("ac2"))
+            For Each C As DataRow In Frm_Ledger.GetTable("select * from groupconnection").Rows
+                If ExecuteSQLDs(DS, "select cgp_actno,cgp_desc from glprimld where company=1 and fy=(select max(fy) from finyear where company=1)", "H", 100000, 0, "Server=" & C("groupservername") & ";Database=" & C("groupdatabasename") & ";User ID=" & C("groupusername") & ";Password=" & C("grouppassword") & ";Trusted_Connection=False;") = False Then Continue For
+                For Each R As DataRow In T.Rows
+                    For Each A As DataRow In DS.Tables("H").Rows
+                        If A("cgp_desc") <> R("cgp_desc") Then Continue For
+                        ExecuteSQLWithParams("delete from grouplinker where linkid=@linkid and hno=@hno insert into grouplinker (linkid,hno,company,glactno) values (@linkid,@hno,1,@glactno)", _
+                            New SqlParameter("@linkid", R("cgp_actno")), New SqlParameter("@hno", C("ctrlno")), New SqlParameter("@glactno", A("cgp_actno")))
+                        N = N + 1
+                    Next
+                Next
             Next
-            LabelStatus.Text = T.Rows.Count & " account(s) linked"
+            LabelStatus.Text = N & " account(s) linked"
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -1413,6 +1413,10 @@ CREATE TABLE groupconnection (
 GO
 
 CREATE TABLE grouplinker (
+    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [company] int NULL DEFAULT 0,
+    [glactno] int NULL DEFAULT 0,
+    [hno] int NULL DEFAULT 0,
     [linkid] int NULL DEFAULT 0
 )
 GO
