@@ -51,7 +51,7 @@ Public Class OccupancyTests
     End Function
 
     ' Answers the next InputBox the program shows (a plain Form under Mono) with the given text.
-    Private Sub AnswerInputBox(ByVal Text As String)
+    Public Shared Sub AnswerInputBox(ByVal Text As String)
         Dim T As New Timer With {.Interval = 200}
         AddHandler T.Tick, Sub()
                                For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList

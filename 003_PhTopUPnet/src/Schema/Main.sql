@@ -2429,7 +2429,7 @@ CREATE TABLE room (
     [section] int NULL DEFAULT 0,
     [sl] varchar(100) NULL DEFAULT '',
     [sno] int NULL DEFAULT 0,
-    [status] varchar(100) NULL DEFAULT '',
+    [status] varchar(100) NULL DEFAULT ' ',
     [statusdate] datetime NULL,
     [statusupto] varchar(100) NULL DEFAULT '',
     [sttableno] int NULL DEFAULT 0,
