@@ -205,8 +205,8 @@ Partial Public Class Frm_FinalPayment
                         Advance += CMD.ExecuteScalar
                     Next
                     CMD.Parameters("@gno").Value = Gnos(0)
-                    CMD.CommandText = "insert into billhist1 (cno,bno,brno,rno,rnoa,txndt,company,split,mop,crname,crnum,crdetail,glactno,advance,spldiscount,foodbill,total1,narration) " &
-                        "values (@cno,@bno,@brno,@rno,@rnoa,@txndt,@company,@split,@mop,@crname,@crnum,@crdetail,@glactno,@advance,@spldiscount,@foodbill,@total1,@narration)"
+                    CMD.CommandText = "insert into billhist1 (cno,bno,brno,rno,rnoa,txndt,company,split,mop,crname,crnum,crdetail,glactno,advance,spldiscount,foodbill,total1,spldiscreason,spldiscauth) " &
+                        "values (@cno,@bno,@brno,@rno,@rnoa,@txndt,@company,@split,@mop,@crname,@crnum,@crdetail,@glactno,@advance,@spldiscount,@foodbill,@total1,@spldiscreason,@spldiscauth)"
                     CMD.Parameters.AddWithValue("@cno", Cno)
                     CMD.Parameters.AddWithValue("@bno", Bno.ToString)
                     CMD.Parameters.AddWithValue("@brno", BRNo)
@@ -222,7 +222,8 @@ Partial Public Class Frm_FinalPayment
                     CMD.Parameters.AddWithValue("@spldiscount", Val(Co_Array(IJ, 10)))
                     CMD.Parameters.AddWithValue("@foodbill", Val(Co_Array(IJ, 11)))
                     CMD.Parameters.AddWithValue("@total1", Amount)
-                    CMD.Parameters.AddWithValue("@narration", Trim(Co_Array(IJ, 13)) & IIf(Trim(Co_Array(IJ, 14)) = "", "", " / " & Trim(Co_Array(IJ, 14))))
+                    CMD.Parameters.AddWithValue("@spldiscreason", Trim(Co_Array(IJ, 13)))
+                    CMD.Parameters.AddWithValue("@spldiscauth", Trim(Co_Array(IJ, 14)))
                     CMD.ExecuteNonQuery()
                     If Val(Co_Array(IJ, 2)) = 4 Then
                         CMD.CommandText = "insert into roomdues (gno,company,amount,txndt) values (@togno,@company,@amount,@txndt)"

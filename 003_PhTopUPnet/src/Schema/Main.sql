@@ -322,7 +322,9 @@ CREATE TABLE billhist1 (
     [nogroupname] varchar(100) NULL DEFAULT '',
     [rno] int NULL DEFAULT 0,
     [rnoa] varchar(100) NULL DEFAULT '',
+    [spldiscauth] varchar(100) NULL DEFAULT '',
     [spldiscount] money NULL DEFAULT 0,
+    [spldiscreason] varchar(500) NULL DEFAULT '',
     [split] varchar(100) NULL DEFAULT '',
     [total1] money NULL DEFAULT 0,
     [txndt] datetime NULL
