@@ -322,7 +322,9 @@ CREATE TABLE billhist1 (
     [nogroupname] varchar(100) NULL DEFAULT '',
     [rno] int NULL DEFAULT 0,
     [rnoa] varchar(100) NULL DEFAULT '',
+    [spldiscauth] varchar(100) NULL DEFAULT '',
     [spldiscount] money NULL DEFAULT 0,
+    [spldiscreason] varchar(500) NULL DEFAULT '',
     [split] varchar(100) NULL DEFAULT '',
     [total1] money NULL DEFAULT 0,
     [txndt] datetime NULL
@@ -2433,7 +2435,7 @@ CREATE TABLE room (
     [section] int NULL DEFAULT 0,
     [sl] varchar(100) NULL DEFAULT '',
     [sno] int NULL DEFAULT 0,
-    [status] varchar(100) NULL DEFAULT '',
+    [status] varchar(100) NULL DEFAULT ' ',
     [statusdate] datetime NULL,
     [statusupto] varchar(100) NULL DEFAULT '',
     [sttableno] int NULL DEFAULT 0,
