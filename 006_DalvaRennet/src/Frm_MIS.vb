@@ -7,10 +7,10 @@ Imports CrystalDecisions.Windows.Forms
 Partial Public Class Frm_MIS
     Inherits System.Windows.Forms.Form
 
-    Dim VIEW As String
+    Dim VIEW As String = "select * from guest_view1"
     Dim MISSQL1 As String
     Friend Report As Object
-    Dim M_TempFG As String
+    Dim M_TempFG As String = "mis8" & HostID
     Dim SQL As String
     Dim SQL1 As String
     Dim X1 As String

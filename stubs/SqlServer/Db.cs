@@ -283,6 +283,7 @@ static class Conv
             case "decimal": case "numeric": case "money": case "smallmoney":
                 {
                     int scale = bt.EndsWith("money") ? 4 : 0;
+                    if (bt.EndsWith("money") && v is string ms && ms.Trim() == "") return 0.0; // SQL Server takes a blank string as money 0 (as decimal, an error)
                     if (p >= 0) { var a = t.Substring(p + 1).TrimEnd(')').Split(','); if (a.Length > 1) int.TryParse(a[1], out scale); }
                     return Math.Round(ToDouble(v), scale, MidpointRounding.AwayFromZero);
                 }

@@ -1,7 +1,7 @@
 -- Main database of the suite. Tables, columns and types are inferred from 006's SQL: FROM/JOIN/INTO/UPDATE names, INSERT column lists, UPDATE SETs, single-table SELECT lists and WHERE terms, and DataRow reads (dr("col"), rs!col, RSSETTING("col")) after a select * of the table.
 -- Types: compared with quoted text -> varchar; with numbers -> int/money/decimal; names of dates and getdate() values -> datetime; ctrlno -> IDENTITY where the code never inserts it.
 -- DUMMY* tables are the templates 006 copies with SELECT INTO; their columns come from the inserts into the copies (positional inserts keep the order the code writes).
--- Views the code reads as tables (guest_view1, kitmast_v, roomduesvcon, ...) are kept as tables with the columns read from them; sptbrs_v1, sptbrooms_v, kit_room1 and ph_room1 are views (Procedures.sql).
+-- Views the code reads as tables (kitmast_v, roomduesvcon, ...) are kept as tables with the columns read from them; sptbrs_v1, sptbrooms_v, kit_room1, ph_room1 and guest_view1 are views (Procedures.sql).
 -- gimages is in both databases: ModuleBill2.vb reads its empty layout from the main one, the photos live in the images one.
 -- vouchers: the posted voucher lines (actnum, amt, amttyp D/C, company, fy, grno); columns also from DUMMYVCH and the vouhist union in Frm_VouHist.vb.
 GO
@@ -1586,19 +1586,6 @@ CREATE TABLE guest_memo (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ctrlno_ref] varchar(100) NULL DEFAULT '',
     [details] varchar(500) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE guest_view1 (
-    [rno] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [city] varchar(100) NULL DEFAULT '',
-    [grpname] varchar(500) NULL DEFAULT '',
-    [ci_time] varchar(100) NULL DEFAULT '',
-    [rent] money NULL DEFAULT 0,
-    [discount] money NULL DEFAULT 0,
-    [gno] int NULL DEFAULT 0,
-    [ci_date] datetime NULL
 )
 GO
 

@@ -153,6 +153,10 @@ GO
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
+-- guest_view1: each guest (guest) with the name of the guest's company (gcompany); read by MIS Reports' Check Ins and Occupancy Chart (Frm_MIS.6, its print Frm_MIS.5, through Frm_MIS's VIEW).
+CREATE VIEW guest_view1 AS
+SELECT g.*, c.[name] AS [gcompany] FROM guest g LEFT JOIN gcompany c ON c.comno = g.company
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]

@@ -1,0 +1,79 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 56 (3, 5): MIS Reports' Check Ins, Occupancy Chart and Business Today, on a fresh database with two guests
+' checked in today through the screens.
+Public Class MisReportsTests
+    Implements IDisposable
+
+    Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+
+    Public Sub New()
+        Screens.LoggedInOnce()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Screens.DisposeForms()
+        Main.Dispose()
+    End Sub
+
+    ' Rooms entered and two quick check-ins; with Out, both checked out again the same day.
+    Private Function TwoCheckInsAndMIS(ByVal Out As Boolean) As Frm_MIS
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        FrontOfficeSteps.QuickCheckIn("102", "ANIL MENON")
+        If Out Then
+            FrontOfficeSteps.CheckOut("101", False)
+            FrontOfficeSteps.CheckOut("102", False)
+        End If
+        Main.MISReportsToolStripMenuItem.PerformClick()
+        Return Application.OpenForms.OfType(Of Frm_MIS).Single
+    End Function
+
+    ' The grid's rows, each as its cells in the named columns joined by "/".
+    Private Function Rows(ByVal F As Frm_MIS, ByVal ParamArray Names() As String) As IEnumerable(Of String)
+        Return F.Grid1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) String.Join("/", Names.Select(Function(C) Convert.ToString(R.Cells(C).Value).Trim)))
+    End Function
+
+    ' The chart lists who is in house at the day's end (23:59:59), and the day's own stays under SAME DAY CHECKOUTS.
+    <Fact>
+    Public Sub CheckInsAndOccupancyChartListTodaysGuests()
+        Dim F = TwoCheckInsAndMIS(True)
+        F.ComboBoxReportType.SelectedIndex = 2
+        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
+        F.ComboBoxReportType.SelectedIndex = 4
+        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
+    End Sub
+
+    <Fact>
+    Public Sub BusinessTodayListsTheDaysRooms()
+        ' The room tax slab and the luxury tax's on-tariff period of the month, from "Service Tax" and "LT On Tariff Settings".
+        Main.ServiceTaxToolStripMenuItem.PerformClick()
+        Dim S = Application.OpenForms.OfType(Of Frm_STTable).Single
+        Dim R = CType(S.DGV1.DataSource, DataTable).Rows.Add()
+        R("sdt") = Now.Date.AddDays(-1) : R("edt") = Now.Date.AddDays(30) : R("samt") = 0 : R("eamt") = 99999 : R("rate") = 12 : R("ontariff") = "N"
+        For Each C In {"cess", "cess2", "cessonwhat", "cessonwhat2", "discount", "lrate", "ltontariff"}
+            R(C) = 0
+        Next
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        S.ButtonUpdate.PerformClick()
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim L = Application.OpenForms.OfType(Of Frm_LTonTariff).FirstOrDefault
+                               If L Is Nothing OrElse Not L.Visible Then Exit Sub
+                               T.Stop()
+                               L.ButtonNew.PerformClick()
+                               L.DateTimePicker1.Value = Now.Date.AddDays(-1) : L.DateTimePicker2.Value = Now.Date.AddDays(30)
+                               L.ComboBox1.SelectedIndex = 1 : L.ComboBox2.SelectedIndex = 1
+                               L.ButtonOK.PerformClick()
+                               L.Close()
+                           End Sub
+        T.Start()
+        Main.LtOnTariffSettingsToolStripMenuItem.PerformClick()
+        T.Stop()
+        Dim F = TwoCheckInsAndMIS(False)
+        F.ComboBoxReportType.SelectedIndex = 7
+        ' Rent 1500 and its 12% tax for each room, then their total.
+        Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F, "Guest Name", "Room No.", "Final Amount").Take(3))
+    End Sub
+End Class
