@@ -126,7 +126,7 @@ Public Class AccountsReportsTests
     ' A journal from Voucher Posting (opened from the accounts window's toolbar) dated D: each line is the account picked
     ' from the form's account list, Debit or Credit, its narration and amount; a line with a bill number settles that
     ' bill, picked in the bill-to-bill list the form opens on the line's narration. True when it is posted.
-    Private Function PostJournal(ByVal D As Date, ByVal ParamArray Lines()() As Object) As Boolean
+    Friend Shared Function PostJournal(ByVal D As Date, ByVal ParamArray Lines()() As Object) As Boolean
         Dim Main As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
         User.OneTime = True
         Main.Show()

@@ -26,17 +26,6 @@ CREATE TABLE acclogaction (
 )
 GO
 
-CREATE TABLE acclogdup (
-    [computer] varchar(100) NULL DEFAULT '',
-    [gno] int NULL DEFAULT 0,
-    [narration] varchar(500) NULL DEFAULT '',
-    [txntrace] varchar(100) NULL DEFAULT '',
-    [txntype] varchar(100) NULL DEFAULT '',
-    [username] varchar(500) NULL DEFAULT '',
-    [usernm] varchar(100) NULL DEFAULT ''
-)
-GO
-
 CREATE TABLE address (
     [addr] varchar(100) NULL DEFAULT '',
     [cess] money NULL DEFAULT 0,
@@ -1856,20 +1845,6 @@ CREATE TABLE kithistirn (
 )
 GO
 
-CREATE TABLE kititem (
-    [amt] money NULL DEFAULT 0,
-    [bno] int NULL DEFAULT 0,
-    [dtd] datetime NULL,
-    [grp] int NULL DEFAULT 0,
-    [outlet] int NULL DEFAULT 0,
-    [pmode] int NULL DEFAULT 0,
-    [qty] int NULL DEFAULT 0,
-    [tax] money NULL DEFAULT 0,
-    [txndt] datetime NULL,
-    [rate] money NULL DEFAULT 0
-)
-GO
-
 CREATE TABLE kitmast (
     [class] varchar(100) NULL DEFAULT '',
     [code] int NULL DEFAULT 0,
@@ -1944,14 +1919,6 @@ GO
 CREATE TABLE kottable (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [tno] varchar(100) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE ledger (
-    [actnum] int NULL DEFAULT 0,
-    [fy] int NULL DEFAULT 0,
-    [grno] int NULL DEFAULT 0,
-    [txnno] int NULL DEFAULT 0
 )
 GO
 

@@ -153,6 +153,19 @@ GO
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
+-- ledger: each voucher line (vouchers) of an account with its company, year, date, narration (partic) and amount as debit or credit; txnno is the line's ctrlno, which Transfer of Entries (Frm_BalanceTrFr) lists and passes to sptcac_single.
+CREATE VIEW ledger AS
+SELECT v.[company], v.[fy], v.[actnum], v.[grno], v.[ctrlno] AS [txnno], v.[txndt], v.[partic], CASE WHEN v.[amttyp] = 'D' THEN v.[amt] ELSE 0 END AS [debit], CASE WHEN v.[amttyp] = 'C' THEN v.[amt] ELSE 0 END AS [credit] FROM vouchers v
+GO
+-- acclogdup: the access log's entries (acclog), read by Access Log Analysis switched from ORG to DUP (Frm_AcclogReader).
+CREATE VIEW acclogdup AS
+SELECT [computer], [gno], [narration], [txntrace], [txntype], [username], [usernm], [txndt] FROM acclog
+GO
+-- kititem: each line of a raised restaurant bill (kithist) with its bill (kithist1: outlet, mode, serial, date and its day dtd), its item's name (iname) and group (grp, grpname) from kitmast/kitprime/kitgroup and its amount (qty by rate); read by the KOTs printed at billing (Module3.2, Module3.6, Module3dotnet) and the sale adjustments (Frm_SaleAdjust, Frm_SaleAdjust1).
+CREATE VIEW kititem AS
+SELECT h.[bno], k.[outlet], k.[pmode], k.[sno], k.[txndt], convert(varchar(10), k.[txndt], 112) AS [dtd], h.[code], h.[name], p.[name] AS [iname], h.[preference], p.[grp], g.[name] AS [grpname], h.[qty], h.[rate], h.[tax], isnull(h.[qty], 0) * isnull(h.[rate], 0) AS [amt]
+FROM kithist h JOIN kithist1 k ON k.bno = h.bno LEFT JOIN kitmast m ON m.code = h.code AND m.outlet = k.outlet LEFT JOIN kitprime p ON p.icode = m.icode LEFT JOIN kitgroup g ON g.code = p.grp
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
