@@ -108,8 +108,8 @@ Public Module FrontOfficeSteps
         F.Close()
     End Sub
 
-    ' Check-out of the room's guest from the chart's menu, settled in cash or by card.
-    Public Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean)
+    ' Check-out of the room's guest from the chart's menu, settled in cash or by card (or as Settle sets the settlement).
+    Public Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean, Optional ByVal Settle As Action(Of Frm_FinalPayment) = Nothing)
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()
                                Dim C = Application.OpenForms.OfType(Of Frm_Checkout).FirstOrDefault
@@ -125,6 +125,7 @@ Public Module FrontOfficeSteps
                                                                        P.CrCardHolder.Text = "ANIL MENON"
                                                                        P.CrcardType.Text = "VISA"
                                                                    End If
+                                                                   If Settle IsNot Nothing Then Settle(P)
                                                                    P.ButtonCheckOut.PerformClick()
                                                                    If P.Visible Then P.Close()
                                                                End Sub))

@@ -21,6 +21,9 @@ if not exists(select * from banqco) insert into banqco (company) values (1)
 GO
 if not exists(select * from toutlet where outlet=1) insert into toutlet (outlet,name,company,selfdeal) values (1,'TRAVEL DESK',1,'Y')
 GO
+-- The settlement's modes of payment by number (Frm_FinalPayment's tabs), as billhist1.mop holds them.
+if not exists(select * from billmode) insert into billmode (mop,payment) select 0,'Cash' union all select 1,'Cr.Card' union all select 2,'DD/Cheque' union all select 3,'GL Account' union all select 4,'Other Room A/C'
+GO
 GO
 -- Row 22 of stdisd3 holds the mail password that Main1 reads (blank until set).
 if not exists(select * from stdisd3 where sno=22) insert into stdisd3 (sno,isd) values (22,'')

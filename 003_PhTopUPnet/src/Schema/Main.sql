@@ -1,7 +1,7 @@
 -- Main database of the suite. Tables, columns and types are inferred from 006's SQL: FROM/JOIN/INTO/UPDATE names, INSERT column lists, UPDATE SETs, single-table SELECT lists and WHERE terms, and DataRow reads (dr("col"), rs!col, RSSETTING("col")) after a select * of the table.
 -- Types: compared with quoted text -> varchar; with numbers -> int/money/decimal; names of dates and getdate() values -> datetime; ctrlno -> IDENTITY where the code never inserts it.
 -- DUMMY* tables are the templates 006 copies with SELECT INTO; their columns come from the inserts into the copies (positional inserts keep the order the code writes).
--- Views the code reads as tables (guest_view1, kitmast_v, roomduesvcon, ...) are kept as tables with the columns read from them; sptbrs_v1, sptbrooms_v, kit_room1 and ph_room1 are views (Procedures.sql).
+-- Views the code reads as tables (guest_view1, kitmast_v, ...) are kept as tables with the columns read from them; sptbrs_v1, sptbrooms_v, kit_room1 and ph_room1 are views (Procedures.sql).
 -- gimages is in both databases: ModuleBill2.vb reads its empty layout from the main one, the photos live in the images one.
 -- vouchers: the posted voucher lines (actnum, amt, amttyp D/C, company, fy, grno); columns also from DUMMYVCH and the vouhist union in Frm_VouHist.vb.
 GO
@@ -2462,20 +2462,6 @@ CREATE TABLE roomdues (
     [company] int NULL DEFAULT 0,
     [gno] int NULL DEFAULT 0,
     [txndt] datetime NULL
-)
-GO
-
-CREATE TABLE roomduesbh1 (
-    [cno] int NULL DEFAULT 0,
-    [roomdues] money NULL DEFAULT 0
-)
-GO
-
-CREATE TABLE roomduesvcon (
-    [gno] int NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
-    [company] int NULL DEFAULT 0,
-    [split] varchar(1) NULL DEFAULT ''
 )
 GO
 

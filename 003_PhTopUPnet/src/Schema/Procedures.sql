@@ -153,6 +153,14 @@ GO
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
+-- roomduesvcon: the dues of rooms checked out to a room (roomdues), by the guest whose bill took them and the company; the settlement puts them on the main bill (split N); read by the bill prints (Module4.4, Modulenew).
+CREATE VIEW roomduesvcon AS
+SELECT [gno], isnull([amount], 0) AS [amount], [company], 'N' AS [split] FROM roomdues
+GO
+-- roomduesbh1: each room bill (billhist1) with the room dues that came onto it (roomduesvcon of its guests, company and split; 0 when none); read with bhtot by the bills' consolidation lists (ModuleCreateBill, Module4.4, Modulenew).
+CREATE VIEW roomduesbh1 AS
+SELECT h.[cno], isnull((SELECT sum(r.[amount]) FROM roomduesvcon r WHERE r.company = h.company AND r.split = h.split AND r.gno IN (SELECT g.gno FROM guest g WHERE g.brno = h.brno)), 0) AS [roomdues] FROM billhist1 h
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
@@ -584,18 +592,19 @@ UPDATE guest SET expecteddep = @expecteddep WHERE gno = @gno
 ELSE
 UPDATE guest SET expecteddep = @expecteddep WHERE grpname = @grpname AND co_date IS NULL AND rtrim(isnull(@grpname, '')) <> ''
 GO
--- createbill: the lines of a room bill as printed, oldest first (with a table name @fname, instead the bill's totals by kind into that table: btype 1 rent and charges 'C' / discount 'D', 2 restaurant, 3 service B, 5 advance 'D', 6 room dues, 7 special discount 'D' / food bill 'C'): a line per day of rent and its charges and taxes, the restaurant, phone and service bills put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
+-- createbill: the lines of a room bill as printed, oldest first (with a table name @fname, instead the bill's totals by kind into that table: btype 1 rent and charges 'C' / discount 'D', 2 restaurant, 3 service B and calls, 5 advance 'D', 6 room dues, 7 special discount 'D' / food bill 'C'): a line per day of rent and its charges and taxes, the restaurant, phone and service bills, the calls (epbx, on the bill's date) and the dues of rooms checked out to the room put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
 CREATE PROCEDURE createbill @cno int, @format int = 0, @fname varchar(500) = ''
 AS
 SET NOCOUNT ON
-DECLARE @company int, @split varchar(10)
-SELECT @company = company, @split = isnull(split, '') FROM billhist1 WHERE cno = @cno
+DECLARE @company int, @split varchar(10), @txndt datetime
+SELECT @company = company, @split = isnull(split, ''), @txndt = txndt FROM billhist1 WHERE cno = @cno
 IF isnull(@fname, '') <> ''
 BEGIN
 SELECT 1 AS btype, 'C' AS amttyp, isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) + isnull(lt, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0) AS amt INTO #b FROM billhist WHERE cno = @cno
 INSERT INTO #b SELECT 1, 'D', discount FROM billhist WHERE cno = @cno
 INSERT INTO #b SELECT 2, 'C', finalamt FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
 INSERT INTO #b SELECT 3, 'C', finalamt FROM phone WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
+INSERT INTO #b SELECT 3, 'C', amount FROM epbx WHERE gno IN (SELECT gno FROM dbo.billguests(@cno))
 INSERT INTO #b SELECT 6, 'C', amount FROM roomdues WHERE gno IN (SELECT gno FROM dbo.billguests(@cno))
 INSERT INTO #b SELECT 5, 'D', advance FROM billhist1 WHERE cno = @cno
 INSERT INTO #b SELECT 7, 'D', spldiscount FROM billhist1 WHERE cno = @cno
@@ -614,6 +623,8 @@ UNION ALL SELECT txndt, '996311', 'GST', 'C', st, 7 FROM billhist WHERE cno = @c
 UNION ALL SELECT txndt, '996311', 'Cess', 'C', isnull(cess, 0) + isnull(cess2, 0), 8 FROM billhist WHERE cno = @cno AND isnull(cess, 0) + isnull(cess2, 0) <> 0
 UNION ALL SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2 AND k.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(k.finalamt, 0) <> 0
 UNION ALL SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
+UNION ALL SELECT @txndt, '998413', 'Telephone Call ' + rtrim(isnull(e.phone_num, '')), 'C', e.amount, 10 FROM epbx e WHERE e.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(e.amount, 0) <> 0
+UNION ALL SELECT isnull(r.txndt, @txndt), '', 'Other Room Dues', 'C', r.amount, 10 FROM roomdues r WHERE r.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(r.amount, 0) <> 0
 UNION ALL SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)) + ' ' + rtrim(isnull(a.narration, '')), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(a.company, 0) = isnull(@company, 0) AND (isnull(a.split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(a.amount, 0) <> 0
 ) b ORDER BY txndt, o
 GO
