@@ -35,7 +35,7 @@ Public Class Frm_WhatsappConsolidation
 
         ' These column names must match the aliases in the query.
         DGV1.DataSource = DS.Tables("1")
-        DGV1.Columns("Monthstart").Visible = False
+        DGV1.Columns("MonthStart").Visible = False
         DGV1.Columns("MonthEnd").Visible = False
         DGV1.Columns("month").Width = 200
         DGV1.Columns("cnt").Width = 100

@@ -45,7 +45,7 @@ Public Class OpenedFormsFrontOfficeTests
 
     ' The register with the reservation chosen; Act runs on the dialog that Item opens once it is
     ' up and no message box is, then the dialog is closed.
-    Private Sub FromRegister(Of T As Form)(ByVal Item As Func(Of Frm_Reserve_Reg, ToolStripMenuItem), ByVal Act As Action(Of T))
+    Friend Shared Sub FromRegister(Of T As Form)(ByVal Item As Func(Of Frm_Reserve_Reg, ToolStripMenuItem), ByVal Act As Action(Of T))
         Dim R As Frm_Reserve_Reg = DalvaRen.net.My.MyProject.Forms.Frm_Reserve_Reg
         LoadForm(R)
         R.RBShowAll.Checked = True

@@ -133,31 +133,8 @@ Public Class StoresBanquetJobsTests
         Assert.Equal(25D, CDec(Harness.Scalar("select balance from storeprimary where ictrlno=1 and fy=" & GetFY(1, Now))))
     End Sub
 
-    ' A booking of the banquet in the hall, through "Banquet Booking" as a walk-in party.
-    Private Sub Book(ByVal M As HMSMain, ByVal Hall As String, ByVal Party As String, ByVal Days As Integer)
-        Dim B = Open(Of Frm_BnqBooking)(M.ToolStripMenuItem14)
-        B.ComboBox1.SelectedIndex = 0
-        B.ComboBoxHalls.SelectedIndex = B.ComboBoxHalls.FindStringExact(Hall)
-        B.ComboBoxFunction.SelectedIndex = 0
-        B.DateTimePicker1.Value = Today.AddDays(Days).AddHours(10)
-        B.DateTimePicker2.Value = Today.AddDays(Days).AddHours(16)
-        B.TBName.Text = Party
-        B.TBMinPax.Text = "50" : B.TBMaxPax.Text = "80" : B.TBRatePerHEad.Text = "400"
-        For I As Integer = 1 To 5
-            Harness.Answers.Enqueue(DialogResult.Yes)
-        Next
-        B.TabControl1.SelectedTab = B.TabPage4
-        B.ButtonUpdate.PerformClick()
-        B.Close()
-    End Sub
-
-    <Fact>
-    Public Sub TwoBookingsInTwoHallsAreListedAndOneIsCancelled()
-        Dim M As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-        Main = M
-        M.Show()
-        Application.DoEvents()
-        M.Starttimers(False)
+    ' The banquet GRAND BANQUETS, its halls A and B and the function WEDDING, entered through their masters.
+    Friend Shared Sub Masters(ByVal M As HMSMain)
         Dim Mst = Open(Of Frm_BnqMaster)(M.BanquetMAsterToolStripMenuItem)
         Mst.TBStorename.Text = "GRAND BANQUETS"
         Mst.ButtonSave.PerformClick()
@@ -172,6 +149,35 @@ Public Class StoresBanquetJobsTests
         Fn.TBName.Text = "WEDDING"
         Fn.ButtonSave.PerformClick()
         Fn.Close()
+    End Sub
+
+    ' A booking of the banquet in the hall, through "Banquet Booking" as a walk-in party, with the advance (cash) given.
+    Friend Shared Sub Book(ByVal M As HMSMain, ByVal Hall As String, ByVal Party As String, ByVal Days As Integer, Optional ByVal Advance As String = Nothing)
+        Dim B = Open(Of Frm_BnqBooking)(M.ToolStripMenuItem14)
+        B.ComboBox1.SelectedIndex = 0
+        B.ComboBoxHalls.SelectedIndex = B.ComboBoxHalls.FindStringExact(Hall)
+        B.ComboBoxFunction.SelectedIndex = 0
+        B.DateTimePicker1.Value = Today.AddDays(Days).AddHours(10)
+        B.DateTimePicker2.Value = Today.AddDays(Days).AddHours(16)
+        B.TBName.Text = Party
+        B.TBMinPax.Text = "50" : B.TBMaxPax.Text = "80" : B.TBRatePerHEad.Text = "400"
+        For I As Integer = 1 To 5
+            Harness.Answers.Enqueue(DialogResult.Yes)
+        Next
+        B.TabControl1.SelectedTab = B.TabPage4
+        If Advance IsNot Nothing Then B.TBAdvance.Text = Advance
+        B.ButtonUpdate.PerformClick()
+        B.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TwoBookingsInTwoHallsAreListedAndOneIsCancelled()
+        Dim M As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Main = M
+        M.Show()
+        Application.DoEvents()
+        M.Starttimers(False)
+        Masters(M)
         Book(M, "HALL A", "RAJ WEDDING", 5)
         Book(M, "HALL B", "SEN WEDDING", 6)
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from banquet")))

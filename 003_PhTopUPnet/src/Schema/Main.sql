@@ -397,17 +397,6 @@ CREATE TABLE bnq_mis (
 )
 GO
 
-CREATE TABLE bnqadv_mis (
-    [advrno] money NULL DEFAULT 0,
-    [bnqname] varchar(500) NULL DEFAULT '',
-    [company] int NULL DEFAULT 0,
-    [complementary] decimal(18,2) NULL DEFAULT 0,
-    [mop] int NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL
-)
-GO
-
 CREATE TABLE cashbox (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [enddate] datetime NULL,
@@ -2040,23 +2029,6 @@ CREATE TABLE occupancy (
 )
 GO
 
-CREATE TABLE onacrc (
-    [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [company] int NULL DEFAULT 0,
-    [fy] int NULL DEFAULT 0,
-    [onacrcno] int NULL DEFAULT 0,
-    [txnglno] int NULL DEFAULT 0,
-    [username] varchar(500) NULL DEFAULT '',
-    [mop] int NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
-    [crbank] varchar(100) NULL DEFAULT '',
-    [crname] varchar(100) NULL DEFAULT '',
-    [crnum] varchar(100) NULL DEFAULT '',
-    [details] varchar(500) NULL DEFAULT '',
-    [txndt] datetime NULL
-)
-GO
-
 CREATE TABLE onlineresponse (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [status] varchar(100) NULL DEFAULT ''
@@ -2178,16 +2150,6 @@ GO
 CREATE TABLE period (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [description] varchar(500) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE ph_mis (
-    [amount] varchar(100) NULL DEFAULT '',
-    [company] int NULL DEFAULT 0,
-    [name] varchar(100) NULL DEFAULT '',
-    [outlet] int NULL DEFAULT 0,
-    [mop] int NULL DEFAULT 0,
-    [txndt] datetime NULL
 )
 GO
 
@@ -3000,16 +2962,6 @@ CREATE TABLE sptbrs_refund (
     [reason] varchar(200) NULL DEFAULT '',
     [txndt] datetime NULL,
     [usernm] varchar(100) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE sptbrs_rn (
-    [ctrlno1] int NULL DEFAULT 0,
-    [glactno] varchar(100) NULL DEFAULT '',
-    [mop] int NULL DEFAULT 0,
-    [amount] varchar(100) NULL DEFAULT '',
-    [txndt] datetime NULL,
-    [type] int NULL DEFAULT 0
 )
 GO
 

@@ -153,6 +153,26 @@ GO
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
+-- ph_mis: each Service B bill (phone) with its outlet's name and company (phoutlet), its mode (pmode: 1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary) and amount; read by the day's collections (Frm_MIS.6, its print Frm_MIS.5, ModuleSMS CollectionSMS).
+CREATE VIEW ph_mis AS
+SELECT p.[outlet], o.[name], o.[company], p.[pmode] AS [mop], isnull(p.[finalamt], 0) AS [amount], p.[txndt] FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet
+GO
+-- onacrc: each on-account receipt, which Frm_OnAcRc posts as a voucher: the party's credit line on an on-account account (onac O or S, as Frm_OnAcReg reads them) whose voucher debits cash (mop 1) or a bank (flag 29: mop 3, DD/cheque); onacrcno is the journal (grno), txnglno the party; read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS) and frm_mis2's collection report.
+CREATE VIEW onacrc AS
+SELECT v.[ctrlno], v.[company], v.[fy], v.[grno] AS [onacrcno], v.[actnum] AS [txnglno], v.[user] AS [username], CASE WHEN d.[actnum] = 1 THEN 1 ELSE 3 END AS [mop], v.[amt] AS [amount], '' AS [crbank], '' AS [crname], '' AS [crnum], v.[partic] AS [details], v.[txndt]
+FROM vouchers v JOIN glprimld g ON g.company = v.company AND g.fy = v.fy AND g.cgp_actno = v.actnum
+JOIN vouchers d ON d.company = v.company AND d.fy = v.fy AND d.grno = v.grno AND d.amttyp = 'D' JOIN glprimld b ON b.company = d.company AND b.fy = d.fy AND b.cgp_actno = d.actnum
+WHERE v.amttyp = 'C' AND g.onac IN ('O', 'S') AND (d.actnum = 1 OR b.flag = 29)
+GO
+-- bnqadv_mis: each banquet advance (banqadv; mop 0 cash, 1 card, 2 bill receivable, 3 GL) with its banquet's party (bnqname) and company; read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS).
+CREATE VIEW bnqadv_mis AS
+SELECT a.[advrno], b.[name] AS [bnqname], b.[company], a.[mop], a.[amount], a.[txndt] FROM banqadv a JOIN banquet b ON b.ctrlno = a.bnqctrlno
+GO
+-- sptbrs_rn: the reservations' no-show receipts (sptbrs_noshow, type 1, with their mode) and advance refunds (sptbrs_refund, type 2, paid in cash), by reservation (ctrlno1); read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS).
+CREATE VIEW sptbrs_rn AS
+SELECT n.[ctrlno] AS [ctrlno1], 0 AS [glactno], n.[mop], n.[amount], n.[txndt], 1 AS [type] FROM sptbrs_noshow n
+UNION ALL SELECT r.[ctrlno], 0, 1, r.[amount], r.[txndt], 2 FROM sptbrs_refund r
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
