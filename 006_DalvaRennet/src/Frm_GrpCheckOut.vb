@@ -72,6 +72,9 @@ Public Class Frm_GrpCheckOut
                     Amt += CMD.ExecuteScalar
                     CMD.CommandText = "select isnull(sum(amount),0) from advance where gno=@gno"
                     Amt -= CMD.ExecuteScalar
+                    ' The restaurant and Service B bills and the calls put on the room, as Frm_Checkout adds them.
+                    CMD.CommandText = "select isnull((select sum(qtyrate+tax+scamt+roamt) from kit_room1 where gno=@gno and split not in ('F','C')),0)+isnull((select sum(amt) from ph_room1 where gno=@gno and split not in ('F','C')),0)"
+                    Amt += CMD.ExecuteScalar
                 End Using
                 LVI.SubItems(3).Text = Format(Amt, "#0.00")
                 Tot += Amt

@@ -298,7 +298,11 @@ Partial Public Class Frm_Occupancy
     Private Sub TSMCheckout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSMCheckout.Click
         GetDrv()
         G_CO_GNo = m_GNo
-        If G_CO_GNo <> 0 Then Frm_Checkout.ShowDialog()
+        If G_CO_GNo <> 0 Then
+            ' A guest in a group is offered the group's check-out (Frm_GrpCheckOut opens on co_Grpname), as Frm_CoDate offers its group update.
+            co_Grpname = Trim(GiveNull(DRV("grpname"), "", 0))
+            If co_Grpname <> "" AndAlso MsgBox("This Room belongs to Group " & co_Grpname & "." & vbCr & "Check out the entire group?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Frm_GrpCheckOut.ShowDialog() Else Frm_Checkout.ShowDialog()
+        End If
         CreateOCC()
     End Sub
 
