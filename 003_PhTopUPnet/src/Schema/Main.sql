@@ -319,7 +319,7 @@ CREATE TABLE billhist1 (
     [irnsuppress] decimal(18,2) NULL DEFAULT 0,
     [mop] int NULL DEFAULT 0,
     [narration] varchar(500) NULL DEFAULT '',
-    [nogroupname] varchar(100) NULL DEFAULT '',
+    [nogroupname] int NULL DEFAULT 0,
     [rno] int NULL DEFAULT 0,
     [rnoa] varchar(100) NULL DEFAULT '',
     [spldiscount] money NULL DEFAULT 0,
@@ -2439,21 +2439,6 @@ CREATE TABLE room (
     [txntime] varchar(100) NULL DEFAULT '',
     [waiter] varchar(100) NULL DEFAULT '',
     [wname] varchar(100) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE room_guest (
-    [basicamt] money NULL DEFAULT 0,
-    [basicamt_t] money NULL DEFAULT 0,
-    [finalamt_t] money NULL DEFAULT 0,
-    [finalbata_t] money NULL DEFAULT 0,
-    [finaldate] datetime NULL,
-    [gno] int NULL DEFAULT 0,
-    [grpname] varchar(500) NULL DEFAULT '',
-    [maxkm] varchar(100) NULL DEFAULT '',
-    [ogno] int NULL DEFAULT 0,
-    [rno] int NULL DEFAULT 0,
-    [tttype] int NULL DEFAULT 0
 )
 GO
 

@@ -153,6 +153,10 @@ GO
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
+-- room_guest: each occupied room (room.gno) with its guest, as Module1's Room_guest spells it: the room's group (grpname), the guest's quick check-in flag and check-in time; read by the group settlement's checks of the group's rooms (Frm_FinalPayment) and Edit This Chalan's rooms (Frm_ChalanEdit).
+CREATE VIEW room_guest AS
+SELECT r.[rnoa], r.[rno], r.[gno], g.[name], r.[grpname], g.[qcheck], g.[ci_date] FROM guest g JOIN room r ON r.gno = g.gno
+GO
 -- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
