@@ -9,19 +9,7 @@ Public Class CheckoutAdvanceTests
     Public Sub CheckOutAsksTheDuesLessTheAdvance()
         EnterRooms()
         QuickCheckIn("101", "RAVI KUMAR")
-        ' 1000 received from the chart's "11 - Advance > Receive Advance".
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               Dim A = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault
-                               If A Is Nothing OrElse Not A.Visible Then Exit Sub
-                               T.Stop()
-                               A.TBAmount.Text = "1000"
-                               Harness.Answers.Enqueue(DialogResult.Yes)
-                               A.ButtonUpdate.PerformClick()
-                           End Sub
-        T.Start()
-        ChartAt("101").ReceiveAdvanceToolStripMenuItem.PerformClick()
-        T.Stop()
+        ReceiveAdvance("101", "1000")
         Main.FGuestDuesNewToolStripMenuItem.PerformClick()
         Dim D = Application.OpenForms.OfType(Of Frm_GuestDues2).Single
         Dim Owed As Decimal = CDec(D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101").Cells("Balance").Value)

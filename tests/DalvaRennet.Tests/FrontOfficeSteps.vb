@@ -82,6 +82,22 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
+    ' An advance received for the room's guest from the chart's "11 - Advance > Receive Advance".
+    Public Sub ReceiveAdvance(ByVal Rno As String, ByVal Amount As String)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim A = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault
+                               If A Is Nothing OrElse Not A.Visible Then Exit Sub
+                               T.Stop()
+                               A.TBAmount.Text = Amount
+                               Harness.Answers.Enqueue(DialogResult.Yes)
+                               A.ButtonUpdate.PerformClick()
+                           End Sub
+        T.Start()
+        ChartAt(Rno).ReceiveAdvanceToolStripMenuItem.PerformClick()
+        T.Stop()
+    End Sub
+
     ' The room's guest made a regular guest from the chart's menu, a CORPORATE rent type from the rent type table, and the
     ' guest's EP rents under RACK and CORPORATE from "Guest Information Settings".
     Public Sub RegularGuestRates(ByVal Rno As String, ByVal Name As String, ByVal Rack As String, ByVal Corporate As String)

@@ -23,7 +23,7 @@ Public Class RestaurantOutletsTests
         Return Application.OpenForms.OfType(Of T).First
     End Function
 
-    Private Sub AddWaiter(ByVal Name As String)
+    Friend Sub AddWaiter(ByVal Name As String)
         Dim W = Open(Of Frm_Waiter)(Main.WaiterListAddDeleteToolStripMenuItem)
         W.ButtonNew.PerformClick()
         W.TbNumber1.Text = Name
@@ -32,7 +32,7 @@ Public Class RestaurantOutletsTests
     End Sub
 
     ' A group and an item at its rate in every outlet of the channel, then this computer's outlet settings saved.
-    Private Sub AddItemAndSettings(ByVal Name As String, ByVal Rate As String, Optional ByVal FlexiRate As Boolean = False)
+    Friend Sub AddItemAndSettings(ByVal Name As String, ByVal Rate As String, Optional ByVal FlexiRate As Boolean = False)
         Dim M = Open(Of Frm_MenuList)(Main.CreateEditMenuItemsToolStripMenuItem)
         M.TabControl1.SelectedIndex = 2
         M.TBGroup.Text = "SOUPS"
@@ -56,7 +56,7 @@ Public Class RestaurantOutletsTests
     End Sub
 
     ' A direct bill of the outlet: Qty of the first item, by the waiter named (none: the waiter option off), in the payment mode's tab.
-    Private Sub Bill(ByVal Outlet As Integer, ByVal Qty As Integer, ByVal Waiter As String, Optional ByVal Mode As Integer = 0, Optional ByVal Pay As Action(Of JalroDex.KITPayment) = Nothing)
+    Friend Sub Bill(ByVal Outlet As Integer, ByVal Qty As Integer, ByVal Waiter As String, Optional ByVal Mode As Integer = 0, Optional ByVal Pay As Action(Of JalroDex.KITPayment) = Nothing)
         Dim F = Open(Of Frm_KitchenNEW)(Main.BillingDirectToolStripMenuItem)
         F.ComboBox2.SelectedValue = Outlet
         F.ComboPaymentMode.SelectedIndex = Mode

@@ -49,7 +49,7 @@ Public Class TravelDeskJobsTests
     End Sub
 
     ' A TT chalan for a walk-in guest at a fixed rate, through an agent when one is named.
-    Private Sub TTChalan(ByVal Guest As String, ByVal Purpose As String, Optional ByVal AgentName As String = "")
+    Friend Sub TTChalan(ByVal Guest As String, ByVal Purpose As String, Optional ByVal AgentName As String = "")
         Dim F = Open(Of Frm_Chalan1)(TA.TTChalanOpeningToolStripMenuItem)
         F.TabControl1.SelectedIndex = 2
         F.Tb2Name.Text = Guest
@@ -79,7 +79,7 @@ Public Class TravelDeskJobsTests
         F.Close()
     End Sub
 
-    Private Function Register() As Frm_ChalanDP
+    Friend Function Register() As Frm_ChalanDP
         Return Open(Of Frm_ChalanDP)(TA.ToolStripMenuItem9)
     End Function
 
