@@ -308,7 +308,7 @@ CREATE TABLE billhist1 (
     [irnsuppress] decimal(18,2) NULL DEFAULT 0,
     [mop] int NULL DEFAULT 0,
     [narration] varchar(500) NULL DEFAULT '',
-    [nogroupname] varchar(100) NULL DEFAULT '',
+    [nogroupname] int NULL DEFAULT 0,
     [rno] int NULL DEFAULT 0,
     [rnoa] varchar(100) NULL DEFAULT '',
     [spldiscauth] varchar(100) NULL DEFAULT '',
@@ -2361,21 +2361,6 @@ CREATE TABLE room (
     [txntime] varchar(100) NULL DEFAULT '',
     [waiter] varchar(100) NULL DEFAULT '',
     [wname] varchar(100) NULL DEFAULT ''
-)
-GO
-
-CREATE TABLE room_guest (
-    [basicamt] money NULL DEFAULT 0,
-    [basicamt_t] money NULL DEFAULT 0,
-    [finalamt_t] money NULL DEFAULT 0,
-    [finalbata_t] money NULL DEFAULT 0,
-    [finaldate] datetime NULL,
-    [gno] int NULL DEFAULT 0,
-    [grpname] varchar(500) NULL DEFAULT '',
-    [maxkm] varchar(100) NULL DEFAULT '',
-    [ogno] int NULL DEFAULT 0,
-    [rno] int NULL DEFAULT 0,
-    [tttype] int NULL DEFAULT 0
 )
 GO
 
