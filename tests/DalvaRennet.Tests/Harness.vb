@@ -65,7 +65,13 @@ Public Module Harness
                                                     End SyncLock
                                                 End Sub
         Watcher = New Timer(Sub(State)
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                ' Mono adds and removes the open forms under the collection's lock (a form's finalizer too): read
+                                ' here without it, a change in between ends the runner with exit code 1 ("Collection was modified").
+                                Dim Forms As List(Of Form)
+                                SyncLock Application.OpenForms
+                                    Forms = Application.OpenForms.Cast(Of Form).ToList
+                                End SyncLock
+                                For Each F As Form In Forms
                                     If F.GetType.Name <> "MessageBoxForm" OrElse F.Tag IsNot Nothing Then Continue For
                                     F.Tag = "answered"
                                     Dim Text = F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -83,11 +89,13 @@ Public Module Harness
                                 ' Mono's modal loop looks whether its dialog has closed only after the next message: one is posted
                                 ' each round, so a dialog that a test's handler closes ends without a user's mouse or keys.
                                 Try
-                                    Dim First As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.IsHandleCreated)
+                                    Dim First As Form = Forms.FirstOrDefault(Function(F) F.IsHandleCreated)
                                     If First IsNot Nothing Then First.BeginInvoke(New MethodInvoker(AddressOf Wake))
                                 Catch
                                 End Try
                             End Sub, Nothing, 200, 200)
+        ' Stopped when the runner ends, so that no round runs on while Mono shuts the process down.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Watcher.Dispose()
     End Sub
 
     Private Sub Wake()

@@ -53,11 +53,14 @@ Public Module Screens
     End Sub
 
     ' The form whose modal loop handles the messages now (Mono keeps it in the context of its UI thread): a timer closes a
-    ' modal form from that form's own loop only, or its ShowDialog never hears that it closed.
+    ' modal form from that form's own loop only, or its ShowDialog never hears that it closed. While a DoEvents called inside
+    ' that loop handles them (RMSMain's Timer3 calls one on each tick), no loop does: the form's context stays, but the quit
+    ' that a closed form's context posts is taken by the DoEvents, and the loop waits on.
     Public Function LoopForm() As Form
         Dim T As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Application+MWFThread")
         Dim Flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
         Dim Context As ApplicationContext = T.GetProperty("Context", Flags Or Reflection.BindingFlags.Instance).GetValue(T.GetProperty("Current", Flags Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        If New Diagnostics.StackTrace().GetFrames().Select(Function(S) S.GetMethod.Name).FirstOrDefault(Function(N) N = "RunLoop" OrElse N = "DoEvents") = "DoEvents" Then Return Nothing
         Return Context?.MainForm
     End Function
 
@@ -72,12 +75,13 @@ Public Module Screens
         Return Top.Owner.FindForm.MdiChildren.OfType(Of T).Single
     End Function
 
-    ' A timer, started, that closes each print preview and report window as soon as it shows.
+    ' A timer, started, that closes each print preview and report window once it shows: a modal one from its own loop only
+    ' (LoopForm, which runs it after Shown), a window shown without a loop of its own once visible.
     Public Function PreviewCloser() As Timer
         Dim Closer As New Timer With {.Interval = 200}
         AddHandler Closer.Tick, Sub()
                                     For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                        If TypeOf F Is PrintPreviewDialog Or TypeOf F Is Frm_Cry_ReportViewer Then F.Close()
+                                        If (TypeOf F Is PrintPreviewDialog Or TypeOf F Is Frm_Cry_ReportViewer) AndAlso If(F.Modal, LoopForm() Is F, F.Visible) Then F.Close()
                                     Next
                                 End Sub
         Closer.Start()

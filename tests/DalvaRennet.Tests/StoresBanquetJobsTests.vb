@@ -19,6 +19,8 @@ Public Class StoresBanquetJobsTests
         Closer.Stop()
         Screens.CloseForms(If(Main Is Nothing, New Type() {}, {Main.GetType}))
         If TypeOf Main Is HMSMain Then CType(Main, HMSMain).Starttimers(False) : CType(Main, HMSMain).Timer2.Enabled = False
+        ' RMSMain's designer holds no Dispose for its timers: Timer3 would tick on through the next tests, calling DoEvents.
+        If TypeOf Main Is RMSMain Then CType(Main, RMSMain).Timer3.Stop()
         Main?.Dispose()
     End Sub
 
