@@ -30,25 +30,7 @@ Public Class BillFormat3Tests
         C.Show()
         C.DateTimePicker1.Value = Now.Date.AddHours(11)
         Dim Drawn As Exception = New Exception("no preview")
-        ' The viewer is drawn and closed from its own modal loop: not while its Load pumps messages (before Shown), nor while the
-        ' loop of a message box shown above it runs (Mono's preview says "No printers are installed."; that loop outlives the
-        ' answered box). Closed there, it is disposed where its ShowDialog never hears of it, and the check-out hangs.
-        Dim Tick As New Timer With {.Interval = 100}, Shown As Boolean = False
-        AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
-        AddHandler Tick.Tick, Sub()
-                                  Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
-                                  If V Is Nothing OrElse Not Shown OrElse Screens.LoopForm() IsNot V Then Exit Sub
-                                  Tick.Stop()
-                                  Try
-                                      Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
-                                          PrintCreatedBill(V.PPC1.Document, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
-                                      End Using
-                                      Drawn = Nothing
-                                  Catch ex As Exception
-                                      Drawn = ex
-                                  End Try
-                                  V.Close()
-                              End Sub
+        Dim Tick = Screens.BillDrawer(Sub(Failed) Drawn = Failed)
         C.BeginInvoke(New MethodInvoker(Sub()
                                             Dim P = DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment
                                             P.GridMOP.CurrentCell = P.GridMOP(0, 1)

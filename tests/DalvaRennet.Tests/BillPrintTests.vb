@@ -44,21 +44,9 @@ Public Class BillPrintTests
                                    P.TabControl1.SelectedIndex = 4
                                    P.ComboBoxRno.SelectedIndex = P.ComboBoxRno.FindStringExact("101")
                                End Sub)
-        ' The preview's page is drawn from its own modal loop on a bitmap by the document's page handler, as BillFormat3Tests
-        ' does; what it drew from is the bill print's data set.
-        Dim Bill As DataSet = Nothing, Shown As Boolean = False
-        Dim Tick As New Timer With {.Interval = 100}
-        AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
-        AddHandler Tick.Tick, Sub()
-                                  Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
-                                  If V Is Nothing OrElse Not Shown OrElse Screens.LoopForm() IsNot V Then Exit Sub
-                                  Tick.Stop()
-                                  Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
-                                      PrintCreatedBill(V.PPC1.Document, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
-                                  End Using
-                                  Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy
-                                  V.Close()
-                              End Sub
+        ' The preview's page is drawn (Screens.BillDrawer); what it drew from is the bill print's data set.
+        Dim Bill As DataSet = Nothing
+        Dim Tick = Screens.BillDrawer(Sub(Failed) If Failed Is Nothing Then Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy)
         Tick.Start()
         CheckOut("101", False, Sub(P) P.CBBill.Checked = True)
         Tick.Stop()

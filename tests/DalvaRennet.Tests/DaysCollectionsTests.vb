@@ -69,22 +69,7 @@ Public Class DaysCollectionsTests
         Dim Closer = Screens.PreviewCloser()
         StoresBanquetJobsTests.Book(Main, "HALL A", "RAJ WEDDING", 5, "5000")
         Closer.Stop()
-        Main.ReservationsToolStripMenuItem.PerformClick()
-        Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
-        N.TbNumberNGName.Text = "SARA"
-        N.Button1Next.PerformClick()
-        N.TbNumberBookedBy.Text = "PHONE"
-        N.TabControl1.SelectedIndex = 2
-        N.ButtonNew.PerformClick()
-        N.ComboBoxRoomType.Text = "DELUXE"
-        N.ComboBoxFoodPlan.Text = "EP"
-        N.TbNumberNOR.Text = "1"
-        N.TbNumberRent1.Text = "1500"
-        N.ButtonUpdateR.PerformClick()
-        N.TabControl1.SelectedIndex = 4
-        Harness.Answers.Enqueue(DialogResult.Yes)
-        N.ButtonUpdate.PerformClick()
-        N.Close()
+        FrontOfficeSteps.Reserve("SARA")
         OpenedFormsFrontOfficeTests.FromRegister(Of Frm_ResNSEdit)(Function(G) G.MAkeNoShowChargesDebitNoteToolStripMenuItem,
                                                                    Sub(S)
                                                                        S.TBAmount.Text = "300"

@@ -82,6 +82,27 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
+    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today).
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
+        Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
+        N.TbNumberNGName.Text = Name
+        N.Button1Next.PerformClick()
+        If Arrival <> Nothing Then N.DateTimePicker1.Value = Arrival
+        N.TbNumberBookedBy.Text = "PHONE"
+        N.Button2Next.PerformClick()
+        N.ButtonNew.PerformClick()
+        N.ComboBoxRoomType.Text = "DELUXE"
+        N.ComboBoxFoodPlan.Text = "EP"
+        N.TbNumberNOR.Text = "1"
+        N.TbNumberRent1.Text = "1500"
+        N.ButtonUpdateR.PerformClick()
+        N.TabControl1.SelectedIndex = 4
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        N.ButtonUpdate.PerformClick()
+        N.Close()
+    End Sub
+
     ' An advance received for the room's guest from the chart's "11 - Advance > Receive Advance".
     Public Sub ReceiveAdvance(ByVal Rno As String, ByVal Amount As String)
         Dim T As New Timer With {.Interval = 100}

@@ -96,24 +96,8 @@ Public Class GroupCheckOutTests
     Public Sub TheGroupsBillPrintsWithTheGroupsName()
         Screens.LoggedInOnce()
         GroupOfTwoRooms()
-        ' The bill's preview page drawn on a bitmap from the viewer's own modal loop, as BillFormat3Tests does.
-        Dim Drawn As Exception = New Exception("no preview"), Shown As Boolean = False
-        Dim Tick As New Timer With {.Interval = 100}
-        AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
-        AddHandler Tick.Tick, Sub()
-                                  Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
-                                  If V Is Nothing OrElse Not Shown OrElse Screens.LoopForm() IsNot V Then Exit Sub
-                                  Tick.Stop()
-                                  Try
-                                      Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
-                                          PrintCreatedBill(V.PPC1.Document, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
-                                      End Using
-                                      Drawn = Nothing
-                                  Catch ex As Exception
-                                      Drawn = ex
-                                  End Try
-                                  V.Close()
-                              End Sub
+        Dim Drawn As Exception = New Exception("no preview")
+        Dim Tick = Screens.BillDrawer(Sub(Failed) Drawn = Failed)
         CheckOutGroup(Sub(G, P)
                           P.CBBill.Checked = True
                           Tick.Start()

@@ -9,23 +9,7 @@ Public Class RegularGuestTests
     <Fact>
     Public Sub RegularGuestsCheckInIsHisVisitAndLeavesReservationsAlone()
         FrontOfficeSteps.EnterRooms()
-        Main.ReservationsToolStripMenuItem.PerformClick()
-        Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
-        N.TbNumberNGName.Text = "ARJUN PILLAI"
-        N.Button1Next.PerformClick()
-        N.DateTimePicker1.Value = Now.Date.AddDays(3).AddHours(12)
-        N.TbNumberBookedBy.Text = "PHONE"
-        N.Button2Next.PerformClick()
-        N.ButtonNew.PerformClick()
-        N.ComboBoxRoomType.Text = "DELUXE"
-        N.ComboBoxFoodPlan.Text = "EP"
-        N.TbNumberNOR.Text = "1"
-        N.TbNumberRent1.Text = "1500"
-        N.ButtonUpdateR.PerformClick()
-        N.TabControl1.SelectedIndex = 4
-        Harness.Answers.Enqueue(DialogResult.Yes)
-        N.ButtonUpdate.PerformClick()
-        N.Close()
+        FrontOfficeSteps.Reserve("ARJUN PILLAI", Now.Date.AddDays(3).AddHours(12))
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         Harness.Answers.Enqueue(DialogResult.Yes)
         FrontOfficeSteps.ChartAt("101").CConvertThisGuestToREGULARGUESTCategoryToolStripMenuItem.PerformClick()

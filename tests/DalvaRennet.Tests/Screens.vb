@@ -88,6 +88,32 @@ Public Module Screens
         Return Closer
     End Function
 
+    ' A timer, not started, that draws the page of the bill that the preview shows on a bitmap by the document's own page
+    ' handler (Mono has no printer to draw it), hands what went wrong (Nothing once drawn) to Drawn, and closes the preview.
+    ' It acts from the preview's own modal loop only: not while its Load pumps messages (before Shown), nor while the loop of
+    ' a message box shown above it runs (Mono's preview says "No printers are installed."; that loop outlives the answered
+    ' box). Closed there, the preview is disposed where its ShowDialog never hears of it, and the check-out hangs.
+    Public Function BillDrawer(ByVal Drawn As Action(Of Exception)) As Timer
+        Dim Tick As New Timer With {.Interval = 100}, Shown As Boolean = False
+        AddHandler DalvaRen.net.My.MyProject.Forms.Frm_VBReportViewer.Shown, Sub() Shown = True
+        AddHandler Tick.Tick, Sub()
+                                  Dim V = Application.OpenForms.OfType(Of Frm_VBReportViewer).FirstOrDefault
+                                  If V Is Nothing OrElse Not Shown OrElse LoopForm() IsNot V Then Exit Sub
+                                  Tick.Stop()
+                                  Dim Failed As Exception = Nothing
+                                  Try
+                                      Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
+                                          PrintCreatedBill(V.PPC1.Document, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
+                                      End Using
+                                  Catch ex As Exception
+                                      Failed = ex
+                                  End Try
+                                  Drawn(Failed)
+                                  V.Close()
+                              End Sub
+        Return Tick
+    End Function
+
     ' The cells of every grid the report window's viewer shows, row by row.
     Public Function ReportCells(ByVal V As Frm_Cry_ReportViewer) As List(Of String)
         Dim Cells As New List(Of String)
