@@ -41,6 +41,8 @@ Public Class MisReportsTests
         Dim F = TwoCheckInsAndMIS(True)
         F.ComboBoxReportType.SelectedIndex = 2
         Assert.Equal({"Anil Menon/102", "Ravi Kumar/101"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
+        Assert.Equal({"1500", "1500"}, Rows(F, "Final Rent"))
+        Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Isconsistant"))
         F.ComboBoxReportType.SelectedIndex = 4
         Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
     End Sub

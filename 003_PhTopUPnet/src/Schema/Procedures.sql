@@ -821,7 +821,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest), and notes the rent in grent; callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
@@ -857,7 +857,6 @@ RAISERROR('Error in Check-In', 16, 1)
 RETURN
 END
 UPDATE room SET gno = @gno, guestname = @name WHERE rno = @rno
-INSERT INTO grent (gno, rno, rent, discount, nettrent, male, female, ci_date) VALUES (@gno, @rno, @rent1, @rent1 * isnull(@discrate, 0) / 100, @nettrent, @male, @female, isnull(@ci_date, getdate()))
 GO
 -- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
 CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL
