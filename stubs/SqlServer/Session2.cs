@@ -79,17 +79,23 @@ partial class Session
         var spec = q as QuerySpecification;
         if (spec != null && spec.SelectElements.Count > 0 && spec.SelectElements.All(e => e is SelectSetVariable))
         {
+            // Row by row, in order, each assignment seeing the values the ones before it set (the row is read again once they change).
             var (cols, rows) = Query(sql, tr);
             RowCount = rows.Count;
-            if (rows.Count == 0) return;
-            var last = rows[^1];
-            int i = 0;
-            foreach (SelectSetVariable sv in spec.SelectElements)
+            bool stale = false;
+            for (int r = 0; r < rows.Count; r++)
             {
-                if (!ctx.Vars.TryGetValue(sv.Variable.Name, out var v)) throw new SqlError(137, $"Must declare the scalar variable \"{sv.Variable.Name}\".", 1, 15);
-                var val = last[i++];
-                if (sv.AssignmentKind != AssignmentKind.Equals) val = Compound(sv.AssignmentKind, v.Value, val);
-                v.Value = Conv.Coerce(val, v.Type);
+                int i = 0;
+                foreach (SelectSetVariable sv in spec.SelectElements)
+                {
+                    if (!ctx.Vars.TryGetValue(sv.Variable.Name, out var v)) throw new SqlError(137, $"Must declare the scalar variable \"{sv.Variable.Name}\".", 1, 15);
+                    if (stale) { rows[r] = Query($"SELECT * FROM ({sql}) LIMIT 1 OFFSET {r}", tr).rows[0]; stale = false; }
+                    var val = rows[r][i++];
+                    if (sv.AssignmentKind != AssignmentKind.Equals) val = Compound(sv.AssignmentKind, v.Value, val);
+                    v.Value = Conv.Coerce(val, v.Type);
+                    var pn = sv.Variable.Name.ToLowerInvariant();
+                    if (tr.Params.ContainsKey(pn)) { tr.Params[pn] = v.Value; stale = true; }
+                }
             }
             return;
         }

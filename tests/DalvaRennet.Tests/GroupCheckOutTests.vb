@@ -107,6 +107,8 @@ Public Class GroupCheckOutTests
         ' The group's name is printed unless the bill says otherwise (nogroupname).
         Assert.Equal(0, CInt(Harness.Scalar("select nogroupname from billhist1")))
         Assert.Equal("TOUR", CStr(Harness.Scalar("select top 1 grpname from guest where brno=(select brno from billhist1)")).Trim)
+        ' Its Entry No(s) and Room No(s) (getgrprooms, as the bill reads them) list both rooms (issue 62).
+        Assert.Equal("1,2 101,102", CStr(Harness.Scalar("set nocount on declare @eno varchar(5000) declare @rno varchar(5000) exec getgrprooms " & G_GCNo & ",@eno out,@rno out select @eno+' '+@rno")))
     End Sub
 
     <Fact>
