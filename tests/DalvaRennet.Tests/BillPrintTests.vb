@@ -26,6 +26,18 @@ Public Class BillPrintTests
         Assert.Equal("Cash", CStr(Row("payment1")))
     End Sub
 
+    ' Issue 61 (3): a Service B bill on the room prints under its outlet's name and SAC; the call stays a telephone call.
+    <Fact>
+    Public Sub ServiceBBillPrintsUnderItsOutletsNameAndSAC()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        OpenServiceBOutlet("LAUNDRY", "999712", "0").Close()
+        ChargeRoom("101", "LAUNDRY")
+        Dim Lines = PrintedBill("101").Tables("bill").Rows.Cast(Of DataRow)
+        Assert.Contains(Lines, Function(R) CStr(R("narration")).StartsWith("LAUNDRY Bill No.") And CStr(R("HSN CODE")) = "999712" And CDec(R("amt")) = 250D)
+        Assert.Contains(Lines, Function(R) CStr(R("narration")).StartsWith("Telephone Call") And CStr(R("HSN CODE")) = "998413")
+    End Sub
+
     ' Rooms 101 and 102 checked in, a call put on 101, Bill Consolidation set as given in HMS Configuration, 102 checked out
     ' to room 101, and 101 checked out in cash with Print Bill: the lines and consolidation list its page was drawn from.
     Private Function TransferAndPrint(ByVal Consolidate As Boolean) As DataSet
@@ -44,11 +56,16 @@ Public Class BillPrintTests
                                    P.TabControl1.SelectedIndex = 4
                                    P.ComboBoxRno.SelectedIndex = P.ComboBoxRno.FindStringExact("101")
                                End Sub)
-        ' The preview's page is drawn (Screens.BillDrawer); what it drew from is the bill print's data set.
+        Return PrintedBill("101")
+    End Function
+
+    ' The room checked out in cash with Print Bill: the preview's page is drawn (Screens.BillDrawer); what it drew from is
+    ' the bill print's data set.
+    Private Function PrintedBill(ByVal Rno As String) As DataSet
         Dim Bill As DataSet = Nothing
         Dim Tick = Screens.BillDrawer(Sub(Failed) If Failed Is Nothing Then Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy)
         Tick.Start()
-        CheckOut("101", False, Sub(P) P.CBBill.Checked = True)
+        CheckOut(Rno, False, Sub(P) P.CBBill.Checked = True)
         Tick.Stop()
         Assert.NotNull(Bill)
         Return Bill

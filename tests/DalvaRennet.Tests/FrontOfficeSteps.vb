@@ -184,12 +184,29 @@ Public Module FrontOfficeSteps
         O.Close()
     End Sub
 
-    ' A laundry bill (Service B) to the room from its screen, and a call from the exchange put on the room from the call list.
-    Public Sub ChargeRoom(ByVal Rno As String)
+    ' A Service B outlet of the name, SAC and GST rate opened on "Service B Outlet Opening"'s new-outlet tab, left open.
+    Public Function OpenServiceBOutlet(ByVal Name As String, ByVal SAC As String, ByVal Rate As String) As Frm_PhOutletOpen
+        DalvaRen.net.My.MyProject.Forms.HMSMain.MnAddChannel2.PerformClick()
+        Dim O = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
+        O.TabControl1.SelectedIndex = 1
+        O.TBChannelName.Text = Name
+        O.TBChannelSHName.Text = Name
+        O.TBBillPrefix.Text = Left(Name, 3)
+        O.TBSACnew.Text = SAC
+        O.TBSTName2.Text = "GST"
+        O.TBSTRate2.Text = Rate
+        O.Button4.PerformClick()
+        Return O
+    End Function
+
+    ' A laundry bill (Service B, on the outlet given or the first) to the room from its screen, and a call from the exchange
+    ' put on the room from the call list.
+    Public Sub ChargeRoom(ByVal Rno As String, Optional ByVal Outlet As String = Nothing)
         Dim Main = DalvaRen.net.My.MyProject.Forms.HMSMain
         OpenLocalCalls("0")
         Main.TSMServiceBBilling.PerformClick()
         Dim P As Frm_Phone = Application.OpenForms.OfType(Of Frm_Phone).Single
+        If Outlet IsNot Nothing Then P.ComboBoxOutlet.SelectedIndex = P.ComboBoxOutlet.FindStringExact(Outlet)
         P.ComboBoxMOP.SelectedIndex = 1
         P.ComboBoxRoom.SelectedIndex = P.ComboBoxRoom.FindStringExact(Rno)
         CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 250)

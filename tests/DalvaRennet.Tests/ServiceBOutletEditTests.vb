@@ -7,16 +7,7 @@ Public Class ServiceBOutletEditTests
 
     <Fact>
     Public Sub EditedGSTRateReachesTheOutletsNextBill()
-        Main.MnAddChannel2.PerformClick()
-        Dim O = Application.OpenForms.OfType(Of Frm_PhOutletOpen).Single
-        O.TabControl1.SelectedIndex = 1
-        O.TBChannelName.Text = "LAUNDRY"
-        O.TBChannelSHName.Text = "LAUNDRY"
-        O.TBBillPrefix.Text = "LDY"
-        O.TBSACnew.Text = "998412"
-        O.TBSTName2.Text = "GST"
-        O.TBSTRate2.Text = "12"
-        O.Button4.PerformClick()
+        Dim O = OpenServiceBOutlet("LAUNDRY", "998412", "12")
         O.TabControl1.SelectedIndex = 2
         O.Button2.PerformClick()
         O.ComboBoxPH.SelectedIndex = O.ComboBoxPH.FindStringExact("LAUNDRY")

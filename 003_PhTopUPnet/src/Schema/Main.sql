@@ -2180,7 +2180,7 @@ CREATE TABLE phoutlet (
     [ocode] varchar(100) NULL DEFAULT '',
     [outlet] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [running] decimal(18,2) NULL DEFAULT 0,
-    [sac] decimal(18,2) NULL DEFAULT 0,
+    [sac] varchar(50) NULL DEFAULT '',
     [scrate] money NULL DEFAULT 0,
     [selfdeal] varchar(100) NULL DEFAULT '',
     [shname] varchar(500) NULL DEFAULT '',

@@ -663,7 +663,7 @@ UNION ALL SELECT txndt, '996311', 'Luxury Tax', 'C', lt, 6 FROM billhist WHERE c
 UNION ALL SELECT txndt, '996311', 'GST', 'C', st, 7 FROM billhist WHERE cno = @cno AND isnull(st, 0) <> 0
 UNION ALL SELECT txndt, '996311', 'Cess', 'C', isnull(cess, 0) + isnull(cess2, 0), 8 FROM billhist WHERE cno = @cno AND isnull(cess, 0) + isnull(cess2, 0) <> 0
 UNION ALL SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2 AND k.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(k.finalamt, 0) <> 0
-UNION ALL SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
+UNION ALL SELECT p.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(p.finalamt, 0) <> 0
 UNION ALL SELECT @txndt, '998413', 'Telephone Call ' + rtrim(isnull(e.phone_num, '')), 'C', e.amount, 10 FROM epbx e WHERE e.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(e.amount, 0) <> 0
 UNION ALL SELECT isnull(r.txndt, @txndt), '', 'Other Room Dues', 'C', r.amount, 10 FROM roomdues r WHERE r.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(r.amount, 0) <> 0
 UNION ALL SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)) + ' ' + rtrim(isnull(a.narration, '')), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(a.company, 0) = isnull(@company, 0) AND (isnull(a.split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(a.amount, 0) <> 0
@@ -701,7 +701,7 @@ INSERT INTO #b SELECT @d, '996311', 'Room Rent-' + ltrim(str(isnull(rno, 0))), '
 SET @d = dateadd(d, 1, @d)
 END
 INSERT INTO #b SELECT k.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(k.bno)), 'C', k.finalamt, 9 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.pmode = 2 AND k.gno IN (SELECT gno FROM #g) AND isnull(k.finalamt, 0) <> 0
-INSERT INTO #b SELECT p.txndt, '998413', 'Telephone Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM #g) AND isnull(p.finalamt, 0) <> 0
+INSERT INTO #b SELECT p.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill No.' + ltrim(str(p.cno)), 'C', p.finalamt, 10 FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet WHERE p.pmode = 2 AND p.gno IN (SELECT gno FROM #g) AND isnull(p.finalamt, 0) <> 0
 INSERT INTO #b SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM #g) AND convert(varchar(20), isnull(a.company, 0)) = @company AND isnull(a.split, 'N') = @split AND isnull(a.amount, 0) <> 0
 SELECT txndt, [HSN CODE], narration, amttyp, amt FROM #b ORDER BY txndt, o
 GO
