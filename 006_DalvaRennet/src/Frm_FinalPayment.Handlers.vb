@@ -275,7 +275,7 @@ Partial Public Class Frm_FinalPayment
                 Next
                 For Each Gno As Integer In Gnos
                     CMD.Parameters.Clear()
-                    CMD.CommandText = "update guest set co_date=@co_date,brno=@brno,userchkout=@user where gno=@gno update room set gno=0 where gno=@gno"
+                    CMD.CommandText = "update guest set co_date=@co_date,brno=@brno,userchkout=@user where gno=@gno update room set gno=0,qcheck='',grpname='' where gno=@gno"
                     CMD.Parameters.AddWithValue("@co_date", CODate)
                     CMD.Parameters.AddWithValue("@brno", BRNo)
                     CMD.Parameters.AddWithValue("@user", User.Name)

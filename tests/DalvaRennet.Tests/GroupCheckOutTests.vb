@@ -12,7 +12,7 @@ Public Class GroupCheckOutTests
     End Sub
 
     ' Rooms 101 and 102 checked in and put in group TOUR from the chart's "6 - Include/Exclude/Change Group ID".
-    Private Sub GroupOfTwoRooms()
+    Public Shared Sub GroupOfTwoRooms()
         EnterRooms()
         For Each Rno In {"101", "102"}
             QuickCheckIn(Rno, "GUEST " & Rno)
@@ -31,7 +31,7 @@ Public Class GroupCheckOutTests
     End Sub
 
     ' Check-out of 101 from the chart, for the whole group; Settle sees the group check-out and its settlement before it checks out.
-    Private Sub CheckOutGroup(ByVal Settle As Action(Of Frm_GrpCheckOut, Frm_FinalPayment))
+    Public Shared Sub CheckOutGroup(ByVal Settle As Action(Of Frm_GrpCheckOut, Frm_FinalPayment))
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()
                                ' The room's own check-out, if it opens instead, is closed.

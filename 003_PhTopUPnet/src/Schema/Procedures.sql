@@ -821,7 +821,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno = its own gno unless the registration number already has one in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno: the one its registration number has in house, else one above every brno in use, so never a settled bill's, which the settlement writes on its guests) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
@@ -844,7 +844,7 @@ END
 SELECT @gno = isnull(max(gno), 0) + 1 FROM guest
 IF isnull(@eno, 0) = 0 SET @eno = @gno
 SELECT TOP 1 @brno = brno FROM guest WHERE eno = @eno AND co_date IS NULL AND isnull(brno, 0) <> 0
-SET @brno = isnull(@brno, @gno)
+IF @brno IS NULL SELECT @brno = isnull(max(brno), 0) + 1 FROM guest
 SET @rent1 = CASE WHEN isnull(@rent, 0) = 0 THEN @nettrent ELSE @rent END
 INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, cno, ci_date, ci_time, male, female, child, nationality, address, foodplan,
 expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, split, grpname, grpcounter)
