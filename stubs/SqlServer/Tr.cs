@@ -10,6 +10,8 @@ class Tr
     public readonly Dictionary<string, object> Params = new(StringComparer.OrdinalIgnoreCase);
     readonly List<List<(string Alias, string Table, Dictionary<string, string> Types)>> scopes = new();
     public List<(string Name, string Type)> Cols;
+    List<(string Name, string Type)> last;
+    public readonly Dictionary<string, string> StarTypes = new(StringComparer.OrdinalIgnoreCase);
     int aliasN;
     static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
@@ -27,8 +29,17 @@ class Tr
             case QueryParenthesisExpression p: return Query(p.QueryExpression, top);
             case BinaryQueryExpression b:
                 {
-                    var l = Query(b.FirstQueryExpression, top);
-                    var r = Query(b.SecondQueryExpression, false);
+                    var l = Query(b.FirstQueryExpression, top); var lc = last;
+                    var r = Query(b.SecondQueryExpression, false); var rc = last;
+                    last = lc;
+                    // SQL Server types each column by data type precedence over the branches, and a branch's text becomes that
+                    // number or date ('' reads 0).
+                    if (lc.Count == rc.Count && !lc.Concat(rc).Any(c => c.Name == "*"))
+                    {
+                        last = lc.Select((c, i) => (c.Name, Rank(rc[i].Type) < Rank(c.Type) ? rc[i].Type : c.Type)).ToList();
+                        if (Cols == lc) Cols = last;
+                        l = Fit(l, lc); r = Fit(r, rc);
+                    }
                     var op = b.BinaryQueryExpressionType switch { BinaryQueryExpressionType.Union => b.All ? "UNION ALL" : "UNION", BinaryQueryExpressionType.Except => "EXCEPT", _ => "INTERSECT" };
                     var sql = Unwrap(l) + " " + op + " " + Unwrap(r);
                     if (b.OrderByClause != null) sql += OrderBy(b.OrderByClause, true);
@@ -37,6 +48,18 @@ class Tr
         }
         throw new SqlError(50000, "Unsupported query " + q.GetType().Name);
     }
+    // SQL Server's data type precedence, highest first; a type not listed, or not known, yields to a listed one.
+    static readonly string[] Precedence = { "datetimeoffset", "datetime2", "datetime", "smalldatetime", "date", "time", "float", "real", "decimal", "numeric", "money", "smallmoney",
+        "bigint", "int", "smallint", "tinyint", "bit", "ntext", "text", "image", "timestamp", "uniqueidentifier", "nvarchar", "nchar", "varchar", "char", "varbinary", "binary" };
+    static int Rank(string t) { int i = t == null ? -1 : Array.IndexOf(Precedence, t.ToLowerInvariant().Split('(')[0].Trim()); return i < 0 ? Precedence.Length : i; }
+
+    string Fit(string sql, List<(string Name, string Type)> cols)
+    {
+        var f = cols.Select((c, i) => !IsText(c.Type) ? "{0}" : IsNum(last[i].Type) ? "tsql_num({0}, " + Lit(last[i].Type) + ")" : Conv.IsDateType(last[i].Type) ? "tsql_date({0})" : "{0}").ToList();
+        if (f.All(x => x == "{0}")) return sql;
+        return "SELECT " + string.Join(", ", cols.Select((c, i) => Q(c.Name == "" ? "__c" + (i + 1) : c.Name)).Select((a, i) => string.Format(f[i], a) + " AS " + a)) + " FROM (" + sql + ")";
+    }
+
     static string Unwrap(string s) => s.Contains(" ORDER BY ") || s.Contains(" LIMIT ") ? "SELECT * FROM (" + s + ")" : s;
 
     string Spec(QuerySpecification q, bool top)
@@ -59,6 +82,10 @@ class Tr
                 {
                     case SelectStarExpression st:
                         if (st.Qualifier != null) parts.Add(Q(st.Qualifier.Identifiers.Last().Value) + ".*"); else parts.Add("*");
+                        if (top && Cols == null)
+                            foreach (var (alias, table, types) in scopes[^1].Where(x => st.Qualifier == null || x.Alias.Equals(st.Qualifier.Identifiers.Last().Value, StringComparison.OrdinalIgnoreCase)))
+                                foreach (var (cn, ct) in types?.Select(kv => (kv.Key, kv.Value)) ?? s.ColumnsOf(table)?.Select(c => (c.Name, c.Type)) ?? Enumerable.Empty<(string, string)>())
+                                    if (ct != "") StarTypes.TryAdd(cn, ct);
                         cols.Add(("*", null));
                         break;
                     case SelectScalarExpression se:
@@ -75,6 +102,7 @@ class Tr
                         break;
                 }
             }
+            last = cols;
             if (top && Cols == null) Cols = cols;
             if (q.GroupByClause != null && q.GroupByClause.GroupByOption != GroupByOption.None) return GroupingSets(q, exprs, from);
             sb.Append(string.Join(", ", parts)).Append(from);
@@ -121,7 +149,8 @@ class Tr
         (compound && e.Expression is ColumnReferenceExpression c ? Q(c.MultiPartIdentifier.Identifiers.Last().Value) : Expr(e.Expression))
         + (TypeIsText(e.Expression) ? " COLLATE CI" : "") + (e.SortOrder == SortOrder.Descending ? " DESC" : "")));
 
-    bool TypeIsText(ScalarExpression e) { var t = TypeOf(e)?.ToLowerInvariant(); return t != null && (t.Contains("char") || t.Contains("text")); }
+    bool TypeIsText(ScalarExpression e) => IsText(TypeOf(e));
+    static bool IsText(string t) { t = t?.ToLowerInvariant(); return t != null && (t.Contains("char") || t.Contains("text")); }
 
     public static readonly HashSet<string> CatalogNames = new(StringComparer.OrdinalIgnoreCase) { "sysobjects", "syscolumns", "sysdatabases", "systypes", "sysindexes" };
 
@@ -175,6 +204,7 @@ class Tr
                     foreach (var kv in inner.Params) Params[kv.Key] = kv.Value;
                     var types = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
                     if (inner.Cols != null) foreach (var c in inner.Cols) if (c.Name != "" && c.Name != "*" && c.Type != null) types[c.Name] = c.Type;
+                    foreach (var kv in inner.StarTypes) types.TryAdd(kv.Key, kv.Value);
                     var alias = d.Alias?.Value ?? "__d" + (++aliasN);
                     scopes[^1].Add((alias, null, types));
                     if (d.Columns.Count > 0 && inner.Cols != null && inner.Cols.Count == d.Columns.Count)

@@ -44,14 +44,7 @@ Public Class DaysCollectionsTests
         CType(P.DGV1.DataSource, DataTable).Rows.Add("SHIRTS", 224)
         P.SaveBill()
         P.Close()
-        Main.TSMOnAcReceipt.PerformClick()
-        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
-        For Each Amount In {"1250.50", "800"}
-            R.ComboBoxParty.SelectedValue = 23
-            R.ComboBoxCash.SelectedValue = 1
-            R.TBAmount.Text = Amount
-            R.ButtonSave.PerformClick()
-        Next
+        FrontOfficeSteps.OnAccountReceipts("1250.50", "800")
         Dim Printed As List(Of String) = Nothing
         Dim Rows = Collections(Printed)
         Assert.Contains("Local Calls|112.00|224.00", Rows)

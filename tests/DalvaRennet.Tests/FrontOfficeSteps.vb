@@ -145,6 +145,18 @@ Public Module FrontOfficeSteps
         F.Close()
     End Sub
 
+    ' On-account receipts in cash from the party account 23, one of each amount, from "On Account Receipt".
+    Public Sub OnAccountReceipts(ByVal ParamArray Amounts() As String)
+        DalvaRen.net.My.MyProject.Forms.HMSMain.TSMOnAcReceipt.PerformClick()
+        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
+        For Each Amount In Amounts
+            R.ComboBoxParty.SelectedValue = 23
+            R.ComboBoxCash.SelectedValue = 1
+            R.TBAmount.Text = Amount
+            R.ButtonSave.PerformClick()
+        Next
+    End Sub
+
     ' Check-out of the room's guest from the chart's menu, settled in cash or by card, after what Settle fills in the settlement.
     Public Sub CheckOut(ByVal Rno As String, ByVal Card As Boolean, Optional ByVal Settle As Action(Of Frm_FinalPayment) = Nothing)
         Dim T As New Timer With {.Interval = 100}

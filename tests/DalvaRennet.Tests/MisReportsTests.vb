@@ -30,9 +30,9 @@ Public Class MisReportsTests
         Return Application.OpenForms.OfType(Of Frm_MIS).Single
     End Function
 
-    ' The grid's rows, each as its cells in the named columns joined by "/".
-    Private Function Rows(ByVal F As Frm_MIS, ByVal ParamArray Names() As String) As IEnumerable(Of String)
-        Return F.Grid1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) String.Join("/", Names.Select(Function(C) Convert.ToString(R.Cells(C).Value).Trim)))
+    ' The grid's rows, each as its cells in the named columns, as shown, joined by "/".
+    Private Function Rows(ByVal G As DataGridView, ByVal ParamArray Names() As String) As IEnumerable(Of String)
+        Return G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) String.Join("/", Names.Select(Function(C) Convert.ToString(R.Cells(C).FormattedValue).Trim)))
     End Function
 
     ' The chart lists who is in house at the day's end (23:59:59), and the day's own stays under SAME DAY CHECKOUTS.
@@ -40,11 +40,35 @@ Public Class MisReportsTests
     Public Sub CheckInsAndOccupancyChartListTodaysGuests()
         Dim F = TwoCheckInsAndMIS(True)
         F.ComboBoxReportType.SelectedIndex = 2
-        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
-        Assert.Equal({"1500", "1500"}, Rows(F, "Final Rent"))
+        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101"}, Rows(F.Grid1, "Guest Name", "Room No").OrderBy(Function(N) N))
+        Assert.Equal({"1500", "1500"}, Rows(F.Grid1, "Final Rent"))
         Assert.DoesNotContain(Harness.Messages, Function(M) M.StartsWith("Isconsistant"))
         F.ComboBoxReportType.SelectedIndex = 4
-        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F, "Guest Name", "Room No").OrderBy(Function(N) N))
+        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F.Grid1, "Guest Name", "Room No").OrderBy(Function(N) N))
+    End Sub
+
+    ' Issue 62 (2): the chart for a past night lists the guests in house that night, with their rooms.
+    <Fact>
+    Public Sub OccupancyChartOfYesterdayListsTheGuestsWhoStayed()
+        Dim F = TwoCheckInsAndMIS(False)
+        For Each Rno In {"101", "102"}
+            OccupancyTests.AnswerInputBox(Format(Now.AddDays(-1), "dd MMM yyyy HH:mm"))
+            FrontOfficeSteps.ChartAt(Rno).ChangeTheCheckInDateToolStripMenuItem.PerformClick()
+        Next
+        F.DateTimePicker1.Value = Now.Date.AddDays(-1)
+        F.ComboBoxReportType.SelectedIndex = 4
+        Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F.Grid1, "Guest Name", "Room No").OrderBy(Function(N) N))
+    End Sub
+
+    ' Issue 62 (1): B - Collection Report MIS2 lists the day's on-account receipt, whose room and complimentary columns
+    ' read 0, and the totals row (the banquets' branch sums without grouping, so it gives its empty row too).
+    <Fact>
+    Public Sub CollectionReportMIS2ListsAnOnAccountReceipt()
+        FrontOfficeSteps.OnAccountReceipts("1250.50")
+        Main.BCollectionReportMIS2ToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of frm_mis2).Single
+        F.ButtonGenerate.PerformClick()
+        Assert.Equal({"BANQUET///", "ON A/C Receipt/1250.50/0.00/0.00", "/1250.50/0.00/0.00"}, Rows(F.DGV1, "TYPE", "cash", "roomac", "complimentary"))
     End Sub
 
     <Fact>
@@ -76,6 +100,6 @@ Public Class MisReportsTests
         Dim F = TwoCheckInsAndMIS(False)
         F.ComboBoxReportType.SelectedIndex = 7
         ' Rent 1500 and its 12% tax for each room, then their total.
-        Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F, "Guest Name", "Room No.", "Final Amount").Take(3))
+        Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
     End Sub
 End Class

@@ -37,14 +37,7 @@ Public Class ReportsPermissionsTests
     End Sub
     <Fact>
     Public Sub LedgerAndOnAccountRegisterReportsShowTwoReceipts()
-        Main.TSMOnAcReceipt.PerformClick()
-        Dim R As Frm_OnAcRc = DalvaRen.net.My.MyProject.Forms.Frm_OnAcRc
-        For Each Amount As String In {"400", "250"}
-            R.ComboBoxParty.SelectedValue = 23
-            R.ComboBoxCash.SelectedValue = 1
-            R.TBAmount.Text = Amount
-            R.ButtonSave.PerformClick()
-        Next
+        FrontOfficeSteps.OnAccountReceipts("400", "250")
         Assert.Equal(2, Harness.Messages.Where(Function(M) M.StartsWith("Receipt Posted")).Count)
         Main.LedgersToolStripMenuItem.PerformClick()
         Dim L As Frm_Ledger = DalvaRen.net.My.MyProject.Forms.Frm_Ledger
