@@ -20,7 +20,7 @@ Public Class Frm_RelRooms
         Using CN As New SqlConnection(CnString)
             CN.Open()
             For Each R As DataGridViewRow In DGV1.SelectedRows
-                Dim CMD As New SqlCommand("update room set gno=0 where rno=@rno and gno=@gno", CN)
+                Dim CMD As New SqlCommand("update room set gno=0,qcheck='',grpname='' where rno=@rno and gno=@gno", CN)
                 CMD.Parameters.AddWithValue("@rno", R.Cells("rno").Value)
                 CMD.Parameters.AddWithValue("@gno", R.Cells("gno").Value)
                 CMD.ExecuteNonQuery()

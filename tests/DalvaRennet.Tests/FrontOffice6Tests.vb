@@ -24,4 +24,30 @@ Public Class FrontOffice6Tests
         Assert.Equal(0, CInt(Harness.Scalar(InHouseBilledOrGrouped)))
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from billhist1")))
     End Sub
+
+    ' Issue 61 (1): after a bill is settled, a room taken out of a group's bill from Browse's "16 Group Details" (Frm_GroupRed)
+    ' gets a bill number that no bill and no other guest holds.
+    <Fact>
+    Public Sub ARoomTakenOutOfAGroupBillTakesNoBillsNumber()
+        EnterRooms()
+        QuickCheckIn("101", "ARUN DAS")
+        CheckOut("101", False)
+        GroupCheckOutTests.GroupOfTwoRooms(True)
+        GroupCheckOutTests.CheckOutGroup(Sub(G, P)
+                                         End Sub)
+        Main.CRegisterBrowsingToolStripMenuItem.PerformClick()
+        Dim B = Application.OpenForms.OfType(Of Frm_Browse).Single
+        B.ButtonDefault.PerformClick()
+        B.DataGrid1.CurrentCell = B.DataGrid1.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Guest Name").Value).Trim.ToUpper = "GUEST 101").Cells("Guest Name")
+        B.GroupDetailsToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_GroupRed).Single
+        For Each I As ListViewItem In F.ListView1.Items
+            I.Checked = I.Text = "101"
+        Next
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.ButtonExecute.PerformClick()
+        Assert.Contains("Process completed succesfully", Harness.Messages)
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from guest g where name='GUEST 101' and (exists (select * from billhist1 b where b.brno=g.brno) or exists (select * from guest o where o.brno=g.brno and o.gno<>g.gno))")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from guest where brno=(select brno from billhist1 where brno<>(select brno from guest where name='ARUN DAS'))")))
+    End Sub
 End Class

@@ -11,9 +11,9 @@ Public Class GroupCheckOutTests
         DalvaRen.net.My.MyProject.Forms.HMSMain.Dispose()
     End Sub
 
-    ' Rooms 101 and 102 checked in and put in group TOUR from the chart's "6 - Include/Exclude/Change Group ID".
-    Public Shared Sub GroupOfTwoRooms()
-        EnterRooms()
+    ' Rooms 101 and 102 (entered first unless Entered) checked in and put in group TOUR from the chart's "6 - Include/Exclude/Change Group ID".
+    Public Shared Sub GroupOfTwoRooms(Optional ByVal Entered As Boolean = False)
+        If Not Entered Then EnterRooms()
         For Each Rno In {"101", "102"}
             QuickCheckIn(Rno, "GUEST " & Rno)
             Dim T As New Timer With {.Interval = 100}

@@ -747,13 +747,15 @@ DECLARE @lrate money
 SELECT TOP 1 @lrate = lrate FROM lttable WHERE @rent BETWEEN samt AND eamt
 SET @nettrent = round(@rent * 100 / (100 + isnull(@lrate, 0) + isnull(@scrate, 0)), 2)
 GO
--- grpred: takes the rooms listed in a work table (gno column) out of a group bill: each gets a bill number (brno) of its own; caller: Frm_GroupRed.vb.
+-- grpred: takes the rooms listed in a work table (gno column) out of a group bill: each gets a bill number (brno) of its own, its gno above every brno in use (so never a settled bill's, which the settlement writes on its guests); caller: Frm_GroupRed.vb.
 CREATE PROCEDURE grpred @brno int, @table varchar(100), @all int = 0
 AS
 SET NOCOUNT ON
+DECLARE @max int
 CREATE TABLE #r (gno int)
 EXEC ('insert into #r (gno) select gno from ' + @table)
-UPDATE guest SET brno = gno WHERE brno = @brno AND gno IN (SELECT gno FROM #r) AND gno <> @brno
+SELECT @max = isnull(max(brno), 0) FROM guest
+UPDATE guest SET brno = gno + @max WHERE brno = @brno AND gno IN (SELECT gno FROM #r)
 GO
 -- invoice_2_bill: raises a client bill (bills, next bno, on the date given) from an invoice with the invoice's client and amounts; caller: Frm_Invoice_2_Bill.vb.
 CREATE PROCEDURE invoice_2_bill @ctrlno int, @txndt datetime
