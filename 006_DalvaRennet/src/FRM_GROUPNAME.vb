@@ -18,10 +18,9 @@ Public Class Frm_GroupName
                 LabelGuestName.Text = rdr("name")
                 Me.LabelGroupName.Text = rdr("grpname")
                 grpnm = rdr("grpname")
+                Me.LabelRoomNo.Text = rdr("rnoa").ToString.Trim
             End If
             rdr.Close()
-
-            Me.LabelRoomNo.Text = G_CO_GNo
 
             cmd.CommandText = "select '' grpname union select distinct grpname from room order by grpname"
             Dim da As New SqlDataAdapter

@@ -38,6 +38,30 @@ Public Class BillPrintTests
         Assert.Contains(Lines, Function(R) CStr(R("narration")).StartsWith("Telephone Call") And CStr(R("HSN CODE")) = "998413")
     End Sub
 
+    ' Issue 65 (1): a special discount (its reason and who allowed it) and a food bill taken at the settlement print as a
+    ' credit and a debit line, at check-out and again from Register Browsing's "4 Show Bill"; the payment is what was taken.
+    <Fact>
+    Public Sub PrintedBillShowsTheSpecialDiscountAndTheFoodBill()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        Dim Bill = PrintedBill("101", Sub(P)
+                                          P.TBSplDiscount.Text = "150"
+                                          P.TBSplDiscReason.Text = "REPEAT GUEST"
+                                          P.TBSplDiscAuth.Text = "GM RAJAN"
+                                          P.TBEXFood.Text = "200"
+                                      End Sub)
+        Main.CRegisterBrowsingToolStripMenuItem.PerformClick()
+        Dim B = Application.OpenForms.OfType(Of Frm_Browse).Single
+        B.ButtonDefault.PerformClick()
+        B.DataGrid1.CurrentCell = B.DataGrid1.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Guest Name").Value).Trim.ToUpper = "RAVI KUMAR").Cells("Guest Name")
+        For Each Printed In {Bill, Drawn(Sub() B.ShowBillToolStripMenuItem.PerformClick())}
+            Dim Lines = Printed.Tables("bill").Rows.Cast(Of DataRow)
+            Assert.Contains(Lines, Function(R) CStr(R("narration")).StartsWith("Special Discount") And CStr(R("amttyp")) = "D" And CDec(R("amt")) = 150D)
+            Assert.Contains(Lines, Function(R) CStr(R("amttyp")) = "C" And CDec(R("amt")) = 200D)
+            Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), Lines.Sum(Function(R) If(CStr(R("amttyp")) = "C", CDec(R("amt")), -CDec(R("amt")))))
+        Next
+    End Sub
+
     ' Rooms 101 and 102 checked in, a call put on 101, Bill Consolidation set as given in HMS Configuration, 102 checked out
     ' to room 101, and 101 checked out in cash with Print Bill: the lines and consolidation list its page was drawn from.
     Private Function TransferAndPrint(ByVal Consolidate As Boolean) As DataSet
@@ -59,13 +83,21 @@ Public Class BillPrintTests
         Return PrintedBill("101")
     End Function
 
-    ' The room checked out in cash with Print Bill: the preview's page is drawn (Screens.BillDrawer); what it drew from is
-    ' the bill print's data set.
-    Private Function PrintedBill(ByVal Rno As String) As DataSet
+    ' The room checked out in cash with Print Bill, after what Settle fills in: the bill its preview drew.
+    Private Function PrintedBill(ByVal Rno As String, Optional ByVal Settle As Action(Of Frm_FinalPayment) = Nothing) As DataSet
+        Return Drawn(Sub() CheckOut(Rno, False, Sub(P)
+                                                    Settle?.Invoke(P)
+                                                    P.CBBill.Checked = True
+                                                End Sub))
+    End Function
+
+    ' What Show does opens the bill's preview: its page is drawn (Screens.BillDrawer); what it drew from is the bill print's
+    ' data set.
+    Private Function Drawn(ByVal Show As Action) As DataSet
         Dim Bill As DataSet = Nothing
         Dim Tick = Screens.BillDrawer(Sub(Failed) If Failed Is Nothing Then Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy)
         Tick.Start()
-        CheckOut(Rno, False, Sub(P) P.CBBill.Checked = True)
+        Show()
         Tick.Stop()
         Assert.NotNull(Bill)
         Return Bill

@@ -50,4 +50,25 @@ Public Class FrontOffice6Tests
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from guest g where name='GUEST 101' and (exists (select * from billhist1 b where b.brno=g.brno) or exists (select * from guest o where o.brno=g.brno and o.gno<>g.gno))")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from guest where brno=(select brno from billhist1 where brno<>(select brno from guest where name='ARUN DAS'))")))
     End Sub
+
+    ' Issue 65 (2): Changing Group Name, opened from the chart's "6 - Include/Exclude/Change Group ID" on a guest, shows
+    ' the guest's room under Room No., not the guest's number.
+    <Fact>
+    Public Sub ChangingGroupNameShowsTheRoom()
+        EnterRooms()
+        QuickCheckIn("101", "ARUN DAS")
+        Dim Shown As String = Nothing
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim G = Application.OpenForms.OfType(Of Frm_GroupName).FirstOrDefault
+                               If G Is Nothing OrElse Not G.Visible Then Exit Sub
+                               T.Stop()
+                               Shown = G.LabelRoomNo.Text
+                               G.ButtonCancel.PerformClick()
+                           End Sub
+        T.Start()
+        ChartAt("101").IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
+        T.Stop()
+        Assert.Equal("101", Shown)
+    End Sub
 End Class

@@ -633,12 +633,13 @@ UPDATE guest SET expecteddep = @expecteddep WHERE gno = @gno
 ELSE
 UPDATE guest SET expecteddep = @expecteddep WHERE grpname = @grpname AND co_date IS NULL AND rtrim(isnull(@grpname, '')) <> ''
 GO
--- createbill: the lines of a room bill as printed, oldest first (with a table name @fname, instead the bill's totals by kind into that table: btype 1 rent and charges 'C' / discount 'D', 2 restaurant, 3 service B and calls, 5 advance 'D', 6 room dues, 7 special discount 'D' / food bill 'C'): a line per day of rent and its charges and taxes, the restaurant, phone and service bills, the calls (epbx, on the bill's date) and the dues of rooms checked out to the room put on the room ('C'), and the advances received ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
+-- createbill: the lines of a room bill as printed, oldest first (with a table name @fname, instead the bill's totals by kind into that table: btype 1 rent and charges 'C' / discount 'D', 2 restaurant, 3 service B and calls, 5 advance 'D', 6 room dues, 7 special discount 'D' / food bill 'C'): a line per day of rent and its charges and taxes, the restaurant, phone and service bills, the calls (epbx, on the bill's date) and the dues of rooms checked out to the room put on the room ('C'), and the advances received ('D'), the food bill taken at the settlement ('C') and its special discount ('D'), with the SAC under HSN CODE; callers: ModuleCreateBill.vb CreateBill/PrintCreatedBill (exec createbill cno,newbillformat3), Frm_BillFormat3.vb.
 CREATE PROCEDURE createbill @cno int, @format int = 0, @fname varchar(500) = ''
 AS
 SET NOCOUNT ON
-DECLARE @company int, @split varchar(10), @txndt datetime
+DECLARE @company int, @split varchar(10), @txndt datetime, @food varchar(100)
 SELECT @company = company, @split = isnull(split, ''), @txndt = txndt FROM billhist1 WHERE cno = @cno
+SELECT @food = rtrim(isnull(foodbillnarration, '')) FROM setting
 IF isnull(@fname, '') <> ''
 BEGIN
 SELECT 1 AS btype, 'C' AS amttyp, isnull(rent, 0) + isnull(otherchgs, 0) + isnull(food, 0) + isnull(extrabed, 0) + isnull(sc, 0) + isnull(lt, 0) + isnull(st, 0) + isnull(cess, 0) + isnull(cess2, 0) AS amt INTO #b FROM billhist WHERE cno = @cno
@@ -667,6 +668,8 @@ UNION ALL SELECT p.txndt, isnull(o.sac, ''), rtrim(isnull(o.name, '')) + ' Bill 
 UNION ALL SELECT @txndt, '998413', 'Telephone Call ' + rtrim(isnull(e.phone_num, '')), 'C', e.amount, 10 FROM epbx e WHERE e.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(e.amount, 0) <> 0
 UNION ALL SELECT isnull(r.txndt, @txndt), '', 'Other Room Dues', 'C', r.amount, 10 FROM roomdues r WHERE r.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(r.amount, 0) <> 0
 UNION ALL SELECT a.txndt, '', 'Advance Receipt No.' + ltrim(str(a.cno)) + ' ' + rtrim(isnull(a.narration, '')), 'D', a.amount, 11 FROM advance a WHERE a.gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(a.company, 0) = isnull(@company, 0) AND (isnull(a.split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(a.amount, 0) <> 0
+UNION ALL SELECT @txndt, '', CASE WHEN @food = '' THEN 'Food Bill' ELSE @food END, 'C', foodbill, 9 FROM billhist1 WHERE cno = @cno AND isnull(foodbill, 0) <> 0
+UNION ALL SELECT @txndt, '', rtrim('Special Discount ' + isnull(spldiscreason, '')), 'D', spldiscount, 12 FROM billhist1 WHERE cno = @cno AND isnull(spldiscount, 0) <> 0
 ) b ORDER BY txndt, o
 GO
 -- createbill2gst: the GST summary of a room bill for the second bill layout, as createbillgst; caller: ModuleBill2.vb.
