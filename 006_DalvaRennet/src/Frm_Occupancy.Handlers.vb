@@ -264,6 +264,7 @@ Partial Public Class Frm_Occupancy
     Private Sub QuickCheckInToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles QuickCheckInToolStripMenuItem.Click
         If GetDrv() = False Then Exit Sub
         If m_GNo <> 0 Then MsgBox("Room " & DRV("rnoa").ToString.Trim & " is Occupied") : Exit Sub
+        If DRV("status") <> " " Then MsgBox("" & DRV("rno") & " is not ready", MsgBoxStyle.OkOnly, "Room Not Ready") : Exit Sub
         Q_RNo = m_RNo
         G_RS_myCtrlNo = 0
         LoadForm(Frm_QCheckUNew)
@@ -339,9 +340,13 @@ Partial Public Class Frm_Occupancy
 
     Private Sub AutoBillingDetailsUpdateEditToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoBillingDetailsUpdateEditToolStripMenuItem.Click
         If GetDrv() = False Or m_GNo = 0 Then Exit Sub
-        Dim Amt As String = InputBox("Auto Billing Amount per Day (0 to stop Auto Billing)", "Auto Billing - Room " & DRV("rnoa").ToString.Trim)
-        If Amt = "" Then Exit Sub
-        ExecuteSQLWithParams("update guest set autobill=case when @amt>0 then 'Y' else 'N' end,autoamt=@amt where gno=@gno", New SqlParameter("@amt", Val(Amt)), New SqlParameter("@gno", m_GNo))
+        Dim Auto As String = InputBox("Auto Billing Item,Quantity,Amount per Day (Amount 0 to stop Auto Billing)", "Auto Billing - Room " & DRV("rnoa").ToString.Trim)
+        If Auto = "" Then Exit Sub
+        Dim A() As String = (Auto & ",,").Split(",")
+        Dim Item As DataRow = GetDRParams("select code from kitmast_v where outlet=@outlet and status=' ' and norate='Y' and name=@name", New SqlParameter("@outlet", Val(GiveNull(RSSETTING("g_autobilloutlet"), 0, 0))), New SqlParameter("@name", A(0).Trim))
+        If Val(A(2)) > 0 And (IsNothing(Item) Or Val(A(1)) = 0) Then MsgBox("Item, Quantity and Rate for the Autobilling Details are not entered properly") : Exit Sub
+        ExecuteSQLWithParams("update guest set autobill=case when @amt>0 then 'Y' else 'N' end,autoamt=@amt,autoitem=@item,autoqty=@qty where gno=@gno", New SqlParameter("@amt", Val(A(2))), _
+            New SqlParameter("@item", If(IsNothing(Item), 0, Item("code")).ToString), New SqlParameter("@qty", Val(A(1)).ToString), New SqlParameter("@gno", m_GNo))
     End Sub
 
     Private Sub ReceiveAdvanceToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReceiveAdvanceToolStripMenuItem.Click

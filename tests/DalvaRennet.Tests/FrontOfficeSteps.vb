@@ -67,8 +67,8 @@ Public Module FrontOfficeSteps
         Return F
     End Function
 
-    ' Quick check-in of a new guest from the chart's menu on the room.
-    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String)
+    ' Quick check-in of a new guest from the chart's menu on the room, after what Fill fills in.
+    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String, Optional ByVal Fill As Action(Of Frm_QCheckUNew) = Nothing)
         ChartAt(Rno).QuickCheckInToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
         F.TbNumberNGName.Text = Name
@@ -78,12 +78,14 @@ Public Module FrontOfficeSteps
         F.TbNumber2ArrivedFrom.Text = "CHENNAI"
         F.TbNumber2StayPeriodinDays.Text = "2"
         F.Button2Next.PerformClick()
+        Fill?.Invoke(F)
         Harness.Answers.Enqueue(DialogResult.Yes)
         F.ButtonFinish.PerformClick()
     End Sub
 
-    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today).
-    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing)
+    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today),
+    ' with the room Block blocked for it if given.
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Block As String = Nothing)
         DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
         Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         N.TbNumberNGName.Text = Name
@@ -97,6 +99,13 @@ Public Module FrontOfficeSteps
         N.TbNumberNOR.Text = "1"
         N.TbNumberRent1.Text = "1500"
         N.ButtonUpdateR.PerformClick()
+        If Block IsNot Nothing Then
+            N.Button3Next.PerformClick()
+            N.Button4Next.PerformClick()
+            N.GridBlock.CurrentCell = N.GridBlock.Rows(0).Cells(0)
+            GetType(Frm_Reservation).GetMethod("GridBlock_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(N, {N.GridBlock, EventArgs.Empty})
+            N.ListView1.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = Block).Checked = True
+        End If
         N.TabControl1.SelectedIndex = 4
         Harness.Answers.Enqueue(DialogResult.Yes)
         N.ButtonUpdate.PerformClick()

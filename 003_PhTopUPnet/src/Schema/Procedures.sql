@@ -613,7 +613,7 @@ SELECT @amt = isnull(autoamt, 0) * CASE WHEN isnumeric(autoqty) = 1 THEN convert
 IF isnull(@amt, 0) = 0 RETURN
 SELECT @bno = isnull(max(bno), 0) + 1 FROM kithist1
 INSERT INTO kithist1 (bno, txndt, outlet, gno, rno, name, pmode, finalamt, txncat, usernm)
-SELECT @bno, @dt, isnull(@outlet, 0), gno, rno, name, 4, @amt, 'AUTO', 'AUTO' FROM guest WHERE gno = @gno
+SELECT @bno, @dt, isnull(@outlet, 0), gno, rno, name, 2, @amt, 'AUTO', 'AUTO' FROM guest WHERE gno = @gno
 INSERT INTO kithist (bno, code, name, qty, rate)
 SELECT @bno, CASE WHEN isnumeric(autoitem) = 1 THEN convert(int, autoitem) ELSE 0 END, 'AUTO BILL', CASE WHEN isnumeric(autoqty) = 1 THEN convert(int, convert(money, autoqty)) ELSE 1 END, isnull(autoamt, 0) FROM guest WHERE gno = @gno
 GO
@@ -1470,13 +1470,13 @@ BEGIN
 RETURN round(@rent * 100 / (100 + isnull((SELECT TOP 1 lrate FROM lttable WHERE @rent BETWEEN samt AND eamt), 0)), 2)
 END
 GO
--- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date; caller: Frm_Occupancy.2.vb.
+-- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date, else 'N'; caller: Frm_Occupancy.2.vb.
 CREATE FUNCTION getblockstatus (@rno int, @dt datetime)
 RETURNS varchar(100)
 AS
 BEGIN
 IF EXISTS (SELECT * FROM sptbrooms b JOIN sptbrs1 d ON d.myctrlno = b.myctrlno JOIN sptbrs r ON r.ctrlno = d.ctrlno WHERE b.rno = @rno AND isnull(b.status1, '') <> 'Y' AND datediff(d, r.arrivaldate, @dt) >= 0 AND datediff(d, @dt, r.departuredate) > 0 AND r.cancelledon IS NULL) RETURN 'Y'
-RETURN ''
+RETURN 'N'
 END
 GO
 -- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.2.vb.
