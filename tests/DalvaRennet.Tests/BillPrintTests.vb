@@ -84,7 +84,7 @@ Public Class BillPrintTests
     End Function
 
     ' The room checked out in cash with Print Bill, after what Settle fills in: the bill its preview drew.
-    Private Function PrintedBill(ByVal Rno As String, Optional ByVal Settle As Action(Of Frm_FinalPayment) = Nothing) As DataSet
+    Friend Shared Function PrintedBill(ByVal Rno As String, Optional ByVal Settle As Action(Of Frm_FinalPayment) = Nothing) As DataSet
         Return Drawn(Sub() CheckOut(Rno, False, Sub(P)
                                                     Settle?.Invoke(P)
                                                     P.CBBill.Checked = True
@@ -93,7 +93,7 @@ Public Class BillPrintTests
 
     ' What Show does opens the bill's preview: its page is drawn (Screens.BillDrawer); what it drew from is the bill print's
     ' data set.
-    Private Function Drawn(ByVal Show As Action) As DataSet
+    Private Shared Function Drawn(ByVal Show As Action) As DataSet
         Dim Bill As DataSet = Nothing
         Dim Tick = Screens.BillDrawer(Sub(Failed) If Failed Is Nothing Then Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy)
         Tick.Start()
