@@ -37,6 +37,7 @@ Public Class Frm_OccStructure
         DGV1.EndEdit()
         Try
             Frm_RoomMaster.SaveTable(DT, "room", "rno", New String() {"rnoa", "roomwing", "gno"}, False)
+            ExecuteSQL("update room set roomtype=(select description from wings where wingno=room.roomwing)")
             MakeOCC()
             RSSETTING = GetDR("select * from setting", 0, 1000000)
             MsgBox("Saved")

@@ -280,7 +280,7 @@ Partial Public Class Frm_Occupancy
         If GetDrv() = False Or m_GNo <> 0 Then Exit Sub
         Dim DR As DataRow = GetDRParams("select top 1 myctrlno from sptbrooms_v where rno=@rno and isnull(status1,'')<>'Y' and datediff(d,arrivaldate,getdate())>=0 and datediff(d,getdate(),departuredate)>=0 order by arrivaldate", _
             New SqlParameter("@rno", m_RNo))
-        CheckInReserved(IIf(IsNothing(DR), Nothing, DR("myctrlno")))
+        CheckInReserved(If(IsNothing(DR), Nothing, DR("myctrlno")))
     End Sub
 
     Private Sub CheckInFromReservationToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckInFromReservationToolStripMenuItem.Click
@@ -288,7 +288,7 @@ Partial Public Class Frm_Occupancy
         Dim DR As DataRow = GetDRParams("select top 1 myctrlno from sptbrs_v1 where datediff(d,arrivaldate,getdate())=0 and isnull(status,'') in ('',' ') " & _
             "and noofrooms-isnull(arrivedrooms,0)-isnull(cancelledrooms,0)>0 and roomtype=(select description from wings where wingno=(select roomwing from room where rno=@rno)) order by arrivaldate", _
             New SqlParameter("@rno", m_RNo))
-        CheckInReserved(IIf(IsNothing(DR), Nothing, DR("myctrlno")))
+        CheckInReserved(If(IsNothing(DR), Nothing, DR("myctrlno")))
     End Sub
 
     Private Sub QuickCheckInCompletionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles QuickCheckInCompletionToolStripMenuItem.Click

@@ -16,7 +16,7 @@ Public Class Frm_Res_Details
     Public Sub MakeDGV()
         Dim DT As New DataTable
         Using Cn As New SqlConnection(CnString)
-            Dim DA As New SqlDataAdapter("select [Room Type]=roomtype,[Rooms]=noofrooms,[Arrived]=arrivedrooms,[Cancelled]=cancelledrooms,[Rent]=convert(varchar(20),isnull(rent,0)),[Food Plan]=fptype,[Blocked Rooms]=dbo.getblocks(myctrlno) from sptbrs1 where ctrlno=@ctrlno order by myctrlno", Cn)
+            Dim DA As New SqlDataAdapter("select [Room Type]=roomtype,[Rooms]=noofrooms,[Arrived]=arrivedrooms,[Cancelled]=cancelledrooms,[Rent]=convert(varchar(20),isnull(rent,0)),[Food Plan]=(select top 1 name from gfoodplan where plantype=sptbrs1.fptype),[Blocked Rooms]=dbo.getblocks(myctrlno) from sptbrs1 where ctrlno=@ctrlno order by myctrlno", Cn)
             DA.SelectCommand.Parameters.AddWithValue("@ctrlno", G_ResDetailsCno)
             DA.Fill(DT)
         End Using

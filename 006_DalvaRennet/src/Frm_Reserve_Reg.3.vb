@@ -142,6 +142,13 @@ Partial Public Class Frm_Reserve_Reg
         Frm_Res_ArrRoom.ShowDialog()
     End Sub
 
+    Private Sub BlockedRoomDetailsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BlockedRoomDetailsToolStripMenuItem.Click
+        G_RS_CtrlNo = Me.DGV1.CurrentRow.Cells("Control No.").Value
+        Frm_Res_ArrRoom.Blocked = True
+        Frm_Res_ArrRoom.Text = "Blocked Room Details"
+        Frm_Res_ArrRoom.ShowDialog()
+    End Sub
+
     Private Sub AdvanceRefundToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AdvanceRefundToolStripMenuItem.Click
 
     End Sub

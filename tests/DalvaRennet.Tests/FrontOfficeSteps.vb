@@ -82,8 +82,8 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
-    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today).
-    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing)
+    ' A reservation of one DELUXE EP room (or Rooms) at 1500 for a new guest from "Reservations", arriving as Arrival says (else today).
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Rooms As Integer = 1)
         DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
         Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         N.TbNumberNGName.Text = Name
@@ -94,7 +94,7 @@ Public Module FrontOfficeSteps
         N.ButtonNew.PerformClick()
         N.ComboBoxRoomType.Text = "DELUXE"
         N.ComboBoxFoodPlan.Text = "EP"
-        N.TbNumberNOR.Text = "1"
+        N.TbNumberNOR.Text = Rooms
         N.TbNumberRent1.Text = "1500"
         N.ButtonUpdateR.PerformClick()
         N.TabControl1.SelectedIndex = 4

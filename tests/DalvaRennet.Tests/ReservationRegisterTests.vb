@@ -1,0 +1,68 @@
+Imports DalvaRen.net
+Imports Xunit
+
+' Issue 67 (1, 2, 3, 6): the chart's check-ins from a reservation on a room without one say so; rooms entered in Room
+' Structure carry their type's name, so Block Rooms in the Reservation Register lists the booking's free rooms of its type;
+' Blocked Room Details lists the blocked rooms; Reservation Details names the food plan.
+Public Class ReservationRegisterTests
+    Inherits HotelWindowTest
+
+    <Fact>
+    Public Sub CheckInFromReservationOnARoomWithoutOneSaysSo()
+        EnterRooms()
+        Dim C = ChartAt("101")
+        C.CheckInFromReservationToolStripMenuItem.PerformClick()
+        C.QuickCheckInTheReservedGuestToolStripMenuItem.PerformClick()
+        Assert.Equal(2, Harness.Messages.Where(Function(M) M = "There is no reservation to check in to this room today").Count)
+    End Sub
+
+    <Fact>
+    Public Sub BlockRoomsListsTheFreeRoomsOfTheBookedTypeAndBlocksThem()
+        Assert.Equal({"101", "102"}, BlockBoth())
+        Assert.Equal("101,102", CStr(Harness.Scalar("select dbo.getblocks(myctrlno) from sptbrs1")))
+    End Sub
+
+    <Fact>
+    Public Sub BlockedRoomDetailsListsTheBlockedRooms()
+        BlockBoth()
+        Dim Rooms As New List(Of String)
+        OpenedFormsFrontOfficeTests.FromRegister(Of Frm_Res_ArrRoom)(Function(R) R.BlockedRoomDetailsToolStripMenuItem,
+            Sub(D) Rooms.AddRange(D.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(X) CStr(X.Cells("Room No").Value).Trim)))
+        Assert.Equal({"101", "102"}, Rooms)
+    End Sub
+
+    <Fact>
+    Public Sub ReservationDetailsNameTheFoodPlan()
+        EnterRooms()
+        Reserve("RAVI KUMAR")
+        Dim R As Frm_Reserve_Reg = DalvaRen.net.My.MyProject.Forms.Frm_Reserve_Reg
+        LoadForm(R)
+        R.RBShowAll.Checked = True
+        R.DGV1.CurrentCell = R.DGV1.Rows(0).Cells("Guest Name")
+        Dim Plan As String = Nothing
+        R.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim D = Application.OpenForms.OfType(Of Frm_Res_Details).Single
+                                            Plan = CStr(D.DGV1.Rows(0).Cells("Food Plan").Value)
+                                            D.Close()
+                                        End Sub))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(R.DGV1, {EventArgs.Empty})
+        Assert.Equal("EP", Plan)
+    End Sub
+
+    ' Rooms 101 and 102 entered, a booking of two DELUXE rooms arriving today, and both rooms it lists blocked from the
+    ' register's Block Rooms: the rooms it listed.
+    Private Function BlockBoth() As List(Of String)
+        EnterRooms()
+        Reserve("RAVI KUMAR", Rooms:=2)
+        Dim Listed As New List(Of String)
+        OpenedFormsFrontOfficeTests.FromRegister(Of Frm_ResBlock)(Function(R) R.BlockRoomsToolStripMenuItem,
+            Sub(B)
+                For I As Integer = 0 To B.CLB1.Items.Count - 1
+                    Listed.Add(CStr(B.CLB1.Items(I)))
+                    B.CLB1.SetItemChecked(I, True)
+                Next
+                B.ButtonUpdate.PerformClick()
+            End Sub)
+        Return Listed
+    End Function
+End Class
