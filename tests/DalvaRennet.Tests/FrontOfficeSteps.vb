@@ -83,9 +83,9 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
-    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today),
-    ' with the room Block blocked for it if given.
-    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Block As String = Nothing)
+    ' A reservation of one DELUXE EP room (or Rooms) at 1500 for a new guest from "Reservations", arriving as Arrival says (else
+    ' today), with the room Block blocked for it if given.
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Block As String = Nothing, Optional ByVal Rooms As Integer = 1)
         DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
         Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         N.TbNumberNGName.Text = Name
@@ -96,7 +96,7 @@ Public Module FrontOfficeSteps
         N.ButtonNew.PerformClick()
         N.ComboBoxRoomType.Text = "DELUXE"
         N.ComboBoxFoodPlan.Text = "EP"
-        N.TbNumberNOR.Text = "1"
+        N.TbNumberNOR.Text = Rooms
         N.TbNumberRent1.Text = "1500"
         N.ButtonUpdateR.PerformClick()
         If Block IsNot Nothing Then
