@@ -453,7 +453,14 @@ Partial Public Class Frm_Occupancy
         Dim Rent As String = InputBox("New Rent of Room " & DRV("rnoa").ToString.Trim & " from today", "Change in Rent", DRV("rent"))
         If Rent = "" Then Exit Sub
         If Val(Rent) <= 0 Then MsgBox("Enter a valid Rent") : Exit Sub
-        ExecuteSQLWithParams("update guest set rent=@rent,nettrent=@rent where gno=@gno insert into acclog (gno,narration,usernm,computer,txndt) values (@gno,@narration,@usernm,@computer,getdate())", _
+        ' The stay's rent segments (grent): the rent so far from the check-in day up to today's check-out hour, the new one
+        ' from it on; a second change the same day replaces the first.
+        ExecuteSQLWithParams("if not exists(select * from grent where gno=@gno) insert into grent (gno,rno,male,female,rent,nettrent,discount,ci_date,co_date) " & _
+            "select gno,rno,male,female,rent,case when lttype=1 then nettrent else rent end,discount,@ci,@from from guest where gno=@gno " & _
+            "delete from grent where gno=@gno and ci_date>=@from update grent set co_date=@from where gno=@gno and co_date>@from " & _
+            "insert into grent (gno,rno,male,female,rent,nettrent,discount,ci_date,co_date) select gno,rno,male,female,@rent,@rent,discount,@from,@to from guest where gno=@gno " & _
+            "update guest set rent=@rent,nettrent=@rent where gno=@gno insert into acclog (gno,narration,usernm,computer,txndt) values (@gno,@narration,@usernm,@computer,getdate())", _
+            New SqlParameter("@ci", CDate(DRV("ci_date")).Date), New SqlParameter("@from", CDate(Format(Now, "dd MMM yyyy") & " " & G_12NoonSTR)), New SqlParameter("@to", #12/31/2099#), _
             New SqlParameter("@rent", Val(Rent)), New SqlParameter("@gno", m_GNo), New SqlParameter("@narration", "Rent changed during the stay from " & DRV("rent") & " to " & Val(Rent)), _
             New SqlParameter("@usernm", User.Name), New SqlParameter("@computer", ThisComputerName))
         CreateOCC()
@@ -464,7 +471,7 @@ Partial Public Class Frm_Occupancy
         Dim CI As String = InputBox("Check-In Date/Time of Room " & DRV("rnoa").ToString.Trim, "Check-In Date", FormatDate(DRV("ci_date"), "dd MMM yyyy HH:mm"))
         If CI = "" Then Exit Sub
         If Not IsDate(CI) OrElse CDate(CI) > Now Then MsgBox("Invalid Date") : Exit Sub
-        ExecuteSQLWithParams("update guest set ci_date=@ci where gno=@gno", New SqlParameter("@ci", CDate(CI)), New SqlParameter("@gno", m_GNo))
+        ExecuteSQLWithParams("update guest set ci_date=@ci,ci_time=convert(varchar(8),@ci,108) where gno=@gno", New SqlParameter("@ci", CDate(CI)), New SqlParameter("@gno", m_GNo))
         CreateOCC()
     End Sub
 
@@ -491,7 +498,7 @@ Partial Public Class Frm_Occupancy
         If GetDrv() = False Or m_GNo = 0 Then Exit Sub
         Dim EB As String = InputBox("Extra Bed Charges per Day for Room " & DRV("rnoa").ToString.Trim & " (0 to delete)", "Extra Bed", GiveNull(DRV("extrabedcharges"), 0, 0))
         If EB = "" Then Exit Sub
-        ExecuteSQLWithParams("update guest set extrabedcharges=@eb,extrabed=case when @eb>0 then 1 else 0 end where gno=@gno", New SqlParameter("@eb", Val(EB)), New SqlParameter("@gno", m_GNo))
+        ExecuteSQLWithParams("update guest set extrabedcharges=@eb,extrabed=@eb where gno=@gno", New SqlParameter("@eb", Val(EB)), New SqlParameter("@gno", m_GNo))
     End Sub
 
     Private Sub AEditSTOPSERVICEBILLSSettingToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AEditSTOPSERVICEBILLSSettingToolStripMenuItem.Click

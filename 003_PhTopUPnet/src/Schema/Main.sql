@@ -2259,7 +2259,7 @@ GO
 
 CREATE TABLE rentperiod (
     [ctrlno] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [edt] varchar(100) NULL DEFAULT '',
+    [edt] datetime NULL,
     [rtype] int NULL DEFAULT 0,
     [sdt] datetime NULL
 )

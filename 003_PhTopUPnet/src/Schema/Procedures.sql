@@ -711,12 +711,12 @@ AS
 SET NOCOUNT ON
 UPDATE linker SET fy = dbo.findfy(company, @dt)
 GO
--- findrent: the tariff of a room for a rent type on a date: rentmaster's single rent for one head, double for more (the internet rents renti1/renti2 when @inet is 1); caller: Module4.vb GetTariff.
+-- findrent: the tariff of a room for a rent type on a date: the rents (rentmaster) of that rent type's period the date falls in, the single rent for one head, double for more (the internet rents renti1/renti2 when @inet is 1); caller: Module4.vb GetTariff.
 CREATE PROCEDURE findrent @rtype int, @rnoa varchar(20), @heads int, @dt datetime, @inet int = 0, @tariff decimal(18,0) = NULL OUTPUT
 AS
 SET NOCOUNT ON
 SELECT TOP 1 @tariff = CASE WHEN isnull(@heads, 1) <= 1 THEN CASE WHEN @inet = 1 THEN renti1 ELSE rent1 END ELSE CASE WHEN @inet = 1 THEN renti2 ELSE rent2 END END
-FROM rentmaster WHERE rtypectrlno = @rtype AND rno = (SELECT TOP 1 rno FROM room WHERE rtrim(rnoa) = rtrim(@rnoa))
+FROM rentmaster WHERE rtypectrlno = (SELECT TOP 1 ctrlno FROM rentperiod WHERE rtype = @rtype AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0 ORDER BY sdt DESC) AND rno = (SELECT TOP 1 rno FROM room WHERE rtrim(rnoa) = rtrim(@rnoa))
 SET @tariff = isnull(@tariff, 0)
 GO
 -- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.4.vb, Modulenew.vb.
@@ -1432,7 +1432,7 @@ GO
 CREATE PROCEDURE updtrentperiod @rtype int
 AS
 SET NOCOUNT ON
-UPDATE rentperiod SET edt = convert(varchar(11), dateadd(d, -1, (SELECT min(r.sdt) FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)), 106)
+UPDATE rentperiod SET edt = dateadd(d, -1, (SELECT min(r.sdt) FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt))
 WHERE rtype = @rtype AND EXISTS (SELECT * FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)
 GO
 -- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.4.vb, Modulenew.vb.
