@@ -342,7 +342,8 @@ x:
     End Sub
 
     Private Sub Grid1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid1.SelectionChanged
-        If IsNothing(Grid1.CurrentRow) Then Exit Sub
+        ' Mono's grid clears its selection as FormClosed disposes the form, after Grid3 is disposed: nothing to reload then.
+        If IsNothing(Grid1.CurrentRow) OrElse Disposing Then Exit Sub
         ' All check cells are cleared first, so only the current row stays marked before Grid3
         ' reloads.
         For Each R As DataGridViewRow In Grid1.Rows
