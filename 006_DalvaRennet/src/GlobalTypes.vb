@@ -54,8 +54,8 @@ Public Enum PERSON
 End Enum
 
 Public Enum LSEnum
-    CASH = 0
-    CREDIT = 1
-    CHEQUE = 2
-    GL = 3
+    CASH = 1
+    CREDIT = 2
+    CHEQUE = 3
+    GL = 4
 End Enum

@@ -87,4 +87,29 @@ Public Class DaysCollectionsTests
         Assert.False(F.DGV1.Columns("MonthStart").Visible)
         Assert.Equal(0, F.DGV1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
     End Sub
+
+    ' Issue 67 (4): a booking's cash advance of 1000 taken on the booking form and a card receipt of 500 from the
+    ' Register's "Receive Advance": Advance Details names their modes, and Days Collections counts each under its mode.
+    <Fact>
+    Public Sub ReservationAdvancesKeepTheirModes()
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.Reserve("SARA", Advance:="1000")
+        OpenedFormsFrontOfficeTests.FromRegister(Of Frm_ResADV)(Function(G) G.ReceiveAdvanceToolStripMenuItem,
+                                                                Sub(A)
+                                                                    A.ComboBoxMOP.SelectedIndex = 1
+                                                                    A.TBAmount.Text = "500"
+                                                                    Harness.Answers.Enqueue(DialogResult.Yes)
+                                                                    A.ButtonUpdate.PerformClick()
+                                                                End Sub)
+        Dim Modes As List(Of String) = Nothing
+        OpenedFormsFrontOfficeTests.FromRegister(Of Frm_ResAD)(Function(G) G.AdvanceDetailsToolStripMenuItem,
+                                                               Sub(D) Modes = D.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Amount").Value) & "|" & CStr(R.Cells("Mode").Value)).ToList)
+        Assert.Equal({"1000.00|CASH", "500.00|CREDIT CARD"}, Modes)
+        Dim Printed As List(Of String) = Nothing
+        Collections(Printed)
+        Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
+        Assert.Equal({"1000.00|0.00", "0.00|500.00"}, F.Grid1.Rows.Cast(Of DataGridViewRow).Where(Function(R) CStr(R.Cells(1).Value) = "Adv.Ag.Reservations").Select(Function(R) CStr(R.Cells(3).Value) & "|" & CStr(R.Cells(4).Value)))
+        Dim Table As DataTable = F.Report.Database.Tables("Command").Data
+        Assert.Equal({"1000.00|0.00", "0.00|500.00"}, Table.Rows.Cast(Of DataRow).Where(Function(R) CStr(R("billtype")).Trim = "Reservation.Advance").Select(Function(R) CDec(R("cash")).ToString("0.00") & "|" & CDec(R("crcard")).ToString("0.00")))
+    End Sub
 End Class

@@ -82,8 +82,9 @@ Public Module FrontOfficeSteps
         F.ButtonFinish.PerformClick()
     End Sub
 
-    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today).
-    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing)
+    ' A reservation of one DELUXE EP room at 1500 for a new guest from "Reservations", arriving as Arrival says (else today),
+    ' with the advance given paid in cash.
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Advance As String = "")
         DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
         Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         N.TbNumberNGName.Text = Name
@@ -97,6 +98,7 @@ Public Module FrontOfficeSteps
         N.TbNumberNOR.Text = "1"
         N.TbNumberRent1.Text = "1500"
         N.ButtonUpdateR.PerformClick()
+        If Advance <> "" Then N.TbNumberAdvance.Text = Advance
         N.TabControl1.SelectedIndex = 4
         Harness.Answers.Enqueue(DialogResult.Yes)
         N.ButtonUpdate.PerformClick()

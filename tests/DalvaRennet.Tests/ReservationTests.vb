@@ -101,7 +101,7 @@ Public Class ReservationTests
         F.Button4Next.PerformClick()
         Harness.Answers.Enqueue(DialogResult.Yes)
         F.ButtonUpdate.PerformClick()
-        Assert.Equal(2, CInt(Harness.Scalar("select mop from sptbrs_ad where amount=2000")))
+        Assert.Equal(3, CInt(Harness.Scalar("select mop from sptbrs_ad where amount=2000")))
         Assert.Equal("445566", CStr(Harness.Scalar("select crnum from sptbrs_ad where amount=2000")))
     End Sub
 

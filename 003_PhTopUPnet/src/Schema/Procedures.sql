@@ -294,7 +294,7 @@ IF datediff(d, @fromdate, @tdt) >= 0 AND datediff(d, @fdt, @todate) >= 0 RETURN 
 RETURN 0
 END
 GO
--- mop, advancemop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits them; callers: Frm_BNQDisp.vb, Frm_MIS.5.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
+-- mop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits banqadv's; caller: Frm_BNQDisp.vb. advancemop: the name of an advance's mop (advance, sptbrs_ad, sptbrs_noshow: 1 cash, 2 credit card, 3 cheque/DD, 4 GL), as frm_mis2.vb and Frm_AdvInd.vb read them; callers: Frm_MIS.5.vb, Frm_ResAD.vb, Frm_ResNSList.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
 CREATE FUNCTION mop (@mop int)
 RETURNS varchar(100)
 AS
@@ -313,7 +313,7 @@ CREATE FUNCTION advancemop (@mop int)
 RETURNS varchar(100)
 AS
 BEGIN
-RETURN dbo.mop(@mop)
+RETURN CASE @mop WHEN 1 THEN 'CASH' WHEN 2 THEN 'CREDIT CARD' WHEN 3 THEN 'CHEQUE/DD' WHEN 4 THEN 'GL A/C' ELSE '' END
 END
 GO
 -- getbofy: 1 April of the financial year a date falls in; caller: Frm_AgeAnalysis.vb.
