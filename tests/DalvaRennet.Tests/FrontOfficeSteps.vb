@@ -84,8 +84,8 @@ Public Module FrontOfficeSteps
     End Sub
 
     ' A reservation of one DELUXE EP room (or Rooms) at 1500 for a new guest from "Reservations", arriving as Arrival says (else
-    ' today), with the room Block blocked for it if given.
-    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Block As String = Nothing, Optional ByVal Rooms As Integer = 1)
+    ' today), with the room Block blocked for it if given and the advance given paid in cash.
+    Public Sub Reserve(ByVal Name As String, Optional ByVal Arrival As Date = Nothing, Optional ByVal Block As String = Nothing, Optional ByVal Rooms As Integer = 1, Optional ByVal Advance As String = "")
         DalvaRen.net.My.MyProject.Forms.HMSMain.ReservationsToolStripMenuItem.PerformClick()
         Dim N As Frm_Reservation = DalvaRen.net.My.MyProject.Forms.Frm_Reservation
         N.TbNumberNGName.Text = Name
@@ -106,6 +106,7 @@ Public Module FrontOfficeSteps
             GetType(Frm_Reservation).GetMethod("GridBlock_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(N, {N.GridBlock, EventArgs.Empty})
             N.ListView1.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = Block).Checked = True
         End If
+        If Advance <> "" Then N.TbNumberAdvance.Text = Advance
         N.TabControl1.SelectedIndex = 4
         Harness.Answers.Enqueue(DialogResult.Yes)
         N.ButtonUpdate.PerformClick()
