@@ -305,6 +305,18 @@ Partial Public Class Frm_FinalPayment
             Else
                 CO_ARRAY = Frm_GrpCheckOut.CO_ARRAY
             End If
+            ' The receipts on the split side are settled on the Split row (row 0), off the Main row the check-out filled.
+            Dim SplitAdv As Decimal = 0
+            CMDC.CommandText = "select isnull(sum(amount),0) from advance where gno=@gno and company=1 and split='Y'"
+            For Each Gno As String In IIf(G_Cry.CryNo = 0, G_CO_GNo.ToString, m_GNOS).Split(",")
+                CMDC.Parameters.Clear()
+                CMDC.Parameters.AddWithValue("@gno", CInt(Gno))
+                SplitAdv += CMDC.ExecuteScalar
+            Next
+            If SplitAdv <> 0 Then
+                CO_ARRAY(0, 0) = 1 : CO_ARRAY(0, 1) = CO_ARRAY(1, 1) : CO_ARRAY(0, 6) = -SplitAdv : CO_ARRAY(0, 8) = "Y"
+                CO_ARRAY(1, 6) += SplitAdv
+            End If
 
             Dim IJ As Integer
 

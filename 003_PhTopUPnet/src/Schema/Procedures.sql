@@ -823,7 +823,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, and group bill number brno: the one its registration number has in house, else one above every brno in use, so never a settled bill's, which the settlement writes on its guests) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
@@ -832,7 +832,7 @@ CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add
 @dobm int = 0, @dobd int = 0, @domm int = 0, @domd int = 0, @extrabedcharges money = 0, @gstin varchar(50) = '', @extrabed decimal(18,2) = 0, @food decimal(18,2) = 0, @otacommctrlno numeric(18,0) = 0
 AS
 SET NOCOUNT ON
-DECLARE @gno int, @brno int, @rent1 money
+DECLARE @gno int, @rent1 money
 IF NOT EXISTS (SELECT * FROM room WHERE rno = @rno)
 BEGIN
 RAISERROR('Room not found', 16, 1)
@@ -845,14 +845,12 @@ RETURN
 END
 SELECT @gno = isnull(max(gno), 0) + 1 FROM guest
 IF isnull(@eno, 0) = 0 SET @eno = @gno
-SELECT TOP 1 @brno = brno FROM guest WHERE eno = @eno AND co_date IS NULL AND isnull(brno, 0) <> 0
-IF @brno IS NULL SELECT @brno = isnull(max(brno), 0) + 1 FROM guest
 SET @rent1 = CASE WHEN isnull(@rent, 0) = 0 THEN @nettrent ELSE @rent END
 INSERT INTO guest (gno, eno, brno, grno, rno, pmode, name, add1, add2, add3, city, state, pin, phone, fax, email, rent, nettrent, discount, sc, company, cno, ci_date, ci_time, male, female, child, nationality, address, foodplan,
 expecteddep, lt, fp_details, arrivedfrom, destination, autobill, autoamt, autoitem, autoqty, voucherno, idtype, idno, carno, qcheck, renttype1, lttype, nettrentexcludingst, stopextra, mktmgr, st, extrabedcharges, gstin, extrabed, food, otacommctrlno, userchkin, split, grpname, grpcounter)
-VALUES (@gno, @eno, @brno, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @cno, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
+VALUES (@gno, @eno, 0, @eno, @rno, @pmode, @name, @add1, @add2, @add3, @city, @state, @pin, @phone, @fax, @email, @rent1, @nettrent, @rent1 * isnull(@discrate, 0) / 100, @scrate, @company, @cno, isnull(@ci_date, getdate()), convert(varchar(8), isnull(@ci_date, getdate()), 108), @male, @female, @child, @nationality, @address, @foodplan,
 @expecteddep, @lt, @fp_details, @arrivedfrom, @destination, @autobill, @autoamt, @autoitem, @autoqty, @voucherno, @idtype, @idno, @carno, @qcheck, @renttype, @lttype, @nrexst, @stopextra, @mktmgr, @st, @extrabedcharges, @gstin, @extrabed, @food, @otacommctrlno, (SELECT TOP 1 usernm FROM comuser WHERE [host_id] = host_id()), 'N',
-isnull((SELECT TOP 1 grpname FROM guest WHERE brno = @brno AND gno <> @gno), ''), (SELECT count(*) FROM guest WHERE brno = @brno))
+isnull((SELECT TOP 1 grpname FROM guest WHERE eno = @eno AND co_date IS NULL AND gno <> @gno), ''), (SELECT count(*) FROM guest WHERE eno = @eno AND co_date IS NULL))
 IF @@ERROR <> 0
 BEGIN
 RAISERROR('Error in Check-In', 16, 1)
@@ -987,17 +985,17 @@ isnull((SELECT max(sno) FROM phone WHERE outlet = @outlet), 0) + 1, (SELECT TOP 
 SET @cno = @@IDENTITY
 INSERT INTO phhist (cno, partic, amount) SELECT @cno, name, amt FROM #l
 GO
--- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18: with the bills and calls put on the room in item1..item10, less the restaurant's, which come off room service receivable 24), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), each advance debited by its mode (1 cash 1, 2 card 22, others bills receivable 23) and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
+-- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18: with the bills and calls put on the room in item1..item10, less the restaurant's, which come off room service receivable 24), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), each advance of the bill's company and side (split, as createbill prints them) debited by its mode (1 cash 1, 2 card 22, others bills receivable 23) and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
 CREATE PROCEDURE pbvc @cno int
 AS
 SET NOCOUNT ON
-DECLARE @company int, @fy int, @txndt datetime, @bno int, @mop int, @gl int, @grno int, @adv money, @due money
+DECLARE @company int, @fy int, @txndt datetime, @bno int, @mop int, @gl int, @grno int, @adv money, @due money, @split varchar(10)
 IF NOT EXISTS (SELECT * FROM billhist1 WHERE cno = @cno)
 BEGIN
 RAISERROR('Bill not found', 16, 1)
 RETURN
 END
-SELECT @company = isnull(company, 1), @txndt = isnull(txndt, getdate()), @bno = CASE WHEN isnumeric(bno) = 1 THEN convert(int, bno) ELSE 0 END, @mop = isnull(mop, 0), @gl = CASE WHEN isnumeric(glactno) = 1 THEN convert(int, glactno) ELSE 0 END FROM billhist1 WHERE cno = @cno
+SELECT @company = isnull(company, 1), @txndt = isnull(txndt, getdate()), @bno = CASE WHEN isnumeric(bno) = 1 THEN convert(int, bno) ELSE 0 END, @mop = isnull(mop, 0), @gl = CASE WHEN isnumeric(glactno) = 1 THEN convert(int, glactno) ELSE 0 END, @split = isnull(split, '') FROM billhist1 WHERE cno = @cno
 SET @fy = dbo.findfy(@company, @txndt)
 DELETE FROM vouchers WHERE txntype = 'HB' AND txnno2 = @cno
 SELECT @grno = isnull(max(grno), 0) + 1 FROM vouchers
@@ -1011,7 +1009,7 @@ INSERT INTO #v SELECT 13, sum(isnull(discount, 0)), 'D', 'DISCOUNT ON ROOM RENT'
 INSERT INTO #v SELECT 63, isnull(spldiscount, 0), 'D', 'SPECIAL DISCOUNT' FROM billhist1 WHERE cno = @cno
 INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
 UPDATE #v SET amt = amt - isnull((SELECT sum(amt) FROM #v WHERE actnum = 24), 0) WHERE actnum = 18
-INSERT INTO #v SELECT CASE WHEN mop = 2 THEN 22 WHEN mop = 1 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND isnull(amount, 0) <> 0
+INSERT INTO #v SELECT CASE WHEN mop = 2 THEN 22 WHEN mop = 1 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND (isnull(split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(amount, 0) <> 0
 SELECT @due = isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 0) FROM #v
 INSERT INTO #v SELECT CASE WHEN @mop = 0 THEN 1 WHEN @mop = 1 THEN 22 WHEN @gl <> 0 THEN @gl ELSE 23 END, abs(@due), CASE WHEN @due >= 0 THEN 'D' ELSE 'C' END, 'BILL NO.' + ltrim(str(@bno))
 INSERT INTO vouchers (company, fy, grno, txndt, tmstmp, actnum, amt, amttyp, partic, billno, txnno2, txntype)
