@@ -30,6 +30,9 @@ Public Class Frm_Checkout
         DT.Columns.Add("Discount", GetType(Decimal))
         DT.Columns.Add("Service Charge", GetType(Decimal))
         DT.Columns.Add("Others", GetType(Decimal))
+        DT.Columns.Add("Luxury Tax", GetType(Decimal))
+        DT.Columns.Add("GST", GetType(Decimal))
+        DT.Columns.Add("Cess", GetType(Decimal))
         DGV1.DataSource = DT
     End Sub
 
@@ -48,8 +51,12 @@ Public Class Frm_Checkout
                 R("Discount") = Val(GiveNull(Arr(I)(7), 0, 0))
                 R("Service Charge") = Val(GiveNull(Arr(I)(15), 0, 0))
                 R("Others") = 0
+                Dim Taxes As Decimal() = GetDayTaxes(G_CO_GNo, Arr(I))
+                R("Luxury Tax") = Taxes(0)
+                R("GST") = Taxes(1)
+                R("Cess") = Taxes(2) + Taxes(3)
                 DT.Rows.Add(R)
-                Tot += R("Rent") + R("Extra Bed") + R("Food") + R("Service Charge") - R("Discount")
+                Tot += R("Rent") + R("Extra Bed") + R("Food") + R("Service Charge") - R("Discount") + R("Luxury Tax") + R("GST") + R("Cess")
             End If
         Next
         Using CN As New SqlConnection(CnString)

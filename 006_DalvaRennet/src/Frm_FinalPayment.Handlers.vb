@@ -254,8 +254,9 @@ Partial Public Class Frm_FinalPayment
                         Dim Food As Decimal = Val(GiveNull(Arr(L)(4), 0, 0))
                         Dim Disc As Decimal = Val(GiveNull(Arr(L)(7), 0, 0))
                         Dim SC As Decimal = Val(GiveNull(Arr(L)(15), 0, 0))
+                        Dim Taxes As Decimal() = GetDayTaxes(Gnos(I), Arr(L))
                         CMD.Parameters.Clear()
-                        CMD.CommandText = "insert into billhist (cno,gno,rno,txndt,rent,extrabed,food,discount,sc,total,item1,item2,item3,item4,item5,item6,item7,item8,item9,item10) values (@cno,@gno,@rno,@txndt,@rent,@extrabed,@food,@discount,@sc,@total,@item1,@item2,@item3,@item4,@item5,@item6,@item7,@item8,@item9,@item10)"
+                        CMD.CommandText = "insert into billhist (cno,gno,rno,txndt,rent,extrabed,food,discount,sc,total,item1,item2,item3,item4,item5,item6,item7,item8,item9,item10,lt,st,cess,cess2,lrate) values (@cno,@gno,@rno,@txndt,@rent,@extrabed,@food,@discount,@sc,@total,@item1,@item2,@item3,@item4,@item5,@item6,@item7,@item8,@item9,@item10,@lt,@st,@cess,@cess2,@lrate)"
                         CMD.Parameters.AddWithValue("@cno", MainCno)
                         CMD.Parameters.AddWithValue("@gno", Gnos(I))
                         CMD.Parameters.AddWithValue("@rno", CInt(Val(GiveNull(Arr(L)(18), 0, 0))))
@@ -268,7 +269,12 @@ Partial Public Class Frm_FinalPayment
                         For K As Integer = 1 To 10
                             CMD.Parameters.AddWithValue("@item" & K, Items(K))
                         Next
-                        CMD.Parameters.AddWithValue("@total", Rent + ExBed + Food + SC - Disc + Items.Sum)
+                        CMD.Parameters.AddWithValue("@lt", Taxes(0))
+                        CMD.Parameters.AddWithValue("@st", Taxes(1))
+                        CMD.Parameters.AddWithValue("@cess", Taxes(2))
+                        CMD.Parameters.AddWithValue("@cess2", Taxes(3))
+                        CMD.Parameters.AddWithValue("@lrate", Taxes(4))
+                        CMD.Parameters.AddWithValue("@total", Rent + ExBed + Food + SC - Disc + Items.Sum + Taxes(0) + Taxes(1) + Taxes(2) + Taxes(3))
                         CMD.ExecuteNonQuery()
                         Items = New Decimal(10) {}
                     Next

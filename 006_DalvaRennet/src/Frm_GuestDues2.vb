@@ -30,7 +30,8 @@ Public Class Frm_GuestDues2
             If Not IsNothing(Arr) Then
                 For I As Integer = 0 To Arr.GetUpperBound(0) - 1
                     If Not IsNothing(Arr(I)) Then
-                        Amt += Val(GiveNull(Arr(I)(1), 0, 0)) + Val(GiveNull(Arr(I)(2), 0, 0)) + Val(GiveNull(Arr(I)(4), 0, 0)) + Val(GiveNull(Arr(I)(15), 0, 0)) - Val(GiveNull(Arr(I)(7), 0, 0))
+                        Dim Taxes As Decimal() = GetDayTaxes(R("gno"), Arr(I))
+                        Amt += Val(GiveNull(Arr(I)(1), 0, 0)) + Val(GiveNull(Arr(I)(2), 0, 0)) + Val(GiveNull(Arr(I)(4), 0, 0)) + Val(GiveNull(Arr(I)(15), 0, 0)) - Val(GiveNull(Arr(I)(7), 0, 0)) + Taxes(0) + Taxes(1) + Taxes(2) + Taxes(3)
                     End If
                 Next
             End If

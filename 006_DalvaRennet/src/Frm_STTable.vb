@@ -22,7 +22,6 @@ Public Class Frm_STTable
         For Each C As DataColumn In DT.Columns
             If Not C.AutoIncrement Then Cols.Add(C.ColumnName)
         Next
-        Dim SQL As String = "insert into " & TableName & " ([" & String.Join("],[", Cols) & "]) values (@p" & String.Join(",@p", Enumerable.Range(0, Cols.Count)) & ")"
         Using Cn As New SqlConnection(CnString)
             Cn.Open()
             Dim Tr As SqlTransaction = Cn.BeginTransaction
@@ -31,9 +30,11 @@ Public Class Frm_STTable
                 Cmd.ExecuteNonQuery()
                 For Each R As DataRow In DT.Rows
                     If R.RowState = DataRowState.Deleted Then Continue For
-                    Cmd = New SqlCommand(SQL, Cn, Tr)
-                    For I As Integer = 0 To Cols.Count - 1
-                        Cmd.Parameters.AddWithValue("@p" & I, R(Cols(I)))
+                    ' A blank cell is left out, so that the column takes its default.
+                    Dim Given As List(Of String) = Cols.FindAll(Function(C) Not IsDBNull(R(C)))
+                    Cmd = New SqlCommand("insert into " & TableName & " ([" & String.Join("],[", Given) & "]) values (@p" & String.Join(",@p", Enumerable.Range(0, Given.Count)) & ")", Cn, Tr)
+                    For I As Integer = 0 To Given.Count - 1
+                        Cmd.Parameters.AddWithValue("@p" & I, R(Given(I)))
                     Next
                     Cmd.ExecuteNonQuery()
                 Next

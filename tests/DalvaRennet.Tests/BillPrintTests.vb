@@ -61,7 +61,7 @@ Public Class BillPrintTests
 
     ' The room checked out in cash with Print Bill: the preview's page is drawn (Screens.BillDrawer); what it drew from is
     ' the bill print's data set.
-    Private Function PrintedBill(ByVal Rno As String) As DataSet
+    Friend Shared Function PrintedBill(ByVal Rno As String) As DataSet
         Dim Bill As DataSet = Nothing
         Dim Tick = Screens.BillDrawer(Sub(Failed) If Failed Is Nothing Then Bill = CType(GetType(ModuleCreateBill).GetField("DS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), DataSet).Copy)
         Tick.Start()

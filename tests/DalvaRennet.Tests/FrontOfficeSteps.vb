@@ -67,8 +67,8 @@ Public Module FrontOfficeSteps
         Return F
     End Function
 
-    ' Quick check-in of a new guest from the chart's menu on the room.
-    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String)
+    ' Quick check-in of a new guest from the chart's menu on the room (at the rent given, LT exempted if told).
+    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String, Optional ByVal Rent As String = Nothing, Optional ByVal LTExempt As Boolean = False)
         ChartAt(Rno).QuickCheckInToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
         F.TbNumberNGName.Text = Name
@@ -77,6 +77,8 @@ Public Module FrontOfficeSteps
         F.TbNumber2Male.Text = "1"
         F.TbNumber2ArrivedFrom.Text = "CHENNAI"
         F.TbNumber2StayPeriodinDays.Text = "2"
+        If Rent IsNot Nothing Then F.TbNumber2Rent.Text = Rent
+        F.CheckLT.Checked = LTExempt
         F.Button2Next.PerformClick()
         Harness.Answers.Enqueue(DialogResult.Yes)
         F.ButtonFinish.PerformClick()

@@ -73,14 +73,12 @@ Public Class MisReportsTests
 
     <Fact>
     Public Sub BusinessTodayListsTheDaysRooms()
-        ' The room tax slab and the luxury tax's on-tariff period of the month, from "Service Tax" and "LT On Tariff Settings".
+        ' The room tax slab and the luxury tax's on-tariff period of the month, from "Service Tax" (the cells not typed left
+        ' blank, On Tariff too: issue 69, 3) and "LT On Tariff Settings".
         Main.ServiceTaxToolStripMenuItem.PerformClick()
         Dim S = Application.OpenForms.OfType(Of Frm_STTable).Single
         Dim R = CType(S.DGV1.DataSource, DataTable).Rows.Add()
-        R("sdt") = Now.Date.AddDays(-1) : R("edt") = Now.Date.AddDays(30) : R("samt") = 0 : R("eamt") = 99999 : R("rate") = 12 : R("ontariff") = "N"
-        For Each C In {"cess", "cess2", "cessonwhat", "cessonwhat2", "discount", "lrate", "ltontariff"}
-            R(C) = 0
-        Next
+        R("sdt") = Now.Date.AddDays(-1) : R("edt") = Now.Date.AddDays(30) : R("samt") = 0 : R("eamt") = 99999 : R("rate") = 12
         Harness.Answers.Enqueue(DialogResult.Yes)
         S.ButtonUpdate.PerformClick()
         Dim T As New Timer With {.Interval = 100}

@@ -2953,6 +2953,8 @@ GO
 CREATE TABLE stmasterpbacc (
     [cess] money NULL DEFAULT 0,
     [cess2] money NULL DEFAULT 0,
+    [cessname] varchar(100) NULL DEFAULT '',
+    [cessname2] varchar(100) NULL DEFAULT '',
     [cessonwhat] money NULL DEFAULT 0,
     [cessonwhat2] money NULL DEFAULT 0,
     [discount] money NULL DEFAULT 0,
@@ -3111,6 +3113,8 @@ GO
 CREATE TABLE sttable (
     [cess] money NULL DEFAULT 0,
     [cess2] money NULL DEFAULT 0,
+    [cessname] varchar(100) NULL DEFAULT '',
+    [cessname2] varchar(100) NULL DEFAULT '',
     [cessonwhat] money NULL DEFAULT 0,
     [cessonwhat2] money NULL DEFAULT 0,
     [discount] money NULL DEFAULT 0,

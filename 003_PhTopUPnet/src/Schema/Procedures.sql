@@ -504,14 +504,14 @@ SET @st = round(@amt1 * @rate / 100, 2)
 SET @cs = round(CASE WHEN @cessonwhat = 1 THEN @st ELSE @amt1 END * isnull(@cess, 0) / 100, 2)
 SET @cess2 = round(CASE WHEN @cessonwhat2 = 1 THEN @st ELSE @amt1 END * isnull(@cessr2, 0) / 100, 2)
 GO
--- getst: tax and cesses on a room's rent less its discount on a date, from the room's row of sttabler; callers: Module4.vb (bill of a guest), Frm_MassRent.vb.
+-- getst: tax and cesses on a room's rent less its discount on a date, from the room tax slab of sttable the rent falls in; callers: Module4.vb (bill of a guest), Frm_MassRent.vb.
 CREATE PROCEDURE getst @txndt datetime, @rno int, @rent money, @disc money = 0, @st money = 0 OUTPUT, @cess money = 0 OUTPUT, @p7 int = 0, @cess2 money = 0 OUTPUT
 AS
 SET NOCOUNT ON
 DECLARE @amt money, @rate money, @cessr money, @cessonwhat int, @cessr2 money, @cessonwhat2 int
 SET @amt = @rent - isnull(@disc, 0)
 SELECT TOP 1 @rate = rate - rate * isnull(discount, 0) / 100, @cessr = isnull(cess, 0), @cessonwhat = isnull(cessonwhat, 0), @cessr2 = isnull(cess2, 0), @cessonwhat2 = isnull(cessonwhat2, 0)
-FROM sttabler WHERE sttableno = isnull((SELECT TOP 1 sttableno FROM room WHERE rno = @rno), 0) AND @rent BETWEEN samt AND eamt AND datediff(d, sdt, @txndt) >= 0 AND datediff(d, @txndt, edt) >= 0
+FROM sttable WHERE @rent BETWEEN samt AND eamt AND datediff(d, sdt, @txndt) >= 0 AND datediff(d, @txndt, edt) >= 0
 SET @st = round(@amt * isnull(@rate, 0) / 100, 2)
 SET @cess = round(CASE WHEN @cessonwhat = 1 THEN @st ELSE @amt END * isnull(@cessr, 0) / 100, 2)
 SET @cess2 = round(CASE WHEN @cessonwhat2 = 1 THEN @st ELSE @amt END * isnull(@cessr2, 0) / 100, 2)
