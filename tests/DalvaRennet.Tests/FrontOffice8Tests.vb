@@ -69,7 +69,7 @@ Public Class FrontOffice8Tests
         C.ComboBoxOutlets.SelectedValue = 1
         C.ButtonUpdate.PerformClick()
         C.Close()
-        QuickCheckIn("101", "RAVI KUMAR", Sub(Q)
+        QuickCheckIn("101", "RAVI KUMAR", Fill:=Sub(Q)
                                                Q.CheckBoxAutoBill.Checked = True
                                                Q.ComboBoxAutoBillItem.SelectedIndex = 0
                                                Q.TbNumberAutoBillQuantity.Text = "2"

@@ -67,8 +67,9 @@ Public Module FrontOfficeSteps
         Return F
     End Function
 
-    ' Quick check-in of a new guest from the chart's menu on the room, after what Fill fills in.
-    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String, Optional ByVal Fill As Action(Of Frm_QCheckUNew) = Nothing)
+    ' Quick check-in of a new guest from the chart's menu on the room (at the rent given, LT exempted if told), after what Fill
+    ' fills in.
+    Public Sub QuickCheckIn(ByVal Rno As String, ByVal Name As String, Optional ByVal Rent As String = Nothing, Optional ByVal LTExempt As Boolean = False, Optional ByVal Fill As Action(Of Frm_QCheckUNew) = Nothing)
         ChartAt(Rno).QuickCheckInToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
         F.TbNumberNGName.Text = Name
@@ -77,6 +78,8 @@ Public Module FrontOfficeSteps
         F.TbNumber2Male.Text = "1"
         F.TbNumber2ArrivedFrom.Text = "CHENNAI"
         F.TbNumber2StayPeriodinDays.Text = "2"
+        If Rent IsNot Nothing Then F.TbNumber2Rent.Text = Rent
+        F.CheckLT.Checked = LTExempt
         F.Button2Next.PerformClick()
         Fill?.Invoke(F)
         Harness.Answers.Enqueue(DialogResult.Yes)
