@@ -162,9 +162,15 @@ Partial Module Module4
         mHeads = DRRent("male") + DRRent("female")
         ' Discount is rounded to 2 places. For example, rent 1000 at 12.5% gives 125.00.
         mDisc = Format(DRRent("rent") * DRRent("discount") / 100, "#0.00")
-        Dim Taxes As Decimal() = GetDayTaxes(m_GNO, DRRent("ci_date"), DRRent("rno"), DRRent("rent"), mDisc, mHeads)
-        mLTAmt = Taxes(0)
-        mLRate = Taxes(4)
+        If DRGuest("LT") = "Y" Then
+            SQL = "declare @ltamt money declare @lrate money exec spltp " & DRRent("rent") - mDisc & ",'" & Format(DRRent("ci_date"), "dd MMM yyyy") & "',@LTAMT OUT,0," & DRRent("rNo") & "," & DRRent("rent") & "," & mHeads & "," & mDisc & ",0," & DRGuest("RentType1") & ",@lrate out SELECT LTAMT=@LTAMT,lrate=@lrate"
+            DRLT = GetDR(SQL)
+            mLTAmt = DRLT("ltamt")
+            mLRate = DRLT("lrate")
+        Else
+            mLTAmt = 0
+            mLRate = 0
+        End If
         mRNo = DRRent("rno")
         Dim mCIDate As String = Format(DRRent("ci_Date"), "dd MMM yyyy")
         Dim mTariff, mSCBase As Decimal
@@ -188,17 +194,22 @@ Partial Module Module4
         If G_SC_AFTERDISC Then mSCBase = mSCBase - mDisc
         ' The guest's sc only gates the charge. The rate is taken from the rent row.
         If DRGuest("sc") <> 0 Then mSC = Format(mSCBase * GiveNull(DRRent("sc"), 0, 0) / 100, "#0.00")
+        SQL = "declare @st money declare @cess money declare @cess2 money set nocount on exec getst '" & mCIDate & "'," & DRRent("RNo") & "," & DRRent("rent") & "," & mDisc & ", @st out,@cess out,0,@cess2 out set nocount off select st=cast(@st as decimal(12,2)),cess=cast(@cess as decimal(12,2)),cess2=cast(@cess2 as decimal(12,2))"
+        Dim DRST As DataRow = GetDR(SQL)
         ' Extra bed and food come from the guest row even when rent comes from grent. They are
         ' added without discount or tax here.
-        Dim mTotal As Decimal = DRRent("rent") + mExtraBed + mFood - mDisc + mLTAmt + mSC + Taxes(1) + Taxes(2)
+        Dim mTotal As Decimal = DRRent("rent") + mExtraBed + mFood - mDisc + mLTAmt + mSC + GiveNull(DRST("st"), 0, 0) + GiveNull(DRST("cess"), 0, 0)
         ' Math.Round defaults to rounding half to even, so 2500.5 becomes 2500.
         mTotal = Math.Round(mTotal)
         Return mTotal
     End Function
 
-    ' A day's luxury tax (spltp on the rent less its discount, when the guest's lt is 'Y') and GST with its cesses (getst):
-    ' lt, st, cess, cess2 and lrate, as a bill line carries them.
-    Public Function GetDayTaxes(ByVal m_GNO As Integer, ByVal mDT As Date, ByVal mRNo As Integer, ByVal mRent As Decimal, ByVal mDisc As Decimal, ByVal mHeads As Integer) As Decimal()
+    ' A day's luxury tax (spltp on the rent less its discount, when the guest's lt is 'Y') and GST with its cesses (getst)
+    ' on a check-out line of ChkOut1by1 (date, rent, discount, pax and room in its columns 0, 1, 7, 17 and 18): lt, st, cess,
+    ' cess2 and lrate, as a bill line carries them, as GetGuestOneDayRent takes them.
+    Public Function GetDayTaxes(ByVal m_GNO As Integer, ByVal Line As Object) As Decimal()
+        Dim mDT As Date = CDate(Line(0)), mRNo As Integer = Val(GiveNull(Line(18), 0, 0)), mRent As Decimal = Val(GiveNull(Line(1), 0, 0))
+        Dim mDisc As Decimal = Val(GiveNull(Line(7), 0, 0)), mHeads As Integer = Val(GiveNull(Line(17), 0, 0))
         Dim Taxes(4) As Decimal
         Dim DRGuest As DataRow = GetDRParams("select lt,renttype1 from guest where gno=@gno", New SqlClient.SqlParameter("@gno", m_GNO))
         If DRGuest("LT") = "Y" Then
@@ -211,11 +222,6 @@ Partial Module Module4
             New SqlClient.SqlParameter("@dt", mDT.Date), New SqlClient.SqlParameter("@rno", mRNo), New SqlClient.SqlParameter("@rent", mRent), New SqlClient.SqlParameter("@disc", mDisc))
         Taxes(1) = DRST("st") : Taxes(2) = DRST("cess") : Taxes(3) = DRST("cess2")
         Return Taxes
-    End Function
-
-    ' The taxes of a check-out line of ChkOut1by1 (date, rent, discount, pax and room in its columns 0, 1, 7, 17 and 18).
-    Public Function GetDayTaxes(ByVal m_GNO As Integer, ByVal Line As Object) As Decimal()
-        Return GetDayTaxes(m_GNO, CDate(Line(0)), Val(GiveNull(Line(18), 0, 0)), Val(GiveNull(Line(1), 0, 0)), Val(GiveNull(Line(7), 0, 0)), Val(GiveNull(Line(17), 0, 0)))
     End Function
 
     Public Function FindOneDayRent(ByVal MedRent As Object, ByVal Heads As Integer, ByVal rno As Object, Optional ByVal OnTariff As Integer = 0, Optional ByVal dt As Object = "", Optional ByVal pSCRate As Object = 0, Optional ByVal mRentType As Integer = 1) As Decimal
