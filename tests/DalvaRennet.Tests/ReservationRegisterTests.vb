@@ -1,9 +1,10 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 67 (1, 2, 3, 6): the chart's check-ins from a reservation on a room without one say so; rooms entered in Room
+' Issue 67 (1, 2, 3, 5, 6): the chart's check-ins from a reservation on a room without one say so; rooms entered in Room
 ' Structure carry their type's name, so Block Rooms in the Reservation Register lists the booking's free rooms of its type;
-' Blocked Room Details lists the blocked rooms; Reservation Details names the food plan.
+' Blocked Room Details lists the blocked rooms; Reservation Details names the food plan; the items that wait on a booking's
+' arrival day follow it.
 Public Class ReservationRegisterTests
     Inherits HotelWindowTest
 
@@ -65,4 +66,26 @@ Public Class ReservationRegisterTests
             End Sub)
         Return Listed
     End Function
+
+    ' The Register's menu as it opens on the guest's booking: whether it offers Receive Advance, Block Rooms and Delete.
+    Private Function Offers(ByVal R As Frm_Reserve_Reg, ByVal Name As String) As Boolean()
+        R.DGV1.CurrentCell = R.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Guest Name").Value) = Name).Cells("Guest Name")
+        R.ContextMenuStrip1.Show(R.DGV1, New Point(10, 10))
+        R.ContextMenuStrip1.Close()
+        Return {R.ReceiveAdvanceToolStripMenuItem.Enabled, R.BlockRoomsToolStripMenuItem.Enabled, R.DeleteToolStripMenuItem.Enabled}
+    End Function
+
+    ' (5) The Register reads its bookings' arrival days back from their dd/mm/yy text, as its users run it: day first (en-GB,
+    ' as the README starts it and .ci/run runs the tests).
+    <Fact>
+    Public Sub BookingArrivingTodayIsOfferedAndOneWhoseDayHasPassedIsNot()
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.Reserve("RAVI")
+        FrontOfficeSteps.Reserve("MEERA", Now.Date.AddDays(-1).AddHours(12))
+        Main.ReservationsRegisterToolStripMenuItem.PerformClick()
+        Dim R As Frm_Reserve_Reg = DalvaRen.net.My.MyProject.Forms.Frm_Reserve_Reg
+        R.RBShowAll.Checked = True
+        Assert.Equal({True, True, True}, Offers(R, "RAVI"))
+        Assert.Equal({False, False, False}, Offers(R, "MEERA"))
+    End Sub
 End Class
