@@ -12,7 +12,7 @@ Partial Public Class Frm_Kitchen_KOT
             Case Else
                 If Not IsNothing(LstWords.SelectedItem) Then PendCode = CType(LstWords.SelectedItem, DataRowView)("ctrlno").ToString
         End Select
-        If Val(PendCode) <= 0 Then MsgBox("Select the " & ComboServiceType.Text) : Exit Sub
+        If PendCode = "" OrElse (PendType <> PERSON.TABLE And Val(PendCode) <= 0) Then MsgBox("Select the " & ComboServiceType.Text) : Exit Sub
         Dim KOTNo As Integer = CInt(Val(KOTText.Text))
         If Not G_AUTOKOT And KOTNo <= 0 Then MsgBox("Enter KOT Number") : KOTText.Focus() : Exit Sub
         DoTotal()

@@ -286,25 +286,25 @@ Public Class RunningOrderTests
     End Sub
 
     ' Issue 71 (Restaurant (6)): 4 - Running Order - Billing opened again after it was closed with an order unbilled.
-    ' Table 7's order (3-Running Orders takes a table by its number): closed unbilled, the window opens again as a new one.
+    ' Table T7's order: closed unbilled, the window opens again as a new one.
     <Fact>
     Public Sub TheBillingWindowClosedWithAnOrderUnbilledOpensAgainAndBillsIt()
         SetUpRestaurant()
         Main.TableListToolStripMenuItem.PerformClick()
         Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
-        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("7")
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("T7")
         CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
         Tb.ButtonSave.PerformClick()
         Tb.Close()
-        Order("7", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Order("T7", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
         DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final.Close()
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
         Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
-        F.Grid1.CurrentCell = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = "7").Cells("pend_code")
+        F.Grid1.CurrentCell = F.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code").Value).Trim = "T7").Cells("pend_code")
         Assert.Equal({"TOMATO SOUP", "LIME SODA"}, F.Grid2.Rows.Cast(Of DataGridViewRow).Select(Function(X) CStr(X.Cells("Name").Value).Trim).ToArray)
-        Bill("7")
-        Settle("7", 0).ButtonGenerate.PerformClick()
+        Bill("T7")
+        Settle("T7", 0).ButtonGenerate.PerformClick()
         Assert.Equal(1, CInt(Harness.Scalar("select pmode from kithist1")))
         DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final.Close()
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
