@@ -102,7 +102,7 @@ Public Module Screens
                                   Tick.Stop()
                                   Dim Failed As Exception = Nothing
                                   Try
-                                      Using G As Graphics = Graphics.FromImage(New Bitmap(850, 1100))
+                                      Using Page As New Bitmap(850, 1100), G As Graphics = Graphics.FromImage(Page)
                                           PrintCreatedBill(V.PPC1.Document, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
                                       End Using
                                   Catch ex As Exception
