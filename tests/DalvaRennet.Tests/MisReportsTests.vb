@@ -95,7 +95,16 @@ Public Class MisReportsTests
         T.Start()
         Main.LtOnTariffSettingsToolStripMenuItem.PerformClick()
         T.Stop()
-        Dim F = TwoCheckInsAndMIS(False)
+        ' The guests in since yesterday afternoon and the report for yesterday: a day's night is counted once its noon is past.
+        FrontOfficeSteps.EnterRooms()
+        For Each G In {({"101", "RAVI KUMAR"}), ({"102", "ANIL MENON"})}
+            FrontOfficeSteps.QuickCheckIn(G(0), G(1))
+            OccupancyTests.AnswerInputBox(Format(Now.Date.AddDays(-1).AddHours(14), "dd MMM yyyy HH:mm"))
+            FrontOfficeSteps.ChartAt(G(0)).ChangeTheCheckInDateToolStripMenuItem.PerformClick()
+        Next
+        Main.MISReportsToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
+        F.DateTimePicker1.Value = Now.Date.AddDays(-1)
         F.ComboBoxReportType.SelectedIndex = 7
         ' Rent 1500 and its 12% tax for each room, then their total.
         Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
