@@ -89,7 +89,8 @@ Public Class DaysCollectionsTests
     End Sub
 
     ' Issue 67 (4): a booking's cash advance of 1000 taken on the booking form and a card receipt of 500 from the
-    ' Register's "Receive Advance": Advance Details names their modes, and Days Collections counts each under its mode.
+    ' Register's "Receive Advance": Advance Details names their modes and receipt numbers 1 and 2 (issue 74 (6)), and Days
+    ' Collections counts each under its mode.
     <Fact>
     Public Sub ReservationAdvancesKeepTheirModes()
         FrontOfficeSteps.EnterRooms()
@@ -103,8 +104,8 @@ Public Class DaysCollectionsTests
                                                                 End Sub)
         Dim Modes As List(Of String) = Nothing
         OpenedFormsFrontOfficeTests.FromRegister(Of Frm_ResAD)(Function(G) G.AdvanceDetailsToolStripMenuItem,
-                                                               Sub(D) Modes = D.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Amount").Value) & "|" & CStr(R.Cells("Mode").Value)).ToList)
-        Assert.Equal({"1000.00|CASH", "500.00|CREDIT CARD"}, Modes)
+                                                               Sub(D) Modes = D.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("Receipt No").Value) & "|" & CStr(R.Cells("Amount").Value) & "|" & CStr(R.Cells("Mode").Value)).ToList)
+        Assert.Equal({"1|1000.00|CASH", "2|500.00|CREDIT CARD"}, Modes)
         Dim Printed As List(Of String) = Nothing
         Collections(Printed)
         Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single

@@ -52,7 +52,8 @@ Public Class FrontOffice6Tests
     End Sub
 
     ' Issue 65 (2): Changing Group Name, opened from the chart's "6 - Include/Exclude/Change Group ID" on a guest, shows
-    ' the guest's room under Room No., not the guest's number.
+    ' the guest's room under Room No., not the guest's number. Issue 74 (5): a guest checked in under the Register Entry Number
+    ' of the guest put there in group TOUR shows TOUR in the chart's guest list.
     <Fact>
     Public Sub ChangingGroupNameShowsTheRoom()
         EnterRooms()
@@ -64,11 +65,16 @@ Public Class FrontOffice6Tests
                                If G Is Nothing OrElse Not G.Visible Then Exit Sub
                                T.Stop()
                                Shown = G.LabelRoomNo.Text
-                               G.ButtonCancel.PerformClick()
+                               G.ComboBoxGrpName.Text = "TOUR"
+                               G.ButtonUpdate.PerformClick()
                            End Sub
         T.Start()
         ChartAt("101").IncludeExcludeChangeGroupIDToolStripMenuItem.PerformClick()
         T.Stop()
         Assert.Equal("101", Shown)
+        QuickCheckIn("102", "MEERA NAIR", Fill:=Sub(F) F.TbNumber2RegisterEntryNumber.Text = CStr(Harness.Scalar("select eno from guest where rno=101")))
+        Dim C = ChartAt("102")
+        C.TabControl1.SelectedIndex = 1
+        Assert.Equal("TOUR", CStr(C.Grid2.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Room").Value) = "102").Cells("Group").Value).Trim)
     End Sub
 End Class

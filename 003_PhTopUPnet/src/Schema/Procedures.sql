@@ -458,7 +458,7 @@ END
 SET @resno = @@IDENTITY
 EXEC sprsuplines @resno, @table
 IF isnull(@advance, 0) > 0
-INSERT INTO sptbrs_ad (ctrlno, amount, mop, crnum, crname, crtype, glactno, txndt, usernm) VALUES (@resno, @advance, @mop, @crnum, @crname, @crtype, @glactno, getdate(), @usernm)
+INSERT INTO sptbrs_ad (ctrlno, receiptno, amount, mop, crnum, crname, crtype, glactno, txndt, usernm) SELECT @resno, isnull(max(receiptno), 0) + 1, @advance, @mop, @crnum, @crname, @crtype, @glactno, getdate(), @usernm FROM sptbrs_ad
 GO
 -- sprsup1: saves an edited reservation: its sptbrs row and, from the room-line table @table, its sptbrs1 lines and blocked rooms (through sprsuplines); caller: Frm_ReserveEdit.2.vb:226.
 CREATE PROCEDURE sprsup1 @ctrlno int, @unitscheme int = 0, @arrivaldate datetime = NULL, @departuredate datetime = NULL, @usernm varchar(100) = '', @p6 varchar(500) = NULL,
@@ -826,7 +826,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant and group name (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
@@ -859,7 +859,7 @@ BEGIN
 RAISERROR('Error in Check-In', 16, 1)
 RETURN
 END
-UPDATE room SET gno = @gno, guestname = @name WHERE rno = @rno
+UPDATE room SET gno = @gno, guestname = @name, grpname = (SELECT grpname FROM guest WHERE gno = @gno) WHERE rno = @rno
 GO
 -- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
 CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL
