@@ -43,7 +43,7 @@ Partial Public Class Frm_Browse
             CMD.Parameters.AddWithValue("@mktmgr", CBMktMgr.SelectedValue)
         End If
         CMD.CommandText = "select guest.gno,guest.brno,[R.No]=(select rnoa from room where rno=guest.rno),[Guest Name]=guest.name," & _
-            "[Check-In]=guest.ci_date,[Check-Out]=guest.co_date,[Bill No.]=(select top 1 bno from billhist1 where billhist1.brno=guest.brno),guest.company from guest" & _
+            "[Check-In]=guest.ci_date,[Check-Out]=guest.co_date,[Bill No.]=(select top 1 bno from billhist1 where billhist1.brno=guest.brno and billhist1.split='N' order by cno),guest.company from guest" & _
             Where & " order by " & IIf(CB_Billnowise.Checked, "[Bill No.]", DateField)
         DS = New DataSet
         Using CN As New SqlConnection(CnString)

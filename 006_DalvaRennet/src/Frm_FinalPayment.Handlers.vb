@@ -171,7 +171,7 @@ Partial Public Class Frm_FinalPayment
         For Each Gno As Integer In Gnos
             Lines.Add(ChkOut1by1(Gno, G_Cry.CryNo))
         Next
-        Dim MainCno As Integer = 0
+        Dim MainCno As Integer = 0, Cnos As New List(Of Integer)
         ' The bills and calls put on the room go into the bill lines' item1..item10, item k for the k-th outlet as MIS (1) heads them.
         Dim Outlets() As String = GetOutlets(1)
         Try
@@ -232,6 +232,7 @@ Partial Public Class Frm_FinalPayment
                         CMD.ExecuteNonQuery()
                     End If
                     If MainCno = 0 And Split = "N" Then MainCno = Cno
+                    Cnos.Add(Cno)
                 Next
                 For I As Integer = 0 To Gnos.Count - 1
                     Dim Arr As Object = Lines(I)
@@ -295,11 +296,13 @@ Partial Public Class Frm_FinalPayment
             MsgBox("Check Out not done : " & ex.Message)
             Exit Sub
         End Try
-        G_GCNo = MainCno
         If CBBill.Checked Then
             VBBillPrintType = 0
-            Frm_VBReportViewer.ShowDialog()
+            For Each G_GCNo In Cnos
+                Frm_VBReportViewer.ShowDialog()
+            Next
         End If
+        G_GCNo = MainCno
         MsgBox("Checked Out. Bill posted")
         Me.Close()
     End Sub

@@ -25,10 +25,13 @@ Public Class CheckoutAdvanceTests
 
     ' Issue 66: a receipt moved to Split in house (Advance Details' Main/Split) is settled on a split bill of its own, the
     ' main bill keeps the other receipt, each bill prints to its total and posts its own receipt; moved back from Register
-    ' Browsing after check-out, both bills are posted again.
+    ' Browsing after check-out, both bills are posted again. Print Bill prints both bills (issue 74), and Register Browsing
+    ' shows the main bill's number (2, the split bill's is 1 as 102's bill came first).
     <Fact>
     Public Sub AReceiptMovedToSplitMakesItsOwnBill()
         EnterRooms()
+        QuickCheckIn("102", "ANIL MENON")
+        CheckOut("102", False)
         QuickCheckIn("101", "RAVI KUMAR")
         ReceiveAdvance("101", "300")
         ReceiveAdvance("101", "700")
@@ -37,25 +40,36 @@ Public Class CheckoutAdvanceTests
         MoveToOtherSide("700.00")
         Assert.Empty(Harness.Messages)
         Assert.Equal("Y", CStr(Harness.Scalar("select split from advance where amount=700")))
-        Dim Rows As New List(Of String)
-        CheckOut("101", False, Sub(P) Rows.AddRange({CStr(P.GridMOP(0, 0).Value), CStr(P.GridMOP(2, 0).Value), CStr(P.GridMOP(2, 1).Value)}))
-        Dim Main1 As Decimal = CDec(Harness.Scalar("select sum(total) from billhist")) - 300D
+        Dim Rows As New List(Of String), Printed As New List(Of Integer), Tick As Timer = Nothing
+        Tick = Screens.BillDrawer(Sub(Failed)
+                                      Printed.Add(If(Failed Is Nothing, G_GCNo, 0))
+                                      Tick.Start()
+                                  End Sub)
+        Tick.Start()
+        CheckOut("101", False, Sub(P)
+                                   Rows.AddRange({CStr(P.GridMOP(0, 0).Value), CStr(P.GridMOP(2, 0).Value), CStr(P.GridMOP(2, 1).Value)})
+                                   P.CBBill.Checked = True
+                               End Sub)
+        Tick.Stop()
+        Assert.Equal({2, 3}, Printed.OrderBy(Function(C) C))
+        Dim Main1 As Decimal = CDec(Harness.Scalar("select sum(total) from billhist where cno>1")) - 300D
         Assert.Equal({"Split", "-700.00", Format(Main1, "#0.00")}, Rows)
-        Assert.Equal("300 " & Format(Main1, "0.00") & " 700 -700.00", CStr(Harness.Scalar("select ltrim(str(m.advance))+' '+convert(varchar,m.total1)+' '+ltrim(str(s.advance))+' '+convert(varchar,s.total1) from billhist1 m, billhist1 s where m.split='N' and s.split='Y'")))
-        For Each Cno As Integer In {1, 2}
+        Assert.Equal("300 " & Format(Main1, "0.00") & " 700 -700.00", CStr(Harness.Scalar("select ltrim(str(m.advance))+' '+convert(varchar,m.total1)+' '+ltrim(str(s.advance))+' '+convert(varchar,s.total1) from billhist1 m, billhist1 s where m.cno>1 and m.split='N' and s.split='Y'")))
+        For Each Cno As Integer In {2, 3}
             Dim DS As New DataSet
             ExecuteSQLDs(DS, "exec createbill " & Cno, "bill")
             Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1 where cno=" & Cno)), DS.Tables("bill").Rows.Cast(Of DataRow).Sum(Function(R) If(CStr(R("amttyp")) = "C", CDec(R("amt")), -CDec(R("amt")))))
         Next
         LoadForm(DalvaRen.net.My.MyProject.Forms.Frm_RentPosting)
         Application.OpenForms.OfType(Of Frm_RentPosting).Single.ButtonShow.PerformClick()
-        Dim Receipts As String = "select count(*) from vouchers where partic like 'ADVANCE NO.%' and txnno2=(select cno from billhist1 where split="
+        Dim Receipts As String = "select count(*) from vouchers where partic like 'ADVANCE NO.%' and txnno2=(select cno from billhist1 where cno>1 and split="
         Assert.Equal({1, 1}, {CInt(Harness.Scalar(Receipts & "'N')")), CInt(Harness.Scalar(Receipts & "'Y')"))})
         Harness.Messages.Clear()
         Main.CRegisterBrowsingToolStripMenuItem.PerformClick()
         Dim B = Application.OpenForms.OfType(Of Frm_Browse).Single
         B.ButtonDefault.PerformClick()
         B.DataGrid1.CurrentCell = B.DataGrid1.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Guest Name").Value).Trim.ToUpper = "RAVI KUMAR").Cells("Guest Name")
+        Assert.Equal("2", CStr(B.DataGrid1.CurrentRow.Cells("Bill No.").Value).Trim)
         B.AdvanceDetailsToolStripMenuItem.PerformClick()
         MoveToOtherSide("700.00")
         Assert.Empty(Harness.Messages)
