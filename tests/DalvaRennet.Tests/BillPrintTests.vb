@@ -39,7 +39,8 @@ Public Class BillPrintTests
     End Sub
 
     ' Issue 65 (1): a special discount (its reason and who allowed it) and a food bill taken at the settlement print as a
-    ' credit and a debit line, at check-out and again from Register Browsing's "4 Show Bill"; the payment is what was taken.
+    ' credit and a debit line, at check-out and again from Register Browsing's "4 Show Bill"; the payment is what was taken,
+    ' and Rent Posting posts it.
     <Fact>
     Public Sub PrintedBillShowsTheSpecialDiscountAndTheFoodBill()
         EnterRooms()
@@ -60,6 +61,9 @@ Public Class BillPrintTests
             Assert.Contains(Lines, Function(R) CStr(R("amttyp")) = "C" And CDec(R("amt")) = 200D)
             Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), Lines.Sum(Function(R) If(CStr(R("amttyp")) = "C", CDec(R("amt")), -CDec(R("amt")))))
         Next
+        LoadForm(DalvaRen.net.My.MyProject.Forms.Frm_RentPosting)
+        Application.OpenForms.OfType(Of Frm_RentPosting).Single.ButtonShow.PerformClick()
+        Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), CDec(Harness.Scalar("select amt from vouchers where partic like 'BILL NO.%' and amttyp='D'")))
     End Sub
 
     ' Rooms 101 and 102 checked in, a call put on 101, Bill Consolidation set as given in HMS Configuration, 102 checked out

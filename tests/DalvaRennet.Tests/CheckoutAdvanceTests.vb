@@ -25,7 +25,7 @@ Public Class CheckoutAdvanceTests
 
     ' Issue 66: a receipt moved to Split in house (Advance Details' Main/Split) is settled on a split bill of its own, the
     ' main bill keeps the other receipt, each bill prints to its total and posts its own receipt; moved back from Register
-    ' Browsing after check-out, both bills are posted again.
+    ' Browsing after check-out, both bills are posted again with their advances and totals brought up to date.
     <Fact>
     Public Sub AReceiptMovedToSplitMakesItsOwnBill()
         EnterRooms()
@@ -41,14 +41,21 @@ Public Class CheckoutAdvanceTests
         CheckOut("101", False, Sub(P) Rows.AddRange({CStr(P.GridMOP(0, 0).Value), CStr(P.GridMOP(2, 0).Value), CStr(P.GridMOP(2, 1).Value)}))
         Dim Main1 As Decimal = CDec(Harness.Scalar("select sum(total) from billhist")) - 300D
         Assert.Equal({"Split", "-700.00", Format(Main1, "#0.00")}, Rows)
-        Assert.Equal("300 " & Format(Main1, "0.00") & " 700 -700.00", CStr(Harness.Scalar("select ltrim(str(m.advance))+' '+convert(varchar,m.total1)+' '+ltrim(str(s.advance))+' '+convert(varchar,s.total1) from billhist1 m, billhist1 s where m.split='N' and s.split='Y'")))
-        For Each Cno As Integer In {1, 2}
-            Dim DS As New DataSet
-            ExecuteSQLDs(DS, "exec createbill " & Cno, "bill")
-            Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1 where cno=" & Cno)), DS.Tables("bill").Rows.Cast(Of DataRow).Sum(Function(R) If(CStr(R("amttyp")) = "C", CDec(R("amt")), -CDec(R("amt")))))
-        Next
+        Dim Bills As String = "select ltrim(str(m.advance))+' '+convert(varchar,m.total1)+' '+ltrim(str(s.advance))+' '+convert(varchar,s.total1) from billhist1 m, billhist1 s where m.split='N' and s.split='Y'"
+        Assert.Equal("300 " & Format(Main1, "0.00") & " 700 -700.00", CStr(Harness.Scalar(Bills)))
+        ' Each bill's reprint and its payment voucher come to its total1.
+        Dim Agree = Sub()
+                        For Each Cno As Integer In {1, 2}
+                            Dim DS As New DataSet
+                            ExecuteSQLDs(DS, "exec createbill " & Cno, "bill")
+                            Dim Total1 As Decimal = CDec(Harness.Scalar("select total1 from billhist1 where cno=" & Cno))
+                            Assert.Equal(Total1, DS.Tables("bill").Rows.Cast(Of DataRow).Sum(Function(R) If(CStr(R("amttyp")) = "C", CDec(R("amt")), -CDec(R("amt")))))
+                            Assert.Equal(Total1, CDec(Harness.Scalar("select isnull(sum(case when amttyp='D' then amt else -amt end),0) from vouchers where partic like 'BILL NO.%' and txnno2=" & Cno)))
+                        Next
+                    End Sub
         LoadForm(DalvaRen.net.My.MyProject.Forms.Frm_RentPosting)
         Application.OpenForms.OfType(Of Frm_RentPosting).Single.ButtonShow.PerformClick()
+        Agree()
         Dim Receipts As String = "select count(*) from vouchers where partic like 'ADVANCE NO.%' and txnno2=(select cno from billhist1 where split="
         Assert.Equal({1, 1}, {CInt(Harness.Scalar(Receipts & "'N')")), CInt(Harness.Scalar(Receipts & "'Y')"))})
         Harness.Messages.Clear()
@@ -60,6 +67,8 @@ Public Class CheckoutAdvanceTests
         MoveToOtherSide("700.00")
         Assert.Empty(Harness.Messages)
         Assert.Equal({2, 0}, {CInt(Harness.Scalar(Receipts & "'N')")), CInt(Harness.Scalar(Receipts & "'Y')"))})
+        Assert.Equal("1000 " & Format(Main1 - 700D, "0.00") & " 0 0.00", CStr(Harness.Scalar(Bills)))
+        Agree()
     End Sub
 
     ' Advance Details' Main/Split on the receipt of the amount given; the window is closed after.
