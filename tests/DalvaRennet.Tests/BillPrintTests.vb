@@ -40,7 +40,7 @@ Public Class BillPrintTests
 
     ' Issue 65 (1): a special discount (its reason and who allowed it) and a food bill taken at the settlement print as a
     ' credit and a debit line, at check-out and again from Register Browsing's "4 Show Bill"; the payment is what was taken,
-    ' and Rent Posting posts it.
+    ' and Rent Posting posts it, the food bill to its own ledger (58).
     <Fact>
     Public Sub PrintedBillShowsTheSpecialDiscountAndTheFoodBill()
         EnterRooms()
@@ -64,6 +64,8 @@ Public Class BillPrintTests
         LoadForm(DalvaRen.net.My.MyProject.Forms.Frm_RentPosting)
         Application.OpenForms.OfType(Of Frm_RentPosting).Single.ButtonShow.PerformClick()
         Assert.Equal(CDec(Harness.Scalar("select total1 from billhist1")), CDec(Harness.Scalar("select amt from vouchers where partic like 'BILL NO.%' and amttyp='D'")))
+        Assert.Equal(200D, CDec(Harness.Scalar("select sum(amt) from vouchers where actnum=58 and amttyp='C'")))
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vouchers where actnum=18")))
     End Sub
 
     ' Rooms 101 and 102 checked in, a call put on 101, Bill Consolidation set as given in HMS Configuration, 102 checked out

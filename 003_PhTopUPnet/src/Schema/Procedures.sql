@@ -988,7 +988,7 @@ isnull((SELECT max(sno) FROM phone WHERE outlet = @outlet), 0) + 1, (SELECT TOP 
 SET @cno = @@IDENTITY
 INSERT INTO phhist (cno, partic, amount) SELECT @cno, name, amt FROM #l
 GO
--- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18: with the bills and calls put on the room in item1..item10, less the restaurant's, which come off room service receivable 24), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), the food bill taken at the settlement (billhist1.foodbill) credited to 18, each advance of the bill's company and side (split, as createbill prints them) debited by its mode (1 cash 1, 2 card 22, others bills receivable 23), the bill's advance set to their sum and its total1 moved by the change, and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
+-- pbvc: posts the accounts of a room bill as one voucher group (txntype HB, txnno2 the bill's cno), replacing what was posted for it before: room rent (15), other charges (18: with the bills and calls put on the room in item1..item10, less the restaurant's, which come off room service receivable 24), service charges (49), luxury tax (47) and GST (75) credited, the discounts (13, 63) debited, the food bills put on the room (kithist1.pmode 2) taken off room service receivable (24), the food bill taken at the settlement (billhist1.foodbill) credited to 58 (the ledger RMS Configuration names by its narration for extra charges), each advance of the bill's company and side (split, as createbill prints them) debited by its mode (1 cash 1, 2 card 22, others bills receivable 23), the bill's advance set to their sum and its total1 moved by the change, and the balance by the bill's mode (0 cash 1, 1 card 22, 2/3/4 the bill's GL account or bills receivable 23); updtbal moves the balances; callers: Frm_RentPosting.vb, Frm_AdvInd.vb, Frm_MassRent.vb, pbpa1508.
 CREATE PROCEDURE pbvc @cno int
 AS
 SET NOCOUNT ON
@@ -1012,7 +1012,7 @@ INSERT INTO #v SELECT 13, sum(isnull(discount, 0)), 'D', 'DISCOUNT ON ROOM RENT'
 INSERT INTO #v SELECT 63, isnull(spldiscount, 0), 'D', 'SPECIAL DISCOUNT' FROM billhist1 WHERE cno = @cno
 INSERT INTO #v SELECT 24, sum(isnull(finalamt, 0)), 'C', 'ROOM SERVICE' FROM kithist1 WHERE pmode = 2 AND gno IN (SELECT gno FROM dbo.billguests(@cno))
 UPDATE #v SET amt = amt - isnull((SELECT sum(amt) FROM #v WHERE actnum = 24), 0) WHERE actnum = 18
-INSERT INTO #v SELECT 18, CASE WHEN isnumeric(foodbill) = 1 THEN convert(money, foodbill) ELSE 0 END, 'C', 'FOOD BILL' FROM billhist1 WHERE cno = @cno
+INSERT INTO #v SELECT 58, CASE WHEN isnumeric(foodbill) = 1 THEN convert(money, foodbill) ELSE 0 END, 'C', 'FOOD BILL' FROM billhist1 WHERE cno = @cno
 INSERT INTO #v SELECT CASE WHEN mop = 2 THEN 22 WHEN mop = 1 THEN 1 ELSE 23 END, amount, 'D', 'ADVANCE NO.' + ltrim(str(cno)) FROM advance WHERE gno IN (SELECT gno FROM dbo.billguests(@cno)) AND isnull(company, 1) = @company AND (isnull(split, '') = @split OR @split NOT IN ('Y', 'N')) AND isnull(amount, 0) <> 0
 SELECT @adv = isnull(sum(amt), 0) FROM #v WHERE partic LIKE 'ADVANCE NO.%'
 UPDATE billhist1 SET total1 = isnull(total1, 0) + isnull(advance, 0) - @adv, advance = @adv WHERE cno = @cno
