@@ -20,8 +20,16 @@ Public Class Frm_Cry_ReportViewer
         ' for the next one.
         G_Cry = New G_CRY1
         ReportObj = Nothing
-        Me.Dispose()
+        ' A modal window is disposed once its ShowDialog has returned: disposed inside its own loop, Mono's loop waits
+        ' for a quit message that may never come, and the program hangs.
+        If Not Modal Then Me.Dispose()
     End Sub
+
+    ' Load builds the report, so each report opens in a window of its own: the window is disposed once closed.
+    Public Shadows Function ShowDialog() As DialogResult
+        ShowDialog = MyBase.ShowDialog()
+        Dispose()
+    End Function
 
     ''' <summary>
     ''' A report the caller built itself (in CryPara1, CryPara4 or ReportObj) is shown as it is.
