@@ -1270,7 +1270,7 @@ namespace DorlaZo
         /// <param name="Context">A pointer to a memory which is used to store data of the reult callback function, who call the function, must ensure the memory address is valid when call the CG4_CallbackFootSwitch function.</param>
         /// <returns>Error Code or status okay</returns>
         [DllImport(@"CG4EssentialsApi.dll", CallingConvention = CallingConvention.StdCall, CharSet = CharSet.Auto, BestFitMapping = true)]
-        public static extern ReturnCodes CG4_Capture_RegisterCallbackFootSwitch([MarshalAs(UnmanagedType.FunctionPtr)] CG4_CallbackResultImage callback, [MarshalAs(UnmanagedType.IUnknown)] Object Context);
+        public static extern ReturnCodes CG4_Capture_RegisterCallbackFootSwitch([MarshalAs(UnmanagedType.FunctionPtr)] CG4_CallbackFootSwitch callback, [MarshalAs(UnmanagedType.IUnknown)] Object Context);
         /// \brief Register a callback delegate that receives result images, of a scanner device.
         /// \param handle Scanner device handle. 
         /// \param callback Delegate of a function CG4_CallbackFootSwitch, which will be called when the clients click the FootSwitch.
@@ -1286,7 +1286,7 @@ namespace DorlaZo
         /// <param name="Context">A pointer to a memory which is used to store data of the reult callback function, who call the function, must ensure the memory address is valid when call the CG4_CallbackKeypad function.</param>
         /// <returns>Error Code or status okay</returns>
         [DllImport(@"CG4EssentialsApi.dll", CallingConvention = CallingConvention.StdCall, CharSet = CharSet.Auto, BestFitMapping = true)]
-        public static extern ReturnCodes CG4_Capture_RegisterCallbackKeypad([MarshalAs(UnmanagedType.FunctionPtr)] CG4_CallbackResultImage callback, [MarshalAs(UnmanagedType.IUnknown)] Object Context);
+        public static extern ReturnCodes CG4_Capture_RegisterCallbackKeypad([MarshalAs(UnmanagedType.FunctionPtr)] CG4_CallbackKeypad callback, [MarshalAs(UnmanagedType.IUnknown)] Object Context);
         /// \brief Register a callback delegate that receives result images, of a scanner device.
         /// \param handle Scanner device handle. 
         /// \param callback Delegate of a function CG4_CallbackKeypad, which will be called when the clients click the Keypad on the finger scanner.
