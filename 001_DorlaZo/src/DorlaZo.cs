@@ -46,6 +46,7 @@ namespace DorlaZo
 
         //Delegate
         CSD200Wrapper.CG4_CallbackDeviceIsConnected _CallbackDeviceConnectedDelegate;
+        CSD200Wrapper.CG4_CallbackResultImage _CallbackResultImageDelegate;
 
         public IxteToCSD200APIs()
         {
@@ -228,9 +229,9 @@ namespace DorlaZo
 
             CSD200Wrapper.ReturnCodes rc;
 
-            // The delegate is a local; the native side holds it only as long as this object keeps
-            // it reachable, which lasts for this call.
-            CSD200Wrapper.CG4_CallbackResultImage _CallbackResultImageDelegate = new CSD200Wrapper.CG4_CallbackResultImage(UserResultFuc);
+            // The delegate is kept in a field so it stays reachable for as long as this object
+            // lives, including after this call returns.
+            _CallbackResultImageDelegate = new CSD200Wrapper.CG4_CallbackResultImage(UserResultFuc);
 
             // Zero or a negative value selects the default of 30000 ms.
             int timeout = (captureTimeOutMillis <= 0) ? CSD200APICodes.CAPTURE_TIMEOUT_MILLISECONDS : captureTimeOutMillis;
