@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 9: the accounts forms (ledger, trial balance, P&L, balance sheet, accounts, opening balances,
+' The accounts forms (ledger, trial balance, P&L, balance sheet, accounts, opening balances,
 ' rewriting, year-end, bank reconciliation) on a fresh database: cash opens at 100 Dr against 100 Cr on
 ' HOTEL ACCOUNT CREDIT A/C, then cash 300 Dr to MISCELLANEOUS INCOME (a revenue account, al = 'Z').
 Public Class AccountsFormsTests

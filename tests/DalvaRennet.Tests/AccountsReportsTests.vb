@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 34: the accounts' outstanding bills, age analysis, collective dues, bank reconciliation, cash flow,
+' The accounts' outstanding bills, age analysis, collective dues, bank reconciliation, cash flow,
 ' P/L sub-groups, year blocking and Excel export on a fresh database, the masters entered through their forms.
 Public Class AccountsReportsTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 10: the administration forms (users, permissions, voucher-posting days, service numbers,
+' The administration forms (users, permissions, voucher-posting days, service numbers,
 ' companies, connection timeout, calculator) and the tax reports, opened as the main window's menu
 ' items open them, behind the licence check with the first user (ADMIN) logged in.
 Public Class AdminFormsTests

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 56 (1, 2): the bill printed at check-out shows the dues of a room checked out to it and the calls put on it, and
+' The bill printed at check-out shows the dues of a room checked out to it and the calls put on it, and
 ' with Bill Consolidation on, its consolidation list lists the booking's bills with their amounts and modes.
 Public Class BillPrintTests
     Inherits HotelWindowTest
@@ -26,7 +26,7 @@ Public Class BillPrintTests
         Assert.Equal("Cash", CStr(Row("payment1")))
     End Sub
 
-    ' Issue 61 (3): a Service B bill on the room prints under its outlet's name and SAC; the call stays a telephone call.
+    ' A Service B bill on the room prints under its outlet's name and SAC; the call stays a telephone call.
     <Fact>
     Public Sub ServiceBBillPrintsUnderItsOutletsNameAndSAC()
         EnterRooms()
@@ -38,7 +38,7 @@ Public Class BillPrintTests
         Assert.Contains(Lines, Function(R) CStr(R("narration")).StartsWith("Telephone Call") And CStr(R("HSN CODE")) = "998413")
     End Sub
 
-    ' Issue 65 (1): a special discount (its reason and who allowed it) and a food bill taken at the settlement print as a
+    ' A special discount (its reason and who allowed it) and a food bill taken at the settlement print as a
     ' credit and a debit line, at check-out and again from Register Browsing's "4 Show Bill"; the payment is what was taken,
     ' and Rent Posting posts it, the food bill to its own ledger (58).
     <Fact>

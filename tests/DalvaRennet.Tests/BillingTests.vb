@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 20: settlement at check-out (Frm_FinalPayment), the guest register browser (Frm_Browse),
+' Settlement at check-out (Frm_FinalPayment), the guest register browser (Frm_Browse),
 ' bill modification (Frm_BillModify4) and the MIS reports (Frm_MIS).
 Public Class BillingTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 52: the check-out asks what the guest still owes, as Guest Dues shows it: the advance received is taken off.
+' The check-out asks what the guest still owes, as Guest Dues shows it: the advance received is taken off.
 Public Class CheckoutAdvanceTests
     Inherits HotelWindowTest
 
@@ -23,10 +23,10 @@ Public Class CheckoutAdvanceTests
         Assert.Equal(Owed, CDec(Harness.Scalar("select total1 from billhist1")))
     End Sub
 
-    ' Issue 66: a receipt moved to Split in house (Advance Details' Main/Split) is settled on a split bill of its own, the
+    ' A receipt moved to Split in house (Advance Details' Main/Split) is settled on a split bill of its own, the
     ' main bill keeps the other receipt, each bill prints to its total and posts its own receipt; moved back from Register
     ' Browsing after check-out, both bills are posted again with their advances and totals brought up to date. Print Bill
-    ' prints both bills (issue 74), and Register Browsing shows the main bill's number (2, the split bill's is 1 as 102's
+    ' prints both bills, and Register Browsing shows the main bill's number (2, the split bill's is 1 as 102's
     ' bill came first).
     <Fact>
     Public Sub AReceiptMovedToSplitMakesItsOwnBill()

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 12: the front-office forms of check-out, service B bills and the room masters.
+' The front-office forms of check-out, service B bills and the room masters.
 Public Class CheckoutFormsTests
     Implements IDisposable
 

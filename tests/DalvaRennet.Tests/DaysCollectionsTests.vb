@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 58 (1 and 6): MIS Reports (2) Days Collections lists the day's Service B bills, on-account receipts, banquet
+' MIS Reports (2) Days Collections lists the day's Service B bills, on-account receipts, banquet
 ' advances and no-show receipts, on screen and in its print; the WhatsApp Monthwise Report shows its list.
 Public Class DaysCollectionsTests
     Inherits HotelWindowTest
@@ -88,8 +88,8 @@ Public Class DaysCollectionsTests
         Assert.Equal(0, F.DGV1.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
     End Sub
 
-    ' Issue 67 (4): a booking's cash advance of 1000 taken on the booking form and a card receipt of 500 from the
-    ' Register's "Receive Advance": Advance Details names their modes and receipt numbers 1 and 2 (issue 74 (6)), and Days
+    ' A booking's cash advance of 1000 taken on the booking form and a card receipt of 500 from the
+    ' Register's "Receive Advance": Advance Details names their modes and receipt numbers 1 and 2, and Days
     ' Collections counts each under its mode.
     <Fact>
     Public Sub ReservationAdvancesKeepTheirModes()

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' The devices (issue 23): the fingerprint scanner behind Frm_LTI and the PROUSB card encoder behind
+' The devices: the fingerprint scanner behind Frm_LTI and the PROUSB card encoder behind
 ' ModuleCardLockPROUSB, on their stand-ins in stubs/CG4Essentials and stubs/ProRFL.
 Public Class DeviceTests
     Public Sub New()

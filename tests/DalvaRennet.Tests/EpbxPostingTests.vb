@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 52 (3): a call put on a guest or paid in cash from its voucher shows so in EPBX Call Details.
+' A call put on a guest or paid in cash from its voucher shows so in EPBX Call Details.
 Public Class EpbxPostingTests
     Inherits HotelWindowTest
 

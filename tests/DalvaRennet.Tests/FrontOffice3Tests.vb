@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 45, front office (3): the charges on the room in the bill's lines, and a call from the exchange's call logger
+' The charges on the room in the bill's lines, and a call from the exchange's call logger
 ' (its stand-in) listed in EPBX Calls, put on a guest and owed by the guest.
 Public Class FrontOffice3Tests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 45 (2-4): Revenue Reports 2 refreshes without a message, a regular guest's rate follows the rent type chosen at
+' Revenue Reports 2 refreshes without a message, a regular guest's rate follows the rent type chosen at
 ' check-in, and a Service B bill carries its outlet's GST to its print and to the room.
 Public Class FrontOffice3bTests
     Inherits HotelWindowTest

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class FrontOffice5Tests
     Inherits HotelWindowTest
 
-    ' Issue 55 (4): a guest is shifted from the chart to a room just made in "Room Structure Edit/Create".
+    ' A guest is shifted from the chart to a room just made in "Room Structure Edit/Create".
     <Fact>
     Public Sub GuestIsShiftedToANewRoom()
         EnterRooms()
@@ -17,7 +17,7 @@ Public Class FrontOffice5Tests
         Assert.Equal({Gno, 0}, {CInt(Harness.Scalar("select gno from room where rno=102")), CInt(Harness.Scalar("select gno from room where rno=101"))})
     End Sub
 
-    ' Issue 56 (6): MIS Reports (10) lists a bill settled with a special discount, its reason and who allowed it.
+    ' MIS Reports (10) lists a bill settled with a special discount, its reason and who allowed it.
     <Fact>
     Public Sub SpecialDiscountIsListedWithItsReasonAndAuthoriser()
         EnterRooms()

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class FrontOffice6Tests
     Inherits HotelWindowTest
 
-    ' Issue 61 (1, 2): guests checked in after a group's and a single room's check-out each get a bill number that no bill
+    ' Guests checked in after a group's and a single room's check-out each get a bill number that no bill
     ' holds and no group; the rooms the group left keep no group name.
     <Fact>
     Public Sub NewGuestsTakeNoOldBillOrGroup()
@@ -25,7 +25,7 @@ Public Class FrontOffice6Tests
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from billhist1")))
     End Sub
 
-    ' Issue 61 (1): after a bill is settled, a room taken out of a group's bill from Browse's "16 Group Details" (Frm_GroupRed)
+    ' After a bill is settled, a room taken out of a group's bill from Browse's "16 Group Details" (Frm_GroupRed)
     ' gets a bill number that no bill and no other guest holds.
     <Fact>
     Public Sub ARoomTakenOutOfAGroupBillTakesNoBillsNumber()
@@ -51,8 +51,8 @@ Public Class FrontOffice6Tests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from guest where brno=(select brno from billhist1 where brno<>(select brno from guest where name='ARUN DAS'))")))
     End Sub
 
-    ' Issue 65 (2): Changing Group Name, opened from the chart's "6 - Include/Exclude/Change Group ID" on a guest, shows
-    ' the guest's room under Room No., not the guest's number. Issue 74 (5): a guest checked in under the Register Entry Number
+    ' Changing Group Name, opened from the chart's "6 - Include/Exclude/Change Group ID" on a guest, shows
+    ' the guest's room under Room No., not the guest's number. A guest checked in under the Register Entry Number
     ' of the guest put there in group TOUR shows TOUR in the chart's guest list.
     <Fact>
     Public Sub ChangingGroupNameShowsTheRoom()

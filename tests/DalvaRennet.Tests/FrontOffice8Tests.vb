@@ -24,7 +24,7 @@ Public Class FrontOffice8Tests
         S.Close()
     End Sub
 
-    ' Issue 70 (1): the right-click offers Quick Check-In on a vacant ready room, not on one blocked for today's
+    ' The right-click offers Quick Check-In on a vacant ready room, not on one blocked for today's
     ' reservation nor on one marked Unclean.
     <Fact>
     Public Sub QuickCheckInIsOfferedOnAVacantReadyRoomOnly()
@@ -36,7 +36,7 @@ Public Class FrontOffice8Tests
         Assert.False(RightClick("102").QuickCheckInToolStripMenuItem.Enabled)
     End Sub
 
-    ' Issue 70 (2): Quick Check-In on a room not ready answers so and checks no one in.
+    ' Quick Check-In on a room not ready answers so and checks no one in.
     <Fact>
     Public Sub QuickCheckInRefusesARoomNotReady()
         EnterRooms()
@@ -47,7 +47,7 @@ Public Class FrontOffice8Tests
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from guest")))
     End Sub
 
-    ' Issue 70 (3): the night's auto billing puts the day's bill of a guest checked in with auto billing and of one given it
+    ' The night's auto billing puts the day's bill of a guest checked in with auto billing and of one given it
     ' from the chart's "Auto Billing Details Update/Edit" on the room: their check-outs, settlements and printed bills carry it.
     <Fact>
     Public Sub NightsAutoBillingReachesTheGuestsBills()

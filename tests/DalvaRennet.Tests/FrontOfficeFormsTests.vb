@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 11: the reservation register's forms (cancellation, advance, refund, room blocking, availability)
+' The reservation register's forms (cancellation, advance, refund, room blocking, availability)
 ' and the guest forms (advance at the occupancy chart, duplicates in the guest archive, archive edits),
 ' opened with the globals their callers set. A reservation of two DELUXE rooms from today for two
 ' nights is seeded; rooms 101 and 102 are DELUXE.

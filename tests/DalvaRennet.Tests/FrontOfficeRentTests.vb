@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Front office rent (issue 68), on a fresh database with rooms, rent type and rent period entered through the screens.
+' Front office rent, on a fresh database with rooms, rent type and rent period entered through the screens.
 Public Class FrontOfficeRentTests
     Inherits HotelWindowTest
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issues 55 and 56: a group made on the chart is checked out from the chart's check-out in one go, with the charges on
+' A group made on the chart is checked out from the chart's check-out in one go, with the charges on
 ' its rooms, and its bill prints; Edit This Chalan lists the occupied rooms (room_guest).
 Public Class GroupCheckOutTests
     Implements IDisposable
@@ -107,7 +107,7 @@ Public Class GroupCheckOutTests
         ' The group's name is printed unless the bill says otherwise (nogroupname).
         Assert.Equal(0, CInt(Harness.Scalar("select nogroupname from billhist1")))
         Assert.Equal("TOUR", CStr(Harness.Scalar("select top 1 grpname from guest where brno=(select brno from billhist1)")).Trim)
-        ' Its Entry No(s) and Room No(s) (getgrprooms, as the bill reads them) list both rooms (issue 62).
+        ' Its Entry No(s) and Room No(s) (getgrprooms, as the bill reads them) list both rooms.
         Assert.Equal("1,2 101,102", CStr(Harness.Scalar("set nocount on declare @eno varchar(5000) declare @rno varchar(5000) exec getgrprooms " & G_GCNo & ",@eno out,@rno out select @eno+' '+@rno")))
     End Sub
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 58 item 5: Add-Ins > Group Linker links the account of the same title in each hotel connected in Add-Ins > Server
+' Add-Ins > Group Linker links the account of the same title in each hotel connected in Add-Ins > Server
 ' Connection Details under one link id (grouplinker), and the Group Collective Dues Report reads each one's balance in its
 ' hotel's database. Hotel A's database is the one the window opens on; hotel B's is a second one on the same server.
 Public Class GroupLinkerTests

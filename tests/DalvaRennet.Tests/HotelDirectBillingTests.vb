@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 43/47: direct billing (Frm_KitchenNEW) opened from the hotel's main window on a fresh database, its masters
+' Direct billing (Frm_KitchenNEW) opened from the hotel's main window on a fresh database, its masters
 ' entered from that window's screens and this computer's outlet settings (HMS Configuration) not yet saved.
 Public Class HotelDirectBillingTests
     Inherits HotelWindowTest
@@ -46,7 +46,7 @@ Public Class HotelDirectBillingTests
     End Sub
 End Class
 
-' Issue 47: each running order (Frm_Kitchen_KOT) takes the next KOT order number (currentkot.kotconstant), by which its
+' Each running order (Frm_Kitchen_KOT) takes the next KOT order number (currentkot.kotconstant), by which its
 ' KOT is printed: numbers, so the eleventh order doesn't take the tenth's ("9" sorted above "10" as text).
 Public Class KotNumberTests
     Inherits RestaurantTest

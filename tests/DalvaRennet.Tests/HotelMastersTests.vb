@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 17: the hotel's master forms that its menus name but the project lacked (nationality, banquet
+' The hotel's master forms that its menus name but the project lacked (nationality, banquet
 ' function, SMS reminders), each checked through a form that reads its table.
 Public Class HotelMastersTests
     Implements IDisposable

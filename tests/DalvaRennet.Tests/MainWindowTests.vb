@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 17: the main windows' menus and toolbars (HMSMain, PowerTA).
+' The main windows' menus and toolbars (HMSMain, PowerTA).
 Public Class MainWindowTests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 38: masters and clients (marketing managers, access log, LT tables, block conflicts, client billing, coupon details).
+' Masters and clients (marketing managers, access log, LT tables, block conflicts, client billing, coupon details).
 Public Class MastersClientsTests
     Inherits HotelWindowTest
 

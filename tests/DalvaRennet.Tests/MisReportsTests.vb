@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 56 (3, 5): MIS Reports' Check Ins, Occupancy Chart and Business Today, on a fresh database with two guests
+' MIS Reports' Check Ins, Occupancy Chart and Business Today, on a fresh database with two guests
 ' checked in today through the screens.
 Public Class MisReportsTests
     Implements IDisposable
@@ -47,7 +47,7 @@ Public Class MisReportsTests
         Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F.Grid1, "Guest Name", "Room No").OrderBy(Function(N) N))
     End Sub
 
-    ' Issue 62 (2): the chart for a past night lists the guests in house that night, with their rooms.
+    ' The chart for a past night lists the guests in house that night, with their rooms.
     <Fact>
     Public Sub OccupancyChartOfYesterdayListsTheGuestsWhoStayed()
         Dim F = TwoCheckInsAndMIS(False)
@@ -60,7 +60,7 @@ Public Class MisReportsTests
         Assert.Equal({"Anil Menon/102", "Ravi Kumar/101", "SAME DAY CHECKOUTS/"}, Rows(F.Grid1, "Guest Name", "Room No").OrderBy(Function(N) N))
     End Sub
 
-    ' Issue 62 (1): B - Collection Report MIS2 lists the day's on-account receipt, whose room and complimentary columns
+    ' B - Collection Report MIS2 lists the day's on-account receipt, whose room and complimentary columns
     ' read 0, and the totals row (the banquets' branch sums without grouping, so it gives its empty row too).
     <Fact>
     Public Sub CollectionReportMIS2ListsAnOnAccountReceipt()
@@ -74,7 +74,7 @@ Public Class MisReportsTests
     <Fact>
     Public Sub BusinessTodayListsTheDaysRooms()
         ' The room tax slab and the luxury tax's on-tariff period of the month, from "Service Tax" (the cells not typed left
-        ' blank, On Tariff too: issue 69, 3) and "LT On Tariff Settings".
+        ' blank, On Tariff too) and "LT On Tariff Settings".
         Main.ServiceTaxToolStripMenuItem.PerformClick()
         Dim S = Application.OpenForms.OfType(Of Frm_STTable).Single
         Dim R = CType(S.DGV1.DataSource, DataTable).Rows.Add()

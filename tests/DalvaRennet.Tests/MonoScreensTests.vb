@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 28: Windows Forms behaviours under Mono that many screens meet (modal dialogs, lists, grid editors, grid refresh).
+' Windows Forms behaviours under Mono that many screens meet (modal dialogs, lists, grid editors, grid refresh).
 Public Class MonoScreensTests
     Inherits HotelWindowTest
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 18: the occupancy chart (Frm_Occupancy) and quick check-in (Frm_QCheckUNew).
+' The occupancy chart (Frm_Occupancy) and quick check-in (Frm_QCheckUNew).
 Public Class OccupancyTests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 24: the outside services, answered by stubs/WebServices (HTTP on 127.0.0.1:8091, SMTP on 127.0.0.1:2525,
+' The outside services, answered by stubs/WebServices (HTTP on 127.0.0.1:8091, SMTP on 127.0.0.1:2525,
 ' what it receives kept in the temp folder's "webservices") and the CDO.Message stand-in in stubs/CDO.
 Public Class OutsideServicesTests
     Implements IDisposable

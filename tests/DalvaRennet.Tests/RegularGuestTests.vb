@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 52 (2): a regular guest's quick check-in from the regular-guest tab is his visit (guest.cno), not another guest's
+' A regular guest's quick check-in from the regular-guest tab is his visit (guest.cno), not another guest's
 ' reservation arriving.
 Public Class RegularGuestTests
     Inherits HotelWindowTest

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' The report window (issue 4): callers fill G_Cry and open Frm_Cry_ReportViewer, which runs their SQL and shows
+' The report window: callers fill G_Cry and open Frm_Cry_ReportViewer, which runs their SQL and shows
 ' the rows in the Crystal stand-in's viewer.
 Public Class ReportViewerTests
     Public Sub New()

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 33: reports that run their callers' SQL, the daily info SMS, and permissions for a new user, from the hotel's
+' Reports that run their callers' SQL, the daily info SMS, and permissions for a new user, from the hotel's
 ' main window behind the licence check with the first user (ADMIN) logged in.
 Public Class ReportsPermissionsTests
     Inherits HotelWindowTest

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 67 (1, 2, 3, 5, 6): the chart's check-ins from a reservation on a room without one say so; rooms entered in Room
+' The chart's check-ins from a reservation on a room without one say so; rooms entered in Room
 ' Structure carry their type's name, so Block Rooms in the Reservation Register lists the booking's free rooms of its type;
 ' Blocked Room Details lists the blocked rooms; Reservation Details names the food plan; the items that wait on a booking's
 ' arrival day follow it.

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 19: the reservation form (Frm_Reservation) and the reservation editor (Frm_ReserveEdit).
+' The reservation form (Frm_Reservation) and the reservation editor (Frm_ReserveEdit).
 Public Class ReservationTests
     Implements IDisposable
 

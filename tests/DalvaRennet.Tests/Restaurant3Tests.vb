@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 44 and issue 47 (items 1, 2 and 5): running orders from "3-Running Orders" and the touch screen, their bills
+' Running orders from "3-Running Orders" and the touch screen, their bills
 ' (names on the lines, the KOT's date, the waiter, the serial in the settlement list), the e-invoice of a running order's
 ' bill from F12 and the complimentary report.
 Public Class Restaurant3Tests

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 47 (Restaurant (4)): a touch order's KOT and waiter (issue 51: the waiter list's first waiter).
+' A touch order's KOT and waiter (the waiter list's first waiter).
 Public Class Restaurant4Tests
     Inherits RestaurantTest
 

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 51 (Restaurant (5)): a touch bill in the KOT-wise report and F12's printed sales, and the touch bill window's
+' A touch bill in the KOT-wise report and F12's printed sales, and the touch bill window's
 ' totals for a rate with paise.
 Public Class Restaurant5Tests
     Inherits RestaurantTest

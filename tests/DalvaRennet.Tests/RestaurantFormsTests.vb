@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 13: the restaurant's touch-screen order taking and the prepaid coupons of a bill.
+' The restaurant's touch-screen order taking and the prepaid coupons of a bill.
 Public Class RestaurantFormsTests
     Implements IDisposable
 

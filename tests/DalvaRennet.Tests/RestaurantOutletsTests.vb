@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 35: outlets edited and opened from Channel Maintenance, waiters, the sales reports (F12, KOT-wise, waiter-wise,
+' Outlets edited and opened from Channel Maintenance, waiters, the sales reports (F12, KOT-wise, waiter-wise,
 ' sale tax, complimentary) and a bill's payment mode changed from F12; the masters entered through their own forms
 ' from the main window's menu.
 Public Class RestaurantOutletsTests

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 21: menu list (Frm_MenuList), channels and outlets (Frm_SelectKit), the travel desk's taxi
+' Menu list (Frm_MenuList), channels and outlets (Frm_SelectKit), the travel desk's taxi
 ' chalan (Frm_Chalan1), the configuration window (Frm_Settings) and the touch-screen start (Frm_TSN_Starter).
 Public Class RestaurantSetupTests
     Implements IDisposable

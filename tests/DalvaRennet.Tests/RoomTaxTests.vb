@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 69: the check-out charges each night's GST (getst on the room tax slabs of "Service Tax", sttable) and luxury tax
+' The check-out charges each night's GST (getst on the room tax slabs of "Service Tax", sttable) and luxury tax
 ' (spltp on the LT table, for a guest with LT) as the bill lines carry them, through the bill, its reports and vouchers.
 Public Class RoomTaxTests
     Inherits HotelWindowTest

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 31: the restaurant's running orders from the restaurant's main window (RMSMain): this computer's outlet
+' The restaurant's running orders from the restaurant's main window (RMSMain): this computer's outlet
 ' settings and GST (RMS Configuration), the order (Frm_Kitchen_KOT), its bill (Frm_KOT_Final) and settlement (Frm_KOT_Pymt).
 Public Class RunningOrderTests
     Inherits RestaurantTest
@@ -285,7 +285,7 @@ Public Class RunningOrderTests
         Assert.Equal(211D, CDec(Harness.Scalar("select finalamt from kithist1")))
     End Sub
 
-    ' Issue 71 (Restaurant (6)): 4 - Running Order - Billing opened again after it was closed with an order unbilled.
+    ' 4 - Running Order - Billing opened again after it was closed with an order unbilled.
     ' Table T7's order: closed unbilled, the window opens again as a new one.
     <Fact>
     Public Sub TheBillingWindowClosedWithAnOrderUnbilledOpensAgainAndBillsIt()

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 58 (items 2, 3 and 4): Transfer of Entries lists an account's vouchers (ledger), Access Log Analysis switched to
+' Transfer of Entries lists an account's vouchers (ledger), Access Log Analysis switched to
 ' DUP lists the log (acclogdup) and a running order's bill raised with its KOTs prints them with the items (kititem).
 Public Class Schema3Tests
     Inherits RestaurantTest

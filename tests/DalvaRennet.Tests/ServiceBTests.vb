@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issues 39 and 40: Service B outlets and bills, the narration list, the EPBX voucher; travel rate periods, dead-lock release,
+' Service B outlets and bills, the narration list, the EPBX voucher; travel rate periods, dead-lock release,
 ' guest rate settings.
 Public Class ServiceBTests
     Inherits HotelWindowTest

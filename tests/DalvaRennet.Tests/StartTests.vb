@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' The start (issue 15): the database list of Frm_Database, the login form PW and the licence check.
+' The start: the database list of Frm_Database, the login form PW and the licence check.
 Public Class StartTests
     Public Sub New()
         Harness.BehindLicence()

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 22: store purchase entry and editing (Frm_StorePurchase, Frm_StoreEditPurchase) and
+' Store purchase entry and editing (Frm_StorePurchase, Frm_StoreEditPurchase) and
 ' purchase orders (Frm_POCreate, Frm_POEdit).
 Public Class StorePurchaseTests
     Implements IDisposable

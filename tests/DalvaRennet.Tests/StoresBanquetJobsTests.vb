@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issues 32 and 36: store values, the banquet register and cancellation, order indenting and direct stock
+' Store values, the banquet register and cancellation, order indenting and direct stock
 ' adjustment, each through the main window's menus (RMSMain for the stores, HMSMain for the banquets) with
 ' its masters entered through their own forms.
 Public Class StoresBanquetJobsTests

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 14: the stores (issue, stock, suppliers), the banquet register and the travel desk's tour bill.
+' The stores (issue, stock, suppliers), the banquet register and the travel desk's tour bill.
 Public Class StoresFormsTests
     Implements IDisposable
     Private ReadOnly Closer As New Windows.Forms.Timer With {.Interval = 300}

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 40: the touch screen (Frm_TSN_Starter, the hotel window's "Touch Screen" button): a table's KOT, its bill
+' The touch screen (Frm_TSN_Starter, the hotel window's "Touch Screen" button): a table's KOT, its bill
 ' (Frm_TouchFinal) and its settlement (Frm_TouchSettle).
 Public Class TouchScreenTests
     Inherits RestaurantTest

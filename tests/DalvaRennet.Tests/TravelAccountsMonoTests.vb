@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 50: under Mono the travel desk's window (PowerTA) opens at its designed size with its menus in reach, and the
+' Under Mono the travel desk's window (PowerTA) opens at its designed size with its menus in reach, and the
 ' accounts' due-letter printing (Frm_BR) lists a debtor linked to another company's account and prints his dues.
 Public Class TravelAccountsMonoTests
     Implements IDisposable

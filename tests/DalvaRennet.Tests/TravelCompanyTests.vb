@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 46: PowerTA's "4 - Rate Period Setting" and "5 - Rent Settings" list the hotel of the desk and city on
+' PowerTA's "4 - Rate Period Setting" and "5 - Rent Settings" list the hotel of the desk and city on
 ' opening, and a company made from "1-Create Company" has its year's name in GL Account Opening.
 Public Class TravelCompanyTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issues 32, 36 and 40: the travel desk's chalans, their register, edit and print, its posting accounts and
+' The travel desk's chalans, their register, edit and print, its posting accounts and
 ' a new desk, each through PowerTA's menus with the masters entered through their own forms.
 Public Class TravelDeskJobsTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 17: the travel desk's masters - travel agents (Frm_TravelAgents), the TT rate list (Frm_TTRateList)
+' The travel desk's masters - travel agents (Frm_TravelAgents), the TT rate list (Frm_TTRateList)
 ' and the ticket master (Frm_TicketMaster) - and the chalans that read what they save.
 Public Class TravelDeskMastersTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 17: PowerTA's Hotels menu, "2 - Hotel Master" (Frm_TA_Hotels) and "3 - Setting Roomtype in Hotels" (Frm_TA_RoomTypes),
+' PowerTA's Hotels menu, "2 - Hotel Master" (Frm_TA_Hotels) and "3 - Setting Roomtype in Hotels" (Frm_TA_RoomTypes),
 ' in the city that "6 - City Master" (Frm_TA_City) adds.
 Public Class TravelHotelsMastersTests
     Implements IDisposable

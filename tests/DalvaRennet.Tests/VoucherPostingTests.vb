@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Issue 29: vouchers posted, edited and reported from the accounts' main window (PbAccMain), behind the licence check
+' Vouchers posted, edited and reported from the accounts' main window (PbAccMain), behind the licence check
 ' with the first user (ADMIN) logged in, on accounts opened through the account opening form.
 Public Class VoucherPostingTests
     Implements IDisposable
