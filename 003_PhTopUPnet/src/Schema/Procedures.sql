@@ -784,7 +784,7 @@ CASE WHEN k.pmode = 4 THEN k.finalamt ELSE 0 END AS GlAccts, CASE WHEN k.pmode =
 CASE WHEN k.pmode = 6 THEN k.finalamt ELSE 0 END AS Complementary, CASE WHEN k.pmode = 3 THEN k.finalamt ELSE 0 END AS BillRec
 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.txndt BETWEEN @d1 AND @d2 ORDER BY k.bno
 GO
--- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.6.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
+-- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.Finish.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
 CREATE PROCEDURE otacommentry @commrate money = 0, @gstrate money = 0, @tcsrate money = 0, @p4 money = 0, @p5 money = 0, @p6 money = 0, @p7 varchar(100) = '0', @p8 varchar(100) = '0', @p9 varchar(100) = '' OUTPUT, @p10 varchar(100) = '', @commctrlno numeric(18,0) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -826,7 +826,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant and group name (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant and group name (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.Finish.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
