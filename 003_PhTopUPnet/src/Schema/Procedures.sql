@@ -460,7 +460,7 @@ EXEC sprsuplines @resno, @table
 IF isnull(@advance, 0) > 0
 INSERT INTO sptbrs_ad (ctrlno, receiptno, amount, mop, crnum, crname, crtype, glactno, txndt, usernm) SELECT @resno, isnull(max(receiptno), 0) + 1, @advance, @mop, @crnum, @crname, @crtype, @glactno, getdate(), @usernm FROM sptbrs_ad
 GO
--- sprsup1: saves an edited reservation: its sptbrs row and, from the room-line table @table, its sptbrs1 lines and blocked rooms (through sprsuplines); caller: Frm_ReserveEdit.2.vb:226.
+-- sprsup1: saves an edited reservation: its sptbrs row and, from the room-line table @table, its sptbrs1 lines and blocked rooms (through sprsuplines); caller: Frm_ReserveEdit.Save.vb:226.
 CREATE PROCEDURE sprsup1 @ctrlno int, @unitscheme int = 0, @arrivaldate datetime = NULL, @departuredate datetime = NULL, @usernm varchar(100) = '', @p6 varchar(500) = NULL,
 @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @table varchar(100) = '', @address varchar(50) = '', @bookedby varchar(100) = '', @pickupinstrn varchar(500) = '', @pickuptime datetime = NULL, @pickup varchar(10) = '', @pickupstation varchar(100) = '', @pickupfltno varchar(100) = '',
