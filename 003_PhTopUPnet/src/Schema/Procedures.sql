@@ -550,7 +550,7 @@ AS
 SET NOCOUNT ON
 DELETE FROM banqadv WHERE ctrlno = @ctrlno
 GO
--- spdrs: deletes a reservation with its room lines, blocked rooms and advances; caller: Frm_Reserve_Reg.3.vb.
+-- spdrs: deletes a reservation with its room lines, blocked rooms and advances; caller: Frm_Reserve_Reg.RowMenu.vb.
 CREATE PROCEDURE spdrs @ctrlno int
 AS
 SET NOCOUNT ON
@@ -1526,7 +1526,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 rate - rate * isnull(discount, 0) / 100 FROM sttabler WHERE sttableno = (SELECT TOP 1 sttableno FROM outlet WHERE code = @outlet) AND @amt BETWEEN samt AND eamt AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0), 0)
 END
 GO
--- getnschgs: the no-show charges taken on a reservation line; caller: Frm_Reserve_Reg.2.vb.
+-- getnschgs: the no-show charges taken on a reservation line; caller: Frm_Reserve_Reg.RegisterList.vb.
 CREATE FUNCTION getnschgs (@myctrlno int)
 RETURNS money
 AS
