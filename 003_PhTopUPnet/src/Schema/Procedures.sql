@@ -1570,7 +1570,7 @@ RETURN isnull((SELECT TOP 1 opgbal FROM storeprimary WHERE ictrlno = @ctrlno AND
 + isnull((SELECT sum(CASE WHEN amttyp = 'C' THEN qty ELSE -qty END) FROM storehist WHERE ctrlno = @ctrlno AND datediff(d, @bofy, txndt) >= 0 AND datediff(d, txndt, @dt) >= 0), 0)
 END
 GO
--- getstocknew: the stock of a store item on a date (as getstockfast); callers: Frm_StorePurchase.Members.vb, Frm_StoreEditPurchase.3.vb, Frm_POEdit.ItemsAndSavedEntries.vb (balance column of the item list).
+-- getstocknew: the stock of a store item on a date (as getstockfast); callers: Frm_StorePurchase.Members.vb, Frm_StoreEditPurchase.TotalsAndItems.vb, Frm_POEdit.ItemsAndSavedEntries.vb (balance column of the item list).
 CREATE FUNCTION getstocknew (@ctrlno int, @dt datetime, @fy int, @p4 int)
 RETURNS decimal(18,3)
 AS
