@@ -254,7 +254,7 @@ INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, 
 VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @email, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
--- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
+-- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.Save.vb, Frm_VCH_Edit.vb.
 CREATE PROCEDURE pbpv1u @table varchar(100), @channelcode varchar(50) = '', @grno int = 0, @ogrno numeric(18,0) = NULL OUTPUT, @mvchno int = 0, @txntype varchar(10) = '', @user varchar(100) = ''
 AS
 SET NOCOUNT ON
