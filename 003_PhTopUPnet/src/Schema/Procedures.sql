@@ -254,7 +254,7 @@ INSERT INTO glprimld (company, fy, cgp_actno, cgp_desc, asset, onac, flag, grp, 
 VALUES (@company, @fy, @glactno, upper(ltrim(rtrim(@desc))), ltrim(rtrim(@asset)), ltrim(rtrim(@onac)), @flag, @grp, CASE WHEN @grp = 7 THEN 'Z' ELSE '' END, @add1, @add2, @city, @phone, @email, @permit, @gstin, 0, 0)
 IF @@ERROR <> 0 RAISERROR('Error in opening new GL Account', 16, 1)
 GO
--- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.6.vb, Frm_VCH_Edit.vb.
+-- pbpv1u: posts the voucher lines of a work table (a copy of DUMMYVCH) into vouchers as one group (grno), a new group when @grno is 0, each line numbered (txnno) by its ctrlno; a line settling a bill (chlno_rtxnno, the bill's txnno) takes its amount off the bill's open balance (totamt_balance); updtbal then moves the balances; callers: Frm_VPost_New.Save.vb, Frm_VCH_Edit.vb.
 CREATE PROCEDURE pbpv1u @table varchar(100), @channelcode varchar(50) = '', @grno int = 0, @ogrno numeric(18,0) = NULL OUTPUT, @mvchno int = 0, @txntype varchar(10) = '', @user varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -460,7 +460,7 @@ EXEC sprsuplines @resno, @table
 IF isnull(@advance, 0) > 0
 INSERT INTO sptbrs_ad (ctrlno, receiptno, amount, mop, crnum, crname, crtype, glactno, txndt, usernm) SELECT @resno, isnull(max(receiptno), 0) + 1, @advance, @mop, @crnum, @crname, @crtype, @glactno, getdate(), @usernm FROM sptbrs_ad
 GO
--- sprsup1: saves an edited reservation: its sptbrs row and, from the room-line table @table, its sptbrs1 lines and blocked rooms (through sprsuplines); caller: Frm_ReserveEdit.2.vb:226.
+-- sprsup1: saves an edited reservation: its sptbrs row and, from the room-line table @table, its sptbrs1 lines and blocked rooms (through sprsuplines); caller: Frm_ReserveEdit.Save.vb:226.
 CREATE PROCEDURE sprsup1 @ctrlno int, @unitscheme int = 0, @arrivaldate datetime = NULL, @departuredate datetime = NULL, @usernm varchar(100) = '', @p6 varchar(500) = NULL,
 @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @table varchar(100) = '', @address varchar(50) = '', @bookedby varchar(100) = '', @pickupinstrn varchar(500) = '', @pickuptime datetime = NULL, @pickup varchar(10) = '', @pickupstation varchar(100) = '', @pickupfltno varchar(100) = '',
@@ -550,7 +550,7 @@ AS
 SET NOCOUNT ON
 DELETE FROM banqadv WHERE ctrlno = @ctrlno
 GO
--- spdrs: deletes a reservation with its room lines, blocked rooms and advances; caller: Frm_Reserve_Reg.3.vb.
+-- spdrs: deletes a reservation with its room lines, blocked rooms and advances; caller: Frm_Reserve_Reg.RowMenu.vb.
 CREATE PROCEDURE spdrs @ctrlno int
 AS
 SET NOCOUNT ON
@@ -784,7 +784,7 @@ CASE WHEN k.pmode = 4 THEN k.finalamt ELSE 0 END AS GlAccts, CASE WHEN k.pmode =
 CASE WHEN k.pmode = 6 THEN k.finalamt ELSE 0 END AS Complementary, CASE WHEN k.pmode = 3 THEN k.finalamt ELSE 0 END AS BillRec
 FROM kithist1 k LEFT JOIN outlet o ON o.code = k.outlet WHERE k.txndt BETWEEN @d1 AND @d2 ORDER BY k.bno
 GO
--- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.6.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
+-- otacommentry: records an online travel agent's commission on a check-in (rates, amounts, voucher, user) in otacommission and returns its ctrlno; callers: Frm_QCheckUNew.Finish.vb (rates, 8 amounts... , voucher, user, @out in 11th place), Frm_OTACommLeftOut.vb (3 rates, commission, gst, tcs, voucher, user, @out in 9th place).
 CREATE PROCEDURE otacommentry @commrate money = 0, @gstrate money = 0, @tcsrate money = 0, @p4 money = 0, @p5 money = 0, @p6 money = 0, @p7 varchar(100) = '0', @p8 varchar(100) = '0', @p9 varchar(100) = '' OUTPUT, @p10 varchar(100) = '', @commctrlno numeric(18,0) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -826,7 +826,7 @@ EXEC pbvc @c
 END
 END
 GO
--- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant and group name (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.6.vb (individual and group check-in; positional, the OTA commission ctrlno last).
+-- pbpc1iq: checks a guest into a room: refuses a room already occupied, takes the next guest number, writes the guest (its registration number, no bill number: brno 0 until the settlement writes it, and the group name and counter of its registration's guests in house) and the room's occupant and group name (@cno, after the company, is the regular guest's number: 0 for a new guest); callers: Frm_QCheckUNew.Finish.vb (individual and group check-in; positional, the OTA commission ctrlno last).
 CREATE PROCEDURE pbpc1iq @rno int, @pmode int = 0, @name varchar(100) = '', @add1 varchar(500) = '', @add2 varchar(500) = '', @add3 varchar(500) = '', @city varchar(100) = '', @state varchar(100) = '', @pin varchar(20) = '', @phone varchar(100) = '', @fax varchar(100) = '', @email varchar(100) = '',
 @nettrent money = 0, @discrate money = 0, @scrate money = 0, @company int = 0, @cno int = 0, @ci_date datetime = NULL, @male int = 0, @female int = 0, @child int = 0, @nationality varchar(100) = '', @address varchar(50) = '', @eno int = 0, @foodplan int = 0,
 @octable varchar(100) = '', @pptable varchar(100) = '', @splittable varchar(100) = '', @expecteddep datetime = NULL, @p30 varchar(500) = '', @purpose varchar(500) = '', @p32 varchar(500) = '', @p33 int = 0, @p34 int = 0, @lt varchar(10) = 'Y',
@@ -1526,7 +1526,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 rate - rate * isnull(discount, 0) / 100 FROM sttabler WHERE sttableno = (SELECT TOP 1 sttableno FROM outlet WHERE code = @outlet) AND @amt BETWEEN samt AND eamt AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0), 0)
 END
 GO
--- getnschgs: the no-show charges taken on a reservation line; caller: Frm_Reserve_Reg.2.vb.
+-- getnschgs: the no-show charges taken on a reservation line; caller: Frm_Reserve_Reg.RegisterList.vb.
 CREATE FUNCTION getnschgs (@myctrlno int)
 RETURNS money
 AS
@@ -1570,7 +1570,7 @@ RETURN isnull((SELECT TOP 1 opgbal FROM storeprimary WHERE ictrlno = @ctrlno AND
 + isnull((SELECT sum(CASE WHEN amttyp = 'C' THEN qty ELSE -qty END) FROM storehist WHERE ctrlno = @ctrlno AND datediff(d, @bofy, txndt) >= 0 AND datediff(d, txndt, @dt) >= 0), 0)
 END
 GO
--- getstocknew: the stock of a store item on a date (as getstockfast); callers: Frm_StorePurchase.Members.vb, Frm_StoreEditPurchase.3.vb, Frm_POEdit.2.vb (balance column of the item list).
+-- getstocknew: the stock of a store item on a date (as getstockfast); callers: Frm_StorePurchase.Members.vb, Frm_StoreEditPurchase.TotalsAndItems.vb, Frm_POEdit.ItemsAndSavedEntries.vb (balance column of the item list).
 CREATE FUNCTION getstocknew (@ctrlno int, @dt datetime, @fy int, @p4 int)
 RETURNS decimal(18,3)
 AS
