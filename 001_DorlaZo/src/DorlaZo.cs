@@ -476,9 +476,7 @@ namespace DorlaZo
             int templateSize = 0;
             pDUMMYPATH = new StringBuilder(256);
 
-            int iRes = BioSdk710Wrapper.MaxTemplateSize(ref templateSize, pDUMMYPATH);
-
-            return iRes;
+            return BioSdk710Wrapper.MaxTemplateSize(ref templateSize, pDUMMYPATH);
         }
 
         private int ExtractTemplate(Byte[] bImage, int width, int height, ref Byte[] bTemplateData)

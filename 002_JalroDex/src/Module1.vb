@@ -18,9 +18,7 @@ Public Module Module1
     ''' Returns Nothing when CLIENTNAME is not set.
     ''' </summary>
     Public Function GetClientName() As String
-        Dim strClientname As String
-        strClientname = Environment.GetEnvironmentVariable("CLIENTNAME")
-        Return strClientname
+        Return Environment.GetEnvironmentVariable("CLIENTNAME")
     End Function
 
 End Module
