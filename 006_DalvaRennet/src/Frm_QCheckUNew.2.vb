@@ -97,7 +97,7 @@ Partial Public Class Frm_QCheckUNew
         ' While this cell is being edited, the typed text is read from the editor because the cell
         ' value is not yet committed.
         If (GGrid.CurrentCell.ColumnIndex = 5) And GGrid.EditingControl IsNot Nothing Then
-            mRent = Val(CType(CType(GGrid.EditingControl, JalroDex.TBNUmber).Text, String))
+            mRent = Val(CType(GGrid.EditingControl, JalroDex.TBNUmber).Text)
         Else
             mRent = Val(GGrid.Rows(GRow).Cells("rent").Value)
         End If

@@ -57,8 +57,8 @@ Partial Public Class Frm_StorePurchase
             ' Cash purchases are sent as unregistered (0) and credit purchases as registered (1).
             bGstRegistered = IIf(RBCash.Checked = True, 0, 1)
             If bGstRegistered = 0 Then
-                sSupplierName = CStr(TBSupplierName.Text)
-                sSupplierGSTIN = CStr(TBGSIN.Text)
+                sSupplierName = TBSupplierName.Text
+                sSupplierGSTIN = TBGSIN.Text
                 ' Only for cash purchases does this checkbox make seller name and GSTIN mandatory;
                 ' an indeterminate state also counts as checked.
                 nGstReglist = CBGSTRegistered.CheckState

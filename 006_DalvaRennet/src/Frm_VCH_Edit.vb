@@ -265,7 +265,7 @@ Public Class Frm_VCH_Edit
                 For J = 0 To Grid1.Rows.Count - 1
                     If Grid1.Rows(J).Cells(0).Value = "Credit" Then TotCr += Val(Grid1.Rows(J).Cells(4).Value) Else TotDr += Val(Grid1.Rows(J).Cells(4).Value)
                     If Val(Grid1.Rows(J).Cells(4).Value) <> 0 Then
-                        If Val(Val(Grid1.Rows(J).Cells(2).Value)) = 1 Then _BE = True
+                        If Val(Grid1.Rows(J).Cells(2).Value) = 1 Then _BE = True
                     End If
                 Next
                 If TotDr <> TotCr Then
@@ -296,7 +296,7 @@ Public Class Frm_VCH_Edit
 
                         SQL += Mid$(Grid1.Rows(J).Cells(0).Value, 1, 1) & "','"
                         SQL += FormatDate(DateTimePicker1.Value, "dd MMM yyyy") & "','"
-                        SQL = SQL & IIf(_BE, "C", "D") & "','" & Val(GiveNull(Grid1.Rows(J).Cells(5).Value, 0, 0)) & "','" & GiveNull(Grid1.Rows(J).Cells(14).Value, "", 0).ToString.Replace("'", "''") & "'," & Val(Val(Grid1.Rows(J).Cells(15).Value))
+                        SQL = SQL & IIf(_BE, "C", "D") & "','" & Val(GiveNull(Grid1.Rows(J).Cells(5).Value, 0, 0)) & "','" & GiveNull(Grid1.Rows(J).Cells(14).Value, "", 0).ToString.Replace("'", "''") & "'," & Val(Grid1.Rows(J).Cells(15).Value)
                         SQL = SQL & ",@SELLER"
                         SQL = SQL & ",'" & GiveNull(Grid1.Rows(J).Cells("BILLNO").Value, "", 0).ToString.Replace("'", "''") & "'"
                         If Grid1.Rows(J).Cells("BILLDATE").Value = "01 Jan 2000" Then

@@ -404,7 +404,7 @@ Partial Module Module3
                             If rskithist1("PMODE") = 2 Then
                                 drroomdirect = GetDR("select * from room where rno=(select rno from guest where gno=" & rsKit("gno") & ")", 0, 1000000)
                                 Print.Write(m_strprinter + "Room No." + IIf(KOTIntrim = 0, drroomdirect("rnoa"), drroomdirect("rnoa")) + " " + "Entry No :" + rsKit("GNo").ToString.Trim)
-                                Print.Write(m_strprinter & "Guest Name:" & rsKit("Address").ToString.ToString.Trim & "." & rsKit("GuestName").ToString.Trim)
+                                Print.Write(m_strprinter & "Guest Name:" & rsKit("Address").ToString.Trim & "." & rsKit("GuestName").ToString.Trim)
                             End If
                         End If
 
@@ -668,7 +668,7 @@ Partial Module Module3
                                 If rskithist1("PMODE") = 2 Then
                                     Print.Write(m_strprinter + "Room No." + IIf(KOTIntrim = 0, rsoutlet("rnoa"), rskithist1("rnoa")) + " " + "Entry No :" + rskithist1("GNo").ToString.Trim)
                                     dr8 = GetDR("select * from guest where gno=" & rskithist1("gno"), 0, 1000000)
-                                    Print.Write(m_strprinter & dr8("Address").ToString.ToString.Trim & "." & dr8("Name").ToString.Trim)
+                                    Print.Write(m_strprinter & dr8("Address").ToString.Trim & "." & dr8("Name").ToString.Trim)
                                 ElseIf po > 1 Then
                                     Print.Write(m_strprinter & GETMOP(po) & ": " & rskithist1("crname").ToString.Trim)
                                 End If
@@ -706,7 +706,7 @@ Partial Module Module3
                                 If rskithist1("PMODE") = 2 Then
                                     Print.Write(m_strprinter + "Room No." + If(KOTIntrim = 0, dr4("rnoa"), dr6("rnoa")) + " " + "Entry No :" + rskithist1("GNo").ToString.Trim)
                                     dr8 = GetDR("select * from guest where gno=" & rskithist1("gno"), 0, 1000000)
-                                    Print.Write(m_strprinter & dr8("Address").ToString.ToString.Trim & "." & dr8("Name").ToString.Trim)
+                                    Print.Write(m_strprinter & dr8("Address").ToString.Trim & "." & dr8("Name").ToString.Trim)
                                 ElseIf po > 1 Then
                                     Print.Write(m_strprinter & GETMOP(po) & ": " & rskithist1("crname").ToString.Trim)
                                 End If
