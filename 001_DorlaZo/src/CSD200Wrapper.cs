@@ -19,10 +19,9 @@ namespace DorlaZo
         private const int CG4_MAX_STR_LEN = 128;
         /// <summary>
         /// Ten is the most scanners the multi-scanner calls handle at once, so a device index runs
-        /// from 0 to 9. The scannerType array in CG4MScannerExist is sized with the literal 10
-        /// rather than this constant, so if one changes, the other must change with it. Otherwise
-        /// the marshalled struct will no longer match the native layout, and the native call will
-        /// write past the array or leave entries unfilled.
+        /// from 0 to 9. The scannerType array in CG4MScannerExist is sized with this constant, which
+        /// must match the native layout; otherwise the native call will write past the array or
+        /// leave entries unfilled.
         /// </summary>
         private const int CG4_MAX_DEVICE_NUM = 10;
         /// @endcond
@@ -591,7 +590,7 @@ namespace DorlaZo
             /// <summary>
             /// scanner type for every device
             /// </summary>
-            [MarshalAs(UnmanagedType.ByValArray, SizeConst = 10)]
+            [MarshalAs(UnmanagedType.ByValArray, SizeConst = CG4_MAX_DEVICE_NUM)]
             public CG4ScannerType[] scannerType;
         };
 
