@@ -601,7 +601,7 @@ INSERT INTO @g SELECT DISTINCT gno FROM billhist WHERE cno = @cno AND gno NOT IN
 RETURN
 END
 GO
--- spautobill: raises once a day the automatic bill of a guest with autobill 'Y' (its item, quantity and rate) on the room in the auto-bill outlet; caller: HMSMain.3.vb.
+-- spautobill: raises once a day the automatic bill of a guest with autobill 'Y' (its item, quantity and rate) on the room in the auto-bill outlet; caller: HMSMain.AccountsAndTimer.vb.
 CREATE PROCEDURE spautobill @gno int, @dt datetime
 AS
 SET NOCOUNT ON
@@ -617,7 +617,7 @@ SELECT @bno, @dt, isnull(@outlet, 0), gno, rno, name, 2, @amt, 'AUTO', 'AUTO' FR
 INSERT INTO kithist (bno, code, name, qty, rate)
 SELECT @bno, CASE WHEN isnumeric(autoitem) = 1 THEN convert(int, autoitem) ELSE 0 END, 'AUTO BILL', CASE WHEN isnumeric(autoqty) = 1 THEN convert(int, convert(money, autoqty)) ELSE 1 END, isnull(autoamt, 0) FROM guest WHERE gno = @gno
 GO
--- checkltontariff: makes sure the luxury tax on tariff table holds a period for today (an open 'N' period when none covers it); caller: HMSMain.2.vb (before the chart opens).
+-- checkltontariff: makes sure the luxury tax on tariff table holds a period for today (an open 'N' period when none covers it); caller: HMSMain.StartupAndFrontOffice.vb (before the chart opens).
 CREATE PROCEDURE checkltontariff
 AS
 SET NOCOUNT ON
@@ -1094,7 +1094,7 @@ AS
 SET NOCOUNT ON
 UPDATE epbx SET gno = isnull(@gno, 0), name = CASE WHEN isnull(@gno, 0) = 0 THEN 'CASH' ELSE (SELECT name FROM guest WHERE gno = @gno) END WHERE ctrlno = @ctrlno
 GO
--- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.3.vb (auto charges).
+-- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.AccountsAndTimer.vb (auto charges).
 CREATE PROCEDURE spexro @gno int, @dt datetime, @heads int, @rno int
 AS
 SET NOCOUNT ON
