@@ -91,7 +91,7 @@ UPDATE glprimld SET cgp_desc = c.cgp_desc, flag = c.flag, tdno = c.tdno, asset =
 FROM chart c WHERE glprimld.cgp_actno = c.cgp_actno AND (@actno IS NULL OR c.cgp_actno = @actno)
 IF @@ERROR <> 0 RAISERROR('Error in updating Ledger from Chart', 16, 1)
 GO
--- checksystems: answers cnt 1 for a blank computer name, cnt 2 for a computer not registered in systems or when systems holds more than the allowed count, cnt 0 only for a registered computer within the count; caller: Module1.3.vb Main2 (encoded computer name, G_AllowedatServer).
+-- checksystems: answers cnt 1 for a blank computer name, cnt 2 for a computer not registered in systems or when systems holds more than the allowed count, cnt 0 only for a registered computer within the count; caller: Module1.StartupChecks.vb Main2 (encoded computer name, G_AllowedatServer).
 CREATE PROCEDURE checksystems @cname varchar(200), @allowed int = 0
 AS
 SET NOCOUNT ON
@@ -100,7 +100,7 @@ ELSE IF NOT EXISTS (SELECT * FROM systems WHERE rtrim(cname) = rtrim(@cname)) SE
 ELSE IF (SELECT count(*) FROM systems) > @allowed SELECT 2 AS cnt
 ELSE SELECT 0 AS cnt
 GO
--- spupdusr: records the logged-in user on this computer's comuser row (user name, version, user number); refuses a blank computer name with an error; caller: Module1.2.vb Main1.
+-- spupdusr: records the logged-in user on this computer's comuser row (user name, version, user number); refuses a blank computer name with an error; caller: Module1.LoadSettings.vb Main1.
 CREATE PROCEDURE spupdusr @usernm varchar(100), @version varchar(50), @inet int = 0, @userno int = 0, @p5 int = 0, @sessionid varchar(100) = '', @computer varchar(100) = ''
 AS
 SET NOCOUNT ON
