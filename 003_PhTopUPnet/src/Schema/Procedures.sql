@@ -732,7 +732,7 @@ SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull
 @rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
 FROM guest g WHERE g.gno IN (SELECT gno FROM dbo.billguests(@cno)) ORDER BY g.rno
 GO
--- getgrprooms1: as getgrprooms for the guests of a group name; caller: Module3.3.vb.
+-- getgrprooms1: as getgrprooms for the guests of a group name; caller: Module3.AdvanceReceipts.vb.
 CREATE PROCEDURE getgrprooms1 @grpname varchar(500), @eno varchar(5000) = NULL OUTPUT, @rno varchar(5000) = NULL OUTPUT, @rnoa varchar(5000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -1499,7 +1499,7 @@ BEGIN
 RETURN rtrim(isnull((SELECT TOP 1 billprefix FROM company WHERE company = @company), '')) + CASE WHEN @split = 'Y' THEN 'S' ELSE '' END + ltrim(str(@bno))
 END
 GO
--- getgstbillnoservice: the GST invoice number of a service bill (type 1 restaurant, 2 telephone): the outlet's bill prefix (the company's when it has none) and the serial number; callers: Frm_GST1Addon.vb, Module3.2.vb, Module3.4.vb.
+-- getgstbillnoservice: the GST invoice number of a service bill (type 1 restaurant, 2 telephone): the outlet's bill prefix (the company's when it has none) and the serial number; callers: Frm_GST1Addon.vb, Module3.AutoCutBill.vb, Module3.PhoneBill.vb.
 CREATE FUNCTION getgstbillnoservice (@company int, @sno int, @dt datetime, @type int, @outlet int)
 RETURNS varchar(100)
 AS
