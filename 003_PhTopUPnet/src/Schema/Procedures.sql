@@ -35,7 +35,7 @@ SELECT @bal = @bal + isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 
 RETURN @bal
 END
 GO
--- getlic1, getlic2, getlic3: the licence lines printed on a company's bills, from the latest companylic row in force on the date (Frm_LIC keeps them); callers: ModuleBill2.vb, Modulenew.vb, Module4.4.vb.
+-- getlic1, getlic2, getlic3: the licence lines printed on a company's bills, from the latest companylic row in force on the date (Frm_LIC keeps them); callers: ModuleBill2.vb, Modulenew.vb, Module4.GSTBillReport.vb.
 CREATE FUNCTION getlic1 (@company int, @dt datetime)
 RETURNS varchar(100)
 AS
@@ -678,7 +678,7 @@ AS
 SET NOCOUNT ON
 EXEC createbillgst @cno
 GO
--- createbillgst: the GST summary of a room bill, one row per tax rate (SAC, rate, taxable value, CGST, SGST half each, cess, total); callers: Module4.4.vb, Modulenew.vb (the "gst" table of the GST bill reports).
+-- createbillgst: the GST summary of a room bill, one row per tax rate (SAC, rate, taxable value, CGST, SGST half each, cess, total); callers: Module4.GSTBillReport.vb, Modulenew.vb (the "gst" table of the GST bill reports).
 CREATE PROCEDURE createbillgst @cno int
 AS
 SET NOCOUNT ON
@@ -722,7 +722,7 @@ SELECT TOP 1 @tariff = CASE WHEN isnull(@heads, 1) <= 1 THEN CASE WHEN @inet = 1
 FROM rentmaster WHERE rtypectrlno = (SELECT TOP 1 ctrlno FROM rentperiod WHERE rtype = @rtype AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0 ORDER BY sdt DESC) AND rno = (SELECT TOP 1 rno FROM room WHERE rtrim(rnoa) = rtrim(@rnoa))
 SET @tariff = isnull(@tariff, 0)
 GO
--- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.4.vb, Modulenew.vb.
+-- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.GSTBillReport.vb, Modulenew.vb.
 CREATE PROCEDURE getgrprooms @cno int, @eno varchar(8000) = NULL OUTPUT, @rno varchar(8000) = NULL OUTPUT, @rnoa varchar(8000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -742,7 +742,7 @@ SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull
 @rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
 FROM guest g WHERE g.grpname = @grpname AND rtrim(isnull(@grpname, '')) <> '' ORDER BY g.rno
 GO
--- getnettrent: the rent net of the luxury tax (lttable rate of the rent's slab) and of the service charge rate, for a rent that includes them; caller: Module4.5.vb NettRent.
+-- getnettrent: the rent net of the luxury tax (lttable rate of the rent's slab) and of the service charge rate, for a rent that includes them; caller: Module4.TaxRates.vb NettRent.
 CREATE PROCEDURE getnettrent @rent money, @heads int = 1, @rno int = 0, @ontariff int = 0, @dt varchar(50) = NULL, @scrate money = 0, @renttype int = 1, @nettrent numeric(18,2) = NULL OUTPUT, @adroom int = 1, @nrexst int = 0
 AS
 SET NOCOUNT ON
@@ -1439,7 +1439,7 @@ SET NOCOUNT ON
 UPDATE rentperiod SET edt = dateadd(d, -1, (SELECT min(r.sdt) FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt))
 WHERE rtype = @rtype AND EXISTS (SELECT * FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)
 GO
--- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.4.vb, Modulenew.vb.
+-- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.GSTBillReport.vb, Modulenew.vb.
 CREATE FUNCTION advrecpt (@cno int)
 RETURNS varchar(1500)
 AS
@@ -1491,7 +1491,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 rtrim(isnull(name, '')) + CASE WHEN rtrim(isnull(city, '')) = '' THEN '' ELSE ', ' + rtrim(city) END + CASE WHEN rtrim(isnull(grpname, '')) = '' THEN '' ELSE ' (' + rtrim(grpname) + ')' END FROM guest WHERE gno = @gno), '')
 END
 GO
--- getgstbillno: the GST invoice number of a room bill: the company's bill prefix, S for a supplementary (split Y) bill, and the bill number; callers: ModuleCreateBill.vb, Module4.4.vb, Module4.6.vb, Frm_GST1Addon.vb.
+-- getgstbillno: the GST invoice number of a room bill: the company's bill prefix, S for a supplementary (split Y) bill, and the bill number; callers: ModuleCreateBill.vb, Module4.GSTBillReport.vb, Module4.RoomBillEInvoice.vb, Frm_GST1Addon.vb.
 CREATE FUNCTION getgstbillno (@company int, @bno int, @dt datetime, @split varchar(10))
 RETURNS varchar(100)
 AS
@@ -1510,7 +1510,7 @@ IF isnull(@p, '') = '' SELECT TOP 1 @p = rtrim(isnull(billprefix, '')) FROM comp
 RETURN isnull(@p, '') + ltrim(str(@sno))
 END
 GO
--- getgstbillnoservice1: as getgstbillnoservice for the e-invoices (the last argument is not used); callers: Module4.8.vb, Module4_Einvoice.vb.
+-- getgstbillnoservice1: as getgstbillnoservice for the e-invoices (the last argument is not used); callers: Module4.RestaurantEInvoice.vb, Module4_Einvoice.vb.
 CREATE FUNCTION getgstbillnoservice1 (@company int, @sno int, @dt datetime, @type int, @outlet int, @p6 int)
 RETURNS varchar(100)
 AS
@@ -1578,7 +1578,7 @@ BEGIN
 RETURN dbo.getstockfast(@ctrlno, @dt, @fy)
 END
 GO
--- shfrooms: the rooms a guest of a room bill was shifted from (the rooms of its rent lines other than its present room), comma separated; callers: Module4.4.vb, Modulenew.vb (Shifted Rooms).
+-- shfrooms: the rooms a guest of a room bill was shifted from (the rooms of its rent lines other than its present room), comma separated; callers: Module4.GSTBillReport.vb, Modulenew.vb (Shifted Rooms).
 CREATE FUNCTION shfrooms (@cno int)
 RETURNS varchar(500)
 AS
