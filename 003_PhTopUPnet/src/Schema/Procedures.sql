@@ -35,7 +35,7 @@ SELECT @bal = @bal + isnull(sum(CASE WHEN amttyp = 'C' THEN amt ELSE -amt END), 
 RETURN @bal
 END
 GO
--- getlic1, getlic2, getlic3: the licence lines printed on a company's bills, from the latest companylic row in force on the date (Frm_LIC keeps them); callers: ModuleBill2.vb, Modulenew.vb, Module4.4.vb.
+-- getlic1, getlic2, getlic3: the licence lines printed on a company's bills, from the latest companylic row in force on the date (Frm_LIC keeps them); callers: ModuleBill2.vb, Modulenew.vb, Module4.GSTBillReport.vb.
 CREATE FUNCTION getlic1 (@company int, @dt datetime)
 RETURNS varchar(100)
 AS
@@ -91,7 +91,7 @@ UPDATE glprimld SET cgp_desc = c.cgp_desc, flag = c.flag, tdno = c.tdno, asset =
 FROM chart c WHERE glprimld.cgp_actno = c.cgp_actno AND (@actno IS NULL OR c.cgp_actno = @actno)
 IF @@ERROR <> 0 RAISERROR('Error in updating Ledger from Chart', 16, 1)
 GO
--- checksystems: answers cnt 1 for a blank computer name, cnt 2 for a computer not registered in systems or when systems holds more than the allowed count, cnt 0 only for a registered computer within the count; caller: Module1.3.vb Main2 (encoded computer name, G_AllowedatServer).
+-- checksystems: answers cnt 1 for a blank computer name, cnt 2 for a computer not registered in systems or when systems holds more than the allowed count, cnt 0 only for a registered computer within the count; caller: Module1.StartupChecks.vb Main2 (encoded computer name, G_AllowedatServer).
 CREATE PROCEDURE checksystems @cname varchar(200), @allowed int = 0
 AS
 SET NOCOUNT ON
@@ -100,7 +100,7 @@ ELSE IF NOT EXISTS (SELECT * FROM systems WHERE rtrim(cname) = rtrim(@cname)) SE
 ELSE IF (SELECT count(*) FROM systems) > @allowed SELECT 2 AS cnt
 ELSE SELECT 0 AS cnt
 GO
--- spupdusr: records the logged-in user on this computer's comuser row (user name, version, user number); refuses a blank computer name with an error; caller: Module1.2.vb Main1.
+-- spupdusr: records the logged-in user on this computer's comuser row (user name, version, user number); refuses a blank computer name with an error; caller: Module1.LoadSettings.vb Main1.
 CREATE PROCEDURE spupdusr @usernm varchar(100), @version varchar(50), @inet int = 0, @userno int = 0, @p5 int = 0, @sessionid varchar(100) = '', @computer varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -601,7 +601,7 @@ INSERT INTO @g SELECT DISTINCT gno FROM billhist WHERE cno = @cno AND gno NOT IN
 RETURN
 END
 GO
--- spautobill: raises once a day the automatic bill of a guest with autobill 'Y' (its item, quantity and rate) on the room in the auto-bill outlet; caller: HMSMain.3.vb.
+-- spautobill: raises once a day the automatic bill of a guest with autobill 'Y' (its item, quantity and rate) on the room in the auto-bill outlet; caller: HMSMain.AccountsAndTimer.vb.
 CREATE PROCEDURE spautobill @gno int, @dt datetime
 AS
 SET NOCOUNT ON
@@ -617,7 +617,7 @@ SELECT @bno, @dt, isnull(@outlet, 0), gno, rno, name, 2, @amt, 'AUTO', 'AUTO' FR
 INSERT INTO kithist (bno, code, name, qty, rate)
 SELECT @bno, CASE WHEN isnumeric(autoitem) = 1 THEN convert(int, autoitem) ELSE 0 END, 'AUTO BILL', CASE WHEN isnumeric(autoqty) = 1 THEN convert(int, convert(money, autoqty)) ELSE 1 END, isnull(autoamt, 0) FROM guest WHERE gno = @gno
 GO
--- checkltontariff: makes sure the luxury tax on tariff table holds a period for today (an open 'N' period when none covers it); caller: HMSMain.2.vb (before the chart opens).
+-- checkltontariff: makes sure the luxury tax on tariff table holds a period for today (an open 'N' period when none covers it); caller: HMSMain.StartupAndFrontOffice.vb (before the chart opens).
 CREATE PROCEDURE checkltontariff
 AS
 SET NOCOUNT ON
@@ -678,7 +678,7 @@ AS
 SET NOCOUNT ON
 EXEC createbillgst @cno
 GO
--- createbillgst: the GST summary of a room bill, one row per tax rate (SAC, rate, taxable value, CGST, SGST half each, cess, total); callers: Module4.4.vb, Modulenew.vb (the "gst" table of the GST bill reports).
+-- createbillgst: the GST summary of a room bill, one row per tax rate (SAC, rate, taxable value, CGST, SGST half each, cess, total); callers: Module4.GSTBillReport.vb, Modulenew.vb (the "gst" table of the GST bill reports).
 CREATE PROCEDURE createbillgst @cno int
 AS
 SET NOCOUNT ON
@@ -722,7 +722,7 @@ SELECT TOP 1 @tariff = CASE WHEN isnull(@heads, 1) <= 1 THEN CASE WHEN @inet = 1
 FROM rentmaster WHERE rtypectrlno = (SELECT TOP 1 ctrlno FROM rentperiod WHERE rtype = @rtype AND datediff(d, sdt, @dt) >= 0 AND datediff(d, @dt, edt) >= 0 ORDER BY sdt DESC) AND rno = (SELECT TOP 1 rno FROM room WHERE rtrim(rnoa) = rtrim(@rnoa))
 SET @tariff = isnull(@tariff, 0)
 GO
--- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.4.vb, Modulenew.vb.
+-- getgrprooms: the registration numbers (eno), room numbers (rno) and room names (rnoa) of the guests under a room bill, comma separated; callers: ModuleCreateBill.vb, Module4.GSTBillReport.vb, Modulenew.vb.
 CREATE PROCEDURE getgrprooms @cno int, @eno varchar(8000) = NULL OUTPUT, @rno varchar(8000) = NULL OUTPUT, @rnoa varchar(8000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -732,7 +732,7 @@ SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull
 @rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
 FROM guest g WHERE g.gno IN (SELECT gno FROM dbo.billguests(@cno)) ORDER BY g.rno
 GO
--- getgrprooms1: as getgrprooms for the guests of a group name; caller: Module3.3.vb.
+-- getgrprooms1: as getgrprooms for the guests of a group name; caller: Module3.AdvanceReceipts.vb.
 CREATE PROCEDURE getgrprooms1 @grpname varchar(500), @eno varchar(5000) = NULL OUTPUT, @rno varchar(5000) = NULL OUTPUT, @rnoa varchar(5000) = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -742,7 +742,7 @@ SELECT @eno = @eno + CASE WHEN @eno = '' THEN '' ELSE ',' END + ltrim(str(isnull
 @rnoa = @rnoa + CASE WHEN @rnoa = '' THEN '' ELSE ',' END + rtrim(isnull((SELECT TOP 1 rnoa FROM room WHERE rno = g.rno), ltrim(str(isnull(g.rno, 0)))))
 FROM guest g WHERE g.grpname = @grpname AND rtrim(isnull(@grpname, '')) <> '' ORDER BY g.rno
 GO
--- getnettrent: the rent net of the luxury tax (lttable rate of the rent's slab) and of the service charge rate, for a rent that includes them; caller: Module4.5.vb NettRent.
+-- getnettrent: the rent net of the luxury tax (lttable rate of the rent's slab) and of the service charge rate, for a rent that includes them; caller: Module4.TaxRates.vb NettRent.
 CREATE PROCEDURE getnettrent @rent money, @heads int = 1, @rno int = 0, @ontariff int = 0, @dt varchar(50) = NULL, @scrate money = 0, @renttype int = 1, @nettrent numeric(18,2) = NULL OUTPUT, @adroom int = 1, @nrexst int = 0
 AS
 SET NOCOUNT ON
@@ -1094,7 +1094,7 @@ AS
 SET NOCOUNT ON
 UPDATE epbx SET gno = isnull(@gno, 0), name = CASE WHEN isnull(@gno, 0) = 0 THEN 'CASH' ELSE (SELECT name FROM guest WHERE gno = @gno) END WHERE ctrlno = @ctrlno
 GO
--- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.3.vb (auto charges).
+-- spexro: charges the extra bed of a guest for a day once (heads above the room's capacity at the guest's extra bed charge); caller: HMSMain.AccountsAndTimer.vb (auto charges).
 CREATE PROCEDURE spexro @gno int, @dt datetime, @heads int, @rno int
 AS
 SET NOCOUNT ON
@@ -1439,7 +1439,7 @@ SET NOCOUNT ON
 UPDATE rentperiod SET edt = dateadd(d, -1, (SELECT min(r.sdt) FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt))
 WHERE rtype = @rtype AND EXISTS (SELECT * FROM rentperiod r WHERE r.rtype = rentperiod.rtype AND r.sdt > rentperiod.sdt)
 GO
--- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.4.vb, Modulenew.vb.
+-- advrecpt: the advance receipts (advance.cno with their amounts) of the guests under a room bill, for the line under the bill; callers: Module4.GSTBillReport.vb, Modulenew.vb.
 CREATE FUNCTION advrecpt (@cno int)
 RETURNS varchar(1500)
 AS
@@ -1491,7 +1491,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 rtrim(isnull(name, '')) + CASE WHEN rtrim(isnull(city, '')) = '' THEN '' ELSE ', ' + rtrim(city) END + CASE WHEN rtrim(isnull(grpname, '')) = '' THEN '' ELSE ' (' + rtrim(grpname) + ')' END FROM guest WHERE gno = @gno), '')
 END
 GO
--- getgstbillno: the GST invoice number of a room bill: the company's bill prefix, S for a supplementary (split Y) bill, and the bill number; callers: ModuleCreateBill.vb, Module4.4.vb, Module4.6.vb, Frm_GST1Addon.vb.
+-- getgstbillno: the GST invoice number of a room bill: the company's bill prefix, S for a supplementary (split Y) bill, and the bill number; callers: ModuleCreateBill.vb, Module4.GSTBillReport.vb, Module4.RoomBillEInvoice.vb, Frm_GST1Addon.vb.
 CREATE FUNCTION getgstbillno (@company int, @bno int, @dt datetime, @split varchar(10))
 RETURNS varchar(100)
 AS
@@ -1499,7 +1499,7 @@ BEGIN
 RETURN rtrim(isnull((SELECT TOP 1 billprefix FROM company WHERE company = @company), '')) + CASE WHEN @split = 'Y' THEN 'S' ELSE '' END + ltrim(str(@bno))
 END
 GO
--- getgstbillnoservice: the GST invoice number of a service bill (type 1 restaurant, 2 telephone): the outlet's bill prefix (the company's when it has none) and the serial number; callers: Frm_GST1Addon.vb, Module3.2.vb, Module3.4.vb.
+-- getgstbillnoservice: the GST invoice number of a service bill (type 1 restaurant, 2 telephone): the outlet's bill prefix (the company's when it has none) and the serial number; callers: Frm_GST1Addon.vb, Module3.AutoCutBill.vb, Module3.PhoneBill.vb.
 CREATE FUNCTION getgstbillnoservice (@company int, @sno int, @dt datetime, @type int, @outlet int)
 RETURNS varchar(100)
 AS
@@ -1510,7 +1510,7 @@ IF isnull(@p, '') = '' SELECT TOP 1 @p = rtrim(isnull(billprefix, '')) FROM comp
 RETURN isnull(@p, '') + ltrim(str(@sno))
 END
 GO
--- getgstbillnoservice1: as getgstbillnoservice for the e-invoices (the last argument is not used); callers: Module4.8.vb, Module4_Einvoice.vb.
+-- getgstbillnoservice1: as getgstbillnoservice for the e-invoices (the last argument is not used); callers: Module4.RestaurantEInvoice.vb, Module4_Einvoice.vb.
 CREATE FUNCTION getgstbillnoservice1 (@company int, @sno int, @dt datetime, @type int, @outlet int, @p6 int)
 RETURNS varchar(100)
 AS
@@ -1578,7 +1578,7 @@ BEGIN
 RETURN dbo.getstockfast(@ctrlno, @dt, @fy)
 END
 GO
--- shfrooms: the rooms a guest of a room bill was shifted from (the rooms of its rent lines other than its present room), comma separated; callers: Module4.4.vb, Modulenew.vb (Shifted Rooms).
+-- shfrooms: the rooms a guest of a room bill was shifted from (the rooms of its rent lines other than its present room), comma separated; callers: Module4.GSTBillReport.vb, Modulenew.vb (Shifted Rooms).
 CREATE FUNCTION shfrooms (@cno int)
 RETURNS varchar(500)
 AS
