@@ -1197,7 +1197,7 @@ EXEC serviceavouching @b
 END
 DELETE FROM currentkot WHERE bno IN (SELECT bno FROM #b)
 GO
--- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.2.vb.
+-- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.RentUpdate.vb.
 CREATE PROCEDURE spltp @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -1205,7 +1205,7 @@ SELECT TOP 1 @lrate = lrate FROM lttable WHERE @amt BETWEEN samt AND eamt
 SET @lrate = isnull(@lrate, 0)
 SET @ltamt = round(@amt * @lrate / 100, 2)
 GO
--- spltp2: as spltp with the slab taken from the original rent (@rent) rather than the amount taxed; caller: Frm_BillModify4.2.vb.
+-- spltp2: as spltp with the slab taken from the original rent (@rent) rather than the amount taxed; caller: Frm_BillModify4.RentUpdate.vb.
 CREATE PROCEDURE spltp2 @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
 AS
 SET NOCOUNT ON
