@@ -1117,7 +1117,7 @@ FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
 WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
 ) x GROUP BY hsn, description, rate ORDER BY hsn, rate
 GO
--- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet, kept on its KOT lines too as the settlement list shows it; split 'N', a bill to e-invoice), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet, kept on its KOT lines too as the settlement list shows it; split 'N', a bill to e-invoice), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.BillSettle.vb, Frm_TouchFinal.vb.
 CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1165,7 +1165,7 @@ SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,pa
 IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
 END
 GO
--- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it; a complimentary bill's party also in name, as the complimentary report reads it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it; a complimentary bill's party also in name, as the complimentary report reads it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.BillSettle.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
 CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
 @crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -1590,7 +1590,7 @@ FROM (SELECT DISTINCT h.rno FROM billhist h JOIN guest g ON g.gno = h.gno WHERE 
 RETURN @s
 END
 GO
--- spkblnewfunction: the amount of the pending (not yet billed) KOTs of a table, room or door customer in an outlet (@opt 0) or in all outlets (@opt 1 and 2: food, other); callers: Frm_KOT_Final.3.vb, Frm_KOT_Final.7.vb.
+-- spkblnewfunction: the amount of the pending (not yet billed) KOTs of a table, room or door customer in an outlet (@opt 0) or in all outlets (@opt 1 and 2: food, other); callers: Frm_KOT_Final.Grids.vb, Frm_KOT_Final.BillPreview.vb.
 CREATE FUNCTION spkblnewfunction (@outlet int, @pendtype int, @pcode varchar(500), @opt int)
 RETURNS money
 AS
