@@ -479,7 +479,7 @@ RETURN
 END
 EXEC sprsuplines @ctrlno, @table
 GO
--- getservicetaxr: service tax and the two cesses on an amount of an outlet on a date, from the outlet's row of sttabler (rate less its discount; each cess on the tax or on the amount as cessonwhat says), as GetServiceTax in ModuleKIT.vb works them out; callers: Frm_EditKOT.vb, Frm_KitchenNEW.Totals.vb, Frm_Kitchen_KOT.2.vb, Frm_TouchFinal.vb, Frm_FlexiRateBillingNEW.vb.
+-- getservicetaxr: service tax and the two cesses on an amount of an outlet on a date, from the outlet's row of sttabler (rate less its discount; each cess on the tax or on the amount as cessonwhat says), as GetServiceTax in ModuleKIT.vb works them out; callers: Frm_EditKOT.vb, Frm_KitchenNEW.Totals.vb, Frm_Kitchen_KOT.Totals.vb, Frm_TouchFinal.vb, Frm_FlexiRateBillingNEW.vb.
 CREATE PROCEDURE getservicetaxr @amt money, @txndt datetime, @st decimal(14,2) = 0 OUTPUT, @cs decimal(14,2) = 0 OUTPUT, @outlet int = 0, @p6 int = 0, @cess2 money = 0 OUTPUT
 AS
 SET NOCOUNT ON
@@ -1534,7 +1534,7 @@ BEGIN
 RETURN isnull((SELECT sum(amount) FROM sptbrs_noshow WHERE myctrlno = @myctrlno), 0)
 END
 GO
--- getpreference: the cooking preferences of an item (kept separated by ***) as a list to show; callers: Frm_FlexiRateBillingNEW.vb, Frm_KitchenNEW.ItemEntry.vb, Frm_Kitchen_KOT.3.vb.
+-- getpreference: the cooking preferences of an item (kept separated by ***) as a list to show; callers: Frm_FlexiRateBillingNEW.vb, Frm_KitchenNEW.ItemEntry.vb, Frm_Kitchen_KOT.ItemSelection.vb.
 CREATE FUNCTION getpreference (@preference varchar(500))
 RETURNS varchar(500)
 AS
