@@ -279,7 +279,7 @@ WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE company = @company AND f
 DELETE FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno
 SET @out = @@ROWCOUNT
 GO
--- getopgbal: balance of an account of a company before a date (Frm_MIS.5.vb passes the next day to get the closing balance); callers: Frm_CashBook.vb, Frm_MIS.5.vb.
+-- getopgbal: balance of an account of a company before a date (Frm_MIS.RunReports.vb passes the next day to get the closing balance); callers: Frm_CashBook.vb, Frm_MIS.RunReports.vb.
 CREATE PROCEDURE getopgbal @company int, @txndt datetime, @actno int, @opgbal money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -294,7 +294,7 @@ IF datediff(d, @fromdate, @tdt) >= 0 AND datediff(d, @fdt, @todate) >= 0 RETURN 
 RETURN 0
 END
 GO
--- mop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits banqadv's; caller: Frm_BNQDisp.vb. advancemop: the name of an advance's mop (advance, sptbrs_ad, sptbrs_noshow: 1 cash, 2 credit card, 3 cheque/DD, 4 GL), as frm_mis2.vb and Frm_AdvInd.vb read them; callers: Frm_MIS.5.vb, Frm_ResAD.vb, Frm_ResNSList.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
+-- mop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits banqadv's; caller: Frm_BNQDisp.vb. advancemop: the name of an advance's mop (advance, sptbrs_ad, sptbrs_noshow: 1 cash, 2 credit card, 3 cheque/DD, 4 GL), as frm_mis2.vb and Frm_AdvInd.vb read them; callers: Frm_MIS.RunReports.vb, Frm_ResAD.vb, Frm_ResNSList.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
 CREATE FUNCTION mop (@mop int)
 RETURNS varchar(100)
 AS
@@ -332,7 +332,7 @@ BEGIN
 RETURN @glac
 END
 GO
--- getheads: guests (male + female) of a check-in; caller: Frm_MIS.5.vb check-in list.
+-- getheads: guests (male + female) of a check-in; caller: Frm_MIS.RunReports.vb check-in list.
 CREATE FUNCTION getheads (@gno int)
 RETURNS int
 AS
@@ -774,7 +774,7 @@ SELECT @bno = isnull(max(bno), 0) + 1 FROM bills
 INSERT INTO bills (custid, txndt, bno, btype, amount, samt, st, cess, cess2)
 SELECT custid, @txndt, @bno, btype, amount, samt, st, cess, cess2 FROM invoice WHERE ctrlno = @ctrlno
 GO
--- miscashbox: the restaurant bills of a period split by how they were settled (kithist1.pmode 1 cash, 5 card, 4 GL account, 2 room, 6 complimentary, 3 bill receivable); caller: Frm_MIS.6.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
+-- miscashbox: the restaurant bills of a period split by how they were settled (kithist1.pmode 1 cash, 5 card, 4 GL account, 2 room, 6 complimentary, 3 bill receivable); caller: Frm_MIS.ReportGrid.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
 CREATE PROCEDURE miscashbox @d1 datetime, @d2 datetime
 AS
 SET NOCOUNT ON
@@ -1197,7 +1197,7 @@ EXEC serviceavouching @b
 END
 DELETE FROM currentkot WHERE bno IN (SELECT bno FROM #b)
 GO
--- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.RentUpdate.vb.
+-- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.DailyRent.vb, Frm_MassRent.vb, Frm_BillModify4.RentUpdate.vb.
 CREATE PROCEDURE spltp @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -1458,7 +1458,7 @@ BEGIN
 RETURN isnull((SELECT sum(total) FROM billhist WHERE cno = @cno), 0) - isnull((SELECT spldiscount FROM billhist1 WHERE cno = @cno), 0) + isnull((SELECT convert(money, CASE WHEN isnumeric(foodbill) = 1 THEN foodbill ELSE '0' END) FROM billhist1 WHERE cno = @cno), 0)
 END
 GO
--- findlt: the luxury tax on a rent (as spltp) for the in-house list; caller: Frm_MIS.5.vb.
+-- findlt: the luxury tax on a rent (as spltp) for the in-house list; caller: Frm_MIS.RunReports.vb.
 CREATE FUNCTION findlt (@amt money, @dt datetime, @flag int, @rno int, @rent money, @heads int, @p7 money, @p8 money, @renttype int)
 RETURNS money
 AS
@@ -1466,7 +1466,7 @@ BEGIN
 RETURN round(@amt * isnull((SELECT TOP 1 lrate FROM lttable WHERE @amt BETWEEN samt AND eamt), 0) / 100, 2)
 END
 GO
--- findrentsimple: a rent that includes the luxury tax, net of it; callers: Frm_MIS.5.vb, Frm_MIS.6.vb.
+-- findrentsimple: a rent that includes the luxury tax, net of it; callers: Frm_MIS.RunReports.vb, Frm_MIS.ReportGrid.vb.
 CREATE FUNCTION findrentsimple (@rent money, @dt datetime)
 RETURNS money
 AS
@@ -1550,7 +1550,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 CASE WHEN @heads <= 1 THEN rent1 ELSE rent2 END FROM rentmaster WHERE rtypectrlno = @rtype AND rno = @rno), 0)
 END
 GO
--- getrentminuscommn: a guest's rent less the travel agent's commission recorded on the check-in; caller: Frm_MIS.6.vb.
+-- getrentminuscommn: a guest's rent less the travel agent's commission recorded on the check-in; caller: Frm_MIS.ReportGrid.vb.
 CREATE FUNCTION getrentminuscommn (@gno int)
 RETURNS money
 AS
