@@ -861,7 +861,7 @@ RETURN
 END
 UPDATE room SET gno = @gno, guestname = @name, grpname = (SELECT grpname FROM guest WHERE gno = @gno) WHERE rno = @rno
 GO
--- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
+-- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.RoomChart.vb.
 CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
@@ -886,7 +886,7 @@ END
 UPDATE #h SET available = CASE WHEN @total - continuing - reserved > 0 THEN @total - continuing - reserved ELSE 0 END
 SELECT hr, continuing, reserved, available FROM #h ORDER BY hr
 GO
--- pbpga2: rooms by room type on a date: total, occupied, reserved to arrive, blocked, and available (the sixth column); caller: Frm_Occupancy.2.vb.
+-- pbpga2: rooms by room type on a date: total, occupied, reserved to arrive, blocked, and available (the sixth column); caller: Frm_Occupancy.RoomChart.vb.
 CREATE PROCEDURE pbpga2 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
@@ -1213,7 +1213,7 @@ SELECT TOP 1 @lrate = lrate FROM lttable WHERE CASE WHEN isnull(@rent, 0) = 0 TH
 SET @lrate = isnull(@lrate, 0)
 SET @ltamt = round(@amt * @lrate / 100, 2)
 GO
--- spshrm: shifts the guest of one room (room name rnoa) to another that is free: the guest and the rooms' occupants follow; refuses an empty source or an occupied target; caller: Frm_Occupancy.3.vb (drag and drop).
+-- spshrm: shifts the guest of one room (room name rnoa) to another that is free: the guest and the rooms' occupants follow; refuses an empty source or an occupied target; caller: Frm_Occupancy.MouseAndDrag.vb (drag and drop).
 CREATE PROCEDURE spshrm @fromrnoa varchar(100), @tornoa varchar(100)
 AS
 SET NOCOUNT ON
@@ -1474,7 +1474,7 @@ BEGIN
 RETURN round(@rent * 100 / (100 + isnull((SELECT TOP 1 lrate FROM lttable WHERE @rent BETWEEN samt AND eamt), 0)), 2)
 END
 GO
--- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date, else 'N'; caller: Frm_Occupancy.2.vb.
+-- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date, else 'N'; caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getblockstatus (@rno int, @dt datetime)
 RETURNS varchar(100)
 AS
@@ -1483,7 +1483,7 @@ IF EXISTS (SELECT * FROM sptbrooms b JOIN sptbrs1 d ON d.myctrlno = b.myctrlno J
 RETURN 'N'
 END
 GO
--- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.2.vb.
+-- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getdetails (@gno int)
 RETURNS varchar(500)
 AS
@@ -1542,7 +1542,7 @@ BEGIN
 RETURN replace(isnull(@preference, ''), '***', ', ')
 END
 GO
--- getrent: the tariff of a room for a rent type, single (1) or double (2); caller: Frm_Occupancy.2.vb.
+-- getrent: the tariff of a room for a rent type, single (1) or double (2); caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getrent (@rtype int, @rno int, @dt datetime, @heads int)
 RETURNS money
 AS
