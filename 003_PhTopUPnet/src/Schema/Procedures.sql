@@ -279,7 +279,7 @@ WHERE txnno IN (SELECT chlno_rtxnno FROM vouchers WHERE company = @company AND f
 DELETE FROM vouchers WHERE company = @company AND fy = @fy AND grno = @grno
 SET @out = @@ROWCOUNT
 GO
--- getopgbal: balance of an account of a company before a date (Frm_MIS.5.vb passes the next day to get the closing balance); callers: Frm_CashBook.vb, Frm_MIS.5.vb.
+-- getopgbal: balance of an account of a company before a date (Frm_MIS.RunReports.vb passes the next day to get the closing balance); callers: Frm_CashBook.vb, Frm_MIS.RunReports.vb.
 CREATE PROCEDURE getopgbal @company int, @txndt datetime, @actno int, @opgbal money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -294,7 +294,7 @@ IF datediff(d, @fromdate, @tdt) >= 0 AND datediff(d, @fdt, @todate) >= 0 RETURN 
 RETURN 0
 END
 GO
--- mop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits banqadv's; caller: Frm_BNQDisp.vb. advancemop: the name of an advance's mop (advance, sptbrs_ad, sptbrs_noshow: 1 cash, 2 credit card, 3 cheque/DD, 4 GL), as frm_mis2.vb and Frm_AdvInd.vb read them; callers: Frm_MIS.5.vb, Frm_ResAD.vb, Frm_ResNSList.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
+-- mop: the name of a payment mode (0 cash, 1 credit card, 2 bill receivable, 3 GL account, 4 room account), as frm_mis2.vb splits banqadv's; caller: Frm_BNQDisp.vb. advancemop: the name of an advance's mop (advance, sptbrs_ad, sptbrs_noshow: 1 cash, 2 credit card, 3 cheque/DD, 4 GL), as frm_mis2.vb and Frm_AdvInd.vb read them; callers: Frm_MIS.RunReports.vb, Frm_ResAD.vb, Frm_ResNSList.vb. getpmode: the name of a restaurant or service bill's pmode (1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary); callers: Frm_SERVICEB_NARRATION.vb, Frm_ServiceBSalesReport.vb.
 CREATE FUNCTION mop (@mop int)
 RETURNS varchar(100)
 AS
@@ -332,7 +332,7 @@ BEGIN
 RETURN @glac
 END
 GO
--- getheads: guests (male + female) of a check-in; caller: Frm_MIS.5.vb check-in list.
+-- getheads: guests (male + female) of a check-in; caller: Frm_MIS.RunReports.vb check-in list.
 CREATE FUNCTION getheads (@gno int)
 RETURNS int
 AS
@@ -479,7 +479,7 @@ RETURN
 END
 EXEC sprsuplines @ctrlno, @table
 GO
--- getservicetaxr: service tax and the two cesses on an amount of an outlet on a date, from the outlet's row of sttabler (rate less its discount; each cess on the tax or on the amount as cessonwhat says), as GetServiceTax in ModuleKIT.vb works them out; callers: Frm_EditKOT.vb, Frm_KitchenNEW.2.vb, Frm_Kitchen_KOT.2.vb, Frm_TouchFinal.vb, Frm_FlexiRateBillingNEW.vb.
+-- getservicetaxr: service tax and the two cesses on an amount of an outlet on a date, from the outlet's row of sttabler (rate less its discount; each cess on the tax or on the amount as cessonwhat says), as GetServiceTax in ModuleKIT.vb works them out; callers: Frm_EditKOT.vb, Frm_KitchenNEW.Totals.vb, Frm_Kitchen_KOT.Totals.vb, Frm_TouchFinal.vb, Frm_FlexiRateBillingNEW.vb.
 CREATE PROCEDURE getservicetaxr @amt money, @txndt datetime, @st decimal(14,2) = 0 OUTPUT, @cs decimal(14,2) = 0 OUTPUT, @outlet int = 0, @p6 int = 0, @cess2 money = 0 OUTPUT
 AS
 SET NOCOUNT ON
@@ -490,7 +490,7 @@ SET @st = round(@amt * isnull(@rate, 0) / 100, 2)
 SET @cs = round(CASE WHEN @cessonwhat = 1 THEN @st ELSE @amt END * isnull(@cess, 0) / 100, 2)
 SET @cess2 = round(CASE WHEN @cessonwhat2 = 1 THEN @st ELSE @amt END * isnull(@cessr2, 0) / 100, 2)
 GO
--- getservicetaxr1: as getservicetaxr for an amount that includes the tax and cesses: returns the amount net of them in @amt1 and the tax and cesses on that net amount; callers: Frm_EditKOT.vb, Frm_KitchenNEW.2.vb (tax-inclusive outlets).
+-- getservicetaxr1: as getservicetaxr for an amount that includes the tax and cesses: returns the amount net of them in @amt1 and the tax and cesses on that net amount; callers: Frm_EditKOT.vb, Frm_KitchenNEW.Totals.vb (tax-inclusive outlets).
 CREATE PROCEDURE getservicetaxr1 @amt money, @txndt datetime, @st decimal(14,2) = 0 OUTPUT, @cs decimal(14,2) = 0 OUTPUT, @outlet int = 0, @p6 int = 0, @cess2 decimal(14,2) = 0 OUTPUT, @amt1 money = 0 OUTPUT
 AS
 SET NOCOUNT ON
@@ -774,7 +774,7 @@ SELECT @bno = isnull(max(bno), 0) + 1 FROM bills
 INSERT INTO bills (custid, txndt, bno, btype, amount, samt, st, cess, cess2)
 SELECT custid, @txndt, @bno, btype, amount, samt, st, cess, cess2 FROM invoice WHERE ctrlno = @ctrlno
 GO
--- miscashbox: the restaurant bills of a period split by how they were settled (kithist1.pmode 1 cash, 5 card, 4 GL account, 2 room, 6 complimentary, 3 bill receivable); caller: Frm_MIS.6.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
+-- miscashbox: the restaurant bills of a period split by how they were settled (kithist1.pmode 1 cash, 5 card, 4 GL account, 2 room, 6 complimentary, 3 bill receivable); caller: Frm_MIS.ReportGrid.vb (reads billno, details, Cash, CreditCard, GlAccts, RoomService, Complementary, BillRec).
 CREATE PROCEDURE miscashbox @d1 datetime, @d2 datetime
 AS
 SET NOCOUNT ON
@@ -861,7 +861,7 @@ RETURN
 END
 UPDATE room SET gno = @gno, guestname = @name, grpname = (SELECT grpname FROM guest WHERE gno = @gno) WHERE rno = @rno
 GO
--- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.2.vb.
+-- pbpga1: the reserved rooms still to arrive on a date (rr); caller: Frm_Occupancy.RoomChart.vb.
 CREATE PROCEDURE pbpga1 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
@@ -886,7 +886,7 @@ END
 UPDATE #h SET available = CASE WHEN @total - continuing - reserved > 0 THEN @total - continuing - reserved ELSE 0 END
 SELECT hr, continuing, reserved, available FROM #h ORDER BY hr
 GO
--- pbpga2: rooms by room type on a date: total, occupied, reserved to arrive, blocked, and available (the sixth column); caller: Frm_Occupancy.2.vb.
+-- pbpga2: rooms by room type on a date: total, occupied, reserved to arrive, blocked, and available (the sixth column); caller: Frm_Occupancy.RoomChart.vb.
 CREATE PROCEDURE pbpga2 @d1 datetime, @d2 datetime = NULL
 AS
 SET NOCOUNT ON
@@ -1117,7 +1117,7 @@ FROM billhist b JOIN billhist1 h1 ON h1.cno = b.cno
 WHERE datediff(d, @d1, h1.txndt) >= 0 AND datediff(d, h1.txndt, @d2) >= 0 AND h1.split NOT IN ('C', 'F') AND (CASE WHEN rtrim(isnull(h1.gstin, '')) = '' THEN 0 ELSE 1 END) = @b2b
 ) x GROUP BY hsn, description, rate ORDER BY hsn, rate
 GO
--- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet, kept on its KOT lines too as the settlement list shows it; split 'N', a bill to e-invoice), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.5.vb, Frm_TouchFinal.vb.
+-- spkblnew: raises the bills of the pending KOTs of a table, room or door customer (pend_type, pend_code): one bill per outlet (kithist1, next bno, next serial of the outlet, kept on its KOT lines too as the settlement list shows it; split 'N', a bill to e-invoice), the outlet's discount and coupon amount from the work tables, the KOT lines numbered with the bill, with their VAT on the quantity billed, their GST and cesses (getservicetaxr, for an outlet that attracts it; the bill's in each line's servicetax and cess, as the settlement list adds them) and the bill's round-off and the outlet's VAT-after-discount and VAT-on-GST flags that the sale tax report reads and the lines' waiter, as the KOT-wise report joins it (an outlet that rounds off: a fraction over 0.5, or of 0.5 with setting g_kitroff 1, rounds up) as the order screens work them out, and copied to kithist; each new bill's number and amounts go into the work table @kftable (a copy of DUMMYKF); callers: Frm_KOT_Final.BillSettle.vb, Frm_TouchFinal.vb.
 CREATE PROCEDURE spkblnew @pendtype int, @pcode varchar(100), @disctable varchar(100) = '', @kftable varchar(100) = '', @pax int = 1, @coupontable varchar(100) = '', @usernm varchar(100) = '', @packing money = 0, @gstin varchar(100) = '', @guestname varchar(100) = ''
 AS
 SET NOCOUNT ON
@@ -1165,7 +1165,7 @@ SET @sql = 'insert into ' + @kftable + ' (bno,amt,servicetax,cess,scamt,roamt,pa
 IF rtrim(isnull(@kftable, '')) <> '' EXEC (@sql)
 END
 GO
--- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it; a complimentary bill's party also in name, as the complimentary report reads it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.5.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
+-- spkblp: settles restaurant bills: the bill given (or, with bill 0, every raised bill of the table, room or door customer) takes the mode of payment (1 cash, 2 the guest's room, 3 bill receivable, 4 GL account: its number in @gno, else its name, 5 card, 6 complimentary), the card holder, party or account name (@billagainst, kept in crname as the bill print shows it; a complimentary bill's party also in name, as the complimentary report reads it) or the part payment's, a part payment and its mode, and the GSTINs; its accounts are posted (serviceavouching) and its KOT lines leave the running orders (currentkot), freeing the table; callers: Frm_KOT_Final.BillSettle.vb, Frm_KOT_Pymt.vb, Frm_TouchSettle.vb.
 CREATE PROCEDURE spkblp @pcode varchar(100), @pmode int = 0, @gno int = 0, @billagainst varchar(100) = '', @crno varchar(100) = '', @cardtype varchar(100) = '', @ptype int = 0, @p8 varchar(100) = '', @bno int = 0, @partamt money = 0,
 @crname varchar(100) = '', @crnum varchar(100) = '', @crtype varchar(100) = '', @billnogiven int = 0, @partmop int = 0, @gstin varchar(100) = '', @gstinsplit varchar(100) = ''
 AS
@@ -1197,7 +1197,7 @@ EXEC serviceavouching @b
 END
 DELETE FROM currentkot WHERE bno IN (SELECT bno FROM #b)
 GO
--- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.2.vb, Frm_MassRent.vb, Frm_BillModify4.2.vb.
+-- spltp: the luxury tax on a rent: the rate (lrate) of the lttable slab the rent falls in and the tax on the amount given; callers: Module4.vb, HKModule.vb, Frm_MIS.DailyRent.vb, Frm_MassRent.vb, Frm_BillModify4.RentUpdate.vb.
 CREATE PROCEDURE spltp @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -1205,7 +1205,7 @@ SELECT TOP 1 @lrate = lrate FROM lttable WHERE @amt BETWEEN samt AND eamt
 SET @lrate = isnull(@lrate, 0)
 SET @ltamt = round(@amt * @lrate / 100, 2)
 GO
--- spltp2: as spltp with the slab taken from the original rent (@rent) rather than the amount taxed; caller: Frm_BillModify4.2.vb.
+-- spltp2: as spltp with the slab taken from the original rent (@rent) rather than the amount taxed; caller: Frm_BillModify4.RentUpdate.vb.
 CREATE PROCEDURE spltp2 @amt money, @dt datetime = NULL, @ltamt money = NULL OUTPUT, @flag int = 0, @rno int = 0, @rent money = 0, @heads int = 1, @disc money = 0, @p9 money = 0, @renttype int = 1, @lrate money = NULL OUTPUT
 AS
 SET NOCOUNT ON
@@ -1213,7 +1213,7 @@ SELECT TOP 1 @lrate = lrate FROM lttable WHERE CASE WHEN isnull(@rent, 0) = 0 TH
 SET @lrate = isnull(@lrate, 0)
 SET @ltamt = round(@amt * @lrate / 100, 2)
 GO
--- spshrm: shifts the guest of one room (room name rnoa) to another that is free: the guest and the rooms' occupants follow; refuses an empty source or an occupied target; caller: Frm_Occupancy.3.vb (drag and drop).
+-- spshrm: shifts the guest of one room (room name rnoa) to another that is free: the guest and the rooms' occupants follow; refuses an empty source or an occupied target; caller: Frm_Occupancy.MouseAndDrag.vb (drag and drop).
 CREATE PROCEDURE spshrm @fromrnoa varchar(100), @tornoa varchar(100)
 AS
 SET NOCOUNT ON
@@ -1458,7 +1458,7 @@ BEGIN
 RETURN isnull((SELECT sum(total) FROM billhist WHERE cno = @cno), 0) - isnull((SELECT spldiscount FROM billhist1 WHERE cno = @cno), 0) + isnull((SELECT convert(money, CASE WHEN isnumeric(foodbill) = 1 THEN foodbill ELSE '0' END) FROM billhist1 WHERE cno = @cno), 0)
 END
 GO
--- findlt: the luxury tax on a rent (as spltp) for the in-house list; caller: Frm_MIS.5.vb.
+-- findlt: the luxury tax on a rent (as spltp) for the in-house list; caller: Frm_MIS.RunReports.vb.
 CREATE FUNCTION findlt (@amt money, @dt datetime, @flag int, @rno int, @rent money, @heads int, @p7 money, @p8 money, @renttype int)
 RETURNS money
 AS
@@ -1466,7 +1466,7 @@ BEGIN
 RETURN round(@amt * isnull((SELECT TOP 1 lrate FROM lttable WHERE @amt BETWEEN samt AND eamt), 0) / 100, 2)
 END
 GO
--- findrentsimple: a rent that includes the luxury tax, net of it; callers: Frm_MIS.5.vb, Frm_MIS.6.vb.
+-- findrentsimple: a rent that includes the luxury tax, net of it; callers: Frm_MIS.RunReports.vb, Frm_MIS.ReportGrid.vb.
 CREATE FUNCTION findrentsimple (@rent money, @dt datetime)
 RETURNS money
 AS
@@ -1474,7 +1474,7 @@ BEGIN
 RETURN round(@rent * 100 / (100 + isnull((SELECT TOP 1 lrate FROM lttable WHERE @rent BETWEEN samt AND eamt), 0)), 2)
 END
 GO
--- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date, else 'N'; caller: Frm_Occupancy.2.vb.
+-- getblockstatus: 'Y' when a room is blocked for a reservation that covers the date, else 'N'; caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getblockstatus (@rno int, @dt datetime)
 RETURNS varchar(100)
 AS
@@ -1483,7 +1483,7 @@ IF EXISTS (SELECT * FROM sptbrooms b JOIN sptbrs1 d ON d.myctrlno = b.myctrlno J
 RETURN 'N'
 END
 GO
--- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.2.vb.
+-- getdetails: the line shown for an occupied room: guest, city, group and company; caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getdetails (@gno int)
 RETURNS varchar(500)
 AS
@@ -1534,7 +1534,7 @@ BEGIN
 RETURN isnull((SELECT sum(amount) FROM sptbrs_noshow WHERE myctrlno = @myctrlno), 0)
 END
 GO
--- getpreference: the cooking preferences of an item (kept separated by ***) as a list to show; callers: Frm_FlexiRateBillingNEW.vb, Frm_KitchenNEW.3.vb, Frm_Kitchen_KOT.3.vb.
+-- getpreference: the cooking preferences of an item (kept separated by ***) as a list to show; callers: Frm_FlexiRateBillingNEW.vb, Frm_KitchenNEW.ItemEntry.vb, Frm_Kitchen_KOT.ItemSelection.vb.
 CREATE FUNCTION getpreference (@preference varchar(500))
 RETURNS varchar(500)
 AS
@@ -1542,7 +1542,7 @@ BEGIN
 RETURN replace(isnull(@preference, ''), '***', ', ')
 END
 GO
--- getrent: the tariff of a room for a rent type, single (1) or double (2); caller: Frm_Occupancy.2.vb.
+-- getrent: the tariff of a room for a rent type, single (1) or double (2); caller: Frm_Occupancy.RoomChart.vb.
 CREATE FUNCTION getrent (@rtype int, @rno int, @dt datetime, @heads int)
 RETURNS money
 AS
@@ -1550,7 +1550,7 @@ BEGIN
 RETURN isnull((SELECT TOP 1 CASE WHEN @heads <= 1 THEN rent1 ELSE rent2 END FROM rentmaster WHERE rtypectrlno = @rtype AND rno = @rno), 0)
 END
 GO
--- getrentminuscommn: a guest's rent less the travel agent's commission recorded on the check-in; caller: Frm_MIS.6.vb.
+-- getrentminuscommn: a guest's rent less the travel agent's commission recorded on the check-in; caller: Frm_MIS.ReportGrid.vb.
 CREATE FUNCTION getrentminuscommn (@gno int)
 RETURNS money
 AS
@@ -1590,7 +1590,7 @@ FROM (SELECT DISTINCT h.rno FROM billhist h JOIN guest g ON g.gno = h.gno WHERE 
 RETURN @s
 END
 GO
--- spkblnewfunction: the amount of the pending (not yet billed) KOTs of a table, room or door customer in an outlet (@opt 0) or in all outlets (@opt 1 and 2: food, other); callers: Frm_KOT_Final.3.vb, Frm_KOT_Final.7.vb.
+-- spkblnewfunction: the amount of the pending (not yet billed) KOTs of a table, room or door customer in an outlet (@opt 0) or in all outlets (@opt 1 and 2: food, other); callers: Frm_KOT_Final.Grids.vb, Frm_KOT_Final.BillPreview.vb.
 CREATE FUNCTION spkblnewfunction (@outlet int, @pendtype int, @pcode varchar(500), @opt int)
 RETURNS money
 AS
