@@ -1,4 +1,0 @@
-Partial Class HMSMain
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class PowerTA
-    Inherits System.Windows.Forms.Form
-
-End Class
