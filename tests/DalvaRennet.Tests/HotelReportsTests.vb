@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Hotel (2): group extras, the telephone index, Revenue Reports 2, the GST addon, the guest register and the
+' Group extras, the telephone index, Revenue Reports 2, the GST addon, the guest register and the
 ' room occupancy rate, on a fresh database with rooms and guests entered through the screens.
 Public Class HotelReportsTests
     Implements IDisposable

@@ -1,8 +1,8 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Front office (6), on a fresh database with rooms and guests entered through the screens.
-Public Class FrontOffice6Tests
+' Bill numbers and groups, on a fresh database with rooms and guests entered through the screens.
+Public Class BillNumbersAndGroupsTests
     Inherits HotelWindowTest
 
     ' Guests checked in after a group's and a single room's check-out each get a bill number that no bill

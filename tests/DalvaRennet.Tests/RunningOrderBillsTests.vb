@@ -4,7 +4,7 @@ Imports Xunit
 ' Running orders from "3-Running Orders" and the touch screen, their bills
 ' (names on the lines, the KOT's date, the waiter, the serial in the settlement list), the e-invoice of a running order's
 ' bill from F12 and the complimentary report.
-Public Class Restaurant3Tests
+Public Class RunningOrderBillsTests
     Inherits RestaurantTest
 
     Private Shared ReadOnly Property Main As RMSMain
@@ -160,7 +160,7 @@ Public Class Restaurant3Tests
         Harness.Scalar("update einvoiceaccess set access=1 where company=1")
         ' The e-invoice template for a bill of one rate ships beside the program (006's json1.json, which the build copies
         ' beside this test); the program's folder here is the runner's.
-        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Restaurant3Tests).Assembly.Location), "json1.json"),
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(RunningOrderBillsTests).Assembly.Location), "json1.json"),
                      IO.Path.Combine(Application.StartupPath, "json1.json"), True)
         OnDialog(Of Frm_LIC)(Sub(L)
                                   L.TBLic1.Text = "32AAACH1234K1Z5"

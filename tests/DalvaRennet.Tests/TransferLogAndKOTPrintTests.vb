@@ -3,7 +3,7 @@ Imports Xunit
 
 ' Transfer of Entries lists an account's vouchers (ledger), Access Log Analysis switched to
 ' DUP lists the log (acclogdup) and a running order's bill raised with its KOTs prints them with the items (kititem).
-Public Class Schema3Tests
+Public Class TransferLogAndKOTPrintTests
     Inherits RestaurantTest
 
     Private Shared ReadOnly Property Main As RMSMain

@@ -3,7 +3,7 @@ Imports Xunit
 
 ' A touch bill in the KOT-wise report and F12's printed sales, and the touch bill window's
 ' totals for a rate with paise.
-Public Class Restaurant5Tests
+Public Class TouchBillReportsTests
     Inherits RestaurantTest
 
     ' The touch order's bill is listed under the waiter list's first waiter in the KOT-wise report, its print and F12's print.

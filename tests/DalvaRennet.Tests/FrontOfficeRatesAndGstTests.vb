@@ -3,7 +3,7 @@ Imports Xunit
 
 ' Revenue Reports 2 refreshes without a message, a regular guest's rate follows the rent type chosen at
 ' check-in, and a Service B bill carries its outlet's GST to its print and to the room.
-Public Class FrontOffice3bTests
+Public Class FrontOfficeRatesAndGstTests
     Inherits HotelWindowTest
 
     <Fact>

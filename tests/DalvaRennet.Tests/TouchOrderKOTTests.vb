@@ -2,7 +2,7 @@ Imports DalvaRen.net
 Imports Xunit
 
 ' A touch order's KOT and waiter (the waiter list's first waiter).
-Public Class Restaurant4Tests
+Public Class TouchOrderKOTTests
     Inherits RestaurantTest
 
     Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain

@@ -1,8 +1,9 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Front office (5) and Schema (2), on a fresh database with rooms and guests entered through the screens.
-Public Class FrontOffice5Tests
+' A guest shifted to a new room and a bill's special discount, on a fresh database with rooms and guests entered
+' through the screens.
+Public Class RoomShiftAndDiscountTests
     Inherits HotelWindowTest
 
     ' A guest is shifted from the chart to a room just made in "Room Structure Edit/Create".

@@ -3,7 +3,7 @@ Imports Xunit
 
 ' The charges on the room in the bill's lines, and a call from the exchange's call logger
 ' (its stand-in) listed in EPBX Calls, put on a guest and owed by the guest.
-Public Class FrontOffice3Tests
+Public Class RoomChargesAndCallsTests
     Implements IDisposable
 
     Private ReadOnly Main As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain

@@ -1,8 +1,9 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Front office (8), on a fresh database with rooms and guests entered through the screens.
-Public Class FrontOffice8Tests
+' Quick check-in from the chart and the night's auto billing, on a fresh database with rooms and guests entered
+' through the screens.
+Public Class QuickCheckInAndAutoBillingTests
     Inherits HotelWindowTest
 
     ' The chart right-clicked on the room: its menu's items as the chart enables them there.
