@@ -186,6 +186,7 @@ Public Class KITPayment
         Set(ByVal value As Integer)
             ' The lists are reloaded only when the year differs. Reload errors are discarded here.
             If mfy1 <> value Then
+                mfy1 = value
                 Try
                     Call Getdata()
                 Catch ex As Exception
@@ -391,7 +392,6 @@ Public Class KITPayment
                     TabControl1.SelectedTab = TabControl1.TabPages("tpcash")
                 Case 2
                     TabControl1.SelectedTab = TabControl1.TabPages("tprs")
-                    CRName = IIf(FFCheckBox.Checked, "YES", "NO")
                     FFCheckBox.Checked = (CRName = "YES")
                     PbList2.txtSelection.Text = mRNo
                     PbList3.LSTWords.Text = mRNo
@@ -585,14 +585,19 @@ Public Class KITPayment
 
             br = New SolidBrush(TP.BackColor)
             g.FillRectangle(br, r2)
+            br.Dispose()
             br = New SolidBrush(TP.ForeColor)
             g.DrawString(s, TabControl1.Font, br, r, sf)
+            br.Dispose()
         Else
             br = New SolidBrush(Color.WhiteSmoke) 'Backcolor
             g.FillRectangle(br, r2)
+            br.Dispose()
             br = New SolidBrush(Color.Black) 'Forecolor
             g.DrawString(s, TabControl1.Font, br, r, sf)
+            br.Dispose()
         End If
+        sf.Dispose()
     End Sub
 
     Private Sub FFCheckBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles FFCheckBox.GotFocus
