@@ -40,13 +40,16 @@ Public Class PBCombobox
             ' ComboBoxEdit marks the closed box's own area, cyan while focused; highlighted list
             ' rows are steel blue with white text.
             If (e.State And DrawItemState.ComboBoxEdit) = DrawItemState.ComboBoxEdit Then
+                Brush.Dispose()
                 Brush = New SolidBrush(Color.Cyan)
                 TheText = Brushes.Black
             ElseIf (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
+                Brush.Dispose()
                 Brush = New SolidBrush(Color.SteelBlue)
                 TheText = Brushes.White
             End If
         Else
+            Brush.Dispose()
             Brush = New SolidBrush(Color.White)
             TheText = Brushes.Black
         End If
