@@ -201,23 +201,29 @@ Public Class PBList
 
     Private Sub lstSelection_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSelection.TextChanged
         ManualScroll = False
-        If Me.LSTWords.FindString(Me.txtSelection.Text) >= 0 Then
+        If Me.SCROLLSTOP AndAlso Me.LSTWords.SelectedIndex >= 0 AndAlso Me.LSTWords.Text = Me.txtSelection.Text Then
+            ' The text was copied from the selected entry, so the selection stays on that entry.
+        ElseIf Me.LSTWords.FindString(Me.txtSelection.Text) >= 0 Then
 
-            Me.LSTWords.SelectedIndex = Me.LSTWords.FindString(Me.txtSelection.Text.Trim)
+            Me.LSTWords.SelectedIndex = Me.LSTWords.FindString(Me.txtSelection.Text)
             ' ListItemsCount is used as the number of visible rows. With 10, TopIndex 0 and
             ' selection 10, the list scrolls one row to TopIndex 1, and only one row per change.
             If Me.LSTWords.SelectedIndex - Me.LSTWords.TopIndex >= ListItemsCount Then
                 Me.LSTWords.TopIndex += 1
             End If
         ElseIf Me.SCROLLSTOP = False Then
+            Dim caret As Integer = Me.txtSelection.TextLength
             If Me.txtSelection.Text.Length > 0 Then
-                ' Removing the last character raises TextChanged again, so this repeats until the
-                ' text matches an entry or becomes empty; a keystroke that matches nothing is
-                ' undone this way.
-                Me.txtSelection.Text = Me.txtSelection.Text.Substring(0, Me.txtSelection.Text.Length - 1)
+                ' Removing the character before the caret raises TextChanged again, so this repeats
+                ' until the text matches an entry or becomes empty; a keystroke that matches nothing
+                ' is undone this way.
+                caret = Me.txtSelection.SelectionStart
+                If caret <= 0 OrElse caret > Me.txtSelection.TextLength Then caret = Me.txtSelection.TextLength
+                Me.txtSelection.Text = Me.txtSelection.Text.Remove(caret - 1, 1)
+                caret -= 1
             End If
 
-            Me.txtSelection.SelectionStart = Me.txtSelection.TextLength
+            Me.txtSelection.SelectionStart = Math.Min(caret, Me.txtSelection.TextLength)
         End If
 
         DRV = Me.LSTWords.SelectedItem
