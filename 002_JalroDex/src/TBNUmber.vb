@@ -243,15 +243,16 @@ Public Class TBNUmber
                     Else
                         ' Code 46 passes only while the text holds no ".".
                         If S1 = 46 And InStr(px, ".") <> 0 Then e.Handled = True
+                        If S1 = 45 And (Me.SelectionStart <> 0 Or InStr(Mid(px, Me.SelectionLength + 1), "-") <> 0) Then e.Handled = True
                     End If
                 Else
                     If S1 = 46 Then
                         If InStr(px, ".") <> 0 Then e.Handled = True
                     Else
                         If InStr(px, ".") <> 0 Then
-                            ' Once DecLen digits follow the point, every digit is refused wherever
-                            ' the caret is; with DecLen 2 and "12.34", no digit is accepted.
-                            If Len(Mid(px, InStr(px, ".") + 1)) = DecLen Then e.Handled = True
+                            ' Once DecLen digits follow the point, a digit typed after the point is
+                            ' refused; with DecLen 2 and "12.34", digits are still accepted before it.
+                            If Me.SelectionStart >= InStr(px, ".") And Me.SelectionLength = 0 And Len(Mid(px, InStr(px, ".") + 1)) = DecLen Then e.Handled = True
                         End If
                     End If
                 End If
@@ -295,8 +296,8 @@ Public Class TBNUmber
     Protected Overloads Overrides Sub onTextchanged(ByVal e As System.EventArgs)
         Static Flag As Boolean
         ' Guards against re-entry: assigning Me.Text below raises TextChanged again, and the
-        ' nested call only forwards the event.
-        If Flag = True Then MyBase.OnTextChanged(e) : Exit Sub
+        ' nested call returns at once.
+        If Flag = True Then Exit Sub
         Flag = True
         ' Empty text and numeric mode skip case conversion.
         If Not Me.Text = "" Then
@@ -360,8 +361,11 @@ Public Class TBNUmber
         ' non-numeric line makes CInt throw.
         If IO.File.Exists(Windows.Forms.Application.StartupPath & "\tb.ini") Then
             FileOpen(1, Windows.Forms.Application.StartupPath & "\tb.ini", OpenMode.Input)
-            If Not EOF(1) Then G_AlphaSet1 = CInt(LineInput(1))
-            FileClose(1)
+            Try
+                If Not EOF(1) Then G_AlphaSet1 = CInt(LineInput(1))
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
 
