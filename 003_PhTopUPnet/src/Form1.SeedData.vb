@@ -298,7 +298,7 @@ Partial Public Class Form1
         ' A name absent from sysobjects makes this return True without looking at columns, so a
         ' caller acting on False does nothing for a missing object. Any object type with that name
         ' counts as present here.
-        If GetDR(SQL)("cnt") = 1 Then Return True
+        If GetDR(SQL, OPT)("cnt") = 1 Then Return True
 
         Dim CnStr As String
         ' OPT 0 selects CnString; any other value selects CnStrimages.
