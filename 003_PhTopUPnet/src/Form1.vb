@@ -103,7 +103,7 @@ Partial Public Class Form1
             If RErr = 0 Then
                 AddList(ex.Message, Nothing)
             Else
-                Err.Raise(0, , ex.Message)
+                Err.Raise(RErr, , ex.Message)
             End If
         End Try
     End Sub
