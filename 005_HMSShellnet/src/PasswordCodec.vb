@@ -29,9 +29,8 @@ Public Class PasswordCodec
         M_MAP = BuildCharMap()
 
         X = Asc(NEXTC) - 1 + LENADDI
-        If X > 253 Then X = X
-
-        X = X Mod 255
+        ' X Mod 255 is 0 for X = 255, and Mid has no position 0; that X keeps position 255.
+        If X <> 255 Then X = X Mod 255
 
         NEXTCHAR = Mid(M_MAP, CInt(X), 1)
 
@@ -365,7 +364,7 @@ Public Class PasswordCodec
 
     Private Function PWFORTR1(ByVal M_INPW As String, ByVal M_USERNM As String) As Object
         '---------------------------------------------------------------------------
-        Dim LENDPW As Object : LENDPW = Len(Trim(M_INPW))
+        Dim LENDPW As Object : LENDPW = Len(RTrim(M_INPW))
         Dim DTA1 As Object : DTA1 = ""
         Dim STRTMP As Object : STRTMP = Trim(M_USERNM)
         Dim TEMP As Object
