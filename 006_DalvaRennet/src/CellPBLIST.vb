@@ -61,6 +61,7 @@ Friend Class CellPBLIST
             Case Keys.Up, _
                  Keys.Down, _
                  Keys.Left, _
+                 Keys.Right, _
                  Keys.Home, _
                  Keys.End, _
                  Keys.PageDown, _
