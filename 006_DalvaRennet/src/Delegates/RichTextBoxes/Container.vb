@@ -36,11 +36,10 @@ Public Module Container
                 .Text &= Text
                 ' The caret moves to the end so ScrollToCaret shows the newest text.
                 .SelectionStart = .Text.Length
+                .ScrollToCaret()
             End With
 
         End If
-
-        Box.ScrollToCaret()
 
     End Sub
 
