@@ -32,8 +32,8 @@ Public Class Export2XLS
                 If cidx = 26 Then
                     firstcidx = firstcidx + 1
                     cidx = 1
-                    If firstcidx = 1 Then
-                        firstcidxval = Chr(64 + cidx)
+                    If firstcidx <= 26 Then
+                        firstcidxval = Chr(64 + firstcidx)
                     Else
                         secondcidxval = Chr(64 + cidx)
                     End If
@@ -56,8 +56,8 @@ Public Class Export2XLS
                     If cidx = 26 Then
                         firstcidx = firstcidx + 1
                         cidx = 1
-                        If firstcidx = 1 Then
-                            firstcidxval = Chr(64 + cidx)
+                        If firstcidx <= 26 Then
+                            firstcidxval = Chr(64 + firstcidx)
                         Else
                             secondcidxval = Chr(64 + cidx)
                         End If
