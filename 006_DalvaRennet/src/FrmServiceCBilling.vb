@@ -116,24 +116,26 @@ Public Class FrmServiceCBilling
 
                 ' DataGridView does not allow CurrentCell to be changed while a cell is being
                 ' left, so the move is posted to run after the leave finishes.
+                Dim leftRow As Integer = DGV1.CurrentCell.RowIndex
                 Me.BeginInvoke(New MethodInvoker(Sub()
                                                      Try
-                                                         Dim nextRow As Integer = DGV1.CurrentCell.RowIndex + 1
+                                                         Dim nextRow As Integer = leftRow + 1
                                                          ' On the last row there is no next row, so the cell
                                                          ' goes back to column 0 of the same row.
-                                                         If DGV1.CurrentCell.RowIndex = DGV1.RowCount - 1 Then
+                                                         If leftRow = DGV1.RowCount - 1 Then
                                                              nextRow = DGV1.RowCount - 1
                                                          End If
                                                          DGV1.CurrentCell = DGV1.Item(0, nextRow)
 
                                                      Catch ex As Exception
                                                          MessageBox.Show("Error setting cell: " & ex.Message)
+                                                     Finally
+                                                         doing = False
                                                      End Try
                                                  End Sub))
 
 
             End If
-            doing = False
         End If
     End Sub
 
@@ -142,8 +144,7 @@ Public Class FrmServiceCBilling
         If e.KeyValue = 13 Then
             If DGV1.CurrentCell.ColumnIndex = 1 Then
                 DGV1.CurrentCell = DGV1(DGV1.CurrentCell.ColumnIndex + 1, DGV1.CurrentCell.RowIndex)
-            End If
-            If DGV1.CurrentCell.ColumnIndex = 2 Then
+            ElseIf DGV1.CurrentCell.ColumnIndex = 2 Then
                 If DGV1.RowCount - 1 = DGV1.CurrentCell.RowIndex Then
                     ' Enter in the quantity column of the last row adds a row first, so nextRow
                     ' always exists.
