@@ -71,12 +71,14 @@ Public Class Frm_AcclogReader
                 If ListView2.Items(0).Checked = False Then
                     STR2 = "("
                     Found = False
+                    Dim NullComputer As Boolean = False
 
                     For i As Integer = 0 To ListView2.Items.Count - 1
                         If ListView2.Items(i).Checked = True Then
                             ' Doubling quotes keeps names that contain an apostrophe inside the
                             ' string literal.
                             STR2 = STR2 & "'" & Trim(ListView2.Items(i).Text).Replace("'", "''") & "',"
+                            If IsDBNull(ListView2.Items(i).Tag) Then NullComputer = True
                             Found = True
                         End If
                     Next
@@ -87,7 +89,7 @@ Public Class Frm_AcclogReader
                     End If
 
                     STR2 = Mid(STR2, 1, Len(STR2) - 1)
-                    SQL2 = "(select * from " & SQL1 & " b where computer in " & STR2 & "))"
+                    SQL2 = "(select * from " & SQL1 & " b where computer in " & STR2 & ")" & If(NullComputer, " or computer is null", "") & ")"
                 Else
                     SQL2 = SQL1
                 End If
@@ -195,7 +197,8 @@ Public Class Frm_AcclogReader
 
             With DS.Tables("computers")
                 For i As Integer = 0 To .Rows.Count - 1
-                    ListView2.Items.Add(GiveNull(.Rows(i).Item("computer"), "Null", 0))
+                    LI = ListView2.Items.Add(GiveNull(.Rows(i).Item("computer"), "Null", 0))
+                    If IsDBNull(.Rows(i).Item("computer")) Then LI.Tag = DBNull.Value
                 Next
             End With
 
@@ -299,7 +302,7 @@ Public Class Frm_AcclogReader
     Private Sub DGV1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellEnter
         If DGV1.CurrentRow Is Nothing Then Exit Sub
         ' Relies on the "Details" alias in SQL4.
-        Label2.Text = DGV1.CurrentRow.Cells("details").Value
+        Label2.Text = Convert.ToString(DGV1.CurrentRow.Cells("details").Value)
     End Sub
 
     Private Sub DGV1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGV1.Enter
