@@ -77,7 +77,7 @@ Public Class Frm_Adding_Machine
         Dim st As String = DGV1.CurrentCell.GetEditedFormattedValue(DGV1.CurrentRow.Index, DataGridViewDataErrorContexts.ClipboardContent).ToString
         If IsNumeric(e.KeyChar.ToString) Then
             If st.Contains(".") Then
-                If New Decimal(st.Substring(st.LastIndexOf(".")).Length) >= NUD1.Value Then
+                If New Decimal(st.Substring(st.LastIndexOf(".")).Length - 1) >= NUD1.Value AndAlso CType(sender, TextBox).SelectionStart > st.LastIndexOf(".") Then
                     If Val(CType(st, String)) = 0 Then
                         e.Handled = False
                     Else
@@ -136,6 +136,7 @@ Public Class Frm_Adding_Machine
         End If
         If e.KeyCode = Keys.F10 Then
             DGV1.Rows.Clear()
+            DoTotal()
         End If
     End Sub
 
