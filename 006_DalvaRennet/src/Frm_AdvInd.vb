@@ -117,10 +117,8 @@ Public Class Frm_AdvInd
         ' the receipt on its new side. fromsplit and tosplit hold the old and new side for the
         ' bill lookups below.
         If Grid1.CurrentRow.Cells("split").Value = "Y" Then
-            ExecuteSQL("update advance set split='N' where cno=" & Grid1.CurrentRow.Cells("cno").Value, 0, 999999999, "org")
             fromsplit = "Y" : tosplit = "N"
         Else
-            ExecuteSQL("update advance set split='Y' where cno=" & Grid1.CurrentRow.Cells("cno").Value, 0, 999999999, "org")
             fromsplit = "N" : tosplit = "Y"
         End If
         G_GCNo = CInt(Grid1.CurrentRow.Cells("cno").Value)
@@ -133,30 +131,30 @@ Public Class Frm_AdvInd
             guestdr = GetDR("select * from guest where gno=" & advdr("gno"), 0, 1000000)
 
             brno = CInt(GiveNull(guestdr("brno"), 0, 0))
+            str = "update advance set split='" & tosplit & "' where cno=" & G_GCNo
             ' A brno of zero or null means no closed bill exists yet, so only the flag changes.
             ' Otherwise both bills must be recalculated: the one the receipt left and the one it
             ' joined.
             If brno <> 0 Then
                 billdr = GetDR("select * from billhist1 where brno=" & guestdr("brno") & " and split = '" & fromsplit & "' and company = " & advdr("company"), 0, 1000000)
-                str = "begin transaction exec pbvc " & billdr("cno") & _
-                " if @@error<>0 goto e_error commit transaction return e_error: " & _
-                " rollback transaction raiserror('Error in editing Advance after checked out',16,-1)"
-                ExecuteSQL(str, 0, 999999999, "org")
+                str = "begin transaction " & str & " if @@error<>0 goto e_error exec pbvc " & billdr("cno") & _
+                " if @@error<>0 goto e_error"
 
                 billdr = GetDR("select * from billhist1 where brno=" & guestdr("brno") & " and split = '" & tosplit & "' and company = " & advdr("company"), 0, 1000000)
-                str = "begin transaction exec pbvc " & billdr("cno") & _
+                str = str & " exec pbvc " & billdr("cno") & _
                 " if @@error<>0 goto e_error commit transaction return e_error: " & _
                 " rollback transaction raiserror('Error in editing Advance after checked out',16,-1)"
-                ExecuteSQL(str, 0, 999999999, "org")
-
-                ExecuteSQL("insert into acclog (narration,gno,txntype) values ('Advance Receipt No." & G_GCNo & " Edited after checkout GNO=" & advdr("gno") & " Guest Name : " & Replace(guestdr("name").ToString(), "'", "''") & " CO-Date " & Format(guestdr("ci_Date"), "dd MMM yyyy") & "'," & advdr("gno") & ",10)", 0, 999999999, "org")
+            End If
+            ExecuteSQL(str, 0, 999999999, "org")
+            If brno <> 0 Then
+                ExecuteSQL("insert into acclog (narration,gno,txntype) values ('Advance Receipt No." & G_GCNo & " Edited after checkout GNO=" & advdr("gno") & " Guest Name : " & Replace(guestdr("name").ToString(), "'", "''") & " CO-Date " & Format(guestdr("co_date"), "dd MMM yyyy") & "'," & advdr("gno") & ",10)", 0, 999999999, "org")
             End If
         Catch x As Exception
             MsgBox(x.Message)
         End Try
 
-        ' This runs even when recalculation failed, so the grid always shows the flag as already
-        ' changed.
+        ' This runs even when recalculation failed, so the grid always shows the flag as it is
+        ' stored.
         Populate()
         Me.Cursor = Cursors.Default
 
