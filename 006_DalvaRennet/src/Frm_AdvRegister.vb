@@ -203,6 +203,7 @@ Public Class Frm_AdvRegister
     Private Sub Frm_AdvRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBox1.SelectedIndex = 0
         Started = True
+        Call FillGrid()
     End Sub
 
     Private Sub EditAdvanceReceiptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
