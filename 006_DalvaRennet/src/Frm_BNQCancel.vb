@@ -59,6 +59,8 @@ Public Class Frm_BNQCancel
                 ogltext = ComboBoxGL.Text
                 ogl = ComboBoxGL.SelectedValue
                 ogltype = ""
+            Else
+                ogltext = TBGLText.Text
             End If
         End If
         Dim P As String = G_BnqCtrlno & "," & ocb & ",'" & Replace(ogl, "'", "''") & "','" & Replace(ogltext, "'", "''") & "','" & Replace(ogltype, "'", "''") & "','" & Replace(TBReason.Text, "'", "''") & "'"
