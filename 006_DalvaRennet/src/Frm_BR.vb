@@ -73,6 +73,7 @@ Public Class Frm_BR
     End Sub
     Dim M_FY As Integer
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
 
         If CheckBox1.Checked = True Then
 
