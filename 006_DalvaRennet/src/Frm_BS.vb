@@ -34,14 +34,18 @@ Public Class Frm_BS
         Call DROPfile(m_TempTrg)
         Dim row1, row2, row3 As DataRow
         Dim i As Integer
-        ' Only the amount columns are reset. Descriptions in columns 1 and 5 are left as they are.
+        ' The amount and letter columns and the profit/loss labels are reset. Other descriptions in columns 1 and 5 are left as they are.
         For i = 0 To 14
             Grid1.Rows(i).Cells(0).Value = ""
             Grid1.Rows(i).Cells(2).Value = ""
             Grid1.Rows(i).Cells(4).Value = ""
             Grid1.Rows(i).Cells(6).Value = ""
+            Grid1.Rows(i).Cells(7).Value = ""
+            Grid1.Rows(i).Cells(8).Value = ""
         Next
         Grid1.Rows(8).Cells(0).Value = ""
+        Grid1.Rows(8).Cells(1).Value = ""
+        Grid1.Rows(12).Cells(5).Value = ""
         ' Letters go out in fill order, liabilities first and then assets, and skip empty groups.
         ' For example, if capital and current liabilities are both zero, long term liabilities
         ' gets "A".
@@ -320,6 +324,7 @@ Public Class Frm_BS
         ' Blocks the FY handler during rebinding, so it neither saves an index nor rebuilds. The
         ' rebuild happens once, below.
         Initializing1 = True
+        Try
         Using cn As New Data.SqlClient.SqlConnection(CnString)
             cn.Open()
             Dim da As New SqlDataAdapter("select *,description as fyname from finyear where company = " & M_Company & " order by fy desc", cn)
@@ -333,9 +338,14 @@ Public Class Frm_BS
             ComboBoxFY.SelectedIndex = 0
             DRV = ComboBoxFY.SelectedItem
             M_FY = DRV("fy")
+            ActiveDPNet1.DP1.Value = BOFYFY(M_FY)
+            ActiveDPNet1.DP2.Value = EofyFY(M_FY)
             Initializing1 = False
             Call UpdtGrid()
         End Using
+        Finally
+            Initializing1 = False
+        End Try
     End Sub
 
     Private Sub ComboBoxFY_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxFY.SelectedIndexChanged
