@@ -10,10 +10,15 @@ Public Class Frm_BSDisplay
     Dim SubReportName As String
   
     ''' <summary>
-    ''' Disposes the form as soon as it closes, which releases the viewer and its report. A form
-    ''' shown with ShowDialog is not disposed on close by itself.
+    ''' Closes and disposes the report, then disposes the form as soon as it closes, which releases
+    ''' the viewer. A form shown with ShowDialog is not disposed on close by itself.
     ''' </summary>
     Private Sub Frm_BSDisplay_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim Doc As ReportDocument = TryCast(CRV1.ReportSource, ReportDocument)
+        If Doc IsNot Nothing Then
+            Doc.Close()
+            Doc.Dispose()
+        End If
         Me.Dispose()
     End Sub
 
@@ -99,8 +104,8 @@ Public Class Frm_BSDisplay
             Obj = RPT.Subreports(SubReportName).ReportDefinition.ReportObjects("bsperiod") : Obj.Text = "Balance Sheet For the Period from " & FormatDate(Frm_BS.ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "-" & FormatDate(Frm_BS.ActiveDPNet1.DP2.Value, "dd MMM yyyy")
 
             CMD.Connection = CN
-            ' This section keeps only positive balances, unlike the others, which keep any
-            ' non-zero balance.
+            ' This section and Cry_BS_D keep only positive balances, unlike the others, which keep
+            ' any non-zero balance.
             CMD.CommandText = "select * from " & Frm_BS.m_Temp & " where grp=5 and balance > 0 order by flgname,cgp_desc"
             DA.SelectCommand = CMD
             DSClear(DS, "a")
@@ -111,7 +116,7 @@ Public Class Frm_BSDisplay
             Obj = RPT.Subreports(SubReportName).ReportDefinition.ReportObjects("hotelname") : Obj.Text = GetCOName(Frm_BS.M_Company)
             Obj = RPT.Subreports(SubReportName).ReportDefinition.ReportObjects("bsperiod") : Obj.Text = "Balance Sheet For the Period from " & FormatDate(Frm_BS.ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "-" & FormatDate(Frm_BS.ActiveDPNet1.DP2.Value, "dd MMM yyyy")
 
-            CMD.CommandText = "select * from " & Frm_BS.m_Temp & " where grp=11 and balance <> 0 order by flgname,cgp_desc"
+            CMD.CommandText = "select * from " & Frm_BS.m_Temp & " where grp=11 and balance > 0 order by flgname,cgp_desc"
             DA.SelectCommand = CMD
             DSClear(DS, "a")
             DA.Fill(DS, "a")
@@ -182,7 +187,7 @@ Public Class Frm_BSDisplay
             Obj = RPT.Subreports(SubReportName).ReportDefinition.ReportObjects("bsperiod") : Obj.Text = "Balance Sheet For the Period from " & FormatDate(Frm_BS.ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "-" & FormatDate(Frm_BS.ActiveDPNet1.DP2.Value, "dd MMM yyyy")
 
             ' grp=11 is loaded a second time here, keeping only negative balances. Cry_BS_D above
-            ' showed every non-zero grp=11 row.
+            ' showed only the positive grp=11 rows.
             CMD.CommandText = "select * from " & Frm_BS.m_Temp & " where grp=11 and balance < 0 order by flgname,cgp_desc"
             DA.SelectCommand = CMD
             DSClear(DS, "a")
