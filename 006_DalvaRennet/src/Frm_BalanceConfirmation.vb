@@ -23,6 +23,8 @@ Public Class Frm_BalanceConfirmation
     End Sub
 
     Private Sub Frm_BalanceConfirmation_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Report.Close()
+        Report.Dispose()
         Me.Dispose()
     End Sub
 
@@ -53,7 +55,7 @@ Public Class Frm_BalanceConfirmation
         ' Started is set only after every combo is bound, so handlers fired during binding do not
         ' query with an unset company or year.
         Started = True
-        BRefresh()
+        ComboBoxFY_SelectedIndexChanged(ComboBoxFY, EventArgs.Empty)
     End Sub
     Private Sub ComboBoxCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCompany.SelectedIndexChanged
         If ComboBoxCompany.SelectedIndex < 0 Then Exit Sub
@@ -200,8 +202,10 @@ Public Class Frm_BalanceConfirmation
                     m_Name = ListView1.Items(i).Text
                     N(0) = ListView1.Items(i).SubItems(1).Text
                     N(3) = ListView1.Items(i).Text
-                    G_Cry.CryPara4 = GetLedger()
+                    Report.Close()
+                    Report.Dispose()
                     Report = GetLedger()
+                    G_Cry.CryPara4 = Report
                     Report.ExportToDisk(ExportFormatType.PortableDocFormat, mWhere)
                     Dim MyFiles As New Collection
                     LabelMSG.Text = "Email is being send to " & m_Name
@@ -244,9 +248,12 @@ Public Class Frm_BalanceConfirmation
             If ListView1.Items(i).Checked Then
                 N(0) = ListView1.Items(i).SubItems(1).Text
                 N(3) = ListView1.Items(i).Text
-                G_Cry.CryPara4 = GetLedger()
+                Dim PrintReport As Cry_BalanceConfirmation = GetLedger()
+                G_Cry.CryPara4 = PrintReport
                 ' ShowDialog blocks, so each ticked account is shown one at a time.
                 Frm_Cry_ReportViewer.ShowDialog()
+                PrintReport.Close()
+                PrintReport.Dispose()
             End If
         Next
     End Sub
@@ -257,6 +264,10 @@ Public Class Frm_BalanceConfirmation
         m_fy = DRv.Item("fy")
         m_dbof = BOFYFY(m_fy)
         m_deof = EofyFY(m_fy)
+        DateTimePicker1.MinDate = DateTimePicker.MinimumDateTime
+        DateTimePicker1.MaxDate = DateTimePicker.MaximumDateTime
+        DateTimePicker2.MinDate = DateTimePicker.MinimumDateTime
+        DateTimePicker2.MaxDate = DateTimePicker.MaximumDateTime
         DateTimePicker1.Value = m_dbof
         DateTimePicker2.Value = m_deof
         ' The date pickers are limited to the selected financial year.
