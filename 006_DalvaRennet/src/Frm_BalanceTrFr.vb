@@ -8,6 +8,7 @@ Public Class Frm_BalanceTrFr
     Dim DRV As DataRowView
     Dim T_Company As Integer
     Dim T_FY As Integer
+    Dim T_Actnum As Object
     Friend M_Company As Integer
     Friend M_FY As Integer
     Dim Started, Initializing1, Initializing2, m_Stop As Boolean
@@ -143,6 +144,7 @@ Public Class Frm_BalanceTrFr
             CN.Open()
             Dim CMD As New SqlCommand(SQL, CN)
             CMD.Parameters.AddWithValue("@actnum", ComboBoxGL1.SelectedValue)
+            T_Actnum = ComboBoxGL1.SelectedValue : T_FY = M_FY
             Dim DR As SqlDataReader
             DR = CMD.ExecuteReader
             ListView1.Items.Clear()
@@ -167,8 +169,11 @@ Public Class Frm_BalanceTrFr
 
     Private Sub ButtonProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonProcess.Click
         Dim B As Boolean
+        ' The listed entries belong to the account and year loaded by FillLV, which the selection
+        ' may no longer show.
+        Dim FromActnum As Object = T_Actnum, FromFY As Integer = T_FY
         ' Moving entries to the account they are already in is refused.
-        If ComboBoxGL1.SelectedValue = ComboBoxGL2.SelectedValue Then
+        If FromActnum = ComboBoxGL2.SelectedValue Then
             MsgBox("You have selected the same account for transfer..process discarded")
             Exit Sub
         End If
@@ -212,14 +217,14 @@ Public Class Frm_BalanceTrFr
         ' After the transfers, both accounts' balances are recalculated as at the last day of the
         ' financial year and stored in glprimld. If no row comes back, that account's stored
         ' balance is left unchanged.
-        Dim MyDate As Date = Format(EofyFY(M_FY), "dd MMM yyyy")
+        Dim MyDate As Date = Format(EofyFY(FromFY), "dd MMM yyyy")
         Dim Balance As DataRow
-        Dim MyActnum As Integer = ComboBoxGL1.SelectedValue
-        Balance = GetDR("select balance=dbo.getbalancefast(" & MyActnum & ",'" & Format(MyDate, "dd MMM yyyy") & "'," & M_FY & ")", 0, 1000000)
-        If Not IsNothing(Balance) Then ExecuteSQL("update glprimld set balance=" & Balance("balance") & " where cgp_Actno=" & MyActnum & " and fy=" & M_FY, 0, 999999999, "org")
+        Dim MyActnum As Integer = FromActnum
+        Balance = GetDR("select balance=dbo.getbalancefast(" & MyActnum & ",'" & Format(MyDate, "dd MMM yyyy") & "'," & FromFY & ")", 0, 1000000)
+        If Not IsNothing(Balance) Then ExecuteSQL("update glprimld set balance=" & Balance("balance") & " where cgp_Actno=" & MyActnum & " and fy=" & FromFY, 0, 999999999, "org")
         MyActnum = ComboBoxGL2.SelectedValue
-        Balance = GetDR("select balance=dbo.getbalancefast(" & MyActnum & ",'" & Format(MyDate, "dd MMM yyyy") & "'," & M_FY & ")", 0, 1000000)
-        If Not IsNothing(Balance) Then ExecuteSQL("update glprimld set balance=" & Balance("balance") & " where cgp_Actno=" & MyActnum & " and fy=" & M_FY, 0, 999999999, "org")
+        Balance = GetDR("select balance=dbo.getbalancefast(" & MyActnum & ",'" & Format(MyDate, "dd MMM yyyy") & "'," & FromFY & ")", 0, 1000000)
+        If Not IsNothing(Balance) Then ExecuteSQL("update glprimld set balance=" & Balance("balance") & " where cgp_Actno=" & MyActnum & " and fy=" & FromFY, 0, 999999999, "org")
         Cursor = Cursors.Default
     End Sub
 
