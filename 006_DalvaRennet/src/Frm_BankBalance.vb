@@ -132,6 +132,10 @@ Public Class Frm_BankBalance
             DAP.Fill(DS, "FY")
             ComboBoxFY.DataSource = DS.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
+            If ComboBoxFY.Items.Count = 0 Then
+                Initializing1 = False
+                Exit Sub
+            End If
             ComboBoxFY.SelectedIndex = 0
             DRV = ComboBoxFY.SelectedItem
             m_FY = DRV("fy")
