@@ -73,15 +73,15 @@ Public Class Frm_Bill2BillE
             M_Drdetl = ""
         End If
         With Frm_VCH_Edit
-            ' SubItems(3) is the original amount, not the balance, and index 0 is the entry
-            ' number.
+            ' SubItems(2) is the outstanding balance, not the original amount, and index 0 is the
+            ' entry number.
             .Grid1.CurrentRow.Cells(5).Value = ListViewSubGL.SelectedItems(0).Text
-            .Grid1.CurrentRow.Cells(6).Value = ListViewSubGL.SelectedItems(0).SubItems(3).Text
+            .Grid1.CurrentRow.Cells(6).Value = ListViewSubGL.SelectedItems(0).SubItems(2).Text
             ' Val then Format normalises the text, e.g. "1500.5" becomes "1500.50".
-            .Grid1.CurrentRow.Cells(4).Value = Format(Val(ListViewSubGL.SelectedItems(0).SubItems(3).Text), "#0.00")
+            .Grid1.CurrentRow.Cells(4).Value = Format(Val(ListViewSubGL.SelectedItems(0).SubItems(2).Text), "#0.00")
             ' Mid from position 3 drops the first two characters of the details.
             .Grid1.CurrentRow.Cells(3).Value = M_Drdetl & Mid(ListViewSubGL.SelectedItems(0).SubItems(4).Text, 3)
-            .Grid1.CurrentRow.Cells(11).Value = Val(ListViewSubGL.SelectedItems(0).SubItems(3).Text)
+            .Grid1.CurrentRow.Cells(11).Value = Val(ListViewSubGL.SelectedItems(0).SubItems(2).Text)
             ' Putting the cursor on the amount cell before the Enter keystroke lets the voucher
             ' grid carry on from there.
             Frm_VCH_Edit.Grid1.CurrentCell = Frm_VCH_Edit.Grid1.Item(4, Frm_VCH_Edit.Grid1.CurrentRow.Index)
