@@ -15,7 +15,7 @@ Public Class Frm_BillFormat3
             ' amt1 is signed, with credits positive and debits negated, and lines with a zero
             ' amount are left out. For example, room rent 2000 C and advance 500 D give a total of
             ' 1500.
-            ExecuteSQLDs(clsds, "select case when btype=1 and amttyp='C' then 'Room Rent'  when btype=1 and amttyp='D' then 'Discount' when btype=2 then 'Service A Bills' when btype=3 then 'Service B Bills' when btype=4 then 'Travel Desk' when btype=5 then 'Less Advance' when btype=6 then 'Other Room Dues' when btype=7 and amttyp='D' then 'Special Discount' when btype=7 and amttyp='C' then '" & RSSETTING("foodbillnarration") & "' else 'Unknown' end as Description,cast(Amt as decimal(18,2)) as Amount,case when amttyp='C' then isnull(amt,0) else isnull(amt,0) *-1 end as amt1,amttyp from " & FName & " where amt<>0", "1", 10000000, 0, "org")
+            ExecuteSQLDs(clsds, "select case when btype=1 and amttyp='C' then 'Room Rent'  when btype=1 and amttyp='D' then 'Discount' when btype=2 then 'Service A Bills' when btype=3 then 'Service B Bills' when btype=4 then 'Travel Desk' when btype=5 then 'Less Advance' when btype=6 then 'Other Room Dues' when btype=7 and amttyp='D' then 'Special Discount' when btype=7 and amttyp='C' then '" & Replace(CStr(RSSETTING("foodbillnarration")), "'", "''") & "' else 'Unknown' end as Description,cast(Amt as decimal(18,2)) as Amount,case when amttyp='C' then isnull(amt,0) else isnull(amt,0) *-1 end as amt1,amttyp from " & FName & " where amt<>0", "1", 10000000, 0, "org")
             DROPfile(FName)
             If clsds.Tables("1").Rows.Count > 0 Then
                 ' The total row is added only when there are bill lines. Its amt1 is 0, so it adds
