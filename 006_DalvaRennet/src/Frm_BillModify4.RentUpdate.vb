@@ -38,8 +38,8 @@ Partial Public Class Frm_BillModify4
                     M_ORGLT = DR("lt")
                     ' Original rent is rent less discount plus taxable; for example 2000 - 200 +
                     ' 100 gives 1900.
-                    M_ORGRent = CDec(DR("rent")) - CDec(DR("discount")) + CDec(GiveNull(CDec(DR("taxable")), 0, 0))
-                    M_Taxable = DR("taxable")
+                    M_ORGRent = CDec(DR("rent")) - CDec(DR("discount")) + CDec(GiveNull(DR("taxable"), 0, 0))
+                    M_Taxable = GiveNull(DR("taxable"), 0, 0)
                     SQL = "declare @ltamt money exec spltp2 " & Str(M_ORGRent) & "," &
                     "@ltdt,@LTAMT OUT,1," & DR("rno").ToString & "," & DR("rent").ToString & "," & M_Heads & "," & DR("discount").ToString & ",1," & mRentType & " SELECT LTAMT=@LTAMT"
                 End If
@@ -93,7 +93,7 @@ Partial Public Class Frm_BillModify4
                             SQL = "declare @lrate money declare @ltamt money exec spltp " & Str((Val(LabelNettRent.Text) + GiveNull(M_Taxable, 0, 0))) & "," &
                               "@ltdt,@LTAMT OUT," & m_adroom & "," & M_CRNo & "," & Val(LabelNettRent.Text) & "," & M_Heads & ",0,0," & mRentType & ",@lrate out SELECT LTAMT=@LTAMT,lrate=@lrate"
                             SQLLT1 = "declare @lrate money declare @ltamt money exec spltp " & Str(Val(LabelNettRent1.Text)) & "," &
-                             "@ltdt,@LTAMT OUT,0," & M_CRNo & "," & Val(LabelNettRent.Text) & "," & M_Heads & ",0,0," & mRentType & ",@lrate out SELECT LTAMT=@LTAMT,lrate=@lrate"
+                             "@ltdt,@LTAMT OUT,0," & M_CRNo & "," & Val(LabelNettRent1.Text) & "," & M_Heads & ",0,0," & mRentType & ",@lrate out SELECT LTAMT=@LTAMT,lrate=@lrate"
                         End If
                     Else
                         SQL = "declare @lrate money declare @ltamt money exec spltp2 " & Str(((Val(LabelNettRent.Text) - Val(TBDiscAmt.Text)) + GiveNull(M_Taxable, 0, 0))) & "," &
