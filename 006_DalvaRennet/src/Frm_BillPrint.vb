@@ -186,7 +186,14 @@ Public Class Frm_BillPrint
             For CurBillNo As Integer = 0 To DS.Tables("BH").Rows.Count - 1
                 ' Checked once per bill. The DoEvents calls let a Cancel click set bCancelled. The
                 ' jump skips the merge, the temp cleanup and the completion message.
-                If bCancelled Then GoTo FinishPrinting
+                If bCancelled Then
+                    G_IdleTime = saveidle
+                    G_AutoLogoutTime = saveautologout
+                    ButtonPrint.Enabled = True
+                    ConsolidationSetting = Nothing
+                    Cursor = Cursors.Default
+                    GoTo FinishPrinting
+                End If
 
                 DR = DS.Tables("BH").Rows(CurBillNo)
                 J += 1
@@ -286,7 +293,7 @@ Public Class Frm_BillPrint
             ReDim SourceFiles(S1)
 
             Label7.Text = S1
-            PB1.Maximum = S1
+            PB1.Maximum = Math.Max(S1, 0)
             Application.DoEvents()
 
             J = 0
@@ -343,6 +350,8 @@ Public Class Frm_BillPrint
 
                 Next
             End If
+            G_IdleTime = saveidle
+            G_AutoLogoutTime = saveautologout
         End If
         ConsolidationSetting = Nothing
         Cursor = Cursors.Default
