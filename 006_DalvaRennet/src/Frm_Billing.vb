@@ -51,7 +51,7 @@ Public Class Frm_Billing
       If Check_AMC.Checked Then  'if it is amc then
         Select Case ComboBox1.Text
           Case "Monthly"
-            If Not DatePart("M", DateTimePicker2.Value) = DatePart("M", DateTimePicker3.Value) Then
+            If Not DateDiff("m", DateTimePicker2.Value, DateTimePicker3.Value) = 0 Then
               MsgBox("The dates are not consistant")
               Exit Sub
             End If
@@ -321,7 +321,7 @@ Public Class Frm_Billing
             For Jn As Integer = 0 To MyDGV1.Rows.Count - 1
               ' Rows with a zero amount are skipped here, whatever their S.No.
               If Not MyDGV1.Rows(Jn).Cells(3).Value = 0 Then
-                ExecuteSQL("insert into " & TBNAME & "(sno,narration,amount,amttyp) values (" & CDec(MyDGV1.Rows(Jn).Cells(0).Value) & ",'" & Replace(MyDGV1.Rows(Jn).Cells(1).Value & "", "'", "''") & "'," & CDec(MyDGV1.Rows(Jn).Cells(3).Value) & ",'" & Replace(MyDGV1.Rows(Jn).Cells(2).Value.ToString.Substring(0, 1), "'", "''") & "')", 0, 999999999, "org")
+                ExecuteSQL("insert into " & TBNAME & "(sno,narration,amount,amttyp) values (" & CDec(MyDGV1.Rows(Jn).Cells(0).Value) & ",'" & Replace(MyDGV1.Rows(Jn).Cells(1).Value & "", "'", "''") & "'," & CDec(MyDGV1.Rows(Jn).Cells(3).Value) & ",'" & Replace(Givenothing(MyDGV1.Rows(Jn).Cells(2).Value, "C").ToString.Substring(0, 1), "'", "''") & "')", 0, 999999999, "org")
               End If
             Next
             R = GetDR("select * from clients where ctrlno=" & CDec(ListView1.Items(I).SubItems(2).Text), 0, 1000000)
