@@ -48,14 +48,15 @@ Partial Public Class Frm_Billing2E
     ''' back, not Save.
     ''' </summary>
     Private Sub ButtonEdit_Click(sender As Object, e As EventArgs) Handles ButtonEdit.Click
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         ButtonEdit.Enabled = False
         ButtonNew.Enabled = False
         ButtonCancel.Enabled = True
         ButtonDelete.Enabled = False
         ButtonSave.Enabled = False
         ButtonUpdate.Enabled = True
-        ' Needs a selected row: CurrentRow is Nothing on an empty grid, and this line would then
-        ' throw.
+        ' Needs a selected row: CurrentRow is Nothing on an empty grid, and the handler then
+        ' returns at its first line.
         Dim Row As Integer = Grid1.CurrentRow.Index
         ' Cell 0 holds the "dd MMM yyyy" text written by UpDtGrid1, not a Date. It is converted
         ' back implicitly, so parsing follows the current culture's month names.
@@ -85,7 +86,7 @@ Partial Public Class Frm_Billing2E
     ''' Back to browse mode with the fields locked. Escape in DateTimePicker1 also lands here.
     ''' </summary>
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
-        ButtonNew.Enabled += 1
+        ButtonNew.Enabled = True
         ButtonEdit.Enabled = True
         ButtonCancel.Enabled = False
         ButtonDelete.Enabled = True
@@ -282,14 +283,16 @@ Partial Public Class Frm_Billing2E
         End If
     End Sub
     Private Sub TBItem10_KeyDown(sender As Object, e As KeyEventArgs) Handles TBItem10.KeyDown
-        ' This runs for every key, not only Enter. Focus goes to Save when adding and to Update
+        ' This runs for Enter only. Focus goes to Save when adding and to Update
         ' when editing.
-        If ButtonSave.Enabled Then
-            ButtonSave.Focus()
-        Else
-            ButtonUpdate.Focus()
+        If e.KeyCode = Keys.Enter Then
+            If ButtonSave.Enabled Then
+                ButtonSave.Focus()
+            Else
+                ButtonUpdate.Focus()
+            End If
         End If
-        ' Escape is tested after the move above, so it wins and sends focus back to TBItem9.
+        ' Escape sends focus back to TBItem9.
         If e.KeyCode = Keys.Escape Then
             TBItem9.Focus()
         End If
