@@ -67,6 +67,7 @@ Public Class Frm_BlockOnLine
       ExecuteSQL("update blockrooms set fromdate='" & Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "',todate='" & Format(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "',Roomtype='" & Replace(ComboBox1.Text, "'", "''") & "',noofrooms=" & Val(TBNOR.Text) & " where ctrlno=" & M_Ctrlno, 0, 999999999, "org")
       ButtonCancel.Enabled = False
       ButtonDelete.Enabled = True
+      ButtonModify.Enabled = True
       LabelTitle.Text = "New Entry"
     End If
     GroupBox1.Visible = False
@@ -80,6 +81,11 @@ Public Class Frm_BlockOnLine
   Sub BEdit()
     ButtonCancel.Enabled = True
     RS1 = GetDR("select * from blockrooms where dbo.findperiodvalid('" & Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "','" & Format(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "',fromdate,todate)= 1 and roomtype='" & Replace(ComboBox1.Text, "'", "''") & "'", 0, 1000000)
+    If IsNothing(RS1) Then
+      MsgBox("No block found for this category and period")
+      ButtonCancel.Enabled = False
+      Exit Sub
+    End If
     ' BEdit loads the first overlapping hold the query returns, whatever row is highlighted in the
     ' grid.
     M_Ctrlno = RS1("Ctrlno")
@@ -109,6 +115,7 @@ Public Class Frm_BlockOnLine
     TBNOR.Text = 0
     ButtonCancel.Enabled = False
     ButtonDelete.Enabled = True
+    ButtonModify.Enabled = True
     ComboBox1.Focus()
   End Sub
 
