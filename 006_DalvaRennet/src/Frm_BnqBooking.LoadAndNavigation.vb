@@ -410,7 +410,7 @@ Partial Public Class Frm_BnqBooking
             TBMaxPax.Focus()
         End If
         If e.KeyCode = Keys.Escape Then
-            TBRatePerHEad.Focus()
+            TBFoodRateperHead.Focus()
         End If
     End Sub
 
