@@ -137,7 +137,7 @@ Partial Class Frm_Browse
         Me.DataGrid1.ColumnHeadersHeight = 60
         Me.DataGrid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DataGrid1.ContextMenuStrip = Me.ContextMenuStrip1
-        Me.DataGrid1.Location = New System.Drawing.Point(0, -39)
+        Me.DataGrid1.Location = New System.Drawing.Point(0, 0)
         Me.DataGrid1.MultiSelect = False
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.ReadOnly = True
