@@ -124,7 +124,7 @@ Public Class Frm_CHL_TAgent
             .CryNo = 86
             ' Printing reuses the last generated query, not the current selections.
             .Crystr = TASQL
-            .CryStr1 = ComboBox2.Text.Trim & "- Travel Agent : " & ComboBox1.Text.Trim
+            .CryStr1 = ComboBox2.Text.Trim & "- Travel Agent : " & Trim(TAgent)
             .CryStr2 = "Period From " & Format(m_SDT, "dd MMM yyyy") & _
                                     " To " & Format(m_EDT, "dd MMM yyyy")
         End With
