@@ -10,19 +10,19 @@ Public Class Frm_COProfile
             ' With no matching company the labels keep their designer text "Contact Person"; only
             ' the first matching row is shown.
             If dr.Read Then
-                ' Every column must be non-null, since CStr throws on DBNull and aborts the load.
-                LCoName.Text = CStr(dr("name"))
-                LAdd1.Text = CStr(dr("add1"))
-                LAdd2.Text = CStr(dr("add2"))
-                LAdd3.Text = CStr(dr("add3"))
-                LCity.Text = CStr(dr("city"))
-                LState.Text = CStr(dr("state"))
-                LPIN.Text = CStr(dr("pin"))
-                LPhoneNo.Text = CStr(dr("phone"))
-                LFax.Text = CStr(dr("fax"))
-                LEMail.Text = CStr(dr("email"))
-                LContact.Text = CStr(dr("contact"))
-                TB1.Text = CStr(dr("profile"))
+                ' A null column is shown as empty text.
+                LCoName.Text = dr("name").ToString()
+                LAdd1.Text = dr("add1").ToString()
+                LAdd2.Text = dr("add2").ToString()
+                LAdd3.Text = dr("add3").ToString()
+                LCity.Text = dr("city").ToString()
+                LState.Text = dr("state").ToString()
+                LPIN.Text = dr("pin").ToString()
+                LPhoneNo.Text = dr("phone").ToString()
+                LFax.Text = dr("fax").ToString()
+                LEMail.Text = dr("email").ToString()
+                LContact.Text = dr("contact").ToString()
+                TB1.Text = dr("profile").ToString()
             End If
             cn.Close()
         End Using
