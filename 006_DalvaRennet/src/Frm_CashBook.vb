@@ -37,7 +37,7 @@ Public Class Frm_CashBook
                 CMD.Parameters.AddWithValue("@txndt", m_txndt.Date)
                 ' nocount on keeps the exec calls from sending row counts, so the adapter fills
                 ' "cash" only from the final select.
-                SQL = "set nocount on declare @opgbal numeric declare @cnt numeric set @cnt=0 " & str2 & " set nocount off select cnt=@cnt "
+                SQL = "set nocount on declare @opgbal money declare @cnt money set @cnt=0 " & str2 & " set nocount off select cnt=@cnt "
                 CMD.CommandText = SQL
                 CMD.Connection = cn
                 da.SelectCommand = CMD
