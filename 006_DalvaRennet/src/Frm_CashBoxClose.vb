@@ -62,9 +62,8 @@ Public Class Frm_CashBoxClose
     End Sub
 
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
-        ' Any failing statement is skipped and the report viewer still opens, possibly with blank
-        ' fields.
-        On Error Resume Next
+        ' Any failing statement stops the print and its error is shown to the user.
+        On Error GoTo PrintError
         Dim L_UserName As String, L_Mbl As String, L_Tmp As String
         Dim rptDoc As New PowerReports.Cry_CashBox
         Dim L_Closing As Decimal, L_Receipts As Decimal, L_Payments As Decimal
@@ -80,7 +79,7 @@ Public Class Frm_CashBoxClose
         L_Tmp = "" : L_UserName = ""
         For j1 As Int32 = 0 To ds1.Tables("rs1").Rows.Count - 1
             L_Tmp = L_Tmp & ds1.Tables("rs1").Rows(j1)("computername") & ","
-            L_UserName = L_UserName & ds1.Tables("rs1").Rows(j1)("username") & ","
+            L_UserName = L_UserName & ds1.Tables("rs1").Rows(j1)("usernm") & ","
         Next
         ' Drops the trailing comma, so "A,B," becomes "A,B"; the check skips Remove when no rows
         ' were read.
@@ -98,5 +97,8 @@ Public Class Frm_CashBoxClose
         CType(rptDoc.ReportDefinition.ReportObjects("clobal"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = "Closing Balance : " & Format(L_Closing, "#0.00")
         G_Cry.CryNo = 57 : G_Cry.CryPara1 = rptDoc
         Frm_Cry_ReportViewer.ShowDialog()
+        Exit Sub
+PrintError:
+        MsgBox(Err.Description, vbExclamation, ThisComputerName & "-Cash Box Report")
     End Sub
 End Class
