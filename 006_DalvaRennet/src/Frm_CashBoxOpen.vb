@@ -49,7 +49,7 @@ Public Class Frm_CashBoxOpen
                     "insert into cashbox (opgbal,txndt) " &
                     "values (" & Val(TBOpgBal.Text) & ",getdate()) " &
                     "if @@error<>0 goto e_error " &
-                    "set @ctrlno=ident_current('cashbox') " &
+                    "set @ctrlno=scope_identity() " &
                     "insert into cashboxuser (computername,usernm,txndt,cashboxno,userno,status) " &
                     "values ('" & Replace(ThisComputerName, "'", "''") & "','" & Replace(User.Name, "'", "''") & "',getdate(),@ctrlno," & User.Number & ",'Y') " &
                     "if @@error<>0 goto e_error " &
