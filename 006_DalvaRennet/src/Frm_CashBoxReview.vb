@@ -102,9 +102,9 @@ Public Class Frm_CashBoxReview
     End Sub
 
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
-        ' Any failing step is skipped and the next one runs, so the viewer can still open with
-        ' some fields unset.
-        On Error Resume Next
+        ' Any failing step stops the print and shows the error, so the viewer does not open
+        ' with some fields unset.
+        On Error GoTo PrintError
         Dim ComputerNames, SQL, UserNames As String
         Dim Rpt As New PowerReports.Cry_CashBox
         Dim ClosingBalance, Receipts, Payments As Decimal
@@ -124,7 +124,7 @@ Public Class Frm_CashBoxReview
         ' when the session has no users.
         For i As Integer = 0 To DS.Tables("rs1").Rows.Count - 1
             ComputerNames = ComputerNames & DS.Tables("rs1").Rows(i).Item("computername") & ","
-            UserNames = UserNames & DS.Tables("rs1").Rows(i).Item("username") & ","
+            UserNames = UserNames & DS.Tables("rs1").Rows(i).Item("usernm") & ","
         Next
         If ComputerNames <> "" Then ComputerNames = ComputerNames.Remove(ComputerNames.Length - 1)
         If UserNames <> "" Then UserNames = UserNames.Remove(UserNames.Length - 1)
@@ -149,6 +149,10 @@ Public Class Frm_CashBoxReview
         End With
 
         My.Forms.Frm_Cry_ReportViewer.ShowDialog()
+        Exit Sub
+
+PrintError:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub ButtonClose_Click(sender As Object, e As EventArgs) Handles ButtonClose.Click
