@@ -132,6 +132,7 @@ Public Class Frm_CashFlow
         ' Initializing1 stops ComboBoxFY_SelectedIndexChanged from querying while the year list is
         ' rebound. The grid is then loaded once, below.
         Initializing1 = True
+        Try
         Using con As New SqlClient.SqlConnection(CnString)
             con.Open()
             adp = New SqlClient.SqlDataAdapter("select *,description as fyname from finyear where company = " & m_Company & " order by fy desc", con)
@@ -147,6 +148,11 @@ Public Class Frm_CashFlow
             Initializing1 = False
             UpdtGrid()
         End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Initializing1 = False
+        End Try
     End Sub
 
     Private Sub ComboBoxFY_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxFY.SelectedIndexChanged
