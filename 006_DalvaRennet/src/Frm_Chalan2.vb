@@ -49,6 +49,7 @@ Public Class Frm_Chalan2
     Public Sub MakeTotal()
         'STTbler 0= servicetax 1=CESS
         DRV = ComboBoxTicketType.SelectedItem
+        TBCESS.Text = "0.00"
         If Val(TBTktAmount.Text) > 0 Then
             If CheckBox1.Checked = False Then    'old method
                 Dim tkttax As Decimal = DRV.Item("tkttaxrate")
@@ -482,11 +483,11 @@ Public Class Frm_Chalan2
 
     Private Sub ComboBoxRG_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxRG.SelectedIndexChanged
         DRV = ComboBoxRG.SelectedItem
-        TB1Add1.Text = DRV.Item("add1")
-        TB1Add2.Text = DRV.Item("add2")
-        TB1Add3.Text = DRV.Item("add3")
-        TB1City.Text = DRV.Item("city")
-        TB1Phone.Text = DRV.Item("phone")
+        TB1Add1.Text = DRV.Item("add1").ToString()
+        TB1Add2.Text = DRV.Item("add2").ToString()
+        TB1Add3.Text = DRV.Item("add3").ToString()
+        TB1City.Text = DRV.Item("city").ToString()
+        TB1Phone.Text = DRV.Item("phone").ToString()
     End Sub
 
     Private Sub TBTktAmount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTktAmount.TextChanged
