@@ -78,7 +78,7 @@ Public Class Frm_ChangePW
 
     Private Sub TB2_KeyDown(sender As Object, e As KeyEventArgs) Handles TB2.KeyDown
         If e.KeyCode = Keys.Enter Then BUpdate()
-        If e.KeyCode = Keys.Escape Then TB2.Focus()
+        If e.KeyCode = Keys.Escape Then TB1.Focus()
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         BUpdate()
