@@ -45,6 +45,8 @@ Public Class Frm_Chart
                 DGV1.CurrentCell = DGV1(J, I)
             End If
             If Y >= 0 Then DGV1.FirstDisplayedScrollingRowIndex = Y
+        Catch ex As SqlClient.SqlException
+            MsgBox(ex.Message)
         Catch ex As Exception
         End Try
     End Sub
