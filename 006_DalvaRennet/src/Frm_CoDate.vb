@@ -15,6 +15,7 @@ Public Class Frm_CoDate
             Sql = "select * from guest where gno=@gno"
             sqlda = New SqlDataAdapter(Sql, sqlcn)
             sqlda.SelectCommand.Parameters.AddWithValue("@gno", G_CO_GNo)
+            DS.Clear()
             sqlda.Fill(DS, "table1")
             Dim Row1 As DataRow
             ' A guest number with no matching row makes Rows(0) throw here.
