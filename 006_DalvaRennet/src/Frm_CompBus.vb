@@ -194,4 +194,8 @@ Public Class Frm_CompBus
     Private Sub RBDEC_CheckedChanged(sender As Object, e As EventArgs) Handles RBDEC.CheckedChanged
         MakeGrid()
     End Sub
+
+    Private Sub CBTAXDetails_CheckedChanged(sender As Object, e As EventArgs) Handles CBTAXDetails.CheckedChanged
+        MakeGrid()
+    End Sub
 End Class
