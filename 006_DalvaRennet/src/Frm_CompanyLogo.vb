@@ -48,8 +48,10 @@ Public Class Frm_CompanyLogo
             e.Cancel = True
         Else
             Label1.Text = OFD1.FileName
-            ' Bitmap.FromFile keeps the file locked while the image is displayed.
-            PictureBox1.Image = System.Drawing.Bitmap.FromFile(Label1.Text)
+            ' The file is read into memory so it is not kept locked while the image is displayed.
+            Dim oldImage As Image = PictureBox1.Image
+            PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Label1.Text)))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -124,7 +126,9 @@ Public Class Frm_CompanyLogo
             e.Cancel = True
         Else
             Label2.Text = OFD2.FileName
-            PictureBox2.Image = System.Drawing.Bitmap.FromFile(Label2.Text)
+            Dim oldImage As Image = PictureBox2.Image
+            PictureBox2.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Label2.Text)))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
