@@ -9,8 +9,8 @@ Public Class Frm_CouponStock
         ' inclusive.
         sqlstring = "select sdt,edt,fromno,tono,Denomination,Discount,FinalAmount,Usernm [User Name]," _
         & "mop=case when mop=0 then 'Cash' when mop=1 then 'Credit Card' when mop=2 then 'DD/Cheque' else 'GL Account'  end," _
-        & " Quantity=(tono-fromno)+1,Encashed=(select count(*) from prepaidhist where substring(couponno,1,5)=str(prepaidcoupons.cno) and " _
-        & "substring(couponno,len(couponno)-1,6) between prepaidcoupons.fromno and " _
+        & " Quantity=(tono-fromno)+1,Encashed=(select count(*) from prepaidhist where substring(couponno,1,5)=right('00000'+ltrim(str(prepaidcoupons.cno)),5) and " _
+        & "substring(couponno,len(couponno)-5,6) between prepaidcoupons.fromno and " _
         & "prepaidcoupons.tono and series=substring(substring(couponno,1,len(couponno)-6),6,100) ), ctrlno  from prepaidcoupons where cno=" & Me.ComboBoxClient.SelectedValue _
         & " and datediff(d,'1/1/2000',sdt) between datediff(d,'1/1/2000','" _
            & FormatDate(Me.ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & FormatDate(Me.ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') " _
