@@ -32,12 +32,17 @@ Public Class Frm_DDly
                     title = cry.ReportDefinition.ReportObjects("title")
                 title.Text = "Door Delivery Report - " & ModuleJALLELIN.FormatDate(DateTimePicker1.Value, "dd MMM yyyy")
 
+                Dim oldReport As ReportDocument = TryCast(CRV1.ReportSource, ReportDocument)
                 CRV1.ReportSource = cry
+                If oldReport IsNot Nothing Then
+                    oldReport.Close()
+                    oldReport.Dispose()
+                End If
                     CRV1.Show()
                 End Using
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Door Delivery Report", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -58,6 +63,12 @@ Public Class Frm_DDly
     End Sub
 
     Private Sub Frm_DDly_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim lastReport As ReportDocument = TryCast(CRV1.ReportSource, ReportDocument)
+        CRV1.ReportSource = Nothing
+        If lastReport IsNot Nothing Then
+            lastReport.Close()
+            lastReport.Dispose()
+        End If
         Me.Dispose()
     End Sub
 
