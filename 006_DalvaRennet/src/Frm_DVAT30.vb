@@ -42,6 +42,7 @@ Public Class Frm_DVAT30
     End Sub
 
     Private Sub ButtonGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenerate.Click
+        If ComboBoxStores.SelectedValue Is Nothing Then Exit Sub
 
         ' For example, price 1000, sale tax 50, other charges 20 and discount 10 give aplusb 1050
         ' and total 1060. Only txn type 1 looks up a supplier; a missing tax number shows 'Not
