@@ -405,7 +405,7 @@ Partial Class Frm_Database
         Me.TBDBPassWord.ReadOnlyBackcolor = System.Drawing.Color.WhiteSmoke
         Me.TBDBPassWord.Size = New System.Drawing.Size(235, 21)
         Me.TBDBPassWord.TabIndex = 14
-        Me.TBDBPassWord.TextCase = JalroDex.TBNUmber.TextCase1.LowerCase
+        Me.TBDBPassWord.TextCase = JalroDex.TBNUmber.TextCase1.Normal
         '
         'Label5
         '
@@ -604,7 +604,7 @@ Partial Class Frm_Database
         Me.TBEDBPassWord.ReadOnlyBackcolor = System.Drawing.Color.WhiteSmoke
         Me.TBEDBPassWord.Size = New System.Drawing.Size(90, 20)
         Me.TBEDBPassWord.TabIndex = 16
-        Me.TBEDBPassWord.TextCase = JalroDex.TBNUmber.TextCase1.LowerCase
+        Me.TBEDBPassWord.TextCase = JalroDex.TBNUmber.TextCase1.Normal
         '
         'TBEDBUser
         '
@@ -981,7 +981,7 @@ Partial Class Frm_Database
         Me.TBSQLPW.ReadOnlyBackcolor = System.Drawing.Color.WhiteSmoke
         Me.TBSQLPW.Size = New System.Drawing.Size(185, 21)
         Me.TBSQLPW.TabIndex = 17
-        Me.TBSQLPW.TextCase = JalroDex.TBNUmber.TextCase1.LowerCase
+        Me.TBSQLPW.TextCase = JalroDex.TBNUmber.TextCase1.Normal
         '
         'Label12
         '
