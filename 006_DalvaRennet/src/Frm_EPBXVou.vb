@@ -32,6 +32,7 @@ Public Class Frm_EPBXVou
 
 
     Private Sub ButtonUpdate1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdate1.Click
+        If IsNothing(CBRoom.SelectedItem) Then Exit Sub
         ExecuteSQL("exec speptr " & G_BCtrlno & "," & m_GNO, 0, 999999999, "org")
         ' Rebuild the call list before closing so the posted call shows its new state.
         Frm_EPBX.MakeDGv()
