@@ -138,6 +138,7 @@ Public Class Frm_EditKOT
                 End If
                 TST = 0
                 cess1 = 0
+                m_CESS21 = 0
 
                 Grid1.Rows(mi).Cells("st1").Value = 0
                 Grid1.Rows(mi).Cells("cess1").Value = 0
@@ -163,7 +164,7 @@ Public Class Frm_EditKOT
                             ' That value replaces orate, amount and mp for the row. If the
                             ' division fails, for example on qty 0, the row keeps its earlier
                             ' values.
-                            If ExecuteSQLDs(Rst, "set nocount on declare @amt1 money declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr1 " & m_Tamt & ",'" & FormatDate(Now, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out,@amt1 out set nocount off select st=@st ,cs=@cs,cess2=@cess2,amt=@amt1 ", "ds1", 10000000, 0, "org") = True Then
+                            If ExecuteSQLDs(Rst, "set nocount on declare @amt1 money declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr1 " & m_Tamt & ",'" & FormatDate(m_Txndt, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out,@amt1 out set nocount off select st=@st ,cs=@cs,cess2=@cess2,amt=@amt1 ", "ds1", 10000000, 0, "org") = True Then
                                 TST = CDec(Rst.Tables("ds1").Rows(0).Item("st"))
                                 cess1 = CDec(Rst.Tables("ds1").Rows(0).Item("cs"))
                                 m_CESS21 = CDec(Rst.Tables("ds1").Rows(0).Item("cess2"))
@@ -198,7 +199,7 @@ Public Class Frm_EditKOT
                             m_CESS21 = CDec(Rst.Tables("ds1").Rows(0).Item("cess2"))
                         End If
                     Else
-                        If ExecuteSQLDs(Rst, "set nocount on declare @amt1 money declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr1 " & m_Tamt & ",'" & FormatDate(Now, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out,@amt1 out set nocount off select st=@st ,cs=@cs,cess2=@cess2,amt=@amt1 ", "ds1", 10000000, 0, "org") = True Then
+                        If ExecuteSQLDs(Rst, "set nocount on declare @amt1 money declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr1 " & m_Tamt & ",'" & FormatDate(m_Txndt, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out,@amt1 out set nocount off select st=@st ,cs=@cs,cess2=@cess2,amt=@amt1 ", "ds1", 10000000, 0, "org") = True Then
                             TST = CDec(Rst.Tables("ds1").Rows(0).Item("st"))
                             cess1 = CDec(Rst.Tables("ds1").Rows(0).Item("cs"))
                             m_CESS21 = CDec(Rst.Tables("ds1").Rows(0).Item("cess2"))
@@ -277,7 +278,7 @@ Public Class Frm_EditKOT
         ' nett discount of zero or less leaves MnDiscGST at 0.
         MnDiscGST = 0
         If Val(TBDiscount.Text) > 0 Then
-            If ExecuteSQLDs(Rst, "set nocount on declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr " & Val(TBDiscount.Text) & ",'" & FormatDate(Now, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out set nocount off select st=@st ,cs=@cs,cess2=@cess2 ", "ds1", 10000000, 0, "org") = True Then
+            If ExecuteSQLDs(Rst, "set nocount on declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr " & Val(TBDiscount.Text) & ",'" & FormatDate(m_Txndt, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out set nocount off select st=@st ,cs=@cs,cess2=@cess2 ", "ds1", 10000000, 0, "org") = True Then
                 TST = CDec(Rst.Tables("ds1").Rows(0).Item("st"))
                 cess1 = CDec(Rst.Tables("ds1").Rows(0).Item("cs"))
                 m_CESS21 = CDec(Rst.Tables("ds1").Rows(0).Item("cess2"))
@@ -392,7 +393,7 @@ Public Class Frm_EditKOT
                                 "dbo.kitprime.name,dbo.kitprime.class, dbo.kitprime.grp, dbo.kitprime.rcode, dbo.kitprime.subclass, dbo.kitprime.NoRate, dbo.kitprime.shcode, " & _
                                 "dbo.kitprime.preference, dbo.kitprime.shcodeud, dbo.kitprime.hsn, dbo.kitprime.TAXOrGST,NOTAX=ISNULL(NOTAXCATEGORY,0) FROM dbo.KITMAST INNER JOIN dbo.kitprime ON dbo.KITMAST.ICODE = dbo.kitprime.icode" & _
                                 ") kitmast_v where code=kithist.code and norate='Y') then kithist.rate else " & _
-              "(select case when 0=" & 1 & " then rate when 1=" & 1 & " then rate1 else rate2 end from kitmast where code = kithist.code) end" & _
+              "(select case when 0=" & m_ratetype & " then rate when 1=" & m_ratetype & " then rate1 else rate2 end from kitmast where code = kithist.code) end" & _
          "         from kithist " & _
             "  join kitmast on kithist.code= kitmast.code join kitprime on kitprime.icode=kitmast.icode where bno=" & M_BNo
 
@@ -653,6 +654,8 @@ Public Class Frm_EditKOT
         Grid1.CurrentRow.Cells("kot").Value = TextBoxKOT.Text
         DRV = ComboBoxItems.SelectedItem
         Grid1.CurrentRow.Cells("code").Value = DRV.Item("code")
+        Grid1.CurrentRow.Cells("taxorgst").Value = DRV.Item("taxorgst")
+        Grid1.CurrentRow.Cells("NOTAX").Value = DRV.Item("NOTAX")
         Grid1.CurrentRow.Cells("strate").Value = GetKITVATRate(CDec(DRV.Item("tax")), m_Txndt, m_Outlet)
 
         If DRV.Item("taxorgst") = 0 Then
@@ -985,7 +988,7 @@ Public Class Frm_EditKOT
         If Chr(e.KeyCode).ToString.ToUpper = "N" Then
             ButtonNew_Click(sender, New EventArgs)
         End If
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Grid1.CurrentRow IsNot Nothing Then
             Grid1.Rows.RemoveAt(Grid1.CurrentRow.Index)
         End If
         ' Insert works the same as Next.
@@ -1038,6 +1041,7 @@ Public Class Frm_EditKOT
     End Sub
     Private Sub TBPackingChgs_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBPackingChgs.TextChanged
         LabelPackingChgs.Text = TBPackingChgs.Text
+        If DiscountUpdate Then Exit Sub
         GridToT()
 
     End Sub
