@@ -60,7 +60,7 @@ Public Class Frm_Export2Excel
             SQL = SQL & "*"
         Else
             For Each e1 As Object In CLB1.CheckedItems
-                SQL = SQL & e1("name") & ","
+                SQL = SQL & "[" & CStr(e1("name")).Replace("]", "]]") & "],"
             Next
         End If
 
@@ -69,7 +69,10 @@ Public Class Frm_Export2Excel
         End If
 
         If SQL <> "select " Then
-            SQL = SQL & " from " & ComboBoxTABLES.Text
+            SQL = SQL & " from [" & ComboBoxTABLES.Text.Replace("]", "]]") & "]"
+        Else
+            MsgBox("Your Query is empty..select any database and fields")
+            Exit Sub
         End If
 
         If TBNumber2.Text <> "" Then
@@ -92,7 +95,11 @@ Public Class Frm_Export2Excel
 
         Export2Excel(SQL, TbnUmber1.Text, LabelMsg, PB1)
 
-        MsgBox(">>>>>> Export Completed <<<<<<")
+        If G_ExportCancel Then
+            MsgBox(">>>>>> Export Cancelled <<<<<<")
+        Else
+            MsgBox(">>>>>> Export Completed <<<<<<")
+        End If
         Cursor = Cursors.Default
 
 
