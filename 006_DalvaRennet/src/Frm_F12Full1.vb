@@ -26,7 +26,7 @@ Public Class Frm_F12Full1
             End With
             Call SetIndex(ComboBoxOutlet, 0)
             If CheckBoxOutlets.Checked = True Then
-                ButtonPrint.Enabled = Not ComboBoxOutlet.Items.Count > 0
+                ButtonPrint.Enabled = ComboBoxOutlet.Items.Count > 0
             Else
             End If
         Catch ex As Exception
@@ -61,9 +61,10 @@ Public Class Frm_F12Full1
 
         Dim DSPrint As New DataSet
         ButtonPrint.Enabled = False
+        Dim L_Cry As Cry_KItSaleInd = Nothing
 
         Try
-            Dim L_Cry As New Cry_KItSaleInd
+            L_Cry = New Cry_KItSaleInd
             olname = ""
             Dim TXT As CrystalDecisions.CrystalReports.Engine.TextObject
             Dim CurrDate As Date
@@ -189,6 +190,11 @@ Public Class Frm_F12Full1
         Catch ex As Exception
             ' An error stops the remaining days. Days already sent to the printer stay printed.
             MsgBox(ex.Message)
+        Finally
+            If L_Cry IsNot Nothing Then
+                L_Cry.Close()
+                L_Cry.Dispose()
+            End If
         End Try
     End Sub
     Sub SingleDate()
@@ -271,7 +277,7 @@ Public Class Frm_F12Full1
            "(kithist1.servicetax+st-NDISCGST)/2 else  0 end CGST, cess+cess1 cess,cast(cess2 as decimal(14,2)) cess2,finalamt,outlet.name,kithist1.bno,isnull(ppcouponamt,0) CouponAmt,ndiscount  from kithist1 join (select bno,amount=cast(sum(qty*rate) as decimal(14,2)),Tax=cast(sum(tax) as decimal(14,2)),discount= cast(sum(discount) as decimal(14,2)),sc1 = cast(sum(sc) as decimal(14,2)),st = cast(sum(st) as decimal(14,2)),cess1 = cast(sum(cess) as decimal(14,2)),cess2= cast(sum(cess2) as decimal(14,2))  from kithist group by bno) kithist on kithist.bno=kithist1.bno join outlet" _
             & " on outlet.code=kithist1.outlet " _
             & " where outlet in (select code from outlet where channel=" & ComboBoxChannel.SelectedValue.ToString & ") and  " _
-            & " datediff(d,txndt,'" & Format(DTP1.Value, "dd MMM yyyy") & "')=0 and " & SQL1 & " and " & SQL2 & " and " & SQL11 & " order by outlet,kithist1.bno"
+            & " datediff(d,txndt,'" & Format(DTP1.Value, "dd MMM yyyy") & "')=0 and " & SQL1 & " and " & SQL2 & " and " & SQL11 & " and " & empsql & " order by outlet,kithist1.bno"
             CryF12Title = "Sale Report as on " & Format(DTP1.Value, "dd MMM yyyy") & " Outlet : " & olname & "(" & comp & ")"
 
             SQLGrid2 = "select 'Total',sum(amount),sum(tax),sum(discount),sum(scamt),sum(roamt),sum(sgst) [SGST],sum(cgst) [CGST],sum(cess)," _
@@ -279,9 +285,9 @@ Public Class Frm_F12Full1
              & "(select str(sno) SNo, Amount,Tax,Discount,scamt=cast(scamt as decimal(14,2)) + cast(sc1 as decimal(14,2))" & _
             ",roamt=cast(roamt as decimal(14,2)) " & _
             ",case when datediff(d,'30 jun 2017',txndt) >=0 then " & _
-            "cast(kithist1.servicetax as decimal(14,2)) + cast((st - KITHIST1.NDISCGST)/2 as decimal(14,2)) else 0 end as SGST " & _
+            "cast((kithist1.servicetax + st - KITHIST1.NDISCGST)/2 as decimal(14,2)) else 0 end as SGST " & _
             " ,case when datediff(d,'30 jun 2017',txndt) >=0 then " & _
-            "cast(kithist1.servicetax as decimal(14,2)) + cast((st - KITHIST1.NDISCGST)/2 as decimal(14,2)) else 0 end as CGST " & _
+            "cast((kithist1.servicetax + st - KITHIST1.NDISCGST)/2 as decimal(14,2)) else 0 end as CGST " & _
             " , cast(cess as decimal(14,2)) + cast(cess1 as decimal(14,2)) as CESS" _
             & " , finalamt=cast( finalamt as decimal(14,2)),isnull(ppcouponamt,0) Couponamt,isnull(ndiscount,0) ndiscount,cess2 from kithist1" _
             & " join (select bno,amount=cast(sum(qty*rate) as decimal(14,2))," _
@@ -364,12 +370,6 @@ Public Class Frm_F12Full1
         End With
         m_Fy = GetCatelog(Me, 2, 0)
         Call SetIndex(CBMode, m_Fy)
-        ' Started is raised between the two restores. A SelectedIndexChanged from the mode
-        ' restore, or from binding the channel list, returns early. One from the channel restore
-        ' saves the choice, fills outlets and refreshes.
-        Started = True
-        SetIndex(ComboBoxChannel, GetCatelog(Me, 1, 0))
-
         ' The placeholder row is unioned into the list of every user found in kithist1 across all
         ' channels.
         Call ExecuteSQLDs(DS, "select '1All Users' usernm union select distinct usernm from kithist1 order by usernm", "usernm", 10000000, 0, "org")
@@ -379,6 +379,12 @@ Public Class Frm_F12Full1
             .ValueMember = "usernm"
         End With
         Call SetIndex(ComboBoxEMP, 0)
+
+        ' Started is raised between the two restores. A SelectedIndexChanged from the mode
+        ' restore, or from binding the channel list, returns early. One from the channel restore
+        ' saves the choice, fills outlets and refreshes.
+        Started = True
+        SetIndex(ComboBoxChannel, GetCatelog(Me, 1, 0))
     End Sub
 
     Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
@@ -435,6 +441,7 @@ Public Class Frm_F12Full1
         ' prints each day directly.
         If TabControl1.SelectedIndex = 0 Then
             If ReportPermission(Me, DTP1.Value, 0) = False Then
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             G_Cry.CryNo = 25
