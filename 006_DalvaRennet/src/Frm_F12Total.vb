@@ -77,7 +77,7 @@ Public Class Frm_F12Total
                       "[Bill.Rec]=sum(case when pmode=3 then finalamt-partpayment else 0 end + case when pmode1=3 then partpayment else 0 end)," & _
                       "[GL.Account]=sum(case when pmode=4 then finalamt-partpayment else 0 end + case when pmode1=4 then partpayment else 0 end)," & _
                       "[Credit Card]=sum(case when pmode=5 then finalamt-partpayment else 0 end + case when pmode1=5 then partpayment else 0 end)," & _
-                      "[Complementary]=sum(case when pmode=6 or (pmode=2 and split in ('F','C')) then finalamt-partpayment else 0 end + case when pmode1=6 then partpayment else 0 end)," & _
+                      "[Complementary]=sum(case when pmode=6 then finalamt-partpayment when pmode=2 and split in ('F','C') then finalamt else 0 end + case when pmode1=6 then partpayment else 0 end)," & _
                       "[CouponSale]=sum(isnull(ppcouponamt,0))," & _
                       "[Total]=sum(finalamt+isnull(ppcouponamt,0)) " & _
                       " from kithist1 " & _
