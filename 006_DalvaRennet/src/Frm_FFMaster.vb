@@ -91,7 +91,7 @@ Public Class Frm_FFMaster
             Dim dr As DataRow
             ' set nocount on suppresses the insert's row count, so the batch returns the single
             ' cnt row. That value becomes ctrlno for every initial unit.
-            dr = GetDR("set nocount on insert into ffmaster (name) values ('" & Replace(TBName.Text, "'", "''") & "') select cnt=ident_current('ffmaster')", 0, 1000000)
+            dr = GetDR("set nocount on insert into ffmaster (name) values ('" & Replace(TBName.Text, "'", "''") & "') select cnt=scope_identity()", 0, 1000000)
             If Not IsNothing(dr) Then
                 If Val(TBQty1.Text) > 0 Then
                     For I As Integer = 1 To Val(TBQty1.Text)
