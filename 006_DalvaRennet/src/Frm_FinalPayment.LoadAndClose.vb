@@ -44,9 +44,10 @@ Partial Public Class Frm_FinalPayment
                     READX = CMDC.ExecuteReader
                     If READX.Read Then
                         MsgBox("There are Channel Bill(s) Pending for this Room...Finalise it and then try checkout")
-                        ' Me.Close does not leave this handler. The remaining checks and the rest
-                        ' of Load still run after the message.
+                        ' Me.Close does not leave this handler, so Load is left explicitly after
+                        ' the message.
                         Me.Close()
+                        Exit Sub
                     End If
                     READX.Close()
 
@@ -61,12 +62,14 @@ Partial Public Class Frm_FinalPayment
                 If Str <> "" Then
                     MsgBox(Str & vbCr & "These TT Chalans are pending for this customer")
                     Me.Close()
+                    Exit Sub
                 End If
 
                 DR1 = GetDR("select * from servicecbill where status=' 'and gno=" & CO_Gno, 0, 1000000)
                 If Not IsNothing(DR1) Then
                     MsgBox("There are outstanding entries in service 'C' for this guest...first make bill for these entries and try check out")
                     Me.Close()
+                    Exit Sub
                 End If
 
             Else
@@ -403,6 +406,8 @@ Partial Public Class Frm_FinalPayment
             Call LVFILL()
 
             DA = New SqlDataAdapter
+            CMDC.CommandText = "select * from " & TFile
+            CMDC.Parameters.Clear()
             DA.SelectCommand = CMDC
 
             DA.Fill(DS, "tfile")
