@@ -17,7 +17,7 @@ Partial Public Class Frm_FinalPayment
           "split ='" & Replace(CStr(G_ADV_SPLIT), "'", "''") & "'"
         RSt = GetDR(CMD, 0, 1000000)
         amt = GiveNull(RSt("AMT"), 0, 0)
-        Frm_Advance.Show()
+        Frm_Advance.ShowDialog()
         CMD = "select sum(isnull(amount,0)) amt from advance " &
           "where gno=" & G_CO_GNo & " and company=" & m_CO & " and " &
           "split ='" & Replace(CStr(G_ADV_SPLIT), "'", "''") & "'"
