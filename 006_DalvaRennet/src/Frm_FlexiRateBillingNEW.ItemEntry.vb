@@ -184,8 +184,8 @@ Partial Public Class Frm_FlexiRateBillingNEW
             e.Handled = True
         ElseIf e.KeyCode = Keys.Left Then
             If Grid1.CurrentCell.ColumnIndex = 0 Then
-                ' The jump back to column 3 of the previous row happens only from row 2 onward.
-                If Grid1.CurrentCell.RowIndex > 1 Then
+                ' The jump back to column 3 of the previous row happens only from the second row onward.
+                If Grid1.CurrentCell.RowIndex > 0 Then
                     Grid1.CurrentCell = Grid1(3, Grid1.CurrentCell.RowIndex - 1)
                 End If
             End If
