@@ -158,12 +158,15 @@ Partial Public Class Frm_FlexiRateBillingNEW
 
     ''' <summary>
     ''' Percent and fixed amount are exclusive: a positive percent clears the amount. ChangingPC
-    ''' stops the cleared box's own handler from clearing this one back. A value of zero or less is
-    ''' reset to 0 and leaves the other box alone.
+    ''' stops the cleared box's own handler from clearing this one back. A value of zero or less
+    ''' leaves the other box alone, and a negative value is reset to 0.
     ''' </summary>
     Private Sub TBPCP_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBPCP.TextChanged
         If ChangingPC = True Then Exit Sub
-        If Val(TBPCP.Text) <= 0 Then TBPCP.Text = 0 : DoTotal(0) : Exit Sub
+        If Val(TBPCP.Text) <= 0 Then
+            If Val(TBPCP.Text) < 0 Then TBPCP.Text = 0
+            DoTotal(0) : Exit Sub
+        End If
 
         ChangingPC = True
         TBPCAmt.Text = "0.00"
@@ -178,7 +181,10 @@ Partial Public Class Frm_FlexiRateBillingNEW
     ''' </summary>
     Private Sub TBPCAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBPCAmt.TextChanged
         If ChangingPC = True Then Exit Sub
-        If Val(TBPCAmt.Text) <= 0 Then TBPCAmt.Text = 0 : DoTotal(0) : Exit Sub
+        If Val(TBPCAmt.Text) <= 0 Then
+            If Val(TBPCAmt.Text) < 0 Then TBPCAmt.Text = 0
+            DoTotal(0) : Exit Sub
+        End If
 
         ChangingPC = True
         TBPCP.Text = "0.00"
