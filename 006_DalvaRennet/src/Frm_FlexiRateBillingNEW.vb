@@ -41,7 +41,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
                 If GiveNull(Grid1.Rows(I).Cells("tax").Value, 0, 0) = 0 Then
                     Grid1.Rows(I).Cells("rate1").Value = Grid1.Rows(I).Cells("rate").Value
                 Else
-                    If ExecuteSQLDs(DS, "set nocount on declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr " & TotalBilledR & ",'" & FormatDate(Now, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out set nocount off select st=@st ,cs=@cs,cess2=@cess2 ", "ds1", 10000000, 0, "org") Then
+                    If ExecuteSQLDs(DS, "set nocount on declare @st decimal(14,2) declare @cs decimal(14,2) declare @cess2 decimal(14,2) exec getServiceTaxr 100,'" & FormatDate(Now, "dd MMM yyyy") & "',@st out,@cs out," & m_Outlet & ",1000,@cess2 out set nocount off select st=@st ,cs=@cs,cess2=@cess2 ", "ds1", 10000000, 0, "org") Then
                         ServiceTaxR = DS.Tables("ds1").Rows(0)("st")
                         CessR = DS.Tables("ds1").Rows(0)("cs")
                         m_Cess21 = DS.Tables("ds1").Rows(0)("cess2")
