@@ -204,7 +204,10 @@ Public Class Frm_GCOmpanyNew
         TBFax.Text = ""
         TBEMail.Text = ""
         TBContactPerson.Text = ""
+        TBTerms.Text = ""
+        TBGSTIN.Text = ""
 
+        TBName.ReadOnly = False
         TBAdd1.ReadOnly = False
         TBAdd2.ReadOnly = False
         TBAdd3.ReadOnly = False
@@ -217,6 +220,7 @@ Public Class Frm_GCOmpanyNew
         TBPhone.ReadOnly = False
         TBContactPerson.ReadOnly = False
         TBTerms.ReadOnly = False
+        TBGSTIN.ReadOnly = False
         CBGateWay.CheckState = CheckState.Unchecked
         CBOnlineAllowed.CheckState = CheckState.Unchecked
         CBGateWay.Enabled = True
