@@ -38,7 +38,7 @@ Public Class Frm_GCompany
             Else
                 ' Load Blank Grid
                 DR.Close()
-                SQL = "select  rent1=0,rent2=0,discount=0,sc=0,des=wings.description,wings.wingno wno  from  wings  order by desc"
+                SQL = "select  rent1=0,rent2=0,discount=0,sc=0,des=wings.description,wings.wingno wno  from  wings  order by des"
                 CMD.CommandText = SQL
                 DR = CMD.ExecuteReader : N1 = 0
                 Do While DR.Read() = True
@@ -75,6 +75,7 @@ Public Class Frm_GCompany
         TBPhone.ReadOnly = True
         TBContactPerson.ReadOnly = True
         TBTerms.ReadOnly = True
+        TBGSTIN.ReadOnly = True
         CBGateWay.Enabled = False
         CBOnlineAllowed.Enabled = False
         PbName.Visible = True
@@ -171,6 +172,7 @@ Public Class Frm_GCompany
             Case 3 : F1 = "add3" : F2 = "add3"
             Case 4 : F1 = "add2" : F2 = "add2"
             Case 5 : F1 = "add1" : F2 = "add1"
+            Case 6 : F1 = "mktmgr.name" : F2 = "name"
         End Select
         Using CN As New SqlClient.SqlConnection(CnString)
             CN.Open()
@@ -179,7 +181,7 @@ Public Class Frm_GCompany
             If DS.Tables.Contains("category") = True Then : DS.Tables("category").Clear() : End If
             da.Fill(DS, "category")
             ComboBoxCategories.DataSource = DS.Tables("category")
-            ComboBoxCategories.DisplayMember = F1
+            ComboBoxCategories.DisplayMember = F2
             ComboBoxCategories.SelectedIndex = 0
         End Using
     End Sub
@@ -407,6 +409,8 @@ Public Class Frm_GCompany
         TBFax.Text = ""
         TBEMail.Text = ""
         TBContactPerson.Text = ""
+        TBTerms.Text = ""
+        TBGSTIN.Text = ""
         TBName.ReadOnly = False
         TBAdd1.ReadOnly = False
         TBAdd2.ReadOnly = False
@@ -486,7 +490,6 @@ Public Class Frm_GCompany
 
             cntr = 0
             Do While DRL.Read
-                cntr = cntr + 1
 
                 PrevCompany = DRL("company")
                 FY1 = GetFY(PrevCompany, Now, "")
@@ -500,6 +503,7 @@ Public Class Frm_GCompany
 
                         If DRL1.Read Then
                             DR1 = GetDR("declare @glac int set @glac= dbo.findactnum(" & DRL1("glac") & "," & FY1 & ",getdate()) select glac=@glac", 0, 1000000)
+                            cntr = cntr + 1
                             Dict.Add(cntr, PrevCompany & (delimiter) & DR1("glac") & delimiter & FY1)
                         End If
                         DRL1.Close()
@@ -537,6 +541,8 @@ Public Class Frm_GCompany
 
         Catch ex As Exception
             MsgBox("Step 2: " & ex.Message)
+        Finally
+            CnL1.Dispose() : CnL.Dispose()
         End Try
 
     End Sub
@@ -614,11 +620,11 @@ GiveNull(ComboBoxRentType.SelectedValue, 0, 0) & "," & _
 CBGateWay.CheckState & "," & _
 CBOnlineAllowed.CheckState & _
       ",'" & PW & "','" & MkSQLStr(TBGSTIN.Text) & "'," & CBStopServices.CheckState & "," & CBMKTMGR.SelectedValue & ", SSSS" & CheckBoxCommission.CheckState & " ) set @cnt=@@identity set nocount off select cnt=@cnt"
-                If CheckBoxCommission.Checked Then : SQL = SQL.Replace("SSSS", ",commratetable=" & GiveNull(PBCBCommRate.SelectedValue, 0, 0) & _
-                    ",commgstratetable=" & GiveNull(PBCBGSTRate.SelectedValue, 0, 0) & _
-                    ",commtcsratetable=" & GiveNull(PBCBTCSRate.SelectedValue, 0, 0) & _
-                    ",commtdsratetable=" & GiveNull(PbCBTDSRate.SelectedValue, 0, 0) & _
-                    ",commglactno=" & PbComboboxGL.SelectedValue) : SQL = SQL.Replace("RRRR", "commratetable,commgstratetable,commtcsratetable,commtdsratetable,commglactno,")
+                If CheckBoxCommission.Checked Then : SQL = SQL.Replace("SSSS", GiveNull(PBCBCommRate.SelectedValue, 0, 0) & _
+                    "," & GiveNull(PBCBGSTRate.SelectedValue, 0, 0) & _
+                    "," & GiveNull(PBCBTCSRate.SelectedValue, 0, 0) & _
+                    "," & GiveNull(PbCBTDSRate.SelectedValue, 0, 0) & _
+                    "," & PbComboboxGL.SelectedValue & ",") : SQL = SQL.Replace("RRRR", "commratetable,commgstratetable,commtcsratetable,commtdsratetable,commglactno,")
                 Else : SQL = SQL.Replace("SSSS", " ") : SQL = SQL.Replace("RRRR", " ")
                 End If
                 Try
@@ -873,6 +879,7 @@ Val(GiveNull(DGV1.Rows(I).Cells(4).Value, 0, 0)) & "," & _
             Case 3 : S1 = "add3='" & MkSQLStr(Trim(ComboBoxCategories.Text)) & "'"
             Case 4 : S1 = "add2='" & MkSQLStr(Trim(ComboBoxCategories.Text)) & "'"
             Case 5 : S1 = "add1='" & MkSQLStr(Trim(ComboBoxCategories.Text)) & "'"
+            Case 6 : S1 = "gcompany.mktmgr=" & CBMKTMGR.SelectedValue
 
         End Select
         SQL = "select '.'+gcompany.name+'.' name1,*,mktmgr.name mktmgrname from gcompany join mktmgr on mktmgr.ctrlno=gcompany.mktmgr where " & S1 & " order by " & IIf(RBName.Checked, "gcompany.name", "mktmgrname")
