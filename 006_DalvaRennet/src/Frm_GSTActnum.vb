@@ -53,6 +53,9 @@ Public Class Frm_GSTActnum
     End Sub
 
     Sub BEdit()
+        If DGV1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         ButtonNew.Enabled = False
         ButtonSave.Enabled = False
         ButtonEdit.Enabled = False
@@ -68,6 +71,9 @@ Public Class Frm_GSTActnum
         PbCombobox1.Focus()
     End Sub
     Sub bUpdate()
+        If PbCombobox1.SelectedIndex < 0 Then
+            Exit Sub
+        End If
         DRV = PbCombobox1.SelectedItem
         ' The ctrlno<> clause leaves out the row being edited, so keeping the same account is not
         ' taken as a duplicate.
@@ -191,6 +197,9 @@ Public Class Frm_GSTActnum
     Private Sub PbCombobox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PbCombobox1.SelectedIndexChanged
 
         DRV = PbCombobox1.SelectedItem
+        If DRV Is Nothing Then
+            Exit Sub
+        End If
         Label1.Text = DRV("CGP_ACTNO")
     End Sub
 
@@ -199,6 +208,9 @@ Public Class Frm_GSTActnum
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        If DGV1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         If MsgBox("Delete currentrow??", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.OkCancel) = MsgBoxResult.Yes Then
             SQL = "delete from gstactnum where ctrlno=" & DGV1.CurrentRow.Cells("ctrlno").Value
             ExecuteSQL(SQL, 0, 999999999, "org")
