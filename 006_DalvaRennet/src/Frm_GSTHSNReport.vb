@@ -58,7 +58,12 @@ Public Class Frm_GSTHSNReport
 
         crTextObject = RPT.ReportDefinition.ReportObjects("title")
         crTextObject.Text = "HSN Report-" & IIf(RadioButton1.Checked, "B2B", "B2CS") & "-Period : " & Format(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "-" & Format(ActiveDPNet1.DP2.Value, "dd MMM yyyy")
+        Dim OldRpt As Object = CrystalReportViewer1.ReportSource
         CrystalReportViewer1.ReportSource = RPT
+        If TypeOf OldRpt Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
+            DirectCast(OldRpt, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
+            DirectCast(OldRpt, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
+        End If
         Me.Cursor = Cursors.Default
     End Sub
 
