@@ -21,9 +21,9 @@ Public Class Frm_GuestDataBase
         DS.Tables.Clear()
         ' Visits counts the guest rows sharing this cno. Names starting with "Quick" are always
         ' left out.
-        SQL = "select rtrim(Name) as 'Guest Name',rtrim(add1) 'Address Line 1',rtrim(add2) 'Address Line 2',rtrim(City) City ,rtrim(state) State,ltrim(Rent) rent,ltrim(Discount) Discount,cno,rtrim(ltrim(name)) + ltrim(rtrim(str(cno))) as ikey,(select count(*) from guest where cno=guestad.cno) as Visits from guestad where " + s1 + " and name not like 'Quick%' order by name"
+        SQL = "select rtrim(Name) as 'Guest Name',rtrim(add1) 'Address Line 1',rtrim(add2) 'Address Line 2',rtrim(City) City ,rtrim(state) State,ltrim(Rent) rent,ltrim(Discount) Discount,cno,rtrim(ltrim(name)) + '|' + ltrim(rtrim(str(cno))) as ikey,(select count(*) from guest where cno=guestad.cno) as Visits from guestad where " + s1 + " and name not like 'Quick%' order by name"
         ExecuteSQLDs(DS, SQL, "dgv1", 10000000, 0, "org")
-        ' The key is the trimmed name followed by cno, e.g. "Smith" and 12 give "Smith12". Setting
+        ' The key is the trimmed name, a "|" and cno, e.g. "Smith" and 12 give "Smith|12". Setting
         ' it fails if two rows produce the same key.
         DS.Tables("dgv1").PrimaryKey = New System.Data.DataColumn() {DS.Tables("dgv1").Columns("ikey")}
 
