@@ -14,7 +14,7 @@ Public Class Frm_GuestFrq
         ' 3. Rows are grouped per guest.cno with cno 0 left out, and checkout must fall from DP1
         ' to DP2 inclusive. Only totals above TBDays are kept, and an empty box gives 0.
         SQL = "select Name,Visits, Days as [Nights Stayed], Amount from (select min(guest.name) as name, count(*) as visits," & _
-            "sum(datediff(d,guest.ci_date,guest.co_date)+1) as Days, convert(varchar(20),sum(bhtot.total" & _
+            "sum(datediff(d,guest.ci_date,guest.co_date)+1) as Days, convert(decimal(14,2),sum(bhtot.total" & _
             "-billhist1.spldiscount+billhist1.foodbill)) as Amount from guest join billhist1 on guest.brno=billhist1.brno" & _
             " join bhtot on billhist1.cno=bhtot.cno" & _
             " where guest.cno<>0 and datediff(d,'1/1/90',guest.co_date) between datediff(d,'1/1/90','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "')" & _
@@ -53,7 +53,7 @@ Public Class Frm_GuestFrq
 
     Private Sub ButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrint.Click
 
-        ' Same query as the grid, but Amount stays numeric so ordering by amount goes by value.
+        ' Same query as the grid; Amount is numeric, so ordering by amount goes by value.
         SQL = "select Name,Visits, Days , Amount from (select guest.cno,min(guest.name) as name, count(*) as visits," & _
             "sum(datediff(d,guest.ci_date,guest.co_date)+1) as Days, sum(bhtot.total" & _
             "-billhist1.spldiscount+billhist1.foodbill) as Amount from guest join billhist1 on guest.brno=billhist1.brno" & _
