@@ -15,13 +15,13 @@ Public Class Frm_GuestLikes
 
         If IsNothing(DRs) = False Then
 
-            Label1.Text = DRs.Item("name")
+            Label1.Text = DRs.Item("name").ToString
             ' Both address lines are trimmed and joined with a comma, so an empty add2 still
             ' leaves a trailing comma, as in "12 Main St,".
             Label2.Text = DRs.Item("add1").ToString.Trim & "," & DRs.Item("add2").ToString.Trim
             Label3.Text = DRs.Item("city").ToString.Trim
-            Label4.Text = DRs.Item("phone")
-            RTB1.Text = DRs.Item("likes")
+            Label4.Text = DRs.Item("phone").ToString
+            RTB1.Text = DRs.Item("likes").ToString
         End If
 
     End Sub
