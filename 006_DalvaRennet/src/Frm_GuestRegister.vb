@@ -4,7 +4,7 @@ Public Class Frm_GuestRegister
         Dim Dt1, dt2 As Date, mno As Integer
         ' Default range runs from the first day of the previous month to EOM of that date. In May,
         ' for example, Dt1 is 1 April.
-        mno = IIf(Month(Today) = 1, 1, Month(Today) - 1)
+        mno = Month(Today) - 1
         Dt1 = DateSerial(Year(Today), mno, 1)
         dt2 = EOM(Dt1)
         ActiveDPNet1.DP1.Value = Dt1
