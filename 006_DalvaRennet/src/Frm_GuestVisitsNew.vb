@@ -27,7 +27,8 @@ Public Class Frm_GuestVisitsNew
 
     Private Sub DGV1_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellDoubleClick
         ' Set before ShowDialog so the bill opens for this stay.
-        G_CO_GNo = DGV1.Rows(DGV1.CurrentRow.Index).Cells("gno").Value
+        If e.RowIndex < 0 Then Exit Sub
+        G_CO_GNo = DGV1.Rows(e.RowIndex).Cells("gno").Value
         Frm_DisplayBill.ShowDialog()
 
     End Sub
