@@ -12,9 +12,9 @@ Public Class Frm_GuestWindow
         If opt = 0 Then 'Room No.
             ' With opt 0, every guest is listed, ordered by name and then by check-in. ci_date1
             ' keeps the raw datetime so sorting isn't done on the text form of ci_date.
-            SQL = "select sc,phone,userchkin,userchkout,name,City,Rno,ci_date=converT(varchar(20),ci_date),co_date=convert(varchar(20),isnull(co_date,'')),Rent,Discount,cno,gno,ci_date1=ci_date,add1,add2,add3,city,state,pin,male,female,child,(select name from gfoodplan where plantype=guest.foodplan) foodplan,(select name from gcompany where comno=guest.company) coname from guest order by name,ci_date1"
+            SQL = "select sc,phone,userchkin,userchkout,name,City,Rno,ci_date=converT(varchar(20),ci_date),co_date=isnull(convert(varchar(20),co_date),''),Rent,Discount,cno,gno,ci_date1=ci_date,add1,add2,add3,city,state,pin,male,female,child,(select name from gfoodplan where plantype=guest.foodplan) foodplan,(select name from gcompany where comno=guest.company) coname from guest order by name,ci_date1"
         Else
-            SQL = "select sc,phone,userchkin,userchkout,name,City,Rno,ci_date=converT(varchar(20),ci_date),co_date=convert(varchar(20),isnull(co_date,'')),Rent,Discount,cno,gno,ci_date1=ci_date,add1,add2,add3,city,state,pin,male,female,child,(select name from gfoodplan where plantype=guest.foodplan) foodplan,(select name from gcompany where comno=guest.company) coname from guest "
+            SQL = "select sc,phone,userchkin,userchkout,name,City,Rno,ci_date=converT(varchar(20),ci_date),co_date=isnull(convert(varchar(20),co_date),''),Rent,Discount,cno,gno,ci_date1=ci_date,add1,add2,add3,city,state,pin,male,female,child,(select name from gfoodplan where plantype=guest.foodplan) foodplan,(select name from gcompany where comno=guest.company) coname from guest "
             ' A row matches when the search text occurs anywhere in any listed column. A NULL
             ' column never counts as a match.
             SQL += " where (PATINDEX('%' + @search + '%', name) <> 0 or PATINDEX('%' + @search + '%', add1) <> 0 or PATINDEX('%' + @search + '%', add2) <> 0 or PATINDEX('%' + @search + '%', city) <> 0 or PATINDEX('%' + @search + '%', add3) <> 0 or PATINDEX('%' + @search + '%', state) <> 0 or PATINDEX('%' + @search + '%', email) <> 0 or PATINDEX('%' + @search + '%', phone) <> 0)"
@@ -56,14 +56,14 @@ Public Class Frm_GuestWindow
         If Started = False Then Exit Sub
         DRV = ComboBoxName.SelectedItem
         LabelName.Text = DRV.Item("name")
-        LabelAdd1.Text = DRV.Item("add1")
-        LabelAdd2.Text = DRV.Item("add2")
-        LabelAdd3.Text = DRV.Item("add3")
-        LabelCity.Text = DRV.Item("city")
-        LabelState.Text = DRV.Item("state")
-        LabelPIN.Text = DRV.Item("pin")
+        LabelAdd1.Text = GiveNull(DRV.Item("add1"), "", 0)
+        LabelAdd2.Text = GiveNull(DRV.Item("add2"), "", 0)
+        LabelAdd3.Text = GiveNull(DRV.Item("add3"), "", 0)
+        LabelCity.Text = GiveNull(DRV.Item("city"), "", 0)
+        LabelState.Text = GiveNull(DRV.Item("state"), "", 0)
+        LabelPIN.Text = GiveNull(DRV.Item("pin"), "", 0)
         LabelPhone.Text = DRV.Item("phone")
-        LabelFoodPlan.Text = DRV.Item("foodplan")
+        LabelFoodPlan.Text = GiveNull(DRV.Item("foodplan"), "", 0)
         LabelCID.Text = DRV.Item("ci_date")
         LabelCOD.Text = DRV.Item("co_date")
         LabelCIBy.Text = DRV.Item("userchkin")
@@ -93,6 +93,8 @@ Public Class Frm_GuestWindow
                 da.Fill(DS, "dgv1")
                 DGV1.DataSource = DS.Tables("dgv1")
             End Using
+        ElseIf DS.Tables.Contains("dgv1") Then
+            DS.Tables("dgv1").Clear()
         End If
 
     End Sub
