@@ -7,7 +7,7 @@ Public Class Frm_GuestmultipevisitsDetails
 
         ' SNo=0 is only a placeholder column for the loop below to fill. Only rows with cno=0 are
         ' listed, newest check-in first.
-        ExecuteSQLDs(Ds, "select SNo=0,Name,add1,add2,city,phone,ci_date,co_date,case when datediff(d,co_date,ci_date) > 0 then datediff(d,co_date,ci_date) else 1 end Nights,gno from guest where phone='" & G_ArchievPhone.Replace("'", "''") & "' and cno=0 order by ci_date desc", "1", 10000000, 0, "org")
+        ExecuteSQLDs(Ds, "select SNo=0,Name,add1,add2,city,phone,ci_date,co_date,case when datediff(d,ci_date,co_date) > 0 then datediff(d,ci_date,co_date) else 1 end Nights,gno from guest where phone='" & G_ArchievPhone.Replace("'", "''") & "' and cno=0 order by ci_date desc", "1", 10000000, 0, "org")
         DGV1.DataSource = Ds.Tables("1")
 
         ' With AllowUserToAddRows off there is no blank new row, so this numbers exactly the data
