@@ -26,6 +26,7 @@ Public Class Frm_HTMLEditor
                 Dim strStream As String
                 Dim theReader As New System.IO.StreamReader(Myfilestream)
                 strStream = theReader.ReadToEnd()
+                theReader.Close()
                 RTB1.Text = strStream
             End If
         End If
@@ -55,8 +56,9 @@ Public Class Frm_HTMLEditor
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         On Error Resume Next
         cnt = RTB1.Find(ToolStripTextBox1.Text)
-        If cnt > 0 Then
-            RTB1.SelectedText = ToolStripTextBox1.Text
+        If cnt < 0 Then
+            MsgBox("Text not found")
+            Exit Sub
         End If
         RTB1.SelectionStart = cnt
         RTB1.SelectionLength = ToolStripTextBox1.Text.Length()
@@ -119,7 +121,9 @@ Public Class Frm_HTMLEditor
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        RTB1.SelectedText = ToolStripTextBox2.Text
+        If RTB1.SelectionLength > 0 AndAlso RTB1.SelectedText = ToolStripTextBox1.Text Then
+            RTB1.SelectedText = ToolStripTextBox2.Text
+        End If
         FindNext()
     End Sub
 
@@ -127,8 +131,8 @@ Public Class Frm_HTMLEditor
         Dim cnt As Integer
         If ToolStripTextBox1.Text.Length > 0 Then
             cnt = (RTB1.Text.Length - RTB1.Text.Replace(ToolStripTextBox1.Text, "").Length) \ ToolStripTextBox1.Text.Length
+            RTB1.Text = RTB1.Text.Replace(ToolStripTextBox1.Text, ToolStripTextBox2.Text)
         End If
-        RTB1.Text = RTB1.Text.Replace(ToolStripTextBox1.Text, ToolStripTextBox2.Text)
         MsgBox(cnt & " Instance(s) changed")
     End Sub
 
