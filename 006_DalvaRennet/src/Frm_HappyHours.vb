@@ -66,6 +66,7 @@ Public Class Frm_HappyHours
         Time2.Enabled = False
         TBDRate.Enabled = False
         DGV1.Enabled = True
+        ComboBoxOutlets.Enabled = True
         DGV1.Focus()
     End Sub
 
@@ -115,6 +116,7 @@ Public Class Frm_HappyHours
         ButtonSave.Enabled = False
         ButtonUpdate.Enabled = True
         DGV1.Enabled = False
+        ComboBoxOutlets.Enabled = False
         DTPS.Focus()
     End Sub
 
