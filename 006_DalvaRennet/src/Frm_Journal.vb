@@ -48,6 +48,8 @@ Public Class Frm_Journal
             ' accounts 1 or 51 on the same day.
             SQL1 = "select a.grno from vouchers a where a.fy=" & m_Fy & " and datediff(d,vouchers.txndt,a.txndt)=0  and a.actnum in (1,51) and a.channelcode='Y'"
             SQL = "select *,(select cgp_Desc from glprimld where fy=vouchers.fy and cgp_actno=vouchers.actnum) as cgp_desc from vouchers where  amt<>0 and    fy=" & m_Fy & " and datediff(d,'1/1/1990',txndt) between datediff(d,'1/1/1990','" & FormatDate(dp1, "dd MMM yyyy") & "') and datediff(d,'1/1/1990','" & FormatDate(dp2, "dd MMM yyyy") & "') and channelcode='Y' and grno not in (" & SQL1 & ") order by datediff(d,'1/1/90',txndt),grno, amttyp desc"
+        Else
+            Exit Sub
         End If
         With G_Cry
         ' Index 0 is "Vouchers", which uses report 48. "Journal Entries" uses report 47.
@@ -138,9 +140,11 @@ Public Class Frm_Journal
             ComboBoxFY.DataSource = DS.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
             ' Years are sorted newest first, so a company change always picks its latest year.
-            ComboBoxFY.SelectedIndex = 0
-            DRV = CType(ComboBoxFY.SelectedItem, DataRowView)
-            m_Fy = DRV("fy")
+            If ComboBoxFY.Items.Count > 0 Then
+                ComboBoxFY.SelectedIndex = 0
+                DRV = CType(ComboBoxFY.SelectedItem, DataRowView)
+                m_Fy = DRV("fy")
+            End If
             Initializing1 = False
         End Using
     End Sub
