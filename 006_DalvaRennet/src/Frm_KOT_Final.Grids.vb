@@ -229,7 +229,7 @@ Partial Public Class Frm_KOT_Final
         ' Only door-delivery orders carry a GSTIN, read from doorcust.
         If ComboServiceType.SelectedIndex = 2 Then 'For updating Door delivery GSTIN
             DR_tax = GetPendRow("select * from doorcust where ctrlno=@pendcode", Grid1.CurrentRow.Cells("pend_code").Value)
-            TBGSTIN.Text = DR_tax("gstin")
+            TBGSTIN.Text = DR_tax("gstin").ToString()
         End If
     End Sub
 
@@ -444,8 +444,6 @@ Partial Public Class Frm_KOT_Final
         MsgBox("~~~~~~D o n e~~~~~~")
     End Sub
     Private Sub TbNumberSurName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBTableNo.KeyDown
-        ' Any error in this handler is skipped. For example, Grid3 may have no row 0 to select.
-        On Error Resume Next
         If e.KeyCode = Keys.Enter Then
             Dim ix As Integer
             For ix = 0 To Grid1.Rows.Count - 1
@@ -456,6 +454,8 @@ Partial Public Class Frm_KOT_Final
                 End If
             Next
             UpDateGrid3()
+            ' Only errors in selecting the first outlet row are skipped. Grid3 may have no row 0 to select.
+            On Error Resume Next
             Grid3.CurrentCell = Grid3(1, 0)
             Grid3.Focus()
 
