@@ -257,6 +257,7 @@ Partial Public Class Frm_KOT_Final
                         BillNumberOne = DR("bno")
                         DR11 = GetDR("select outlet.*,isnull(a.g_cutter,0) g_cutter1 from outlet left join outletcomputersetting a on a.code=outlet.code and a.computer='" & ThisComputerName & "' where outlet.code=(select outlet from kithist1 where bno=" & BillNumberOne & ")", 0, 1000000)
                         str11 = str11 + "," & Trim(Str(DR("bno")))
+                        PrintServie = DR.Read()
                         If PrintServie Then
                             Using CN2 As New SqlConnection(CnString)
                                 CN2.Open()
@@ -356,7 +357,6 @@ Partial Public Class Frm_KOT_Final
                             End If
                         End If
                         ServiceTax = CumAmount
-                        PrintServie = DR.Read()
                     End While
                     DR.Close()
                 End If
