@@ -110,13 +110,14 @@ Partial Public Class Frm_KOT_Final
     End Sub
 
     Private Sub Btn_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Del.Click
+        If ComParty.SelectedItem Is Nothing Then Exit Sub
         Dim indx As Long = ComParty.SelectedIndex
         Dim DRV As DataRowView = ComParty.SelectedItem
         ExecuteSQL("delete from comparty where code=" & DRV("code"))
         UpDtFree()
-        ' The old index is selected again only when Count-1 is greater than it. For example, index
-        ' 2 is kept when 4 items remain, but not when 3 remain.
-        If ComParty.Items.Count - 1 > indx Then ComParty.SelectedIndex = indx
+        ' The old index is selected again only when Count-1 is at least it. For example, index
+        ' 2 is kept when 3 items remain, but not when 2 remain.
+        If ComParty.Items.Count - 1 >= indx Then ComParty.SelectedIndex = indx
         ComParty.Focus()
 
 
@@ -222,6 +223,7 @@ x:
 
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If CBFromTable.SelectedIndex < 0 Then MsgBox("Select the table to transfer") : Exit Sub
+        If CBToTable.Text = CBFromTable.Text Then MsgBox("Select a different table to transfer to") : Exit Sub
 
 
         If MsgBox("Are you sure to transfer Items from " & CBFromTable.Text & " to " & CBToTable.Text, vbQuestion + vbYesNoCancel, "Transfer Table") <> vbYes Then Exit Sub
@@ -327,11 +329,12 @@ x:
     End Sub
     Private Sub ButtonShiftRoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonShiftRoom.Click
         If CBFromRoom.SelectedIndex < 0 Then MsgBox("Select the ROOM to transfer") : Exit Sub
+        If CBToROOM.SelectedIndex < 0 Then MsgBox("Select the ROOM to transfer to") : Exit Sub
 
 
         If MsgBox("Are you sure to transfer Items from " & CBFromRoom.Text & " to " & CBToROOM.Text, vbQuestion + vbYesNoCancel, "Transfer Room") <> vbYes Then Exit Sub
-        ' Rooms are stored as numeric codes under pend_type=2, so the values go in unquoted. Only
-        ' the source room selection is checked before this runs.
+        ' Rooms are stored as numeric codes under pend_type=2, so the values go in unquoted. Both
+        ' room selections are checked before this runs.
         ExecuteSQL("update currentkot set pend_code=" & Val(CBToROOM.SelectedValue) & " where pend_type=2 and pend_code=" & CBFromRoom.SelectedValue)
 
         UpdateGrid1()
