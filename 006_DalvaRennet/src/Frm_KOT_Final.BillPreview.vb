@@ -120,18 +120,18 @@ Partial Public Class Frm_KOT_Final
                 Amt = Total - (Int(Total))
                 If ROUNDOFF = "Y" Then
                     RoundDiff = Tax - Amt
-                    ' With G_KitRoff = 1 a difference of exactly 0.5 also takes the complement;
-                    ' otherwise only differences above 0.5 do.
+                    ' With G_KitRoff = 1 a fraction of exactly 0.5 also takes the complement;
+                    ' otherwise only fractions above 0.5 do.
                     If G_KitRoff = 1 Then
 
-                        If RoundDiff >= 0.5 Then
-                            RoundDiff = 1 - RoundDiff
+                        If Amt >= 0.5 Then
+                            RoundDiff = 1 - Amt
                             String1 = "C"
 
                         End If
                     Else
-                        If RoundDiff > (0.5) Then
-                            RoundDiff = 1 - RoundDiff
+                        If Amt > (0.5) Then
+                            RoundDiff = 1 - Amt
                             String1 = "C"
                         Else
                             If RoundDiff = 50 Then
