@@ -24,8 +24,8 @@ Public Class Frm_Kavach1
             Exit Sub
         End If
 
-        ' Only the exact text "1" closes unsaved; "01" still writes kavachadd=1.
-        If TbnUmber1.Text = "1" Then
+        ' A count that rounds to 1 or less closes unsaved.
+        If CInt(Val(TbnUmber1.Text)) < 2 Then
             Close()
             Exit Sub
         End If
