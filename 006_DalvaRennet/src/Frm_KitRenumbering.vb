@@ -46,7 +46,7 @@ Public Class Frm_KitRenumbering
         If OutType >= 0 Then
             ' Restores the outlet index read by GetCatelog. A negative value leaves the default
             ' selection.
-            If ComboBox1.Items.Count > 0 Then ComboBox1.SelectedIndex = OutType
+            If OutType < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = OutType
         End If
     End Sub
 
