@@ -296,7 +296,7 @@ Partial Public Class Frm_KitchenNEW
         m_rOff2 = vat + GrossTotal + m_SCAmt - TaxOrNoTax + m_ServiceTax + m_CESS + m_CESS2
         ' Round-off is worked out on this sum, which leaves out the bill discount, packing charges
         ' and discount GST. The finished total can therefore carry paise after those are applied.
-        If (m_rOff2 > 0 And m_rOff2) >= 1 Then
+        If m_rOff2 > 0 AndAlso m_rOff2 >= 1 Then
             ramt = Int(m_rOff2)
             If rnd = "Y" Then
                 m_rOff = m_rOff2 - ramt
