@@ -24,7 +24,7 @@ Partial Public Class Frm_KitchenNEW
             ' outlet, item list and payment data are being reloaded here.
             If Changing Then Exit Sub
             Changing = True
-            If ComboBox2.SelectedItem Is Nothing Then Exit Sub
+            If ComboBox2.SelectedItem Is Nothing Then Changing = False : Exit Sub
             Dim drv As DataRowView
             drv = ComboBox2.SelectedItem
             m_Outlet = drv.Item("ocode")
@@ -32,7 +32,7 @@ Partial Public Class Frm_KitchenNEW
             TBSC.Visible = G_SHOWSC
             TBSC.Text = drv.Item("scrate")
             stepNo = "2"
-            If Not CheckConfigforChannelBills(m_Outlet) Then Exit Sub
+            If Not CheckConfigforChannelBills(m_Outlet) Then Changing = False : Exit Sub
 
             Dim dr As DataRow
             dr = GetDR("select * from outletcomputersetting where code=" & m_Outlet & " and computer='" & ThisComputerName & "'", 0, 1000000)
@@ -118,6 +118,7 @@ Partial Public Class Frm_KitchenNEW
         Catch ex As Exception
             ' stepNo shows which stage failed, e.g. "3" means the cess labels or the company
             ' lookup.
+            Changing = False
             MsgBox(stepNo & " " & ex.Message)
 
         End Try
@@ -369,7 +370,7 @@ Partial Public Class Frm_KitchenNEW
             e.Handled = True
         ElseIf e.KeyCode = Keys.Left Then
             If Grid1.CurrentCell.ColumnIndex = 0 Then
-                If Grid1.CurrentCell.RowIndex > 1 Then
+                If Grid1.CurrentCell.RowIndex > 0 Then
                     Grid1.CurrentCell = Grid1.Item(3, Grid1.CurrentCell.RowIndex - 1)
                 End If
             End If
