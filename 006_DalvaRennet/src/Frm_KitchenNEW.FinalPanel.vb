@@ -25,9 +25,9 @@ Partial Public Class Frm_KitchenNEW
             Grid1.CurrentCell = Grid1.Item(2, Grid1.CurrentCell.RowIndex)
             Grid1.Focus()
         ElseIf e.KeyCode = 45 Then
-            ' The default packing charge is fetched only when no amount is entered, so a typed
-            ' amount is kept.
-            If Val(TBPCAmt.Text) = 0 Then
+            ' The default packing charge is fetched only when neither an amount nor a percentage
+            ' is entered, so a typed one is kept.
+            If Val(TBPCAmt.Text) = 0 And Val(TBPCP.Text) = 0 Then
                 TBPCAmt.Text = GetPkgChgsDefaultAmt(Format(Now, "dd MMM yyyy"), m_STTableNo, "sttabler")
             End If
             FocusControlsF()
@@ -44,7 +44,7 @@ Partial Public Class Frm_KitchenNEW
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' This follows the same default rule as the Insert key in CheckedListBox1.
-        If Val(TBPCAmt.Text) = 0 Then
+        If Val(TBPCAmt.Text) = 0 And Val(TBPCP.Text) = 0 Then
             TBPCAmt.Text = GetPkgChgsDefaultAmt(Format(Now, "dd MMM yyyy"), m_STTableNo, "sttabler")
         End If
         FocusControlsF()
@@ -208,12 +208,14 @@ Partial Public Class Frm_KitchenNEW
         If e.KeyCode = 27 Then
             Grid1.Focus()
         End If
-        ' Enter moves forward to the next field that is shown: waiter, discount, then pax.
+        ' Enter moves forward to the next field that is shown: waiter, discount, service charge, then pax.
         If e.KeyCode = 13 Then
             If CheckBoxWaiter.Checked Then
                 WaiterText.Focus()
             ElseIf CheckBoxDiscount.Checked Then
                 DiscountText.Focus()
+            ElseIf G_SHOWSC Then
+                TBSC.Focus()
             Else
                 MEB_Pax.Focus()
             End If
@@ -229,6 +231,8 @@ Partial Public Class Frm_KitchenNEW
         If e.KeyCode = 13 Then
             If CheckBoxDiscount.Checked Then
                 DiscountText.Focus()
+            ElseIf G_SHOWSC Then
+                TBSC.Focus()
             Else
                 MEB_Pax.Focus()
             End If
