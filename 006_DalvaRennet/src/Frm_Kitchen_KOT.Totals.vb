@@ -38,25 +38,25 @@ Partial Public Class Frm_Kitchen_KOT
                 m_Outlet = dr.Item("code")
                 m_SCVAT = dr.Item("g_staxincl")
                 'to find the sc% of item itl
+                grate = 0
+                ' A nonzero service-charge rate typed in TBSC overrides the outlet's rate. The
+                ' default label only changes when TBSC is empty or 0.
+                If Not Val(TBSC.Text) = 0 Then
+                    grate = TBSC.Text
+                Else
+                    ' Index 0 is table, 1 is room, 2 is delivery. Each applies the outlet's SC
+                    ' rate only if that service type is enabled for the outlet.
+                    Select Case ComboServiceType.SelectedIndex
+                        Case 0
+                            If dr.Item("sc_table") = 1 Then grate = dr.Item("scrate")
+                        Case 1
+                            If dr.Item("sc_room") = 1 Then grate = dr.Item("scrate")
+                        Case 2
+                            If dr.Item("sc_door") = 1 Then grate = dr.Item("scrate")
+                    End Select
+                    Me.Labelscdefault.Text = "Default " & Format(grate, "0.00") & " %"
+                End If
                 If Grid1.Rows(RowCount).Cells("NOTAX").Value = 0 Then
-                    grate = 0
-                    ' A nonzero service-charge rate typed in TBSC overrides the outlet's rate. The
-                    ' default label only changes when TBSC is empty or 0.
-                    If Not Val(TBSC.Text) = 0 Then
-                        grate = TBSC.Text
-                    Else
-                        ' Index 0 is table, 1 is room, 2 is delivery. Each applies the outlet's SC
-                        ' rate only if that service type is enabled for the outlet.
-                        Select Case ComboServiceType.SelectedIndex
-                            Case 0
-                                If dr.Item("sc_table") = 1 Then grate = dr.Item("scrate")
-                            Case 1
-                                If dr.Item("sc_room") = 1 Then grate = dr.Item("scrate")
-                            Case 2
-                                If dr.Item("sc_door") = 1 Then grate = dr.Item("scrate")
-                        End Select
-                        Me.Labelscdefault.Text = "Default " & Format(grate, "0.00") & " %"
-                    End If
                     If m_SCVAT = "Y" Then  'SERVICE TAX  ON vat
                         ' When the outlet's prices include tax, this asks getServiceTaxr for the
                         ' tax on 100, so the returned st is the service tax rate as a percentage.
@@ -200,7 +200,11 @@ Partial Public Class Frm_Kitchen_KOT
                     ' set to 0.
                     stt = 0
                     srr = 0
-                    M_CESS2 = 0
+                    ccess2 = 0
+                    Totalexc1 = Val(Grid1.Rows(RowCount).Cells(8).Value) * Val(Grid1.Rows(RowCount).Cells(2).Value)
+                    Grid1.Rows(RowCount).Cells(10).Value = Totalexc1
+                    RoffAmt = Math.Round((Totalexc1 * VatF) / 100, 1)
+                    Grid1.Rows(RowCount).Cells(11).Value = RoffAmt
                     m_SCAmt1 = 0
                     If grate > 0 Then
                         If G_SCSet = 0 Then
@@ -214,11 +218,7 @@ Partial Public Class Frm_Kitchen_KOT
 
                     Grid1.Rows(RowCount).Cells(9).Value = stt
                     Grid1.Rows(RowCount).Cells(5).Value = 0
-                    Totalexc1 = Val(Grid1.Rows(RowCount).Cells(8).Value) * Val(Grid1.Rows(RowCount).Cells(2).Value)
-                    Grid1.Rows(RowCount).Cells(10).Value = Totalexc1
                     amount = amount + Totalexc1
-                    RoffAmt = Math.Round((Totalexc1 * VatF) / 100, 1)
-                    Grid1.Rows(RowCount).Cells(11).Value = RoffAmt
                 End If
             End If
         Next
@@ -251,7 +251,7 @@ Partial Public Class Frm_Kitchen_KOT
             If RoffAmtin > 0.5 Then
                 RoffAmtin = 1 - RoffAmtin
                 m_ROffType = "C"
-            ElseIf RoffAmtin = 50 Then
+            ElseIf RoffAmtin = 0.5 Then
                 RoffAmtin = 0
             End If
         End If
