@@ -30,7 +30,7 @@ Partial Public Class Frm_Kitchen_KOT
             DR = GetDR("select top 1 * from outlet where code in (select controlvalue from settingcatelog  where controlno=1000 and computername='" & ThisComputerName & "' and formname='" & Me.Name & "' and ccontrolvalue='YES' and controlvalue2 = " & m_Channel & ")", 0, 1000000)
             ' Service charge display comes from the outlet row, and direct kitchen printing comes
             ' from the computer setting row.
-            G_ShowSC = DR("showsc") : G_PrintAtKitchen = DRT("directtokitchen")
+            If Not IsNothing(DR) Then G_ShowSC = DR("showsc") : G_PrintAtKitchen = DRT("directtokitchen")
         End If
         ' DR is only filled when that setting row exists. Without it, the message shows and the
         ' item list is not reloaded.
@@ -265,12 +265,12 @@ Partial Public Class Frm_Kitchen_KOT
         ' Entry 0 of the options list always echoes the note being typed.
         CheckedListBox1.Items(0) = TextBox4.Text
         Dim str As String
-        str = Grid1.CurrentRow.Cells(6).Value
+        str = Convert.ToString(Grid1.CurrentRow.Cells(6).Value)
         ' Column 6 holds the free-text note, then "***" and the option list taken from str1.
         ' Typing replaces only the part before the first "***". For example, "Anything
         ' Specific***Pack for Take-Away" with "less salt" typed becomes "less salt***Pack for
         ' Take-Away".
-        str = TextBox4.Text & str.Substring(str.IndexOf("***"))
+        If str.IndexOf("***") >= 0 Then str = TextBox4.Text & str.Substring(str.IndexOf("***")) Else str = TextBox4.Text
         Grid1.CurrentRow.Cells(6).Value = str
     End Sub
 
@@ -392,6 +392,7 @@ Partial Public Class Frm_Kitchen_KOT
         Else
             ' When no list entry starts with the typed text, the last character is dropped. That
             ' assignment raises TextChanged again, so trimming repeats until a prefix matches.
+            If TXTSelection.Text.Length = 0 Then Exit Sub
             TXTSelection.Text = TXTSelection.Text.Substring(0, TXTSelection.Text.Length - 1)
             TXTSelection.SelectionStart = TXTSelection.TextLength
         End If
