@@ -56,6 +56,12 @@ Partial Public Class Frm_Kitchen_KOT
     End Sub
 
     Private Sub Grid1_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles Grid1.EditingControlShowing
+        Dim tb0 As TBNUmber = TryCast(e.Control, TBNUmber)
+        If tb0 IsNot Nothing Then
+            RemoveHandler tb0.KeyDown, AddressOf TBKeyDown
+            RemoveHandler tb0.KeyDown, AddressOf TBKeyDown1
+            RemoveHandler tb0.TextChanged, AddressOf TBTextChanged
+        End If
         If Grid1.CurrentCell.ColumnIndex = 2 Then
             Dim tb1 As TBNUmber = e.Control
             tb1.NumOnly = TBNUmber.Numonly1.Decreal1
@@ -85,7 +91,11 @@ Partial Public Class Frm_Kitchen_KOT
     Private Sub TBTextChanged(sender As Object, e As EventArgs)
         ' This reads the text still in the editor, not the committed cell value, so the line
         ' amount changes on every keystroke.
-        Grid1.CurrentRow.Cells(3).Value = Grid1.CurrentRow.Cells(1).Value * Val(CType(Grid1.EditingControl, TBNUmber).Text)
+        If Grid1.CurrentCell.ColumnIndex = 1 Then
+            Grid1.CurrentRow.Cells(3).Value = Grid1.CurrentRow.Cells(2).Value * Val(CType(Grid1.EditingControl, TBNUmber).Text)
+        Else
+            Grid1.CurrentRow.Cells(3).Value = Grid1.CurrentRow.Cells(1).Value * Val(CType(Grid1.EditingControl, TBNUmber).Text)
+        End If
     End Sub
 
     Private Sub TBKeyDown(sender As Object, e As KeyEventArgs)
@@ -132,6 +142,7 @@ Partial Public Class Frm_Kitchen_KOT
     Private Sub Grid1_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellLeave
         ' When a cell is left, the amount is recalculated from committed values as quantity times
         ' rate, overwriting the figure set while typing.
+        If Grid1.IsCurrentCellDirty Then Grid1.CommitEdit(DataGridViewDataErrorContexts.Commit)
         Grid1.CurrentRow.Cells(3).Value = Grid1.CurrentRow.Cells(2).Value * Grid1.CurrentRow.Cells(1).Value
     End Sub
 
