@@ -262,9 +262,12 @@ Public Class Frm_LT
             CTop = DGV1.FirstDisplayedScrollingRowIndex
         End If
         GroupBox4.Visible = True
-        Dim DR As DataRow = GetDR("select cgp_desc,cgp_actno from glprimld where company=1 and fy=" & GetFY(1, Now, "") & " and cgp_actno=" & DGV1.CurrentRow.Cells("glactno").Value, 0, 1000000)
-        If Not IsNothing(DR) Then
-            PbCombobox1.Text = GiveNull(DR("CGP_DESC"), "", 0)
+        PbCombobox1.SelectedIndex = -1
+        If Not IsDBNull(DGV1.CurrentRow.Cells("glactno").Value) Then
+            Dim DR As DataRow = GetDR("select cgp_desc,cgp_actno from glprimld where company=1 and fy=" & GetFY(1, Now, "") & " and cgp_actno=" & DGV1.CurrentRow.Cells("glactno").Value, 0, 1000000)
+            If Not IsNothing(DR) Then
+                PbCombobox1.Text = GiveNull(DR("CGP_DESC"), "", 0)
+            End If
         End If
     End Sub
 
@@ -276,6 +279,7 @@ Public Class Frm_LT
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' The combo is bound to a DataTable, so each item is a DataRowView.
         DRV = PbCombobox1.SelectedItem
+        If IsNothing(DRV) Then Exit Sub
         SQL = "update ltmaster set glactno='" & DRV("cgp_actno") & "' where tno = " & DGV1.CurrentRow.Cells("tno").Value
         ExecuteSQL(SQL, 0, 999999999, "org")
         DGV1Update()
