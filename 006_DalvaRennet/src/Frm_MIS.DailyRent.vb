@@ -82,7 +82,7 @@ Partial Public Class Frm_MIS
                         End If
                         TRNS = GetTariff(RentTo, Rno, Beds, CDate(Txndt), 0)
                         DR3 = GetDR("select * from sttable where '" & Txndt & "' between sdt and edt", 0, 1000000)
-                        If DR3("OnTariff") = "YES" Then
+                        If DR3("OnTariff") = "Y" Then
                             TR = TRNS
                         Else
                             TR = Rent1 - DaysChgs
@@ -121,13 +121,15 @@ Partial Public Class Frm_MIS
                             LTAMT = TR1
                         End If
 
-                        CMD.CommandText = "declare @ltamt money exec spltp @LTBase,@TxnDate,@LTAMT OUT,1,@RNo,@LTBase,@Beds,@DaysChgs SELECT LTAMT=@LTAMT"
+                        CMD.CommandText = "declare @ltamt money exec spltp @LTBase,@TxnDate,@LTAMT OUT,1,@RNo,@TR1,@Beds,@DaysChgs,@RentType SELECT LTAMT=@LTAMT"
                         CMD.Parameters.Clear()
                         CMD.Parameters.AddWithValue("@LTBase", LTAMT)
                         CMD.Parameters.AddWithValue("@TxnDate", FormatDate(DateTimePicker1.Value, "dd MMM yyyy"))
                         CMD.Parameters.AddWithValue("@RNo", Rno)
                         CMD.Parameters.AddWithValue("@Beds", Beds)
                         CMD.Parameters.AddWithValue("@DaysChgs", DaysChgs)
+                        CMD.Parameters.AddWithValue("@TR1", TR1)
+                        CMD.Parameters.AddWithValue("@RentType", RentTo)
                         If DS.Tables.Contains("fg4") Then DS.Tables("fg4").Clear()
                         Da.Fill(DS, "fg4")
                         If DS.Tables("fg4").Rows.Count > 0 Then
@@ -278,7 +280,7 @@ Partial Public Class Frm_MIS
                     DR6 = GetDR("select ltontariff from ltontariff where datediff(d,'1/1/90','" & Txndt & "') between datediff(d,'1/1/90',sdt) and datediff(d,'1/1/90',edt)", 0, 1000000)
                     ' The same on-tariff rule sets the luxury tax base; g_disc_ltrules 0 deducts
                     ' the discount from it.
-                    TR1 = IIf(DR6("ltontariff") = "Y", IIf(TRNS > Rent1, TRNS, Rent1), Rent1)
+                    TR1 = IIf(Not IsNothing(DR6) AndAlso DR6("ltontariff") = "Y", IIf(TRNS > Rent1, TRNS, Rent1), Rent1)
                     If RSSETTING("g_disc_ltrules") = 0 Then
                         LTAMT = TR1 - DaysChgs
                     Else
