@@ -200,9 +200,9 @@ Partial Public Class Frm_MIS
         End If
         ' Skips the totals row and the outlet header to reach the first outlet row.
         i = i + 2
-        ' Keeps the guest total of column 9 before t7 is reused. t7 next holds the start index of
-        ' the outlet rows.
-        t8 = t7
+        ' Keeps the guest Final Amount total (column 13) as the base of Total Business. t7 next
+        ' holds the start index of the outlet rows.
+        t8 = T11
         t1 = 0
         t2 = 0
         t3 = 0
@@ -250,7 +250,7 @@ Partial Public Class Frm_MIS
             i = i + 1
             t8 = t8 + t7
         End If
-        ' Row 10201, Total Business, gets the guest column 9 total plus the outlet Total Sale.
+        ' Row 10201, Total Business, gets the guest Final Amount total plus the outlet Total Sale.
         If i <= DS.Tables("BZ").Rows.Count - 1 Then
             DS.Tables("BZ").Rows(i).Item(9) = Format(t8, "#0.00")
         End If
