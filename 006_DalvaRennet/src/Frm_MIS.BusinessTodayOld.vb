@@ -125,8 +125,8 @@ Partial Public Class Frm_MIS
         ST63 = " select 'E.No','Guest Name',10400 [Room No.] ,'Rent','Discount','Nett ','LT','Nett','','' from room  union all "
 
         M_Date1 = FormatDate(DateTimePicker1.Value, "dd MMM yyyy")
-        ' Unlike the guest section, these rows are joined with UNION ALL after the 10400 header,
-        ' so every row for a repeated room is kept.
+        ' These rows are joined with UNION ALL after the 10400 header, so every row for a
+        ' repeated room is kept.
         ST64 = " select str(eno) [Entry No],name [Guest Name],str(rno+20000) [Room No.]," &
             "convert(varchar(20),rent) [Rent],convert(varchar(20),discount) [Discount],convert(varchar(20),nett) [Nett Amount]," &
             "convert(varchar(20),cast(lt as money)) [Lux.Tax],'' C1 ,' ' C2 ,convert(varchar(20),cast(nett+lt as money)) [Final Amount] from ( "
@@ -155,13 +155,14 @@ Partial Public Class Frm_MIS
 
         ST64 = ST64 & ST65 & ST66 & ST67 & ST68 & ST69 & ST6A & ST6B & ST6C & ST6D & ST6E & ST6F & ST6G
 
-        ' The plain UNION before ST61 removes duplicates from everything to its left. This
+        ' The plain UNION before ST61 removes duplicates from the bracketed rows to its left. This
         ' collapses the constant marker rows, which are selected once per row of room, into one
-        ' each. Identical guest rows collapse too. If room is empty, no marker rows appear. str()
-        ' right-aligns to 10 characters, so ordering on the text still follows numeric order.
+        ' each. The guest rows join the bracket with UNION ALL, so identical ones are kept. If
+        ' room is empty, no marker rows appear. str() right-aligns to 10 characters, so ordering
+        ' on the text still follows numeric order.
         ST1 = "select [Entry No],[Guest Name],str([Room No.]) [Room No.],[Rent],[Discount],[Nett Amount],[Lux.Tax]" &
-        ",C1 ,C2 ,[Final Amount],0 as cnt from (" & ST1 & ST11 & ST2 & ST3 & ST4 & ST5 & ST6 & ST7 & ST8 & ST21 & ST22 &
-        ST23 & ST31 & " union " & ST61 & ST62 & ST63 & ST64 & ") aaa " &
+        ",C1 ,C2 ,[Final Amount],0 as cnt from (" & ST1 & ST11 & ST2 & ST3 & ST4 & ST5 & ST6 & ST7 & "(" & ST8 & ST21 & ST22 &
+        ST23 & ST31 & " union " & ST61 & ST62 & ST63 & ST64 & ")) aaa " &
         "order by [Room No.]"
 
         Using cn As New SqlClient.SqlConnection(CnString)
