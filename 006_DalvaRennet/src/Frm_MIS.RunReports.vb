@@ -311,7 +311,7 @@ Partial Public Class Frm_MIS
                         ' Each company is queried with its own financial year from GetFY.
                         MISSQL = MISSQL & " select company,'" & CoName & "' companyname,partic,amt,uname=[user] from vouchers where company = " & Str(.Item("company")) & "  and fy = " & Str(FY) & " and actnum=51 and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(DateTimePicker1.Value, "dd MMM yyyy") & "')"
                         ' UNION goes only between parts and never after the last one.
-                        If j2 < DS.Tables("pc").Rows.Count - 1 Then MISSQL = MISSQL & " Union "
+                        If j2 < DS.Tables("pc").Rows.Count - 1 Then MISSQL = MISSQL & " Union all "
 
                     End With
                 Next
