@@ -810,9 +810,9 @@ Partial Public Class Frm_MIS
                     billrec += dt.Rows(I).Item("billrec")
                     Complementary += dt.Rows(I).Item("complementary")
                 Next
-                If cash + CreditCard + Complementary + DD + glaccts + roomservice <> 0 Then
+                If cash + CreditCard + Complementary + DD + glaccts + roomservice + billrec <> 0 Then
                     rno = Grid1.Rows.Add(1)
-                    Grid1.Rows(rno).Cells(2).Value = Format(cash, "#0.00")
+                    Grid1.Rows(rno).Cells(0).Value = "Grand Total"
                     Grid1.Rows(rno).Cells(3).Value = Format(cash, "#0.00")
                     Grid1.Rows(rno).Cells(4).Value = Format(CreditCard, "#0.00")
                     Grid1.Rows(rno).Cells(5).Value = Format(DD, "#0.00")
