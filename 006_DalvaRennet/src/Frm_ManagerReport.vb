@@ -35,6 +35,8 @@ Public Class Frm_ManagerReport
     End Sub
 
     Private Sub Frm_Cry_Rest_Grp_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Report.Close()
+        Report.Dispose()
         Me.Dispose()
     End Sub
     Private Sub Frm_Cry_Rest_Grp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -70,7 +72,7 @@ Public Class Frm_ManagerReport
 
         ' Started is raised only after both combos are bound, so the change handlers skip the
         ' events fired during binding. The index set just below then loads outlets and saves slot
-        ' 1.
+        ' 1; when binding already left that index, the handler is called once after the Try.
         Started = True
         If ComboBoxChannels.Items.Count > 0 Then
             ComboBoxChannels.SelectedIndex = 0
@@ -85,6 +87,9 @@ Public Class Frm_ManagerReport
         Catch ex As Exception
 
         End Try
+        If ComboBoxOutlets.DataSource Is Nothing AndAlso ComboBoxChannels.SelectedIndex >= 0 Then
+            ComboBoxChannels_SelectedIndexChanged(ComboBoxChannels, EventArgs.Empty)
+        End If
     End Sub
 
     Private Sub ComboBoxChannels_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxChannels.SelectedIndexChanged
@@ -114,19 +119,24 @@ Public Class Frm_ManagerReport
     Private Sub ButtonRetrieve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRetrieve.Click
         ' Permission is checked against the start date only.
         If Not ReportPermission(Me, ActiveDPNet1.DP1.Value, 0) Then Exit Sub
-        ' An error inside GenReport resumes here at the next line, so the viewer is still assigned
-        ' and the cursor is still reset.
-        On Error Resume Next
+        ' An error inside GenReport is reported and the viewer is cleared; the cursor is still
+        ' reset.
         Cursor = Cursors.WaitCursor
         ' Lets the wait cursor paint before the blocking queries run.
         Application.DoEvents()
+        Try
+            GenReport()
 
-        GenReport()
 
 
-
-        CRV1.ReportSource = Report
-        Cursor = Cursors.Default
+            CRV1.ReportSource = Report
+        Catch ex As Exception
+            Generated = False
+            CRV1.ReportSource = Nothing
+            MsgBox(ex.Message)
+        Finally
+            Cursor = Cursors.Default
+        End Try
     End Sub
 
     Sub GenReport()
@@ -177,34 +187,10 @@ Public Class Frm_ManagerReport
         DRV = ComboBoxChannels.SelectedItem
         m_Company = DRV.Item("company")
 
-        ' text11 and cost are set only in this branch; under any other filter they keep whatever
-        ' text the previous run or the report design left in them.
+        ' text11 and cost are set after the filter is chosen, so they follow the chosen filter.
         If RBInclude.Checked Then
             str1 = "(1=1)"
             str2 = "Complementary Included"
-
-
-            
-            SQL = "select sum(finalamt) finalamt from kithist1  " & _
-                   "where datediff(d,'1/1/2000',txndt) between datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') " & _
-                   "and datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "')" & _
-                   " and kithist1.outlet in " & StrOutlet & " and " & str1
-            Using CN As New SqlClient.SqlConnection(CnString)
-                CN.Open()
-                Dim CMD As New SqlClient.SqlCommand(SQL, CN)
-                Dim DR As SqlClient.SqlDataReader = CMD.ExecuteReader
-                If DR.Read Then
-                    O = Report.ReportDefinition.ReportObjects.Item("text11")
-                    O.Text = Format(GiveNull(DR("finalamt"), 0, 0), "#0.00")
-                    O = Report.ReportDefinition.ReportObjects.Item("cost")
-                    ' Cost % is store issues*100/sales, e.g. 2500 issued on 10000 sold gives 25.00
-                    ' %. When there are no sales the sum is NULL, the divisor becomes 1, and the
-                    ' figure shows issues*100.
-                    O.Text = Format((PerCost * 100) / (GiveNull(DR("finalamt"), 1, 0)), "#0.00") & " %"
-                End If
-            End Using
-
-            
         ElseIf RBExclude.Checked Then
             ' Complimentary sales are those with split F or C or with pmode 6. str1 is inserted
             ' into every query that honours the filter.
@@ -220,6 +206,29 @@ Public Class Frm_ManagerReport
             str1 = "(pmode=6)"
             str2 = "General Complementary only"
         End If
+
+
+
+        SQL = "select sum(finalamt) finalamt from kithist1  " & _
+               "where datediff(d,'1/1/2000',txndt) between datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') " & _
+               "and datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "')" & _
+               " and kithist1.outlet in " & StrOutlet & " and " & str1
+        Using CN As New SqlClient.SqlConnection(CnString)
+            CN.Open()
+            Dim CMD As New SqlClient.SqlCommand(SQL, CN)
+            Dim DR As SqlClient.SqlDataReader = CMD.ExecuteReader
+            If DR.Read Then
+                O = Report.ReportDefinition.ReportObjects.Item("text11")
+                O.Text = Format(GiveNull(DR("finalamt"), 0, 0), "#0.00")
+                O = Report.ReportDefinition.ReportObjects.Item("cost")
+                ' Cost % is store issues*100/sales, e.g. 2500 issued on 10000 sold gives 25.00
+                ' %. When there are no sales the sum is NULL, the divisor becomes 1, and the
+                ' figure shows issues*100.
+                O.Text = Format((PerCost * 100) / (GiveNull(DR("finalamt"), 1, 0)), "#0.00") & " %"
+            End If
+        End Using
+
+
 
         If Me.CheckBoxModes.Checked Then
             str3 = " and 1=1 "
