@@ -44,7 +44,7 @@ Public Class Frm_MassRent
                         gno = ds.Tables("1").Rows(j)("gno")
                         rno = ds.Tables("1").Rows(j)("rno")
                         newdt = ds.Tables("1").Rows(j)("txndt")
-                        taxable = ds.Tables("1").Rows(j)("taxable")
+                        taxable = GiveNull(ds.Tables("1").Rows(j)("taxable"), 0, 0)
                         dr = GetDR("select * from guest where gno=" & gno, 0, 1000000)
                         rn1 = dr("male") + dr("female")
                         ' The guest's occupancy is male plus female, so a guest with 2 male and 1
@@ -55,6 +55,7 @@ Public Class Frm_MassRent
                         If rt = 0 Then
                             drRent = GetDR("select * from renttype where ctrlno= " & Rentcategory, 0, 1000000)
                             MsgBox("There is no ""RENT SETTING DATA"" for " & drRent("name"))
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
                         LT = 0
