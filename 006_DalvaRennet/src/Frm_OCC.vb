@@ -19,9 +19,9 @@ Public Class Frm_occ
         ' Checked lists arrivals by ci_date and unchecked lists departures by co_date; a day
         ' difference of 0 matches any time on that calendar day.
         If CheckBox1.Checked = True Then
-            sSQL = "select * from guest where datediff(d,ci_date,'" & "23 oct 2022" & "')=0"
+            sSQL = "select * from guest where datediff(d,ci_date,'" & Format(Today, "dd MMM yyyy") & "')=0"
         Else
-            sSQL = "select * from guest where datediff(d,co_date,'" & "23 oct 2022" & "')=0"
+            sSQL = "select * from guest where datediff(d,co_date,'" & Format(Today, "dd MMM yyyy") & "')=0"
 
         End If
         Dim ds As New DataSet
