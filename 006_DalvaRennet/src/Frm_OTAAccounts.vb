@@ -171,8 +171,8 @@ Public Class Frm_OTAAccounts
             ' Enter opens the current row for editing. The key is marked handled so the grid does
             ' not act on it first.
             BEdit()
+            e.Handled = True
         End If
-        e.Handled = True
     End Sub
     Private Sub ButtonDelete_Click(sender As Object, e As EventArgs) Handles ButtonDelete.Click
         If IsNothing(DGV1.CurrentRow) Then Exit Sub
