@@ -29,7 +29,7 @@ Public Partial Class Frm_OTACommission_Periodwise
         ' Counting days from a fixed base date compares calendar days only, so the time part of
         ' txndt and co_date does not break the match.
         SQL = SQL & " ON DATEDIFF(d,'1/1/2000',otacommission.txndt)=datediff(d,'1/1/2000',guest.co_date) and guest.otacommctrlno=otacommission.ctrlno "
-        SQL = SQL & "join billhist1 bh1 on guest.brno=bh1.brno and bh1.company=1 and bh1.split='N' "
+        SQL = SQL & "join billhist1 bh1 on bh1.cno=(select min(cno) from billhist1 where brno=guest.brno and company=1 and split='N') "
         SQL = SQL & " join gcompany on guest.company=gcompany.comno "
         ' Both ends of the range are inclusive and compared by whole day.
         SQL = SQL & " where datediff(d,'1/1/2000',otacommission.txndt) between datediff(d,'1/1/2000','" & Format(Me.ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "')" & _
