@@ -146,11 +146,10 @@ Partial Public Class Frm_Occupancy
 
                         Dim ms As New MemoryStream(aByte)
                         Try
-                            ' Picture data that fails to decode leaves PictureBox2 with its
-                            ' previous image.
+                            ' Picture data that fails to decode leaves PictureBox2 empty.
                             PictureBox2.Image = System.Drawing.Image.FromStream(ms)
                         Catch ex As Exception
-
+                            PictureBox2.Image = Nothing
                         End Try
                     End If
 
