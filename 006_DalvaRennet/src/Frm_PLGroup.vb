@@ -1,4 +1,5 @@
 Public Class Frm_PLGroup
+    Private GridCompany As Object
     Sub SetDGVCB()
         Dim DSGrd As New DataSet
         Dim c2 As New DataGridViewComboBoxColumn
@@ -9,7 +10,7 @@ Public Class Frm_PLGroup
         c2.ValueMember = "code"
     End Sub
     Sub MakeDGV()
-        On Error Resume Next
+        On Error GoTo ErrMakeDGV
         Dim DSGrd As New DataSet
         Dim c2 As New DataGridViewComboBoxColumn
         ' Only group 7 accounts for the financial year of the selected company are listed. The
@@ -17,8 +18,9 @@ Public Class Frm_PLGroup
         Call ExecuteSQLDs(DSGrd, "select *,glflag.name flgname,glsubgrp.name sgname from glprimld join glflag on glprimld.flag=glflag.code join glsubgrp on glprimld.subgrp=glsubgrp.code where grp=7 and fy=" & GetFY(ComboBox1.SelectedValue, Now, "") & " order by cgp_desc", "1", 10000000, 0, "org")
         DGV1.AutoGenerateColumns = False
         DGV1.DataSource = DSGrd.Tables("1")
+        GridCompany = ComboBox1.SelectedValue
         DGV1.Columns("title").DataPropertyName = "cgp_desc"
-        DGV1.Columns("flag").DataPropertyName = "flgname"
+        DGV1.Columns("Flag").DataPropertyName = "flgname"
         DGV1.Columns("subgrp").DataPropertyName = "sgname"
         Call ExecuteSQLDs(DSGrd, "select * from glsubgrp order by name", "it", 10000000, 0, "org")
         ' No ValueMember is set, so a cell's value is the name, which matches the bound sgname.
@@ -26,8 +28,11 @@ Public Class Frm_PLGroup
         c2.DataSource = DSGrd.Tables("it")
         c2.DisplayMember = "name"
         DGV1.Columns("title").SortMode = DataGridViewColumnSortMode.Automatic
-        DGV1.Columns("flag").SortMode = DataGridViewColumnSortMode.Automatic
+        DGV1.Columns("Flag").SortMode = DataGridViewColumnSortMode.Automatic
         DGV1.Columns("subgrp").SortMode = DataGridViewColumnSortMode.Automatic
+        Exit Sub
+ErrMakeDGV:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
@@ -63,7 +68,7 @@ Public Class Frm_PLGroup
     Private Sub DGV1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellEndEdit
         ' The cell holds the sub-group name, so its code is looked up by name. Rows are matched by
         ' account description and company, and each edit is saved at once.
-        Call ExecuteSQL("update glprimld set subgrp=(select top 1 code from glsubgrp where name='" & DGV1.CurrentRow.Cells("subgrp").Value.ToString.Trim.Replace("'", "''") & "') where cgp_desc = '" & DGV1.CurrentRow.Cells("title").Value.ToString.Trim.Replace("'", "''") & "' and company=" & ComboBox1.SelectedValue, 0, 999999999, "org")
+        Call ExecuteSQL("update glprimld set subgrp=(select top 1 code from glsubgrp where name='" & DGV1.CurrentRow.Cells("subgrp").Value.ToString.Trim.Replace("'", "''") & "') where cgp_desc = '" & DGV1.CurrentRow.Cells("title").Value.ToString.Trim.Replace("'", "''") & "' and company=" & GridCompany, 0, 999999999, "org")
     End Sub
 
 
