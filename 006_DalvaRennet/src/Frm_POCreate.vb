@@ -27,8 +27,8 @@ Partial Public Class Frm_POCreate
 
         For X = 0 To Grid1.Rows.Count - 1
 
-            If Val(Grid1.Rows(X).Cells(9).Value) <> 0 Then
-                ' Filled only when cell 9 is nonzero; e.g. 250 / 10 gives 25.00.
+            If Val(Grid1.Rows(X).Cells(9).Value) <> 0 AndAlso Val(Grid1.Rows(X).Cells(6).Value) <> 0 Then
+                ' Filled only when cells 9 and 6 are nonzero; e.g. 250 / 10 gives 25.00.
                 Grid1.Rows(X).Cells(8).Value = Format(Val(Grid1.Rows(X).Cells(9).Value) / Val(Grid1.Rows(X).Cells(6).Value), "#0.00")
             End If
 
@@ -53,7 +53,7 @@ Partial Public Class Frm_POCreate
 
             ' The sales tax amount is taken as entered, and its effective rate is worked back from
             ' it. For example, 47.50 on a base of 950 gives 5.00.
-            Grid1.Rows(X).Cells(COLSTRATE1).Value = Format(Val(Grid1.Rows(X).Cells(COLSALETAX).Value) / EXVal * 100, "#0.00")
+            If EXVal <> 0 Then Grid1.Rows(X).Cells(COLSTRATE1).Value = Format(Val(Grid1.Rows(X).Cells(COLSALETAX).Value) / EXVal * 100, "#0.00")
             TDSVal = Val(Grid1.Rows(X).Cells(9).Value)
             If RSSETTING.Item("tcsonexcise") Then
                 TDSVal += Val(Grid1.Rows(X).Cells(COLEXCISEAMT).Value)
@@ -63,7 +63,7 @@ Partial Public Class Frm_POCreate
             End If
             ' The TCS amount is taken as entered too. Its base does not subtract the discount: for
             ' example, 10.50 on 1050 gives 1.00.
-            Grid1.Rows(X).Cells(COLTCSRATE).Value = Format(Val(Grid1.Rows(X).Cells(COLTCSAMT).Value) / TDSVal * 100, "#0.00")
+            If TDSVal <> 0 Then Grid1.Rows(X).Cells(COLTCSRATE).Value = Format(Val(Grid1.Rows(X).Cells(COLTCSAMT).Value) / TDSVal * 100, "#0.00")
 
             ' Totals add the rounded cell text, so they match the shown line values.
             T_CGST = T_CGST + Val(Grid1.Rows(X).Cells(COLCGSTAMT).Value)
