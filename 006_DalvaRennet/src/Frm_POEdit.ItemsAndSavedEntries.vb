@@ -76,7 +76,8 @@ Partial Public Class Frm_POEdit
                 Case 3
                     ' Column 6 = column 4 / column 16, shown to 4 decimals. For example, 120 / 12
                     ' = 10.0000.
-                    Grid1.Rows(rowNo).Cells(6).Value = Format(Val(Grid1.Rows(rowNo).Cells(4).Value) / Val(Grid1.Rows(rowNo).Cells(16).Value), "#0.0000")
+                    ' When column 16 is zero or blank, column 6 keeps its existing value.
+                    If Val(Grid1.Rows(rowNo).Cells(16).Value) <> 0 Then Grid1.Rows(rowNo).Cells(6).Value = Format(Val(Grid1.Rows(rowNo).Cells(4).Value) / Val(Grid1.Rows(rowNo).Cells(16).Value), "#0.0000")
                 Case 5
                     ' Column 4 = column 6 * column 16, rounded to Rnd digits. For example, 2.5 *
                     ' 12 = 30.
