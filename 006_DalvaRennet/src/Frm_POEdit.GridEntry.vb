@@ -143,7 +143,7 @@ Partial Public Class Frm_POEdit
                 Case 19
                     Grid1.CurrentCell = Grid1(COLIGSTAMT, Grid1.CurrentRow.Index)
                 Case 20
-                    Grid1.CurrentCell = Grid1(COLCESSRATE, Grid1.CurrentRow.Index)
+                    Grid1.CurrentCell = Grid1(COLSTRATE1, Grid1.CurrentRow.Index)
                 Case 22
                     Grid1.CurrentCell = Grid1(COLSALETAX, Grid1.CurrentRow.Index)
                 Case 23
