@@ -314,6 +314,8 @@ Partial Public Class Frm_POEdit
                 TXtb.DecLen = 2
             End If
 
+            RemoveHandler TXtb.KeyDown, AddressOf TBKeyDown
+            RemoveHandler TXtb.TextChanged, AddressOf TBTextChanged
             AddHandler TXtb.KeyDown, AddressOf TBKeyDown
             AddHandler TXtb.TextChanged, AddressOf TBTextChanged
 
