@@ -126,7 +126,7 @@ Public Class Frm_PettyCash_New
             Else
                 Select Case Grid1.CurrentCell.ColumnIndex
                 Case 0 To 2
-                    SendKeys.Send(Grid1.Rows(Grid1.CurrentRow.Index - 1).Cells(Grid1.CurrentCell.ColumnIndex).Value.ToString.Trim & Chr(13))
+                    SendKeys.Send(System.Text.RegularExpressions.Regex.Replace(Convert.ToString(Grid1.Rows(Grid1.CurrentRow.Index - 1).Cells(Grid1.CurrentCell.ColumnIndex).Value).Trim, "[+^%~(){}\[\]]", "{$0}") & Chr(13))
                 Case Else
 
                 End Select
@@ -147,10 +147,10 @@ Public Class Frm_PettyCash_New
         If e.KeyCode = Keys.Insert Then
             ButtonSave.Focus()
         End If
-        If e.KeyCode = Keys.F6 Then
+        If e.KeyCode = Keys.F6 AndAlso DateTimePicker1.Value.AddDays(-1) >= DateTimePicker1.MinDate Then
             DateTimePicker1.Value = DateTimePicker1.Value.AddDays(-1)
         End If
-        If e.KeyCode = Keys.F7 Then
+        If e.KeyCode = Keys.F7 AndAlso DateTimePicker1.Value.AddDays(1) <= DateTimePicker1.MaxDate Then
             DateTimePicker1.Value = DateTimePicker1.Value.AddDays(1)
         End If
         If e.KeyCode = Keys.F11 Then
@@ -229,38 +229,44 @@ Public Class Frm_PettyCash_New
         ' rebound. Otherwise it would reload the accounts twice and overwrite the saved year
         ' index.
         Initializing1 = True
-        Using Cnn As New SqlClient.SqlConnection(CnString)
-            Cnn.Open()
+        Try
+            Using Cnn As New SqlClient.SqlConnection(CnString)
+                Cnn.Open()
 
-            Dim SQL As String
+                Dim SQL As String
 
-            SQL = "select *,description as fyname from finyear where company = " & m_Company & " order by fy desc"
+                SQL = "select *,description as fyname from finyear where company = " & m_Company & " order by fy desc"
 
-            Dim Da As New SqlClient.SqlDataAdapter(SQL, Cnn)
+                Dim Da As New SqlClient.SqlDataAdapter(SQL, Cnn)
 
-            ' Clear the old company's years so only the new company's years remain.
-            If DS.Tables.Contains("fy") Then
-                DS.Tables("fy").Clear()
-            End If
+                ' Clear the old company's years so only the new company's years remain.
+                If DS.Tables.Contains("fy") Then
+                    DS.Tables("fy").Clear()
+                End If
 
 
-            Da.Fill(DS, "FY")
-            ComboBoxFY.DataSource = DS.Tables("fy")
-            ComboBoxFY.DisplayMember = "fyname"
-            ' Years are ordered newest first, so index 0 is the latest year.
-            ComboBoxFY.SelectedIndex = 0
+                Da.Fill(DS, "FY")
+                ComboBoxFY.DataSource = DS.Tables("fy")
+                ComboBoxFY.DisplayMember = "fyname"
+                ' Years are ordered newest first, so index 0 is the latest year.
+                ComboBoxFY.SelectedIndex = 0
 
-            DRV = ComboBoxFY.SelectedItem
-            m_FY = DRV("fy")
+                DRV = ComboBoxFY.SelectedItem
+                m_FY = DRV("fy")
 
-            FillLV()
+                FillLV()
+                Initializing1 = False
+                ' Jump to today only when the chosen year contains today. Otherwise keep the date
+                ' clamped into the year.
+                If m_FY = GetFY(m_Company, Now, "") Then
+                    DateTimePicker1.Value = Today
+                End If
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
             Initializing1 = False
-            ' Jump to today only when the chosen year contains today. Otherwise keep the date
-            ' clamped into the year.
-            If m_FY = GetFY(m_Company, Now, "") Then
-                DateTimePicker1.Value = Today
-            End If
-        End Using
+        End Try
 
     End Sub
 
@@ -414,6 +420,8 @@ Public Class Frm_PettyCash_New
 
     Private Sub Grid1_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles Grid1.EditingControlShowing
         If Initializing1 Then Exit Sub
+        Dim tbPrev As TextBox = TryCast(e.Control, TextBox)
+        If tbPrev IsNot Nothing Then RemoveHandler tbPrev.KeyDown, AddressOf TB1KeyDown
         If Grid1.CurrentCell.ColumnIndex = 2 Then
             Dim textbox1 As JalroDex.TBNUmber = e.Control
             ' Amounts accept only positive decimals with two places.
@@ -424,7 +432,7 @@ Public Class Frm_PettyCash_New
 
         If Grid1.CurrentCell.ColumnIndex = 1 Then
             Dim textbox1 As TextBox = e.Control
-            ' The handler removes itself on its first key, so repeated edits on the reused editing
+            ' Any earlier handler is removed above, so repeated edits on the reused editing
             ' control do not stack handlers.
             AddHandler textbox1.KeyDown, AddressOf TB1KeyDown
         End If
@@ -433,8 +441,8 @@ Public Class Frm_PettyCash_New
 
     Private Sub TB1KeyDown(sender As Object, e As KeyEventArgs)
         Dim textbox1 As TextBox = DirectCast(Grid1.EditingControl, TextBox)
-        RemoveHandler textbox1.KeyDown, AddressOf TB1KeyDown
         If e.KeyCode = Keys.Enter Then
+            RemoveHandler textbox1.KeyDown, AddressOf TB1KeyDown
             Grid1.CurrentCell = Grid1(2, Grid1.CurrentRow.Index)
         End If
     End Sub
