@@ -164,7 +164,7 @@ Public Class Frm_PhOutletOpen
                 DCActnum = DRV("cgp_actno")
             End If
             SQL = "INSERT INTO PHOUTLET (COMPANY,NAME,GL_ACTNUM,DC_ACTNUM,SELFDEAL,HNO_MYBOOK,HNO_HTLBOOK,LUX,freefoodvouching,shname,grno,grno_trf,co1grno,st_actnum,strate,stname,sttableno,BillPrefix,SAC) VALUES "
-            SQL = SQL & "(" & DRV("company") & ",'LOCAL CALLS', 20, 30,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','LOCALCALLS',0,0,0,113," & TBSTRate.Text & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'LOC',998412)"
+            SQL = SQL & "(" & ComboBoxCO1.SelectedValue & ",'LOCAL CALLS', 20, 30,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','LOCALCALLS',0,0,0,113," & Val(TBSTRate.Text) & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'LOC',998412)"
 
             ExecuteSQL(SQL, 0, 999999999, "org")
             SetButtons()
@@ -193,7 +193,7 @@ Public Class Frm_PhOutletOpen
             .DisplayMember = "servicename"
             .ValueMember = "sttableno"
         End With
-        SetIndex(ComboBoxSTTable, 2)
+        SetIndex(ComboBoxSTTAbleOpen, 2)
     End Sub
     Private Sub CBSelfDeal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBSelfDeal.CheckedChanged
         GroupBox2.Visible = CBSelfDeal.Checked
@@ -222,7 +222,7 @@ Public Class Frm_PhOutletOpen
                 DCActnum = DRV("cgp_actno")
             End If
             SQL = "INSERT INTO PHOUTLET (COMPANY,NAME,GL_ACTNUM,DC_ACTNUM,SELFDEAL,HNO_MYBOOK,HNO_HTLBOOK,LUX,freefoodvouching,shname,grno,grno_trf,co1grno,st_actnum,strate,stname,sttAbleno,billprefix,SAC) VALUES "
-            SQL = SQL & "(" & DRV("company") & ",'STD/ISD CALLS', 21, 48,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','STD/ISD',0,0,0,113," & TBSTRate.Text & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'STD',998412)"
+            SQL = SQL & "(" & ComboBoxCO1.SelectedValue & ",'STD/ISD CALLS', 21, 48,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','STD/ISD',0,0,0,113," & Val(TBSTRate.Text) & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'STD',998412)"
 
             ExecuteSQL(SQL, 0, 999999999, "org")
             SetButtons()
@@ -257,7 +257,7 @@ Public Class Frm_PhOutletOpen
             End If
 
             SQL = "INSERT INTO PHOUTLET (COMPANY,NAME,GL_ACTNUM,DC_ACTNUM,SELFDEAL,HNO_MYBOOK,HNO_HTLBOOK,LUX,freefoodvouching,shname,grno,grno_trf,co1grno,st_actnum,strate,stname,sttableno,billprefix,SAC) VALUES "
-            SQL = SQL & "(" & DRV("company") & ",'Other Charges', 18, 27,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','OtherChgs',0,0,0,114," & TBSTRate.Text & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'OCG',999799)"
+            SQL = SQL & "(" & ComboBoxCO1.SelectedValue & ",'Other Charges', 18, 27,'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','OtherChgs',0,0,0,114," & Val(TBSTRate.Text) & ",'" & TBSTName.Text.Replace("'", "''") & "'," & stable & ",'OCG',999799)"
             ExecuteSQL(SQL, 0, 999999999, "org")
             SetButtons()
         Catch ex As Exception
@@ -371,7 +371,7 @@ Public Class Frm_PhOutletOpen
                 DCActnum = DRV("cgp_actno")
             End If
             SQL = "INSERT INTO PHOUTLET (COMPANY,NAME,GL_ACTNUM,DC_ACTNUM,SELFDEAL,HNO_MYBOOK,HNO_HTLBOOK,LUX,freefoodvouching,shname,grno,grno_trf,co1grno,st_actnum,strate,stname,sttableno,billprefix,SAC) VALUES "
-            SQL = SQL & "(" & DRV("company") & ",'" & TBChannelName.Text.Replace("'", "''") & "'," & scActnum & "," & discActnum & ",'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','" & TBChannelSHName.Text.Replace("'", "''") & "',0,0,0," & tsctActnum & "," & TBSTRate2.Text & ",'" & TBSTName2.Text.Replace("'", "''") & "'," & stable & ",'" & TBBillPrefix.Text.Replace("'", "''") & "','" & TBSACnew.Text.Replace("'", "''") & "')"
+            SQL = SQL & "(" & ComboBoxCO2.SelectedValue & ",'" & TBChannelName.Text.Replace("'", "''") & "'," & scActnum & "," & discActnum & ",'" & SelfDeal & "'," & GLActno & "," & DCActnum & ",'" & CBLT & "','" & CBFreeF1 & "','" & TBChannelSHName.Text.Replace("'", "''") & "',0,0,0," & tsctActnum & "," & Val(TBSTRate2.Text) & ",'" & TBSTName2.Text.Replace("'", "''") & "'," & stable & ",'" & TBBillPrefix.Text.Replace("'", "''") & "','" & TBSACnew.Text.Replace("'", "''") & "')"
             ExecuteSQL(SQL, 0, 999999999, "org")
             Dim ChannelName As String = TBChannelName.Text
             TBChannelName.Text = ""
@@ -528,7 +528,7 @@ Public Class Frm_PhOutletOpen
             Exit Sub
         End If
 
-        If ComboBoxPH.Text.ToLower.Trim = "others" And TBNewName.Text.ToLower.Trim <> "others" Then
+        If ComboBoxPH.Text.ToLower.Trim = "other charges" And TBNewName.Text.ToLower.Trim <> "other charges" Then
             MsgBox("You can not change the name of this default outlet [" & ComboBoxPH.Text.Trim & "]", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -584,7 +584,7 @@ Public Class Frm_PhOutletOpen
     End Sub
 
     Private Sub TBSTName2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBSTName2.TextChanged
-        LabelSTName2.Text = TBSTName.Text & " Rate"
+        LabelSTName2.Text = TBSTName2.Text & " Rate"
     End Sub
 
     Private Sub TabPage3_Click(sender As Object, e As EventArgs) Handles TabPage3.Click
