@@ -50,7 +50,7 @@ Public Class Frm_PowerBrain
             Case 1
                 SQL = "select bills.bno [Bill No.],bills.txndt [Bill Date], clients.name [Client Name], Narration,convert(varchar(20),bills.amount) [Bill Amount],clients.email,bills.ctrlno from bills inner join clients on bills.custid=clients.ctrlno where datediff(d,'1/1/2000',txndt) between datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') and btype=0 order by txndt"
             Case 2
-                SQL = "select bills.bno [Bill No.],convert(varchar(20),bills.txndt) [Bill Date], clients.name [Client Name], Narration,convert(varchar(20),bills.amount) [Bill Amount],clients.email,bills.ctrlno from bills inner join clients on bills.custid=clients.ctrlno where datediff(d,'1/1/2000',txndt) between datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') and btype=1 order by txndt"
+                SQL = "select bills.bno [Bill No.],bills.txndt [Bill Date], clients.name [Client Name], Narration,convert(varchar(20),bills.amount) [Bill Amount],clients.email,bills.ctrlno from bills inner join clients on bills.custid=clients.ctrlno where datediff(d,'1/1/2000',txndt) between datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP1.Value, "dd MMM yyyy") & "') and datediff(d,'1/1/2000','" & FormatDate(ActiveDPNet1.DP2.Value, "dd MMM yyyy") & "') and btype=1 order by txndt"
         End Select
         Using conn As New SqlConnection(PBCNString)
             conn.Open()
