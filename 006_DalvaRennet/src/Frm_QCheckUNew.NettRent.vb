@@ -25,6 +25,7 @@ Partial Public Class Frm_QCheckUNew
                 Label2NettRent.Text = NettRent(Val(Me.TbNumber2Rent.Text), mNoOfGuest, Q_RNo, 0, "", Val(TbNumber2SC.Text),
                                            ComboBoxRentType.SelectedValue, 1, IIf(NREXST.Checked, 1, 0))
             Case 2 'Rent+ Other Charges 
+                mNoOfGuest = Val(TbNumber2Male.Text) + Val(TbNumber2Female.Text)
                 If Val(TbNumber2Rent.Text) <> 0 Then
                     mNettRent = GetTariff(mRentType, Q_RNo, mNoOfGuest, DateTimePickerArrivalDate.Value, 0)
                     TariffOneDayRent = FindOneDayRent(TbNumber2Rent.Text, mNoOfGuest, Q_RNo, 0, DateTimePickerArrivalDate.Value, Val(TbNumber2SC.Text), mRentType)
