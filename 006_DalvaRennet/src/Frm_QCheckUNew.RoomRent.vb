@@ -100,7 +100,7 @@ Partial Public Class Frm_QCheckUNew
                         If DRV2("renttype") = 0 Then
                             TbNumber2Rent.Text = Format(IIf(X <= 1, DR("Rent1"), DR("rent2")), "#0.00")
                         Else
-                            TbNumber2Rent.Text = Format(IIf(X <= 1, DR2("Rent1"), DR2("rent2")), "#0.00")
+                            TbNumber2Rent.Text = Format(IIf(X <= 1, DR("Rent1"), DR("rent2")), "#0.00")
                         End If
                         ComboBoxLT.SelectedIndex = DRV2("lttype")
                     Else
@@ -207,7 +207,7 @@ Partial Public Class Frm_QCheckUNew
                         If DRV2("renttype") = 0 Then
                             TbNumber2Rent.Text = Format(IIf(X <= 1, DR("Rent1"), DR("rent2")), "#0.00")
                         Else
-                            TbNumber2Rent.Text = Format(IIf(X <= 1, DR2("Rent1"), DR2("rent2")), "#0.00")
+                            TbNumber2Rent.Text = Format(IIf(X <= 1, DR("Rent1"), DR("rent2")), "#0.00")
                         End If
                         ComboBoxLT.SelectedIndex = DRV2("lttype")
                     Else
@@ -260,10 +260,10 @@ Partial Public Class Frm_QCheckUNew
             ' literal. Results go into the form-level DS under table "1".
             ExecuteSQLDs(DS, "select * from room where grpname='" & Replace(M_Grpname, "'", "''") & "' and qcheck='Y'", "1", 10000000, 0, "org")
             GGrid.Rows.Clear()
-            GGrid.Rows.Add(DS.Tables("1").Rows.Count)
+            If DS.Tables("1").Rows.Count > 0 Then GGrid.Rows.Add(DS.Tables("1").Rows.Count)
             Dim ROWNo As Short = 0
             For i As Long = 0 To DS.Tables("1").Rows.Count - 1
-                ROWNo = GGrid.Rows.Add(1)
+                ROWNo = i
                 GGrid(0, ROWNo).Value = DS.Tables("1").Rows(i).Item("rnoA")
                 GGrid.Rows.Item(ROWNo).Cells("extrabed").Value = Val(TBExtraBed.Text)
                 GGrid.Rows.Item(ROWNo).Cells("food").Value = Val(TBFood.Text)
