@@ -193,7 +193,7 @@ Partial Public Class Frm_QCheckUNew
         QCNG_Address = ""
 
 
-        If Not Yes_Reserved Then
+        If Yes_Reserved = 0 Then
             Guest_Company = 0
         End If
         TBNumberNGState.RefreshDRV()
@@ -257,7 +257,8 @@ Partial Public Class Frm_QCheckUNew
             QCNG_Email = ValidEMailSTR(QCNG_Email)
             If QCNG_Email = "Invalid Email" Then Exit Sub
         End If
-        DR = GetDR("select * from guestad where phone like ('%" + QCNG_Phone + "%')", 0, 1000000)
+        DR = Nothing
+        If QCNG_Phone <> "" Then DR = GetDR("select * from guestad where phone like ('%" + QCNG_Phone + "%')", 0, 1000000)
 
         If Not IsNothing(DR) Then
             If DR("likes") <> "" Then
@@ -442,7 +443,7 @@ Partial Public Class Frm_QCheckUNew
                         QChild = Val(TbNumber2Child.Text)
                         QRent = Label2NettRent.Text
 
-                        If Not Yes_Reserved = 0 Then
+                        If Not Yes_Reserved = 0 AndAlso Val(CStr(ORGReservedRent)) <> Val(TbNumber2Rent.Text) Then
                             ReservedReason = "Individual Check-In - Reservation Ref : " + Yes_Reserved.ToString + " Rent changed during Checkin from " + CStr(ORGReservedRent) + " to " + TbNumber2Rent.Text
                         Else
                             ReservedReason = ""
@@ -678,7 +679,7 @@ Partial Public Class Frm_QCheckUNew
                                                 If cindex = 0 Then
                                                     TLINSERT = TLINSERT + Grid2.Rows(rindex).Cells(cindex).Value.ToString.Trim
                                                 Else
-                                                    TLINSERT = TLINSERT + "'" + Grid2.Rows(rindex).Cells(cindex).Value.ToString.Substring(0, 1) + "'"
+                                                    TLINSERT = TLINSERT + "'" + (Grid2.Rows(rindex).Cells(cindex).Value.ToString + " ").Substring(0, 1) + "'"
                                                 End If
                                             End If
                                         End If
