@@ -477,7 +477,7 @@ Partial Public Class Frm_QCheckUNew
    End Sub
    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxLT.SelectedIndexChanged
        If IsGroup Then
-           For X = 0 To GGrid.Rows.Count - 1 - 1
+           For X = 0 To GGrid.Rows.Count - 1
                SetRent(X)
            Next
        Else
@@ -685,7 +685,12 @@ Partial Public Class Frm_QCheckUNew
        TBGSTIN.Text = DRV.Item("gstin")
        ' The marketing manager's name is looked up by the company's mktmgr control number, and
        ' the same number selects the manager in CBMGR.
-       LabelMKTMGR.Text = GetDR("select * from mktmgr where ctrlno=" & DRV.Item("mktmgr"), 0, 1000000)("name")
+       Dim DRMgr As DataRow = GetDR("select * from mktmgr where ctrlno=" & DRV.Item("mktmgr"), 0, 1000000)
+       If IsNothing(DRMgr) Then
+           LabelMKTMGR.Text = ""
+       Else
+           LabelMKTMGR.Text = DRMgr("name")
+       End If
        CBMGR.SelectedValue = DRV.Item("mktmgr")
    End Sub
 
@@ -736,6 +741,8 @@ Partial Public Class Frm_QCheckUNew
                Else
                    X1.DecLen = 0
                End If
+               RemoveHandler X1.KeyDown, AddressOf TBKEYDOWN
+               RemoveHandler X1.TextChanged, AddressOf TBTEXTCHANGED
                AddHandler X1.KeyDown, AddressOf TBKEYDOWN
                AddHandler X1.TextChanged, AddressOf TBTEXTCHANGED
                If GGrid.CurrentCell.ColumnIndex <= 3 Then X1.MaxLength = 3
