@@ -212,9 +212,9 @@ Partial Public Class Frm_QCheckUNew
                 TbNumberCGAdd1.Text = "C/O" & DRV("name")
                 TbNumberCGAdd2.Text = DRV("add1")
                 ' In care-of mode each address line moves down one, and add2 and add3 are joined
-                ' with no separator. For example, "Main Rd" and "Sector 5" become "Main RdSector
+                ' with a space. For example, "Main Rd" and "Sector 5" become "Main Rd Sector
                 ' 5".
-                TbNumberCGAdd3.Text = DRV("add2").ToString.Trim & DRV("add3").ToString.Trim
+                TbNumberCGAdd3.Text = (DRV("add2").ToString.Trim & " " & DRV("add3").ToString.Trim).Trim
             Else
                 TbNumberCGAdd1.Text = DRV("add1").ToString.Trim
                 TbNumberCGAdd2.Text = DRV("add2").ToString.Trim
