@@ -66,13 +66,14 @@ Public Class Frm_RentPeriod
     End Sub
     Public Sub BEdit2()
         If Started = False Then Exit Sub
+        If IsNothing(DGV2.CurrentRow) Then Exit Sub
         ButtonEdit2.Enabled = False
         ButtonCancel2.Enabled = True
         ButtonUpdate2.Enabled = True
-        TBRent1.Text = DGV2.CurrentRow.Cells("rent1").Value
-        TBRent2.Text = DGV2.CurrentRow.Cells("rent2").Value
-        TBRenti1.Text = DGV2.CurrentRow.Cells("renti1").Value
-        TBRenti2.Text = DGV2.CurrentRow.Cells("renti2").Value
+        TBRent1.Text = Convert.ToString(DGV2.CurrentRow.Cells("rent1").Value)
+        TBRent2.Text = Convert.ToString(DGV2.CurrentRow.Cells("rent2").Value)
+        TBRenti1.Text = Convert.ToString(DGV2.CurrentRow.Cells("renti1").Value)
+        TBRenti2.Text = Convert.ToString(DGV2.CurrentRow.Cells("renti2").Value)
         TBRent1.Enabled = True
         TBRent2.Enabled = True
         TBRenti1.Enabled = True
@@ -96,7 +97,7 @@ Public Class Frm_RentPeriod
             End If
             UpDtDGV2()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub GetFirst()
@@ -231,7 +232,7 @@ Public Class Frm_RentPeriod
                 DGV1.CurrentCell = DGV1.Item(1, GoRowI)
                 DGV1.FirstDisplayedScrollingRowIndex = GoFirstI
             End If
-            If IsNothing(DGV1.CurrentRow) = False Then
+            If IsNothing(DGV1.CurrentRow) = True AndAlso DGV1.Rows.Count > 0 Then
                 DGV1.CurrentCell = DGV1.Item(1, 0)
             End If
         End If
@@ -403,7 +404,7 @@ Public Class Frm_RentPeriod
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         If Started = False Then Exit Sub
-        On Error Resume Next
+        Try
         If ComboBox1.SelectedValue Is Nothing Then Exit Sub
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
         SQL = "select ctrlno,convert(varchar(20),sdt,3) + ' ' + convert(varchar(20),edt,3) ddt from rentperiod where rtype=" & ComboBox1.SelectedValue & " order by ctrlno"
@@ -413,6 +414,9 @@ Public Class Frm_RentPeriod
             .DisplayMember = "ddt"
             .ValueMember = "ctrlno"
         End With
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
 
     End Sub
