@@ -35,8 +35,8 @@ Public Class Frm_ResAdvReg
         SQL = "select ctrlno,convert(varchar(20),bookingdate,3) [Booking Date],convert(varchar(20),arrivaldate,3) [Arrival Date],name [Guest Name],convert(varchar(20),advancerecd) [Advance Received],convert(varchar(20),advanceadjd) [Advance Adjusted],convert(varchar(20),refundamount) [Refunded Amount],convert(varchar(20),osamt) [Outstanding Amount],Status,noofrooms [No. of Rooms],arrivedrooms [Arrived Rooms],cancelledrooms  [Cancelled Rooms] from (" & SQL1 & ") a  where noofrooms<>cancelledrooms order by bdt "
 
         ' This is the query the grid shows. It keeps any row whose advance is not fully adjusted
-        ' or refunded. It has no status or room filter, while the total below adds both, so the
-        ' label can differ from the sum of the grid rows.
+        ' or refunded. It has no status or room filter, and the total below uses the same
+        ' condition, so the label matches the sum of the grid rows.
         SQL = "select ctrlno,convert(varchar(20),bookingdate,3) [Booking Date],convert(varchar(20),arrivaldate,3) [Arrival Date],name [Guest Name],convert(varchar(20),advancerecd) [Advance Received],convert(varchar(20),advanceadjd) [Advance Adjusted],convert(varchar(20),refundamount) [Refunded Amount],convert(varchar(20),osamt) [Outstanding Amount],Status,noofrooms [No. of Rooms],arrivedrooms [Arrived Rooms],cancelledrooms  [Cancelled Rooms] from (" & SQL1 & ") a  where advancerecd<> (advanceadjd+refundamount) order by bdt"
 
         Using CN As SqlConnection = New SqlConnection(CnString)
@@ -48,7 +48,7 @@ Public Class Frm_ResAdvReg
             da.Fill(DS, "rs")
             DGV1.DataSource = DS.Tables("rs")
 
-            SQL = "select sum(osamt) amount from (" & SQL1 & ") a where osamt<>0 and status<>'C'  and noofrooms<>cancelledrooms"
+            SQL = "select sum(osamt) amount from (" & SQL1 & ") a where advancerecd<> (advanceadjd+refundamount)"
             Dim cmd As New SqlClient.SqlCommand
             Dim rs As SqlClient.SqlDataReader
             cmd.Connection = CN : cmd.CommandText = SQL : rs = cmd.ExecuteReader
