@@ -89,15 +89,15 @@ Public Class Frm_ResMarkArrived
             Dim mlrno As Integer
             Dim Cnt As Integer
             Dim i As Integer
-            Dim NoOfRooms As Integer = LabelNOR.Text
+            Dim NoOfRooms As Integer = CInt(LabelNOR.Text) - CInt(GetDR("select isnull(arrivedrooms,0)+isnull(cancelledrooms,0) as donerooms from sptbrs1 where myctrlno=" & G_GCNo, 0, 1000000)!donerooms)
             Dim NewAdvance As Decimal
             For i = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(i).Checked = True Then Cnt += 1
             Next
             If Cnt > NoOfRooms Then MsgBox("You have selected more than reserved rooms") : Exit Sub
             If Cnt = 0 Then MsgBox("You have not selected any room to convert") : Exit Sub
-            ' When every reserved room arrives, the whole outstanding advance must be carried
-            ' over.
+            ' When every room still to arrive is marked, the whole outstanding advance must be
+            ' carried over.
             If Cnt = NoOfRooms Then
                 If Val(LabelAdvance.Text) <> 0 Then
                     If Val(TbNumberAdvance.Text) < Val(LabelAdvance.Text) Then
@@ -125,6 +125,9 @@ Public Class Frm_ResMarkArrived
             Dim TAr As Decimal
             Dim Busy As Integer = 1
             Dim NewAdvanceA As Decimal
+            Using Cn As New SqlClient.SqlConnection(CnString)
+            Cn.Open()
+            Using Tr As SqlClient.SqlTransaction = Cn.BeginTransaction
             For i = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(i).Checked = True Then
                     mlrnoa = ListView1.Items(i).SubItems(2).Text
@@ -139,9 +142,9 @@ Public Class Frm_ResMarkArrived
                         SQL1 = " update sptbrs set extrabedalloted=extrabedalloted+1 where ctrlno=" & mCtrlNo & " "
                         mExtraBedAlloted += 1
                     End If
-                    ' Each checked room runs as its own batch and transaction on its own
-                    ' connection. If one room fails, the loop stops and the rooms before it stay
-                    ' committed.
+                    ' Each checked room runs as its own batch, all on one connection inside one
+                    ' transaction. If one room fails, the loop stops and the rooms before it are
+                    ' rolled back too.
                     SQL = "declare @rno numeric " & _
                           " declare @myctrlno numeric" & _
                           " declare @ctrlno int" & _
@@ -180,16 +183,16 @@ Public Class Frm_ResMarkArrived
                           " select 'cno'=@ctrlno" & _
                           " RETURN E_ERROR:rollback transaction" & _
                           " raiserror('error in conversion' ,16,-1)"
-                    Using Cn As New SqlClient.SqlConnection(CnString)
-                        Cn.Open()
-                        Dim Cm5 As New SqlClient.SqlCommand(SQL, Cn)
-                        Cm5.Parameters.AddWithValue("@channel", mChannel)
-                        Cm5.Parameters.AddWithValue("@staahid", mSTAAHID)
-                        Cm5.ExecuteNonQuery()
-                        Cn.Close()
-                    End Using
+                    Dim Cm5 As New SqlClient.SqlCommand(SQL, Cn, Tr)
+                    Cm5.Parameters.AddWithValue("@channel", mChannel)
+                    Cm5.Parameters.AddWithValue("@staahid", mSTAAHID)
+                    Cm5.ExecuteNonQuery()
                 End If
             Next
+            Tr.Commit()
+            End Using
+            Cn.Close()
+            End Using
 
             Frm_Reserve_Reg.UpDateDGV()
             MsgBox("Selected entry marked as arrived" & Chr(13) & " Print the advance receipts (if any , if required) seperately")
