@@ -53,7 +53,6 @@ Public Class Frm_ResOTACommnEdit
             MsgBox("No Travel Agent Data")
             Me.Close()
         End If
-        DoCalculateCommission1()
     End Sub
     Private Sub Frm_ResOTACommnEdit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
