@@ -65,7 +65,7 @@ Partial Public Class Frm_Reservation
         DRV = CType(ComboBoxCGCompanyName.SelectedItem, DataRowView)
         If Not IsNothing(DRV) Then
             ComboBoxRentType.SelectedValue = ModuleJALLELIN.GiveNull(DRV("renttype1"), 1, 0)
-            TBGSTIN.Text = CStr(DRV("gstin"))
+            TBGSTIN.Text = DRV("gstin").ToString()
             ' Sets the marketing manager straight from the row. A value not in the list's data
             ' leaves no valid selection.
             ComboBoxMktMGR.SelectedValue = DRV("mktmgr")
