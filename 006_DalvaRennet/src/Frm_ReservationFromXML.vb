@@ -183,8 +183,8 @@ Public Class Frm_ReservationFromXML
                             ' trailing comma. With fewer free rooms the list is shorter than
                             ' noofrooms.
                             For intR As Integer = 0 To ds.Tables("1").Rows.Count - 1
-                                ' This is a substring test on the comma list.
-                                If roomnumbers.Contains(ds.Tables("1").Rows(intR)("rno").ToString.Trim) = False Then
+                                ' This matches whole entries of the comma list.
+                                If (roomnumbers & ",").Contains("," & ds.Tables("1").Rows(intR)("rno").ToString.Trim & ",") = False Then
                                     If roomsleft > 0 Then
                                         PST = PST & ds.Tables("1").Rows(intR)("rno")
                                     End If
