@@ -63,7 +63,7 @@ Partial Public Class Frm_ReserveEdit
                 Dim J, K As Integer
                 J = GridBlock.Rows(I).Cells(1).Value
                 TotRooms = TotRooms + J
-                If GridBlock.Rows(I).Cells(2).Value.ToString <> "" Then
+                If Convert.ToString(GridBlock.Rows(I).Cells(2).Value) <> "" Then
                     K = UBound(Split(GridBlock.Rows(I).Cells(2).Value, ",")) + 1
                 Else
                     K = 0
