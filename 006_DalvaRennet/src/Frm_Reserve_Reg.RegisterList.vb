@@ -42,10 +42,10 @@ Partial Public Class Frm_Reserve_Reg
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
-    ' ComNo is read in every mode, not only in agent mode, so ComboBoxTA must have a selected item
-    ' before any refresh.
+    ' ComNo is read in every mode, not only in agent mode. It stays 0 when ComboBoxTA has no
+    ' selected item.
     DRV = ComboBoxTA.SelectedItem
-    ComNo = DRV("comno")
+    If DRV IsNot Nothing Then ComNo = DRV("comno")
 
     ' CONVERT style 3 gives dd/mm/yy text for the date columns.
     Dat1 = "3"
