@@ -332,15 +332,15 @@ Partial Public Class Frm_Reserve_Reg
         If GiveNull(Me.DGV1.Rows(index).Cells("No.of Rooms").Value, 0, 0) = GiveNull(Me.DGV1.Rows(index).Cells("Cancelled Room").Value, 0, 0) Then
             Me.Label2.Text = "Cancelled Entry"
             Me.PictureBox1.Image = Me.ImageList1.Images(0)
-        ElseIf Not Me.DGV1.Rows(index).Cells("Cancelled Room").Value = 0 Then
-            If Me.DGV1.Rows(index).Cells("No.of Rooms").Value - Me.DGV1.Rows(index).Cells("Cancelled Room").Value = Me.DGV1.Rows(index).Cells("Arrived Rooms").Value Then
+        ElseIf Not GiveNull(Me.DGV1.Rows(index).Cells("Cancelled Room").Value, 0, 0) = 0 Then
+            If GiveNull(Me.DGV1.Rows(index).Cells("No.of Rooms").Value, 0, 0) - GiveNull(Me.DGV1.Rows(index).Cells("Cancelled Room").Value, 0, 0) = GiveNull(Me.DGV1.Rows(index).Cells("Arrived Rooms").Value, 0, 0) Then
                 Me.Label2.Text = "Partly Cancelled & Arrived Entry"
                 Me.PictureBox1.Image = Me.ImageList1.Images(4)
             Else
                 Me.Label2.Text = "Partly Cancelled Entry"
                 Me.PictureBox1.Image = Me.ImageList1.Images(3)
             End If
-        ElseIf Me.DGV1.Rows(index).Cells("No.of Rooms").Value = Me.DGV1.Rows(index).Cells("Arrived Rooms").Value Then
+        ElseIf GiveNull(Me.DGV1.Rows(index).Cells("No.of Rooms").Value, 0, 0) = GiveNull(Me.DGV1.Rows(index).Cells("Arrived Rooms").Value, 0, 0) Then
             Me.Label2.Text = "Arrived Entry"
             Me.PictureBox1.Image = Me.ImageList1.Images(1)
         Else
@@ -389,11 +389,11 @@ Partial Public Class Frm_Reserve_Reg
         Dim NoOfRooms, ArrivedRooms, CancelledRooms As Integer
         Dim AdvanceReceived, AdvanceAdjusted As Decimal
         With Me.DGV1.CurrentRow
-            NoOfRooms = .Cells("No.of Rooms").Value
-            ArrivedRooms = .Cells("Arrived Rooms").Value
-            CancelledRooms = .Cells("Cancelled Room").Value
-            AdvanceReceived = .Cells("Advance Received").Value
-            AdvanceAdjusted = .Cells("Advance Adjusted/Refunded").Value
+            NoOfRooms = GiveNull(.Cells("No.of Rooms").Value, 0, 0)
+            ArrivedRooms = GiveNull(.Cells("Arrived Rooms").Value, 0, 0)
+            CancelledRooms = GiveNull(.Cells("Cancelled Room").Value, 0, 0)
+            AdvanceReceived = GiveNull(.Cells("Advance Received").Value, 0, 0)
+            AdvanceAdjusted = GiveNull(.Cells("Advance Adjusted/Refunded").Value, 0, 0)
         End With
         If AdvanceReceived = AdvanceAdjusted Then
             MsgBox("There is nothing to refund")
