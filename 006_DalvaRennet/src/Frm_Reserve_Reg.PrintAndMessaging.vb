@@ -96,7 +96,7 @@ Partial Public Class Frm_Reserve_Reg
             ss = " Online"
         End If
         If RBPublicINet.Checked Then
-            ss = "Channel Manager'"
+            ss = " Channel Manager"
         End If
         If CheckBoxInterNet.Checked Then
             ss6 = "Only Internet Booking " & ss
