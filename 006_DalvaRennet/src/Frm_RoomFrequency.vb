@@ -46,6 +46,7 @@ Public Class Frm_RoomFrequency
             DGV1.Columns("Room No").Width = 0
             DS.Tables("graph").Rows(DS.Tables("graph").Rows.Count - 1).Delete()
         Catch exp As Exception
+            MsgBox(exp.Message)
         End Try
     End Sub
 
