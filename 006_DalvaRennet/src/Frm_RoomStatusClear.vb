@@ -49,7 +49,7 @@ Public Class Frm_RoomStatusClear
 
             ' Column 3 holds the stored code and column 1 is unbound, so its label and colour are
             ' lost on every rebind and must be redone after PopulateIT.
-            If Grid1(3, i).Value.ToString.Trim <> "" Then
+            If Grid1(3, i).Value IsNot Nothing Then
                 Select Case Grid1(3, i).Value.ToString.Trim
                     Case "A"
                         Grid1(1, i).Style.BackColor = Color.Blue
@@ -79,7 +79,7 @@ Public Class Frm_RoomStatusClear
                         Grid1(1, i).Style.BackColor = Color.Orange
                         Grid1(1, i).Style.ForeColor = Color.Black
                         Grid1(1, i).Value = "Make My Room"
-                    Case " "
+                    Case ""
                         Grid1(1, i).Style.BackColor = Color.White
                         Grid1(1, i).Style.ForeColor = Color.Black
                         Grid1(1, i).Value = "Ready"
