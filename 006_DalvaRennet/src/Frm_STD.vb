@@ -11,6 +11,7 @@ Public Class Frm_STD
         CSet = 0
         If Not IsNothing(Grid1.CurrentRow) Then
             CSet = 1
+            Crow = Grid1.CurrentRow.Index
             CTop = Grid1.FirstDisplayedScrollingRowIndex
         End If
         If RBStation.Checked = True Then
@@ -138,7 +139,7 @@ Public Class Frm_STD
     Private Sub ButtonRunQuery_Click(sender As Object, e As EventArgs) Handles ButtonRunQuery.Click
         ' All three boxes must be filled. An empty prefix would become like '%' and change the
         ' rates of every code.
-        If TBRate_1.Text = "" Or TBRate_2.Text = "" Or TBSTDCode_1.Text = "" Then Exit Sub
+        If TBRate_1.Text = "" Or TBRate_2.Text = "" Or Trim(TBSTDCode_1.Text) = "" Then Exit Sub
         ' The prefix match updates every code that starts with it. For example, "91" changes 91,
         ' 911 and 9122.
         ExecuteSQL("update stdisd3 set rate1= " & Val(TBRate_1.Text) & " , rate2=" & Val(TBRate_2.Text) & " where ((code) like '" & Replace(Trim(TBSTDCode_1.Text), "'", "''") & "%')", 0, 999999999, "org")
