@@ -149,7 +149,7 @@ Public Class Frm_SUBGL_Reversal
         ' instead.
         If e.ColumnIndex = 4 Then
             If Val(DGV1.CurrentRow.Cells("reverseamt").Value) = 0 Then
-                If IsNothing(DGV1.CurrentRow.Cells("reverseamt").Value) = True Then Exit Sub
+                If IsNothing(DGV1.CurrentRow.Cells("balance").Value) = True Then Exit Sub
 
                 ' Example: m_osamt 500, ADJAMT 300 and balance 350 fill 200 and bring ADJAMT to
                 ' 500.
@@ -185,8 +185,7 @@ Public Class Frm_SUBGL_Reversal
         ' Column 5 is reverseamt. An entry is capped at the row balance and at what the other rows
         ' leave of m_osamt. Example: m_osamt 1000, other rows 700, entry 400 and balance 500 give
         ' 300.
-        If e.ColumnIndex = 5 Then
-            If DGV1.CurrentRow.Cells(5).Value = 0 Then Exit Sub
+        If e.ColumnIndex = 5 AndAlso Val(DGV1.CurrentRow.Cells(5).Value) <> 0 Then
             ADJAMT = 0
             For I = 0 To DGV1.Rows.Count - 1
                 If I <> DGV1.CurrentRow.Index Then
@@ -201,7 +200,6 @@ Public Class Frm_SUBGL_Reversal
             Else
                 If Val(DGV1.CurrentRow.Cells("reverseamt").Value) > DGV1.CurrentRow.Cells("balance").Value Then
                     DGV1.CurrentRow.Cells("reverseamt").Value = DGV1.CurrentRow.Cells("balance").Value
-                    ADJAMT += Val(DGV1.CurrentRow.Cells("reverseamt").Value)
                     Beep()
 
                 End If
@@ -237,6 +235,9 @@ Public Class Frm_SUBGL_Reversal
             End If
 
             If m_osamt - ADJAMT = 0 Then
+                For J = I + 1 To DGV1.Rows.Count - 1
+                    DGV1.Rows(J).Cells("reverseamt").Value = 0
+                Next
                 Exit For
             End If
         Next
@@ -284,13 +285,13 @@ Public Class Frm_SUBGL_Reversal
                     DR = GetDR("select totamt_balance from vouchers  where txnno=" & NumLiteral(DGV1.Rows(I).Cells("txnno").Value), 0, 1000000)
                     ' The balance is re-read per voucher, and the gap between it and the requested
                     ' amount carries into the next row. Example: balance 100, reverse 150 sets the
-                    ' voucher to 0 and mosamt to -50, so a next row reversing 80 deducts only 30.
+                    ' voucher to 0 and mosamt to 50, so a next row reversing 80 deducts 130.
                     If Val(DGV1.Rows(I).Cells("reverseamt").Value) + mosamt < DR("totamt_balance") Then
-                        SQL = SQL & " update vouchers set totamt_balance=totamt_balance-(" & Val(DGV1.Rows(I).Cells("reverseamt").Value) + mosamt & "),billdate_closedate=getdate() where txnno=" & NumLiteral(DGV1.Rows(I).Cells("txnno").Value) & " if @@error<>0 goto e_error "
+                        SQL = SQL & " update vouchers set totamt_balance=totamt_balance-(" & NumLiteral(Val(DGV1.Rows(I).Cells("reverseamt").Value) + mosamt) & "),billdate_closedate=getdate() where txnno=" & NumLiteral(DGV1.Rows(I).Cells("txnno").Value) & " if @@error<>0 goto e_error "
                         mosamt = 0
                     Else
                         SQL = SQL & " update vouchers set totamt_balance=0,billdate_closedate=getdate() where txnno=" & NumLiteral(DGV1.Rows(I).Cells("txnno").Value) & " if @@error<>0 goto e_error "
-                        mosamt = mosamt + (DR("totamt_balance") - Val(DGV1.Rows(I).Cells("reverseamt").Value))
+                        mosamt = mosamt + (Val(DGV1.Rows(I).Cells("reverseamt").Value) - DR("totamt_balance"))
                     End If
 
 
@@ -301,10 +302,11 @@ Public Class Frm_SUBGL_Reversal
             For I = 0 To DGV2.Rows.Count - 1
                 If DGV2.Rows(I).Cells("chk").Value = True Then
                     ' Each ticked voucher is reduced by the whole remaining reversed total,
-                    ' floored at 0, and the total then drops by that row's grid balance. Example:
+                    ' floored at 0, and the total then drops by that row's grid balance, not below 0. Example:
                     ' total 250 with ticked balances 200 and 100 leaves 0 and 50.
-                    SQL = SQL & " update vouchers set totamt_balance= CASE WHEN TOTAMT_BALANCE >=" & juchurn_ie & " THEN totamt_balance-(" & juchurn_ie & ") else 0 end, billdate_closedate=getdate() where txnno=" & NumLiteral(DGV2.Rows(I).Cells("ctxnno").Value) & " if @@error<>0 goto e_error "
+                    SQL = SQL & " update vouchers set totamt_balance= CASE WHEN TOTAMT_BALANCE >=" & NumLiteral(juchurn_ie) & " THEN totamt_balance-(" & NumLiteral(juchurn_ie) & ") else 0 end, billdate_closedate=getdate() where txnno=" & NumLiteral(DGV2.Rows(I).Cells("ctxnno").Value) & " if @@error<>0 goto e_error "
                     juchurn_ie = juchurn_ie - Val(DGV2.Rows(I).Cells("BALANCEC").Value)
+                    If juchurn_ie < 0 Then juchurn_ie = 0
                 End If
             Next
             ' "begin transaction " alone is 18 characters, so the commit and rollback tail is
@@ -330,8 +332,8 @@ Public Class Frm_SUBGL_Reversal
     End Sub
 
     Private Sub DGV2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV2.CellClick
-        m_osamt = 0
         If e.ColumnIndex = 0 Then
+            m_osamt = 0
             DGV2.CurrentRow.Cells("chk").Value = IIf(GiveNull(DGV2.CurrentRow.Cells("chk").Value, False, 0) = False, True, False)
 
             ' The total is summed again over all ticked rows, so unticking a row lowers it.
@@ -383,6 +385,13 @@ Public Class Frm_SUBGL_Reversal
                 If c = maxi Then Exit For
             Next
         End If
+
+        m_osamt = 0
+        For i = 0 To DGV2.Rows.Count - 1
+            If DGV2.Rows(i).Cells("chk").Value Then
+                m_osamt = m_osamt + Val(DGV2.Rows(i).Cells("balancec").Value)
+            End If
+        Next
 
         TBBal.Text = Format(m_osamt, "#0.00")
     End Sub
