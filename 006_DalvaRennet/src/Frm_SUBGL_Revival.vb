@@ -188,12 +188,19 @@ Public Class Frm_SUBGL_Revival
                     m_osamt = m_osamt + (Val(ROW.Cells("oamt").Value) - Val(ROW.Cells("balancec").Value))
                 End If
             Next
+            m_osamt = 0
+            For x As Integer = 0 To DGV2.Rows.Count - 1
+                If DGV2.Rows(x).Cells("chk").Value Then m_osamt = m_osamt + (Val(DGV2.Rows(x).Cells("oamt").Value) - Val(DGV2.Rows(x).Cells("balancec").Value))
+            Next
         End If
         TBBal.Text = Format(m_osamt, "#0.00")
     End Sub
 
     Private Sub ButtonAutoFill_Click(sender As Object, e As EventArgs) Handles ButtonAutoFill.Click
         ADJAMT = 0
+        For x As Integer = 0 To DGV1.Rows.Count - 1
+            DGV1.Rows(x).Cells("reverseamt").Value = 0
+        Next
         For x As Integer = 0 To DGV1.Rows.Count - 1
 
             DGV1.Rows(x).Cells("reverseamt").Value = 0
