@@ -44,6 +44,7 @@ Public Class Frm_SaleAdjust1
         Cursor = Cursors.WaitCursor
         GetM_Olet()
         If M_OLet = "" Then
+            Cursor = Cursors.Default
             MsgBox("You have not selected any outlet")
             Return
         End If
@@ -143,14 +144,15 @@ Public Class Frm_SaleAdjust1
         End If
         Cursor = Cursors.WaitCursor
 
-        ' Each run copies fresh from kititem, so repeated runs start from the same rows, not from
-        ' an earlier run's result.
-        DROPfile(M_Temp)
         GetM_Olet()
         If M_OLet = "" Then
+            Cursor = Cursors.Default
             MsgBox("You have not selected any outlet")
             Return
         End If
+        ' Each run copies fresh from kititem, so repeated runs start from the same rows, not from
+        ' an earlier run's result.
+        DROPfile(M_Temp)
 
         Dim M_Qry, M_Qry2, M_Where, M_Wh1, M_Wh2, M_GR As String
         Dim M_OR, M_O1 As String
@@ -172,7 +174,7 @@ Public Class Frm_SaleAdjust1
         Dim DR1 As DataRow
         DR1 = GetDR("select amt=sum(qty*rate) from " + M_Temp, 0, 1000000)
         ' Setting TB3 raises TB3_TextChanged, which refreshes the difference in TB4.
-        TB3.Text = Format(DR1("amt"), "#0.00")
+        TB3.Text = Format(GiveNull(DR1("amt"), 0, 0), "#0.00")
         Cursor = Cursors.Default
 
         ButtonUpdate.Enabled = True
@@ -243,6 +245,7 @@ Public Class Frm_SaleAdjust1
         Application.DoEvents()
         GetM_Olet()
         If M_OLet = "" Then
+            Cursor = Cursors.Default
             MsgBox("You have not selected any outlet")
             Return
         End If
