@@ -60,6 +60,7 @@ Public Class Frm_SaleTax
             Next
             If m_StrOL = "" Then
                 MsgBox("Select outlet(s) for generating the report")
+                Cursor = Cursors.Default
                 Exit Sub
             Else
                 ' Drops the trailing comma, so "3,7," becomes "3,7" for the "outlet in (...)"
@@ -158,7 +159,7 @@ Public Class Frm_SaleTax
                 Grid2.Columns(I).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 ' Column 0 is the rate converted to text, so it gets no number format.
                 If I > 0 Then Grid2.Columns(I).DefaultCellStyle.Format = "#0.00"
-                Grid1.Columns(I).SortMode = DataGridViewColumnSortMode.NotSortable
+                Grid2.Columns(I).SortMode = DataGridViewColumnSortMode.NotSortable
             Next
             CN.Close()
             With DS.Tables("grid2")
@@ -262,6 +263,7 @@ Public Class Frm_SaleTax
             Next
             If m_StrOL = "" Then
                 MsgBox("Select outlet(s) for generating the report")
+                Cursor = Cursors.Default
                 Exit Sub
             Else
                 m_StrOL = Mid(m_StrOL, 1, Len(m_StrOL) - 1)
