@@ -71,8 +71,8 @@ Public Class Frm_SaleTimeWise
         If ReportPermission(Me, ActiveDPNet1.DP1.Value, 0) = False Then Exit Sub
         ' Itemwise goes to Cmd_Ret2, which also honours quantity or amount. Groupwise goes to
         ' cmd_Ret1 and always reports amounts.
+        ButtonPrintWin.Enabled = False
         If RBItem.Checked = True Then Cmd_Ret2() Else cmd_Ret1()
-        ButtonPrintWin.Enabled = True
     End Sub
 
     Sub cmd_Ret1()
@@ -151,12 +151,13 @@ Public Class Frm_SaleTimeWise
             GrandTot = DS.Tables("dgv1").Rows(X1).Item(6)
 
             ' Each cell is its column total * 100 / GrandTot, rounded to 2 places. For example,
-            ' 250 out of 1000 gives 25.00, and the Total column always comes to 100.
+            ' 250 out of 1000 gives 25.00, and the Total column comes to 100. When GrandTot is
+            ' zero the percent cells are left empty.
             DS.Tables("dgv1").Rows.Add("Percent to Sale :")
 
             X1 = DS.Tables("dgv1").Rows.Count - 1
             For I = 1 To 6
-                DS.Tables("dgv1").Rows(X1).Item(I) = Math.Round(GiveNull(DS.Tables("dgv1").Rows(X1 - 1).Item(I), 0, 0) * 100 / GrandTot, 2)
+                If GrandTot <> 0 Then DS.Tables("dgv1").Rows(X1).Item(I) = Math.Round(GiveNull(DS.Tables("dgv1").Rows(X1 - 1).Item(I), 0, 0) * 100 / GrandTot, 2)
 
             Next
 
@@ -177,6 +178,7 @@ Public Class Frm_SaleTimeWise
             DGV1.Rows(DGV1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightCyan
 
             DGV1.Columns(0).HeaderText = "Group Name"
+            ButtonPrintWin.Enabled = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -186,9 +188,9 @@ Public Class Frm_SaleTimeWise
 
 
     Sub Cmd_Ret2()
-        ' With On Error Resume Next, a failing statement is skipped and the rest still runs,
-        ' including enabling the print button.
-        On Error Resume Next
+        ' A failing statement jumps to ErrHandler, which reports the error and leaves the
+        ' print button disabled.
+        On Error GoTo ErrHandler
         Me.Cursor = Cursors.WaitCursor
         Dim Sql1, OutletI, T1, T2, T3, T4, T5, SqlHead, Sql2, Sql3, Sql4, Sql5, Sql6, Sql7 As String
         Dim Tot(), GrandTot As Decimal, I, J As Integer
@@ -283,7 +285,7 @@ Public Class Frm_SaleTimeWise
 
         X1 = DS.Tables("dgv1").Rows.Count - 1
         For I = 1 To 6
-            DS.Tables("dgv1").Rows(X1).Item(I) = Math.Round(GiveNull(DS.Tables("dgv1").Rows(X1 - 1).Item(I), 0, 0) * 100 / GrandTot, 2)
+            If GrandTot <> 0 Then DS.Tables("dgv1").Rows(X1).Item(I) = Math.Round(GiveNull(DS.Tables("dgv1").Rows(X1 - 1).Item(I), 0, 0) * 100 / GrandTot, 2)
         Next
 
         DGV1.DataSource = DS.Tables("dgv1")
@@ -312,6 +314,10 @@ Public Class Frm_SaleTimeWise
 
         Me.Cursor = Cursors.Default
         ButtonPrintWin.Enabled = True
+        Exit Sub
+ErrHandler:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
