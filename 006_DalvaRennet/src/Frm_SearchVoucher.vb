@@ -13,25 +13,26 @@ Public Class Frm_SearchVoucher
     Dim M_Total As Decimal
 
     ''' <summary>
-    ''' Refills the grid for the current financial year. Does nothing until Load has finished or
-    ''' while the search box is empty.
+    ''' Refills the grid for the selected company and year. Does nothing until Load has finished
+    ''' or while the search box is empty.
     ''' </summary>
     Sub UpdtGrid()
         If Not Started Then Exit Sub
         If TbNumber1.Text = "" Then Exit Sub
 
         If RadioButton1.Checked = True Then
-            SQL = "select [Txn. Date]=convert(varchar(20),txndt,106),[Title of the a/c]=g.cgp_desc,[Debit/Credit]=case when amttyp='D' then 'Debit' else 'Credit' end,[Naration]=partic,[Txn.Amount]=amt,grno from vouchers v left outer join glprimld g on v.company=g.company and v.fy=g.fy and v.actnum=cgp_actno where upper(partic) like '%' + @Search + '%' and v.fy = " & M_FY & "  order by txndt"
+            SQL = "select [Txn. Date]=convert(varchar(20),txndt,106),[Title of the a/c]=g.cgp_desc,[Debit/Credit]=case when amttyp='D' then 'Debit' else 'Credit' end,[Naration]=partic,[Txn.Amount]=amt,grno from vouchers v left outer join glprimld g on v.company=g.company and v.fy=g.fy and v.actnum=cgp_actno where upper(partic) like '%' + @Search + '%' and v.company = @Company and v.fy = " & M_FY & "  order by txndt"
         Else
-            SQL = "select [Txn. Date]=convert(varchar(20),txndt,106),[Title of the a/c]=g.cgp_desc,[Debit/Credit]=case when amttyp='D' then 'Debit' else 'Credit' end,[Naration]=partic,[Txn.Amount]=amt,grno from vouchers v left outer join glprimld g on v.company=g.company and v.fy=g.fy and v.actnum=cgp_actno where amt = @Search and v.fy = " & M_FY & " order by txndt"
+            SQL = "select [Txn. Date]=convert(varchar(20),txndt,106),[Title of the a/c]=g.cgp_desc,[Debit/Credit]=case when amttyp='D' then 'Debit' else 'Credit' end,[Naration]=partic,[Txn.Amount]=amt,grno from vouchers v left outer join glprimld g on v.company=g.company and v.fy=g.fy and v.actnum=cgp_actno where amt = @Search and v.company = @Company and v.fy = " & M_FY & " order by txndt"
         End If
-        ' The year filter is inlined into the SQL, while the search text goes in as the @Search
-        ' parameter.
+        ' The year filter is inlined into the SQL, while the search text and the company go in as
+        ' the @Search and @Company parameters.
         Using Cn As New SqlConnection(CnString)
             Cn.Open()
 
             Dim da As New SqlDataAdapter(SQL, Cn)
             da.SelectCommand.Parameters.AddWithValue("@Search", TbNumber1.Text)
+            da.SelectCommand.Parameters.AddWithValue("@Company", M_Company)
             ' Clear the old results before filling, or each search would add its rows to the
             ' previous ones.
             DSClear(DS, "dgv1")
