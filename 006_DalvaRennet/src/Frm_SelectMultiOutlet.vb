@@ -90,7 +90,7 @@ Public Class Frm_SelectMultiOutlet
             Exit Sub
         End If
 
-        SQL = "delete from settingcatelog where controlno=1000 and computername='" & ThisComputerName & "' and formname='frm_Kitchen_kot' and controlvalue2=" & ComboBoxChannels.SelectedValue.ToString
+        SQL = "delete from settingcatelog where controlno=1000 and computername='" & ThisComputerName & "' and formname='" & G_RunningOrderCallerName & "' and controlvalue2=" & ComboBoxChannels.SelectedValue.ToString
         ExecuteSQL(SQL, 0, 999999999, "org")
 
         For X = 0 To ListView1.Items.Count - 1
