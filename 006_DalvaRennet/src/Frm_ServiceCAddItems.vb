@@ -49,6 +49,7 @@ Public Class Frm_ServiceCAddItems
         ButtonSave.Enabled = True
         ButtonEdit.Enabled = False
         ButtonUpdate.Enabled = False
+        ButtonCancel.Enabled = True
         TbnUmber1.Enabled = True
         TbnUmber2.Enabled = True
         DGV1.Enabled = False
