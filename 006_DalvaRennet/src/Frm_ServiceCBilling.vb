@@ -81,7 +81,7 @@ Public Class Frm_ServiceCBilling
     Public Sub UpdateDGV3()
         DGV3.Rows.Clear()
         If IsNothing(DGV1.CurrentRow) Then Exit Sub
-        SQL = "SELECT Name,Rate,QTY,ctrlno,bctrlno FROM SERVICECHIST WHERE BCTRLNO=" & DGV1.CurrentRow.Cells(3).Value
+        SQL = "SELECT Name,Rate,QTY,ctrlno,bctrlno FROM SERVICECHIST WHERE status='' and BCTRLNO=" & DGV1.CurrentRow.Cells(3).Value
         ExecuteSQLDs(DS, SQL, "3", 10000000, 0, "org")
         Dim mDate As Date, Days As Integer
         mDate = DGV1.CurrentRow.Cells(4).Value
@@ -156,7 +156,7 @@ Public Class Frm_ServiceCBilling
             TempTables(File)
             ExecuteSQL("SELECT * INTO " & File & " FROM DUMMYPH", 0, 999999999, "org")
 
-            For x As Integer = 0 To DGV2.Rows.Count - 1
+            For x As Integer = 0 To DGV3.Rows.Count - 1
                 If DGV3.Rows(x).Cells(1).Value > 0 Then
                     ExecuteSQL("INSERT INTO " & File & " VALUES ('" & Replace("" & DGV3.Rows(x).Cells(0).Value, "'", "''") & "'," & DGV3.Rows(x).Cells(1).Value & ")", 0, 999999999, "org")
                 End If
@@ -184,11 +184,11 @@ Public Class Frm_ServiceCBilling
             If j <> vbYes Then Exit Sub
 
             DR = GetDR(SQL, 0, 1000000)
-            SQL = "update servicecbill set status='Y' where ctrlno=" & DGV1.CurrentRow.Cells(3).Value
-            ExecuteSQL(SQL, 0, 999999999, "org")
 
             If IsNothing(DR) Then Exit Sub
             If DR("cno") <> 0 Then
+                SQL = "update servicecbill set status='Y' where ctrlno=" & DGV1.CurrentRow.Cells(3).Value
+                ExecuteSQL(SQL, 0, 999999999, "org")
                 MsgBox("Entry Posted Successfully")
                 PRINTPH(DR("cno"), 0)
                 BReload() : UpdateDGV3() : TBGSTIN.Text = ""
