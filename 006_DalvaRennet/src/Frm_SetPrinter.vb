@@ -115,8 +115,6 @@ Public Class Frm_SetPrinter
             DR = Cmd.ExecuteReader
             If DR.Read Then
                 KOTatKitchenLines.Text = DR("controlvalue")
-                ' Row 1006 is read next and, if it exists, overwrites the checkbox set here.
-                CheckBox_DMPPrePrinted.Checked = (DR("controlvalue") = 1)
             End If
             DR.Close()
             Cmd.CommandText = "select * from settingcatelog where computername=@computername and controlno=1006"
