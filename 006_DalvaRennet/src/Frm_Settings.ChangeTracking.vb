@@ -28,7 +28,7 @@ Partial Class Frm_Settings
                 Dim DGV As DataGridView = CType(oList1(i), DataGridView)
                 For R As Integer = 0 To DGV.Rows.Count - 1
                     For C As Integer = 0 To DGV.Columns.Count - 1
-                        UPARR(DGV.Name.Trim() & "-" & DGV.Rows(R).Cells(0).Value.ToString().Trim() & R & C, DGV.Rows(R).Cells(C).Value, DGV.Columns(C).HeaderText, opt)
+                        UPARR(DGV.Name.Trim() & "-" & Convert.ToString(DGV.Rows(R).Cells(0).Value).Trim() & R & C, DGV.Rows(R).Cells(C).Value, DGV.Columns(C).HeaderText, opt)
                     Next
                 Next
             End If
