@@ -282,7 +282,7 @@ Partial Public Class Frm_Settings
         Chk_Passport.Checked = RS("G_Passport_Compel")
         Chk_SC.Checked = RS("G_SC_default") = "Y"
         TB_SC.Text = RS("G_SC_Rate")
-        Chk_Preprintedfinal.Visible = Chk_NewModelBill.Checked
+        Chk_Preprintedfinal.Visible = RS("G_NewModelBill") = "Y"
         Chk_Logo.Checked = RS("G_LOGO")
         Chk_HalfDayPermit.Checked = RS("G_HalfDayPermit")
         TBOCCCols.Text = RS("G_occcols")
