@@ -20,7 +20,7 @@ Partial Public Class Frm_Settings
 
         DR = GetDR("select * From store", 0, 1000000)
         If Not IsNothing(DR) Then
-            If CB_TCS_ON_VAT.CheckState = CB_VAT_ON_TCS.CheckState Then
+            If CB_TCS_ON_VAT.CheckState = CheckState.Checked And CB_VAT_ON_TCS.CheckState = CheckState.Checked Then
                 MsgBox("Either [VAT on TCS] or [TCS on VAT] can only be checked...both can not co-exists")
                 Exit Sub
             End If
@@ -110,7 +110,7 @@ Partial Public Class Frm_Settings
         Str2(31) = " G_callrate = " & Val(TBLocalCallRate.Text) & ",g_pulserate=" & Val(TBRulesPulseRate.Text) & ",g_phonetax= " & Val(TBRulesSTRate.Text) & ",g_hotelphonehandlingchgs=" & Val(TBRulesHC.Text)
 
 
-        Str2(31) = " G_autobilloutlet=" & IIf(ComboBoxOutlets.SelectedIndex < 0, 0, ComboBoxOutlets.SelectedValue)
+        Str2(31) = Str2(31) & ", G_autobilloutlet=" & IIf(ComboBoxOutlets.SelectedIndex < 0, 0, ComboBoxOutlets.SelectedValue)
 
         Str2(32) = " G_sc_default='" & IIf(Chk_SC.Checked = True, "Y", "N") & "'"
         Str2(33) = " g_sc_rate =" & Val(TB_SC.Text) & ",G_Advance_With_chkin= " & CB_G_Advance_With_Chkin.CheckState
