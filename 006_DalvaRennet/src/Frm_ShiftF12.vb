@@ -258,7 +258,7 @@ Public Class Frm_ShiftF12
             Loop
             ' Zero columns pad the select up to balance5, so the report always receives the same
             ' columns.
-            For y As Integer = x To 5
+            For y As Integer = x + 1 To 5
                 SQL &= ",balance" & y & "=0"
             Next
             SQL &= " from temps12"
