@@ -3,8 +3,8 @@ Public Class Frm_StaahInvStop
     Public Sub BRefresh()
         Dim ds As New DataSet
 
-        ' Compares against the current time, so a row for today at midnight is not listed.
-        ExecuteSQLDs(ds, "select txndt from staahinvstop where txndt > getdate() order by txndt", "1", 10000000, 0, "org")
+        ' Compares by calendar day, so a row for today is listed.
+        ExecuteSQLDs(ds, "select txndt from staahinvstop where datediff(d,getdate(),txndt) >= 0 order by txndt", "1", 10000000, 0, "org")
         DGV1.DataSource = ds.Tables("1")
         DGV1.Columns("txndt").DefaultCellStyle.Format = "dd MMM yyyy"
     End Sub
