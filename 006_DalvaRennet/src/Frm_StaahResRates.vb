@@ -102,6 +102,10 @@ Public Class Frm_StaahResRates
         ' Items come from a bound DataTable, so each is a DataRowView. A room type must be
         ' selected before saving.
         DRV = CBRoomType.SelectedItem
+        If IsNothing(DRV) Then
+            MsgBox("Empty Data Invalid")
+            Exit Sub
+        End If
 
 
         ' Single quotes are doubled so names containing apostrophes can be inserted.
@@ -156,6 +160,10 @@ Public Class Frm_StaahResRates
         Next
 
         DRV = CBRoomType.SelectedItem
+        If IsNothing(DRV) Then
+            MsgBox("Empty Data Invalid")
+            Exit Sub
+        End If
 
         SQL = "Update resrateidtable set name='" & Replace(TBName.Text, "'", "''") & "',roomtype='" & Replace(DRV("staahcode").ToString(), "'", "''") & "',rentid='" & Replace(TBRateID.Text, "'", "''") & "' where ctrlno=" & DGV1.CurrentRow.Cells("ctrlno").Value
 
