@@ -22,7 +22,7 @@ Partial Public Class Frm_StoreEditPurchase
             Case 2
                 ' Sets column 5 from column 3 divided by the per-unit figure, kept to four
                 ' decimals, e.g. 30 / 12 gives "2.5000".
-                Grid1.Rows(x).Cells(5).Value = Format(Val(Grid1.Rows(x).Cells(3).Value) / Grid1.Rows(x).Cells(COLLUPERHU).Value, "#0.0000")
+                If Val(Grid1.Rows(x).Cells(COLLUPERHU).Value) <> 0 Then Grid1.Rows(x).Cells(5).Value = Format(Val(Grid1.Rows(x).Cells(3).Value) / Val(Grid1.Rows(x).Cells(COLLUPERHU).Value), "#0.0000")
             Case 4
                 ' The reverse conversion, rounded to a whole count. Math.Round rounds halves to
                 ' even, so 2.25 × 10 = 22.5 becomes 22, not 23.
