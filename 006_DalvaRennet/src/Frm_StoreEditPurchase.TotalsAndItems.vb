@@ -67,6 +67,10 @@ Partial Public Class Frm_StoreEditPurchase
                     TDSVal = TDSVal + Val(.Rows(X).Cells(COLSALETAX).Value)
                 End If
                 .Rows(X).Cells(COLTCSAMT).Value = Format((TDSVal * Val(.Rows(X).Cells(COLTCSRATE).Value) / 100), "#0.00")
+                If RSSETTING("VATONTCS") Then
+                    EXVal = Val(.Rows(X).Cells(8).Value) + Val(.Rows(X).Cells(COLEXCISEAMT).Value) + Val(.Rows(X).Cells(COLTCSAMT).Value) - Val(.Rows(X).Cells(COLDAMT).Value)
+                    .Rows(X).Cells(COLSALETAX).Value = Format((EXVal * Val(.Rows(X).Cells(COLSTRATE1).Value) / 100), "#0.00")
+                End If
 
                 GSTCGST = GSTCGST + Val(.Rows(X).Cells(COLCGSTAMT).Value)
                 GSTSGST = GSTSGST + Val(.Rows(X).Cells(COLSGSTAMT).Value)
