@@ -214,7 +214,7 @@ Public Class Frm_StoreItemsMaster
         TBLUperHU.Text = DGV1.CurrentRow.Cells(3).Value
         TBSTRate.Text = DGV1.CurrentRow.Cells(4).Value
         TBLStock.Text = DGV1.CurrentRow.Cells(5).Value
-        ComboBoxDept.Text = DGV1.CurrentRow.Cells(6).Value
+        ComboBoxDept.Text = GiveNull(DGV1.CurrentRow.Cells(6).Value, "", 0)
         ' The GL description and location come from outer joins or optional data and can be null,
         ' so they go through GiveNull.
         ComboboxGLAC.Text = GiveNull(DGV1.CurrentRow.Cells(7).Value, 1, 0)
@@ -264,11 +264,12 @@ Public Class Frm_StoreItemsMaster
         End If
         ' The previous values are read from the table row before the update overwrites it, so this
         ' text must be built before the row is changed.
-        Dim l_str As String = ComboBoxStores.Text.Trim & "-Item " & DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(0).ToString.Trim & " Edited" & _
+        Dim l_row As DataRow = CType(DGV1.CurrentRow.DataBoundItem, DataRowView).Row
+        Dim l_str As String = ComboBoxStores.Text.Trim & "-Item " & l_row(0).ToString.Trim & " Edited" & _
                              " -PREV->"
-        For i = 1 To 12
-            l_str = l_str & DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(i).ToString.Trim
-            If i <> 12 Then
+        For i = 1 To 13
+            l_str = l_str & l_row(i).ToString.Trim
+            If i <> 13 Then
                 l_str = l_str & ","
             End If
         Next
@@ -281,22 +282,22 @@ Public Class Frm_StoreItemsMaster
             ' The grid row is changed only after the UPDATE succeeds, so a failed update leaves
             ' the shown values as stored. Index 9 (the item's ctrlno) is never written here, so
             ' later edits and deletes still find the row.
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(0) = TBName.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(1) = TBLUName.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(2) = TBHUName.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(3) = TBLUperHU.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(4) = TBSTRate.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(5) = TBLStock.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(6) = ComboBoxDept.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(7) = ComboboxGLAC.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(8) = ComboboxGLAC.SelectedValue
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(10) = ComboBoxDept.SelectedValue
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(11) = TBLocation.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(12) = TBHSN.Text
-            DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(13) = PBCBITC.Text
+            l_row(0) = TBName.Text
+            l_row(1) = TBLUName.Text
+            l_row(2) = TBHUName.Text
+            l_row(3) = TBLUperHU.Text
+            l_row(4) = TBSTRate.Text
+            l_row(5) = TBLStock.Text
+            l_row(6) = ComboBoxDept.Text
+            l_row(7) = ComboboxGLAC.Text
+            l_row(8) = ComboboxGLAC.SelectedValue
+            l_row(10) = ComboBoxDept.SelectedValue
+            l_row(11) = TBLocation.Text
+            l_row(12) = TBHSN.Text
+            l_row(13) = PBCBITC.Text
             l_str = l_str & " Current->"
             For k = 1 To 13
-                l_str = l_str & DS.Tables("dgv").Rows(DGV1.CurrentRow.Index)(k).ToString.Trim & ","
+                l_str = l_str & l_row(k).ToString.Trim & ","
             Next
             ExecuteSQL("insert into acclog (narration,txntype) values ('" & Replace(l_str, "'", "''") & "',155)", 0, 999999999, "org")
             Call BCancel()
@@ -341,14 +342,14 @@ Public Class Frm_StoreItemsMaster
         End If
         Try
             ' ACTODT is the first day of the financial year, written as "dd MMM yyyy". After the
-            ' insert, ident_current gives the latest identity of storeitems, which is passed to
+            ' insert, scope_identity gives the identity of the row just inserted, which is passed to
             ' storecreateac and returned as cnt for the reader below.
             SQL = "declare @ctrlno numeric set nocount on INSERT INTO STOREITEMS (STORENO,storedept,INAME,LUNAME,HUNAME,LUPERHU,GLACTNO,ACTODT,strate,lstock,loc,hsn,itceligible)" & _
                    " VALUES (" & m_StoreNo & "," & ComboBoxDept.SelectedValue.ToString & _
                    ",'" & Replace(TBName.Text, "'", "''") & "','" & Replace(TBLUName.Text, "'", "''") & "','" & Replace(TBHUName.Text, "'", "''") & "'," & Val(TBLUperHU.Text) & "," & ComboboxGLAC.SelectedValue.ToString & _
                    ",'" & Format(BOFYFY(m_FY), "dd MMM yyyy") & "', " & Val(TBSTRate.Text) & ", " & Val(TBLStock.Text) & _
                    ",'" & MkSQLStr(TBLocation.Text) & "','" & Replace(TBHSN.Text, "'", "''") & "','" & Replace(PBCBITC.Text, "'", "''") & "')" & _
-                   " set nocount off select @ctrlno=ident_current('storeitems') exec storecreateac @ctrlno set nocount off select cnt =@ctrlno"
+                   " set nocount off select @ctrlno=scope_identity() exec storecreateac @ctrlno set nocount off select cnt =@ctrlno"
             Using l_con As New SqlConnection(CnString)
                 l_con.Open()
                 Dim l_sqlDR As SqlDataReader
@@ -547,6 +548,7 @@ Public Class Frm_StoreItemsMaster
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
         Dim l_ctrlno As Integer = DGV1.CurrentRow.Cells("ctrlno").Value
         ' Any storehist row for this item blocks deletion. If no row comes back, deletion goes
         ' ahead after the confirmation.
