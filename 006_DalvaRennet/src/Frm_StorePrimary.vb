@@ -71,7 +71,7 @@ Public Class Frm_StorePrimary
 
             ' Store numbers index ColorDICT, so they must fall within 0 to 100; colours follow the
             ' row order of the store table.
-            ColorDICT(DS.Tables("store").Rows(K)("storeno")) = Colour(K)
+            ColorDICT(DS.Tables("store").Rows(K)("storeno")) = Colour(K Mod 6)
 
 
         Next
@@ -123,10 +123,9 @@ Public Class Frm_StorePrimary
         End If
         Try
 
-            ExecuteSQL("exec SpStRewriteSTOpgbal " & DGV1.CurrentRow.Cells("ctrlno").Value, 1, 999999999, "org")
-            If IsError(Err) Then
-                MsgBox("---==||> D O N E <||==---", MsgBoxStyle.OkOnly)
-            End If
+            ' With NoMsg 0 a failure raises into the Catch below, so DONE shows only after success.
+            ExecuteSQL("exec SpStRewriteSTOpgbal " & DGV1.CurrentRow.Cells("ctrlno").Value, 0, 999999999, "org")
+            MsgBox("---==||> D O N E <||==---", MsgBoxStyle.OkOnly)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
