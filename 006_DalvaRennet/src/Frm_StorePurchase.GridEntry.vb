@@ -53,6 +53,8 @@ Partial Public Class Frm_StorePurchase
             Else
                 tb.DecLen = 2
             End If
+            RemoveHandler tb.KeyDown, AddressOf TBKeyDown
+            RemoveHandler tb.TextChanged, AddressOf TBTextChanged
             AddHandler tb.KeyDown, AddressOf TBKeyDown
             AddHandler tb.TextChanged, AddressOf TBTextChanged
         End If
