@@ -100,7 +100,7 @@ Partial Public Class Frm_StorePurchase
             ' follow spstpur's parameter order.
             SQL = "declare @bctrlno numeric " & IIf(mPurchaseOrder, "update storepurchaseorder set status='Y' where pono=" & Val(TBPONO.Text), "") & "  exec spstpur " & ComboBoxStores.SelectedValue.ToString & ",'" & FormatDate(DateTimePicker1.Value, "dd MMM yyyy") & "',"
             SQL = SQL & NTB & "," & Val(TBSaleTax.Text) & "," & bGstRegistered & "," & nPartyctrlno & ","
-            SQL = SQL & nDebtorctrlno & ",' " & Replace(TBInvoice.Text.Trim, "'", "''") & "','" & User.Name & "'," & Val(TBOTherCharges.Text) & "," & Val(TBDiscount.Text) & "," & Str(StmPrate) & ",@bctrlno out," & IIf(RBCashInHand.Checked, 0, 1) & ",'" & sToBeCharged & "'," & nGstReglist & ",'" & Replace(sSupplierName, "'", "''") & "','" & Replace(sSupplierGSTIN, "'", "''") & "' select bctrlno=@bctrlno"
+            SQL = SQL & nDebtorctrlno & ",'" & Replace(TBInvoice.Text.Trim, "'", "''") & "','" & User.Name & "'," & Val(TBOTherCharges.Text) & "," & Val(TBDiscount.Text) & "," & Str(StmPrate) & ",@bctrlno out," & IIf(RBCashInHand.Checked, 0, 1) & ",'" & sToBeCharged & "'," & nGstReglist & ",'" & Replace(sSupplierName, "'", "''") & "','" & Replace(sSupplierGSTIN, "'", "''") & "' select bctrlno=@bctrlno"
             ' With no row back, the sub exits before printing or issuing and keeps the entry on
             ' screen.
             Dim k As DataRow = GetDR(SQL, 0, 1)
