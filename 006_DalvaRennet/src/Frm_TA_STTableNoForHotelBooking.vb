@@ -74,6 +74,13 @@ Public Class Frm_TA_STTableNoForHotelBooking
     End Sub
 
     Public Sub BUpdate()
+        Dim DR As DataRow
+        ' Only one setting is allowed per outlet and service type, other than the row being edited.
+        DR = GetDRParams("if exists (select * from ta_servicetaxsetting where outlet=@outlet and servicetype=@servicetype and ctrlno<>@ctrlno) select cnt=1 else select cnt=0", New SqlClient.SqlParameter("@outlet", ComboBoxOutlet.SelectedValue), New SqlClient.SqlParameter("@servicetype", CB_ServiceName.SelectedIndex), New SqlClient.SqlParameter("@ctrlno", DGV1.CurrentRow.Cells("ctrlno").Value))
+        If DR("cnt") = 1 Then
+            MsgBox("The Table No for the selected SericeType for this outlet has already been set")
+            Exit Sub
+        End If
 
         ' The grid is disabled while editing, so the current row is still the row that BEdit
         ' loaded.
