@@ -73,6 +73,7 @@ Public Class Frm_TDCarsANDDrivers
 
         TBName.Enabled = True
         TBNumber.Enabled = True
+        DGV1.Enabled = False
         TBName.Text = DGV1.CurrentRow.Cells("name").Value
         TBNumber.Text = DGV1.CurrentRow.Cells("number").Value
         TBName.Focus()
