@@ -1477,14 +1477,19 @@ Module ModuleJALLELIN
         If TabControl1.SelectedIndex = e.Index Then
             br = New SolidBrush(tp.BackColor)
             g.FillRectangle(br, rec)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(s, TabControl1.Font, br, r, sf)
+            br.Dispose()
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, rec)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(s, TabControl1.Font, br, r, sf)
+            br.Dispose()
         End If
+        sf.Dispose()
 
     End Sub
     Public Function ToAlphaNumericOnly(ByVal input As String) As String
