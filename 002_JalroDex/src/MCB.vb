@@ -35,5 +35,6 @@ Public Class MCB
         objBrush = New SolidBrush(objColor)
         ' Items must convert to String or this throws.
         e.Graphics.DrawString(CType(Me.Items(e.Index), String), e.Font, objBrush, CType(e.Bounds.X, Single), CType(e.Bounds.Y, Single))
+        objBrush.Dispose()
     End Sub
 End Class
