@@ -81,6 +81,9 @@ Partial Public Class Frm_VPost_New
                             e.Graphics.FillRectangle(backColorBrush, e.CellBounds)
                             e.Graphics.DrawLine(gridLinePen, e.CellBounds.Left, e.CellBounds.Bottom - 1, e.CellBounds.Right - 1, e.CellBounds.Bottom - 1)
                             e.Graphics.DrawLine(gridLinePen, e.CellBounds.Right - 1, e.CellBounds.Top, e.CellBounds.Right - 1, e.CellBounds.Bottom)
+                            gridLinePen.Dispose()
+                            gridLineBrush.Dispose()
+                            backColorBrush.Dispose()
                             e.Graphics.DrawRectangle(Pens.Blue, newRect)
                             If e.Value IsNot Nothing Then
                                 ' Draw The Text
