@@ -93,7 +93,7 @@ Module Modulenew
                 End If
             Else
                 ' With no guest row for this checkout, nothing further is built.
-                Err.Raise(0, "Error in retrieving data")
+                Err.Raise(vbObjectError + 1, , "Error in retrieving data")
             End If
             dr.Close()
 
