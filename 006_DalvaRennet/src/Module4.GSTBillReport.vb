@@ -121,7 +121,7 @@ Partial Module Module4
             Else
                 ' With no guest row, this raises before the temp table exists. The Finally block
                 ' still disposes the connection and the error propagates to the caller.
-                Err.Raise(0, "Error in retrieving data")
+                Err.Raise(vbObjectError + 1, , "Error in retrieving data")
             End If
             dr.Close()
             ' The temp table name carries HostID so workstations don't share one table. It is
