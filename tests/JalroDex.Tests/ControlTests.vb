@@ -113,4 +113,50 @@ Public Class ControlTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TBNUmber_DecLenReached_DigitsStillGoBeforePoint_MinusOnlyInFront()
+        Dim TB As New TBNUmber
+        TB.NumOnly = TBNUmber.Numonly1.Decimal1
+        TB.DecLen = 2
+        Type(TB, "12.34")
+        TB.SelectionStart = 0
+        Type(TB, "9-")
+        Assert.Equal("912.34", TB.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PBTBList_DownArrow_PassesASecondEntryOfTheSameName()
+        Using F As New Form
+            Dim ListBox1 As New ListBox With {.Location = New Point(10, 100), .Size = New Size(200, 150)}
+            Dim PbList1 As New PBTBList With {.Location = New Point(10, 10), .Size = New Size(124, 25), .SHLSTBOX = True}
+            F.Controls.Add(PbList1)
+            F.Controls.Add(ListBox1)
+            PbList1.LSTWords = ListBox1
+            Dim DT As New DataTable
+            DT.Columns.Add("name")
+            For Each S As String In New String() {"Apple", "Apple", "Banana"}
+                DT.Rows.Add(S)
+            Next
+            F.Show()
+            ListBox1.DataSource = DT
+            ListBox1.DisplayMember = "name"
+            PbList1.RefreshDRV()
+            Press(PbList1.txtSelection, Keys.Down)
+            Press(PbList1.txtSelection, Keys.Down)
+            Assert.Equal(2, ListBox1.SelectedIndex)
+            Assert.Equal("Banana", PbList1.txtSelection.Text)
+        End Using
+    End Sub
+
+    ' Frm_EditKOT sets CRName from the stored bill and then calls ReSetValues; in room mode it is the free-food flag.
+    <Fact>
+    Public Sub KITPayment_ReSetValues_RestoresStoredFreeFoodFlag()
+        Using K As New KITPayment
+            K.MOP = 2
+            K.CRName = "YES"
+            K.ReSetValues()
+            Assert.True(K.FFCheckBox.Checked)
+        End Using
+    End Sub
+
 End Class
