@@ -111,4 +111,11 @@ Public Class UpgradeTests
         Assert.Null(F.GetDR("exec spupdusr 'ADMIN','1',0,1,0,'',''"))
         Assert.Contains(Log(F), Function(L) L.Contains("Computer name is blank"))
     End Sub
+
+    <Fact>
+    Public Sub IsFieldLooksForImagesColumnsInTheImagesDatabase()
+        Dim F As Form1 = Upgraded(NewName())
+        Assert.True(F.IsField("pctrlno", "gimageref", 1))
+        Assert.False(F.IsField("imagenote", "gimageref", 1, 1))
+    End Sub
 End Class
