@@ -54,4 +54,23 @@ Public Class OpenedFormsAccountsTests
         Dim Row As DataGridViewRow = F.Grid1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow)
         Assert.Equal({"1", "1500.00", "Cash", "103"}, {CStr(Row.Cells("Receipt NO").Value), CStr(Row.Cells("Amount").Value), CStr(Row.Cells("MOP").Value), CStr(Row.Cells("Room No").Value)})
     End Sub
+
+    <Fact>
+    Public Sub AdvanceRegisterShowsTheResidentsAdvanceAsItOpens()
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               Dim A As Frm_Advance = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault(Function(X) X.Visible)
+                               If A Is Nothing Then Exit Sub
+                               T.Stop()
+                               A.TBAmount.Text = "1500"
+                               Harness.Answers.Enqueue(DialogResult.Yes)
+                               A.ButtonUpdate.PerformClick()
+                           End Sub
+        T.Start()
+        ChartAt103().ReceiveAdvanceToolStripMenuItem.PerformClick()
+        Dim F As Frm_AdvRegister = DalvaRen.net.My.MyProject.Forms.Frm_AdvRegister
+        LoadForm(F)
+        Assert.Equal("1500.00", F.Label2.Text)
+        Assert.True(F.ButtonPrint.Enabled)
+    End Sub
 End Class
