@@ -35,9 +35,9 @@ Partial Module Module4
                 MsgBox("Invalid PHONE NUMBER...Phone number must be of minimum 10 digit length. Use commas to add multiple phone numbers...Not Archieved")
                 Exit Sub
             End If
-            ' The insert and the ident_current read run in one batch, so the new archive key comes
+            ' The insert and the scope_identity read run in one batch, so the new archive key comes
             ' back with the insert.
-            SQL = " set nocount off insert into guestad (address,name,add1,add2,add3,city,state,pin,phone,fax,email,idtype,idno,carno,dobm,dobd,domm,domd) select address,name,add1,add2,add3,city,state,pin,phone,fax,email,idtype,idno,carno,dobm,dobd,domm,domd from guest where gno=" & mGNO & " select CNO=ident_current('guestad')"
+            SQL = " set nocount off insert into guestad (address,name,add1,add2,add3,city,state,pin,phone,fax,email,idtype,idno,carno,dobm,dobd,domm,domd) select address,name,add1,add2,add3,city,state,pin,phone,fax,email,idtype,idno,carno,dobm,dobd,domm,domd from guest where gno=" & mGNO & " select CNO=scope_identity()"
             G_LCNo = GetDR(SQL)("CNO")
             ' Links the guest to the archived row.
             ExecuteSQL("update guest set cno = " & G_LCNo & " where gno=" & mGNO)
