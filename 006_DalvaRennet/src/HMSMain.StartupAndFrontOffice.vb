@@ -37,14 +37,14 @@ Partial Public Class HMSMain
         Try
             ' The not-exists guard means repeated startups add no further 'Direct' row.
             ExecuteSQL("if not exists (select * from mktmgr) insert into mktmgr (name,doj) values ('Direct',getdate())", 0, 999999999, "org")
-            ' Seeds one doorcust row only when the table is empty. IDENT_CURRENT picks up the
+            ' Seeds one doorcust row only when the table is empty. scope_identity picks up the
             ' identity of that insert so doorcust_id can link the phone number to it. Both seeds
             ' share this Try, so if the first one fails the second is not run.
             ExecuteSQL("declare @ctl numeric " & _
             "if not exists(select * from doorcust) " & _
             "begin " & _
                 "insert into doorcust(name,add1,area,phone) values ('jallelin','12 Sample Road', 'Sample Colony,Sample City','5550100000') " & _
-                "set @ctl=IDENT_CURRENT('doorcust') " & _
+                "set @ctl=scope_identity() " & _
                 "insert into doorcust_id (id,ctrlno) values ('5550100000',@ctl) " & _
                 "end", 0, 999999999, "org")
         Catch ex As Exception
