@@ -109,7 +109,7 @@ Partial Public Class RMSMain
                        "if not exists(select * from doorcust) begin " &
                        "insert into doorcust(name,add1,area,phone) " &
                        "values ('jallelin','12 Sample Street', 'Sample Town,Sample City','5550100100') " &
-                       "set @ctl=IDENT_CURRENT('doorcust') insert into doorcust_id (id,ctrlno) values ('5550100100',@ctl) end", 0, 999999999, "org")
+                       "set @ctl=scope_identity() insert into doorcust_id (id,ctrlno) values ('5550100100',@ctl) end", 0, 999999999, "org")
         Catch ex As Exception
             ' A failure is only reported. The main window still loads.
             MsgBox("DoorCust Insertion failed" & ControlChars.Cr & ex.Message)
