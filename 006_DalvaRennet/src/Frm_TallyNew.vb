@@ -62,9 +62,9 @@ Public Class Frm_TallyNew
         SetCatelog(Me, 1, ComboBoxCompany.SelectedIndex, "NIL")
         DRV = CType(ComboBoxCompany.SelectedItem, DataRowView)
         Me.M_Company = DRV.Item("company")
-        ' While this is set, the FY handler exits, so changing company keeps the current date
-        ' range instead of resetting it to the new year.
+        ' While this is set, the FY handler exits; the date range is reset to the new year below.
         Initializing1 = True
+        Try
         Using Cn As New SqlClient.SqlConnection(CnString)
             Cn.Open()
             Dim DA As New SqlClient.SqlDataAdapter("select *,description as fyname from finyear where company = " & M_Company & " order by fy desc", Cn)
@@ -78,9 +78,14 @@ Public Class Frm_TallyNew
             ComboBoxFY.SelectedIndex = 0
             DRV = CType(ComboBoxFY.SelectedItem, DataRowView)
             Me.M_FY = DRV.Item("fy")
+            ActiveDPNet1.DP1.Value = BOFYFY(M_FY)
+            ActiveDPNet1.DP2.Value = EofyFY(M_FY)
             Initializing1 = False ' Enable  reaction to changes 
             UpdtGrid()
         End Using
+        Finally
+            Initializing1 = False
+        End Try
     End Sub
 
     Private Sub Frm_TallyNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
