@@ -105,6 +105,7 @@ Public Class Frm_BalanceTrFr
         ' While the year list is rebound, this suppresses the year handler, so the selected index
         ' is not saved and the accounts are not reloaded more than once.
         Initializing1 = True
+        Try
         Using CON As New SqlConnection(CnString)
             CON.Open()
             ' Fill appends to an existing table, so the old company's years are cleared first. The
@@ -122,6 +123,9 @@ Public Class Frm_BalanceTrFr
             Initializing1 = False
             UpDtGrid()
         End Using
+        Finally
+            Initializing1 = False
+        End Try
     End Sub
 
     Private Sub ComboBoxFY_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxFY.SelectedIndexChanged
