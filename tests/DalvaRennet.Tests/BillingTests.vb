@@ -174,6 +174,20 @@ Public Class BillingTests
         Assert.Equal(200D, CDec(Harness.Scalar("select foodbill from billhist1 where cno=1")))
     End Sub
 
+    ' A night without a taxable amount (NULL) is modified like any other.
+    <Fact>
+    Public Sub BillModifyChangesTheRentOfANightWithoutATaxableAmount()
+        Dim F = OpenBillModify()
+        Harness.Scalar("update billhist set taxable=null where cno=1")
+        F.TBBNO.Text = "11"
+        F.ButtonSubmit.PerformClick()
+        Harness.Messages.Clear()
+        F.TbRent.Text = "800"
+        F.ButtonSingle.PerformClick()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(1800D, CDec(Harness.Scalar("select sum(total) from billhist where cno=1")))
+    End Sub
+
     <Fact>
     Public Sub BillModifyUpdatesAllNightsOfTheSameRent()
         Dim F = OpenBillModify()
