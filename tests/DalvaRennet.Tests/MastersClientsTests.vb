@@ -155,4 +155,23 @@ Public Class MastersClientsTests
         Dim R = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) Not X.IsNewRow)
         Assert.Equal(50, CInt(R.Cells("Quantity").Value))
     End Sub
+    <Fact>
+    Public Sub CouponDetailsCountTheEncashedCouponsOfABook()
+        Main.NewAccountOpeningToolStripMenuItem.PerformClick()
+        Dim A As Frm_CouponPrePaidNewAccount = DalvaRen.net.My.MyProject.Forms.Frm_CouponPrePaidNewAccount
+        A.RadioButton1.Checked = True
+        A.TBName.Text = "ACME TRAVELS"
+        A.TBEmail.Text = "acme@example.com"
+        A.ButtonRegister.PerformClick()
+        A.Close()
+        Harness.Scalar("insert into prepaidcoupons (cno,fromno,tono,sdt,edt,denomination,finalamount) select ctrlno,101,150,getdate(),dateadd(m,6,getdate()),'100',5000 from prepaidcouponmaster where name='ACME TRAVELS'")
+        ' Coupon 105 of the book, numbered as the client's number in five digits and the coupon's in six, was encashed.
+        Dim Cno As Integer = CInt(Harness.Scalar("select ctrlno from prepaidcouponmaster where name='ACME TRAVELS'"))
+        Harness.Scalar("insert into prepaidhist (couponno,txndt,amt,series) values ('" & Cno.ToString("00000") & "000105',getdate(),100,'')")
+        Main.UpdatePrePaidCouponDetailsToolStripMenuItem.PerformClick()
+        Dim F As Frm_CouponStock = DalvaRen.net.My.MyProject.Forms.Frm_CouponStock
+        F.ComboBoxClient.SelectedIndex = F.ComboBoxClient.FindStringExact("ACME TRAVELS")
+        F.Button1.PerformClick()
+        Assert.Equal(1, CInt(F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) Not X.IsNewRow).Cells("Encashed").Value))
+    End Sub
 End Class
