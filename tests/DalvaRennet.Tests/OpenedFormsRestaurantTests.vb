@@ -93,4 +93,25 @@ Public Class OpenedFormsRestaurantTests
         Assert.Equal("6", CStr(Harness.Scalar("select pend_code from currentkot")).Trim)
         Assert.Equal("6", CStr(K.Grid1.Rows(0).Cells("pend_code").Value).Trim)
     End Sub
+
+    <Fact>
+    Public Sub AnEditedBillKeepsItsItemPrices()
+        Harness.Scalar("exec spkblnew 1,'5'")
+        DalvaRen.net.My.MyProject.Forms.HMSMain.TSBSalesF12.PerformClick()
+        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
+        S.Grid1.CurrentCell = S.Grid1.Rows(0).Cells(1)
+        Dim Closer As New Timer With {.Interval = 300}
+        AddHandler Closer.Tick, Sub()
+                                    Dim Open = Application.OpenForms.Cast(Of Form).ToList
+                                    Dim E As Frm_EditKOT = Open.OfType(Of Frm_EditKOT).FirstOrDefault
+                                    If E Is Nothing OrElse Not E.Visible OrElse Open.Any(Function(F) F.GetType.Name = "MessageBoxForm") Then Exit Sub
+                                    Closer.Stop()
+                                    E.ButtonNext.PerformClick()
+                                    Harness.Answers.Enqueue(DialogResult.Yes)
+                                    E.ButtonFinish.PerformClick()
+                                End Sub
+        Closer.Start()
+        S.TSMEdit.PerformClick()
+        Assert.Equal(80D, CDec(Harness.Scalar("select rate from kithist")))
+    End Sub
 End Class
