@@ -25,6 +25,7 @@ Public Class Frm_GCOmpanyNew
         TBPhone.ReadOnly = True
         TBContactPerson.ReadOnly = True
         TBTerms.ReadOnly = True
+        TBGSTIN.ReadOnly = True
         CBGateWay.Enabled = False
         CBOnlineAllowed.Enabled = False
         FillTB()
