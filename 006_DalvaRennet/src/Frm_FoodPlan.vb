@@ -44,7 +44,9 @@ Public Class Frm_FoodPlan
                 TOBJ = RPT.ReportDefinition.ReportObjects("title")
                 TOBJ.Text = "Food Plan and Pax Report for the period from " & fromDate & " to " & toDate
             End Using
+            Dim OldRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
             Me.CrystalReportViewer1.ReportSource = RPT
+            If OldRpt IsNot Nothing Then OldRpt.Close() : OldRpt.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
