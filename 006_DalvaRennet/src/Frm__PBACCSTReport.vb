@@ -42,7 +42,9 @@ Public Class Frm__PBACCSTReport
         TR = RPT.ReportDefinition.ReportObjects("todate")
         TR.Text = "To " & Format(ADP1.DP2.Value, "dd MMM yyyy")
 
+        Dim OldRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CV1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         CV1.ReportSource = RPT
+        If OldRpt IsNot Nothing Then OldRpt.Close() : OldRpt.Dispose()
 
     End Sub
 End Class
