@@ -375,9 +375,9 @@ Partial Public Class Frm_KitchenNEW
                 End If
             End If
         ElseIf e.KeyCode = Keys.Insert Then
-            ' The default packing charge is filled only when the amount is empty or zero, and
-            ' always uses today's date.
-            If Val(TBPCAmt.Text) = 0 Then TBPCAmt.Text = GetPkgChgsDefaultAmt(Format(Now, "dd MMM yyyy"), m_STTableNo, "sttabler")
+            ' The default packing charge is filled only when the amount and the percentage are
+            ' empty or zero, and always uses today's date.
+            If Val(TBPCAmt.Text) = 0 And Val(TBPCP.Text) = 0 Then TBPCAmt.Text = GetPkgChgsDefaultAmt(Format(Now, "dd MMM yyyy"), m_STTableNo, "sttabler")
             FocusControlsF()
         End If
     End Sub
