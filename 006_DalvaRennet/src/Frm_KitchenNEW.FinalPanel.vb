@@ -183,11 +183,10 @@ Partial Public Class Frm_KitchenNEW
     Private Sub TextBox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
         ' Item 0 must already exist, because it mirrors the typed text.
         CheckedListBox1.Items(0) = TextBox4.Text
-        Dim str1 As String = Grid1.CurrentRow.Cells("str1").Value
+        Dim str1 As String = Convert.ToString(Grid1.CurrentRow.Cells("str1").Value)
         ' The text before the first "***" in str1 is replaced by the typed text, and the rest is
-        ' kept. str1 must contain "***": otherwise IndexOf returns -1 and Substring throws. A null
-        ' cell also throws.
-        str1 = TextBox4.Text + str1.Substring(str1.IndexOf("***"))
+        ' kept. Without "***" (or in an empty cell) the typed text is the whole value.
+        If str1.IndexOf("***") >= 0 Then str1 = TextBox4.Text + str1.Substring(str1.IndexOf("***")) Else str1 = TextBox4.Text
         Grid1.CurrentRow.Cells("str1").Value = str1
     End Sub
     Private Sub KotText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
