@@ -59,8 +59,8 @@ Public Class Frm_F12Sales
             ComboBox1.DisplayMember = "olname"
             ComboBox1.ValueMember = "ocode"
             ' Restores the outlet index saved by SetCatelog under key 1 in
-            ' ComboBox1_SelectedIndexChanged.
-            ComboBox1.SelectedIndex = GetCatelog(Me, 1, 0)
+            ' ComboBox1_SelectedIndexChanged, while that index is still in the list.
+            If GetCatelog(Me, 1, 0) < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = GetCatelog(Me, 1, 0)
             drv = ComboBox1.SelectedItem
             g_outlet = drv.Item("ocode")
             ComboBox2.SelectedIndex = 0
