@@ -311,4 +311,18 @@ Public Class RunningOrderTests
         Assert.Equal(0, DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final.Grid1.Rows.Count)
         Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception")))
     End Sub
+
+    ' Transfer Table from table 5 to table 5 (Frm_KOT_Final) leaves the table's order as it was.
+    <Fact>
+    Public Sub ATableTransferredToItselfKeepsItsOrder()
+        SetUpRestaurant()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        F.CBFromTable.SelectedIndex = F.CBFromTable.FindStringExact("5")
+        F.CBToTable.SelectedIndex = F.CBToTable.FindStringExact("5")
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        GetType(Frm_KOT_Final).GetMethod("Button2_Click_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Button2, EventArgs.Empty})
+        Assert.Equal(2, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1 and pend_code='5'")))
+    End Sub
 End Class
