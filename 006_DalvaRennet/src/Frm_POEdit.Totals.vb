@@ -49,8 +49,8 @@ Partial Public Class Frm_POEdit
         Dim excTOT As Decimal = 0
         Dim tcsTOT As Decimal = 0
         For X = 0 To Grid1.Rows.Count - 1
-            If Val(Grid1.Rows(X).Cells(9).Value) <> 0 Then
-                ' Only rows with a nonzero cell 9 get cell 8 recalculated, as cell 9 divided
+            If Val(Grid1.Rows(X).Cells(9).Value) <> 0 AndAlso Val(Grid1.Rows(X).Cells(6).Value) <> 0 Then
+                ' Only rows with nonzero cells 9 and 6 get cell 8 recalculated, as cell 9 divided
                 ' by cell 6: 250 / 10 gives 25.00.
                 Grid1.Rows(X).Cells(8).Value = Format(Val(Grid1.Rows(X).Cells(9).Value) / Val(Grid1.Rows(X).Cells(6).Value), "#0.00")
             End If
@@ -78,7 +78,7 @@ Partial Public Class Frm_POEdit
                 EXVal = Val(Grid1.Rows(X).Cells(9).Value) + Val(Grid1.Rows(X).Cells(COLEXCISEAMT).Value) + Val(Grid1.Rows(X).Cells(COLTCSAMT).Value) - Val(Grid1.Rows(X).Cells(COLDAMT).Value)
             End If
             ' The VAT rate is worked back from the entered amount: 47.50 on 950 gives 5.00.
-            Grid1.Rows(X).Cells(COLSTRATE1).Value = Format((Val(Grid1.Rows(X).Cells(COLSALETAX).Value) / EXVal) * 100, "#0.00")
+            If EXVal <> 0 Then Grid1.Rows(X).Cells(COLSTRATE1).Value = Format((Val(Grid1.Rows(X).Cells(COLSALETAX).Value) / EXVal) * 100, "#0.00")
 
 
             ' Unlike the VAT base, the discount is not taken off here.
@@ -92,7 +92,7 @@ Partial Public Class Frm_POEdit
             End If
 
             ' The TCS rate is worked back from the TCS amount: 10 on 1000 gives 1.00.
-            Grid1.Rows(X).Cells(COLTCSRATE).Value = Format((Val(Grid1.Rows(X).Cells(COLTCSAMT).Value) / TDSVal) * 100, "#0.00")
+            If TDSVal <> 0 Then Grid1.Rows(X).Cells(COLTCSRATE).Value = Format((Val(Grid1.Rows(X).Cells(COLTCSAMT).Value) / TDSVal) * 100, "#0.00")
 
 
             ' Totals add the rounded cell values, so they agree with what the grid shows.
