@@ -131,8 +131,8 @@ Partial Public Class Frm_POCreate
 
     End Sub
     ''' <summary>
-    ''' Enter walks a fixed column order. From 20 it jumps to cess at 24, so the sales tax columns
-    ''' 22 and 23 are reached only by other moves. Columns 2, 3, 5, 7, 14–16 and 21 are skipped.
+    ''' Enter walks a fixed column order, from 20 through the sales tax columns 22 and 23 to cess
+    ''' at 24. Columns 2, 3, 5, 7, 14–16 and 21 are skipped.
     ''' </summary>
     Private Sub TBKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid1.KeyDown
         If e.KeyCode = Keys.Enter Then
@@ -164,7 +164,7 @@ Partial Public Class Frm_POCreate
                 Case 19
                     Grid1.CurrentCell = Grid1.Item(COLIGSTAMT, Grid1.CurrentRow.Index)
                 Case 20
-                    Grid1.CurrentCell = Grid1.Item(COLCESSRATE, Grid1.CurrentRow.Index)
+                    Grid1.CurrentCell = Grid1.Item(COLSTRATE1, Grid1.CurrentRow.Index)
                 Case 22
                     Grid1.CurrentCell = Grid1.Item(COLSALETAX, Grid1.CurrentRow.Index)
                 Case 23
@@ -282,9 +282,8 @@ Partial Public Class Frm_POCreate
     Public Sub LC(ByVal x As Integer, ByVal ccol As Integer)
         Select Case ccol
             Case 3
-                ' Val returns Double, so a blank or zero cell 16 yields infinity or NaN here
-                ' instead of raising an error.
-                Grid1.Rows(x).Cells(6).Value = Format(Val(Grid1.Rows(x).Cells(4).Value) / Val(Grid1.Rows(x).Cells(16).Value), "#0.0000")
+                ' When cell 16 is zero or blank, cell 6 keeps its existing value.
+                If Val(Grid1.Rows(x).Cells(16).Value) <> 0 Then Grid1.Rows(x).Cells(6).Value = Format(Val(Grid1.Rows(x).Cells(4).Value) / Val(Grid1.Rows(x).Cells(16).Value), "#0.0000")
             Case 5
                 Grid1.Rows(x).Cells(4).Value = Format(Math.Round(Val(Grid1.Rows(x).Cells(6).Value) * Val(Grid1.Rows(x).Cells(16).Value), Rnd), mFMT)
             Case 8
