@@ -407,10 +407,12 @@ Public Class Frm_VCH_Edit
         If Grid1.CurrentCell.ColumnIndex = 3 Then
             Dim t As JalroDex.TBNUmber = CType(e.Control, JalroDex.TBNUmber)
             t.NumOnly = JalroDex.TBNUmber.Numonly1.NumOnly_N
+            RemoveHandler t.KeyDown, AddressOf TBKeyDown
             AddHandler t.KeyDown, AddressOf TBKeyDown
         End If
         If Grid1.CurrentCell.ColumnIndex = 0 Then
             Dim t As ComboBox = CType(e.Control, ComboBox)
+            RemoveHandler t.KeyDown, AddressOf CBKeyDown
             AddHandler t.KeyDown, AddressOf CBKeyDown
         End If
     End Sub
