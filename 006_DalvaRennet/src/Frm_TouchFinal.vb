@@ -296,6 +296,7 @@ Public Class Frm_TouchFinal
         ' Column 1 is Discount, and its editing control is a TBNUmber.
         If Grid3.CurrentCell.ColumnIndex = 1 Then
             Dim tb As JalroDex.TBNUmber = CType(e.Control, JalroDex.TBNUmber)
+            RemoveHandler tb.TextChanged, AddressOf ChangeTB
             AddHandler tb.TextChanged, AddressOf ChangeTB
         End If
     End Sub
