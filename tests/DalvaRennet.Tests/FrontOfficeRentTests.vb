@@ -88,4 +88,18 @@ Public Class FrontOfficeRentTests
         Assert.NotEmpty(Days)
         Assert.All(Days, Sub(D) Assert.Equal(500D, CDec(D(2))))
     End Sub
+
+    ' Quick Check-In's Rent + Other Charges (LT option 2) takes the room's tariff for the guests entered: rent2 for two.
+    <Fact>
+    Public Sub RentPlusOtherChargesTakesTheTariffForTheGuests()
+        EnterRooms()
+        ChartAt("101").QuickCheckInToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_QCheckUNew).Single
+        F.TbNumberNGName.Text = "RAVI KUMAR"
+        F.ButtonNGNext1.PerformClick()
+        F.TbNumber2Male.Text = "2"
+        F.TbNumber2Rent.Text = "1800"
+        F.ComboBoxLT.SelectedIndex = 2
+        Assert.Equal(1800D, CDec(F.Label2NettRent.Text))
+    End Sub
 End Class
