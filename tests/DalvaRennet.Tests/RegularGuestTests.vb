@@ -34,4 +34,20 @@ Public Class RegularGuestTests
         Assert.Equal("Ravi Kumar", CStr(R.Cells("Name").Value).Trim)
         Assert.Equal(1, CInt(R.Cells("Visits").Value))
     End Sub
+
+    ' A guest checked in without a phone number is shown no regular guest's likes: an empty phone matches no one.
+    <Fact>
+    Public Sub AGuestWithoutAPhoneIsShownNoOtherGuestsLikes()
+        FrontOfficeSteps.EnterRooms()
+        Harness.Scalar("insert into guestad (cno,name,phone,likes) values (9,'ARJUN PILLAI','9847000000','SEA VIEW')")
+        Dim Shown As Boolean = False
+        Dim L = DalvaRen.net.My.MyProject.Forms.Frm_GuestLikes
+        AddHandler L.Load, Sub()
+                               Shown = True
+                               L.BeginInvoke(New MethodInvoker(AddressOf L.Close))
+                           End Sub
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        Assert.False(Shown)
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from guest where rno=101")))
+    End Sub
 End Class
