@@ -117,7 +117,7 @@ Public Class Frm_SUBGL_Revival
             Next
             For x As Integer = 0 To DGV1.Rows.Count - 1
                 If Val(DGV1.Rows(x).Cells("reverseamt").Value) <> 0 Then
-                    SQL += " update vouchers set totamt_balance=totamt_balance+" & Val(DGV1.Rows(x).Cells("reverseamt").Value) & ",billdate_closedate=null where txnno=" & DGV1.Rows(x).Cells("txnno").Value & " if @@error<>0 goto e_error "
+                    SQL += " update vouchers set totamt_balance=totamt_balance+" & Val(DGV1.Rows(x).Cells("reverseamt").Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",billdate_closedate=null where txnno=" & DGV1.Rows(x).Cells("txnno").Value & " if @@error<>0 goto e_error "
                 End If
             Next
             If SQL.Length > 20 Then
@@ -147,8 +147,8 @@ Public Class Frm_SUBGL_Revival
     End Sub
 
     Private Sub DGV2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV2.CellContentClick
-        m_osamt = 0
         If e.ColumnIndex = 0 Then
+            m_osamt = 0
             DGV2.CurrentRow.Cells("chk").Value = IIf(GiveNull(DGV2.CurrentRow.Cells("chk").Value, False, 0) = False, True, False)
             For x As Integer = 0 To DGV2.Rows.Count - 1
                 If DGV2.Rows(x).Cells("chk").Value Then m_osamt = m_osamt + (Val(DGV2.Rows(x).Cells("oamt").Value) - Val(DGV2.Rows(x).Cells("balancec").Value))
