@@ -682,7 +682,7 @@ Partial Public Class Frm_QCheckUNew
            DoCalculateCommission()
        End If
 
-       TBGSTIN.Text = DRV.Item("gstin")
+       TBGSTIN.Text = DRV.Item("gstin").ToString()
        ' The marketing manager's name is looked up by the company's mktmgr control number, and
        ' the same number selects the manager in CBMGR.
        Dim DRMgr As DataRow = GetDR("select * from mktmgr where ctrlno=" & DRV.Item("mktmgr"), 0, 1000000)
