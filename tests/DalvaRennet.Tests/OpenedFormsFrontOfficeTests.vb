@@ -76,6 +76,25 @@ Public Class OpenedFormsFrontOfficeTests
         Assert.Equal(1, CInt(Harness.Scalar("select arrivedrooms from sptbrs1")))
     End Sub
 
+    ' The one-room booking once marked arrived takes no second checked-in guest: the dialog says so and the booking
+    ' stays at one arrived room.
+    <Fact>
+    Public Sub MarkArrivedTakesNoMoreRoomsThanAreLeftToArrive()
+        Harness.Scalar("insert into room (rno,rnoa,roomwing,roomtype,gno) values (102,'102',1,'DELUXE',2) " &
+            "insert into guest (gno,eno,rno,name,ci_date,rent,male) values (2,2,102,'RAVI',getdate(),1500,1)")
+        For Each Pass In {1, 2}
+            FromRegister(Of Frm_ResMarkArrived)(Function(R) R.MarkArrivedToolStripMenuItem,
+                         Sub(A)
+                             A.ListView1.Items(0).Checked = True
+                             Harness.Answers.Enqueue(DialogResult.Yes)
+                             A.ButtonUpdate.PerformClick()
+                         End Sub)
+        Next
+        Harness.Answers.Clear()
+        Assert.Contains("You have selected more than reserved rooms", Harness.Messages)
+        Assert.Equal(1, CInt(Harness.Scalar("select arrivedrooms from sptbrs1")))
+    End Sub
+
     ' The OTA commission edit opened from the register, recalculated at 10%: the commission amount it shows.
     Private Function CommissionAtTenPercent() As String
         Dim Amount As String = ""
