@@ -92,7 +92,7 @@ Partial Public Class Frm_StorePurchase
                 Grid1.CurrentRow.Cells(4).Value = Format(Math.Round(Val(CType(Grid1.EditingControl, JalroDex.TBNUmber).Text) * Grid1.CurrentRow.Cells(16).Value, Rnd), mFMT)
             ElseIf Grid1.CurrentCell.ColumnIndex = 4 Then
                 ' The reverse conversion keeps four decimals: 25 with a factor of 10 gives 2.5000.
-                Grid1.CurrentRow.Cells(6).Value = Format(Val(CType(Grid1.EditingControl, JalroDex.TBNUmber).Text) / Grid1.CurrentRow.Cells(16).Value, "#0.0000")
+                If Val(Grid1.CurrentRow.Cells(16).Value) <> 0 Then Grid1.CurrentRow.Cells(6).Value = Format(Val(CType(Grid1.EditingControl, JalroDex.TBNUmber).Text) / Val(Grid1.CurrentRow.Cells(16).Value), "#0.0000")
             ElseIf Grid1.CurrentCell.ColumnIndex = 8 Then
                 ' Rate times column 6 gives the amount: 12.50 × 4 = 50.00.
                 Grid1.CurrentRow.Cells(9).Value = Format(Val(CType(Grid1.EditingControl, JalroDex.TBNUmber).Text) * Grid1.CurrentRow.Cells(6).Value, "#0.00")
