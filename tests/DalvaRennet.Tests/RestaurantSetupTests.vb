@@ -247,6 +247,14 @@ Public Class RestaurantSetupTests
     End Sub
 
     <Fact>
+    Public Sub SettingsAreSavedWithAStoreAndNeitherTCSOptionChecked()
+        Harness.Scalar("insert into store (storeno,storename,company) values (1,'MAIN STORE',1)")
+        Dim F = OpenSettings()
+        F.ButtonUpdate.PerformClick()
+        Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Changes Effected Successfully"))
+    End Sub
+
+    <Fact>
     Public Sub ATestMailNeedsAnAddress()
         Dim F = OpenSettings()
         F.TBUsers.SelectedTab = F.TabPageMisc
