@@ -164,6 +164,15 @@ Public Class RestaurantOutletsTests
     End Sub
 
     <Fact>
+    Public Sub TheTimewiseReportOfADayWithoutSalesShowsItsTotals()
+        Dim S = Open(Of Frm_SaleTimeWise)(Main.CSalesReportTimewiseToolStripMenuItem)
+        S.ButtonGenerate.PerformClick()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal("Totals :", CStr(S.DGV1.Rows(0).Cells(0).Value).Trim)
+        Assert.True(S.ButtonPrintWin.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub ABillsModeChangedFromF12MovesItsVoucher()
         AddWaiter("RAJU")
         AddItemAndSettings("TOMATO SOUP", "80")
