@@ -143,4 +143,17 @@ Public Class ServiceBTests
         Assert.Equal(#6/10/2027#, CDate(Harness.Scalar("select p.sdt from ta_rentperiod r join ta_rateperiod p on p.ctrlno=r.tableno where r.ratesingle=4500")))
         Assert.Equal("EP", CStr(Harness.Scalar("select g.name from ta_rentperiod r join gfoodplan g on g.plantype=r.foodplan")))
     End Sub
+
+    <Fact>
+    Public Sub ACancelledServiceCItemIsLeftOutOfTheBill()
+        Dim Day As String = Format(Now.Date, "dd MMM yyyy")
+        Harness.Scalar("insert into phoutlet (name,running,sttableno) values ('SERVICE C',1,0) " &
+            "insert into room (rno,rnoa,gno) values (101,'101',1) insert into guest (gno,eno,rno,name,ci_date) values (1,1,101,'RAVI KUMAR','" & Day & "') " &
+            "insert into servicecbill (gno,status,txndt) values (1,'','" & Day & "') " &
+            "insert into servicechist (bctrlno,name,rate,qty,status) values (1,'IRONING',100,1,'') insert into servicechist (bctrlno,name,rate,qty,status) values (1,'LAUNDRY',50,1,'C')")
+        Main.AServiceCBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_ServiceCBilling = DalvaRen.net.My.MyProject.Forms.Frm_ServiceCBilling
+        F.UpdateDGV3()
+        Assert.Equal("100.00", F.Labeltotal.Text)
+    End Sub
 End Class
