@@ -1193,6 +1193,7 @@ CREATE TABLE gcompany (
     [add3] varchar(500) NULL DEFAULT '',
     [city] varchar(100) NULL DEFAULT '',
     [commeligibility] decimal(18,2) NULL DEFAULT 0,
+    [commglactno] int NULL DEFAULT 0,
     [commgstratetable] money NULL DEFAULT 0,
     [commratetable] money NULL DEFAULT 0,
     [commtcsratetable] money NULL DEFAULT 0,
