@@ -173,7 +173,7 @@ Public Class Frm_RentPeriod
         "set nocount on  " & _
         "insert into rentperiod (sdt,edt,rtype) values (" & SDT & ") " & _
         "set nocount off " & _
-        "select @cnt=ident_current('rentperiod')  " & _
+        "select @cnt=scope_identity()  " & _
         "if not exists(select * from rentperiod where rtype=" & CB1.SelectedValue & " and datediff(d,'1/1/2000',edt) <> datediff(d,'1/1/2000','" & FormatDate(DateTimePicker2.Value, "dd MMM yyyy") & "')) " & _
         "insert into rentmaster (rtypectrlno,rno,rent1,rent2,renti1,renti2) select @cnt,rno,rent1,rent2,rent1,rent2 from room else " & _
         " insert into rentmaster (rtypectrlno,rno,rent1,rent2,renti1,renti2) select @cnt,rno,rent1,rent2,renti1,renti2 from rentmaster where rtypectrlno=(select ctrlno from rentperiod where rtype=" & CB1.SelectedValue & " and datediff(d,'1/1/2000',edt)=datediff(d,'1/1/2000',(select max(edt) from rentperiod where rtype=" & CB1.SelectedValue & " and datediff(d,'1/1/2000',edt) <> datediff(d,'1/1/2000','" & FormatDate(DateTimePicker2.Value, "dd MMM yyyy") & "'))))"
