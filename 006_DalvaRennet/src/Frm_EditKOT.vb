@@ -316,7 +316,7 @@ Public Class Frm_EditKOT
                 If m_Roff > 0.5 Then
                     m_Roff = 1 - m_Roff
                     m_rofftype = "C"
-                ElseIf m_Roff = 50 Then
+                ElseIf m_Roff = 0.5 Then
                     m_Roff = 0
                 End If
             End If
