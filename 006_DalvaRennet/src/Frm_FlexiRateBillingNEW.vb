@@ -211,7 +211,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
                 If CDbl(m_rOff) > 0.5 Then
                     m_rOff = 1 - m_rOff
                     m_ROffType = "C"
-                ElseIf m_rOff = 50 Then
+                ElseIf m_rOff = 0.5 Then
                     m_rOff = 0
                 End If
             End If
