@@ -137,8 +137,8 @@ Public Class MastersClientsTests
         Dim G As Frm_PBACCGST = DalvaRen.net.My.MyProject.Forms.Frm_PBACCGST
         Assert.Equal({"ACME LTD", "BETA TRADERS"}, CType(G.DGV1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Client")).Trim).OrderBy(Function(N) N).ToArray)
     End Sub
-    <Fact>
-    Public Sub CouponDetailsShowACompanysCouponBooks()
+    ' A company opened from "New Account Opening", and a coupon book (101 to 150) sold to it.
+    Private Sub ACouponBookOfAcmeTravels()
         Main.NewAccountOpeningToolStripMenuItem.PerformClick()
         Dim A As Frm_CouponPrePaidNewAccount = DalvaRen.net.My.MyProject.Forms.Frm_CouponPrePaidNewAccount
         A.RadioButton1.Checked = True
@@ -146,8 +146,11 @@ Public Class MastersClientsTests
         A.TBEmail.Text = "acme@example.com"
         A.ButtonRegister.PerformClick()
         A.Close()
-        ' A coupon book sold to the company.
         Harness.Scalar("insert into prepaidcoupons (cno,fromno,tono,sdt,edt,denomination,finalamount) select ctrlno,101,150,getdate(),dateadd(m,6,getdate()),'100',5000 from prepaidcouponmaster where name='ACME TRAVELS'")
+    End Sub
+    <Fact>
+    Public Sub CouponDetailsShowACompanysCouponBooks()
+        ACouponBookOfAcmeTravels()
         Main.UpdatePrePaidCouponDetailsToolStripMenuItem.PerformClick()
         Dim F As Frm_CouponStock = DalvaRen.net.My.MyProject.Forms.Frm_CouponStock
         F.ComboBoxClient.SelectedIndex = F.ComboBoxClient.FindStringExact("ACME TRAVELS")
@@ -157,14 +160,7 @@ Public Class MastersClientsTests
     End Sub
     <Fact>
     Public Sub CouponDetailsCountTheEncashedCouponsOfABook()
-        Main.NewAccountOpeningToolStripMenuItem.PerformClick()
-        Dim A As Frm_CouponPrePaidNewAccount = DalvaRen.net.My.MyProject.Forms.Frm_CouponPrePaidNewAccount
-        A.RadioButton1.Checked = True
-        A.TBName.Text = "ACME TRAVELS"
-        A.TBEmail.Text = "acme@example.com"
-        A.ButtonRegister.PerformClick()
-        A.Close()
-        Harness.Scalar("insert into prepaidcoupons (cno,fromno,tono,sdt,edt,denomination,finalamount) select ctrlno,101,150,getdate(),dateadd(m,6,getdate()),'100',5000 from prepaidcouponmaster where name='ACME TRAVELS'")
+        ACouponBookOfAcmeTravels()
         ' Coupon 105 of the book, numbered as the client's number in five digits and the coupon's in six, was encashed.
         Dim Cno As Integer = CInt(Harness.Scalar("select ctrlno from prepaidcouponmaster where name='ACME TRAVELS'"))
         Harness.Scalar("insert into prepaidhist (couponno,txndt,amt,series) values ('" & Cno.ToString("00000") & "000105',getdate(),100,'')")

@@ -95,7 +95,13 @@ Public Class MisReportsTests
         T.Start()
         Main.LtOnTariffSettingsToolStripMenuItem.PerformClick()
         T.Stop()
-        ' The guests in since yesterday afternoon and the report for yesterday: a day's night is counted once its noon is past.
+        Dim F = BusinessTodayOfTwoGuestsInSinceYesterday()
+        ' Rent 1500 and its 12% tax for each room, then their total.
+        Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
+    End Sub
+
+    ' The guests in since yesterday afternoon and the report for yesterday: a day's night is counted once its noon is past.
+    Private Function BusinessTodayOfTwoGuestsInSinceYesterday() As Frm_MIS
         FrontOfficeSteps.EnterRooms()
         For Each G In {({"101", "RAVI KUMAR"}), ({"102", "ANIL MENON"})}
             FrontOfficeSteps.QuickCheckIn(G(0), G(1))
@@ -106,9 +112,8 @@ Public Class MisReportsTests
         Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
         F.DateTimePicker1.Value = Now.Date.AddDays(-1)
         F.ComboBoxReportType.SelectedIndex = 7
-        ' Rent 1500 and its 12% tax for each room, then their total.
-        Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
-    End Sub
+        Return F
+    End Function
 
     ' The same report on a day that "LT On Tariff Settings" has no period for: the rooms are still listed.
     <Fact>
@@ -119,16 +124,7 @@ Public Class MisReportsTests
         R("sdt") = Now.Date.AddDays(-1) : R("edt") = Now.Date.AddDays(30) : R("samt") = 0 : R("eamt") = 99999 : R("rate") = 12
         Harness.Answers.Enqueue(DialogResult.Yes)
         S.ButtonUpdate.PerformClick()
-        FrontOfficeSteps.EnterRooms()
-        For Each G In {({"101", "RAVI KUMAR"}), ({"102", "ANIL MENON"})}
-            FrontOfficeSteps.QuickCheckIn(G(0), G(1))
-            OccupancyTests.AnswerInputBox(Format(Now.Date.AddDays(-1).AddHours(14), "dd MMM yyyy HH:mm"))
-            FrontOfficeSteps.ChartAt(G(0)).ChangeTheCheckInDateToolStripMenuItem.PerformClick()
-        Next
-        Main.MISReportsToolStripMenuItem.PerformClick()
-        Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
-        F.DateTimePicker1.Value = Now.Date.AddDays(-1)
-        F.ComboBoxReportType.SelectedIndex = 7
+        Dim F = BusinessTodayOfTwoGuestsInSinceYesterday()
         Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
     End Sub
 End Class

@@ -33,9 +33,8 @@ Public Class OpenedFormsAccountsTests
         Return F
     End Function
 
-    <Fact>
-    Public Sub AdvanceReceivedOnTheChartIsListedInTheGuestsAdvanceDetails()
-        ' The advance form is modal: it is filled and saved once it shows.
+    ' Receives 1500 in cash from the chart's room 103. The advance form is modal: it is filled and saved once it shows.
+    Private Sub ReceiveAdvanceAt103()
         Dim T As New Timer With {.Interval = 200}
         AddHandler T.Tick, Sub()
                                Dim A As Frm_Advance = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault(Function(X) X.Visible)
@@ -47,6 +46,11 @@ Public Class OpenedFormsAccountsTests
                            End Sub
         T.Start()
         ChartAt103().ReceiveAdvanceToolStripMenuItem.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AdvanceReceivedOnTheChartIsListedInTheGuestsAdvanceDetails()
+        ReceiveAdvanceAt103()
         Assert.Contains(Harness.Messages, Function(M) M.StartsWith("Advance received"))
         ChartAt103().AdvanceDetailsToolStripMenuItem1.PerformClick()
         Dim F As Frm_AdvInd = DalvaRen.net.My.MyProject.Forms.Frm_AdvInd
@@ -57,17 +61,7 @@ Public Class OpenedFormsAccountsTests
 
     <Fact>
     Public Sub AdvanceRegisterShowsTheResidentsAdvanceAsItOpens()
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               Dim A As Frm_Advance = Application.OpenForms.OfType(Of Frm_Advance).FirstOrDefault(Function(X) X.Visible)
-                               If A Is Nothing Then Exit Sub
-                               T.Stop()
-                               A.TBAmount.Text = "1500"
-                               Harness.Answers.Enqueue(DialogResult.Yes)
-                               A.ButtonUpdate.PerformClick()
-                           End Sub
-        T.Start()
-        ChartAt103().ReceiveAdvanceToolStripMenuItem.PerformClick()
+        ReceiveAdvanceAt103()
         Dim F As Frm_AdvRegister = DalvaRen.net.My.MyProject.Forms.Frm_AdvRegister
         LoadForm(F)
         Assert.Equal("1500.00", F.Label2.Text)
