@@ -35,23 +35,30 @@ Public Class ControlTests
         Assert.Equal("AB1C", TB.Text)
     End Sub
 
+    ' A PBTBList on the shown form F whose outside list ListBox1 (below it) holds the names.
+    Private Shared Function ListOnForm(ByVal F As Form, ByVal ListBox1 As ListBox, ByVal ParamArray Names() As String) As PBTBList
+        ListBox1.Location = New Point(10, 100) : ListBox1.Size = New Size(200, 150)
+        Dim PbList1 As New PBTBList With {.Location = New Point(10, 10), .Size = New Size(124, 25), .SHLSTBOX = True}
+        F.Controls.Add(PbList1)
+        F.Controls.Add(ListBox1)
+        PbList1.LSTWords = ListBox1
+        Dim DT As New DataTable
+        DT.Columns.Add("name")
+        For Each S As String In Names
+            DT.Rows.Add(S)
+        Next
+        F.Show()
+        ListBox1.DataSource = DT
+        ListBox1.DisplayMember = "name"
+        PbList1.RefreshDRV()
+        Return PbList1
+    End Function
+
     <Fact>
     Public Sub PBTBList_ArrowsAndEnter_PickFromOutsideList_LeavingItInPlace()
         Using F As New Form
-            Dim ListBox1 As New ListBox With {.Location = New Point(10, 100), .Size = New Size(200, 150)}
-            Dim PbList1 As New PBTBList With {.Location = New Point(10, 10), .Size = New Size(124, 25), .SHLSTBOX = True}
-            F.Controls.Add(PbList1)
-            F.Controls.Add(ListBox1)
-            PbList1.LSTWords = ListBox1
-            Dim DT As New DataTable
-            DT.Columns.Add("name")
-            For Each S As String In New String() {"Apple", "Banana", "Cherry"}
-                DT.Rows.Add(S)
-            Next
-            F.Show()
-            ListBox1.DataSource = DT
-            ListBox1.DisplayMember = "name"
-            PbList1.RefreshDRV()
+            Dim ListBox1 As New ListBox
+            Dim PbList1 = ListOnForm(F, ListBox1, "Apple", "Banana", "Cherry")
             Dim Picked As String = Nothing
             AddHandler PbList1.KeyDown1, Sub(ByRef sender As Object, ByRef e As KeyEventArgs)
                                              If e.KeyCode = Keys.Enter Then Picked = PbList1.RefreshDRV()("name")
@@ -127,20 +134,8 @@ Public Class ControlTests
     <Fact>
     Public Sub PBTBList_DownArrow_PassesASecondEntryOfTheSameName()
         Using F As New Form
-            Dim ListBox1 As New ListBox With {.Location = New Point(10, 100), .Size = New Size(200, 150)}
-            Dim PbList1 As New PBTBList With {.Location = New Point(10, 10), .Size = New Size(124, 25), .SHLSTBOX = True}
-            F.Controls.Add(PbList1)
-            F.Controls.Add(ListBox1)
-            PbList1.LSTWords = ListBox1
-            Dim DT As New DataTable
-            DT.Columns.Add("name")
-            For Each S As String In New String() {"Apple", "Apple", "Banana"}
-                DT.Rows.Add(S)
-            Next
-            F.Show()
-            ListBox1.DataSource = DT
-            ListBox1.DisplayMember = "name"
-            PbList1.RefreshDRV()
+            Dim ListBox1 As New ListBox
+            Dim PbList1 = ListOnForm(F, ListBox1, "Apple", "Apple", "Banana")
             Press(PbList1.txtSelection, Keys.Down)
             Press(PbList1.txtSelection, Keys.Down)
             Assert.Equal(2, ListBox1.SelectedIndex)
