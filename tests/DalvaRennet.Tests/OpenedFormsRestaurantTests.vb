@@ -32,30 +32,36 @@ Public Class OpenedFormsRestaurantTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub ABillOfTheSalesReportOpensForEditingWithItsItems()
-        ' The table's bill, raised by the procedure the running order's Generate Bill runs.
+    ' The table's bill, raised by the procedure the running order's Generate Bill runs, opened for editing from F12's
+    ' sales list. The editing dialog is read and closed once it is up and no message box is over it: Read sees it, then it
+    ' is saved as it stands, with no part payment.
+    Private Sub EditTheTablesBill(ByVal Read As Action(Of Frm_EditKOT))
         Harness.Scalar("exec spkblnew 1,'5'")
         DalvaRen.net.My.MyProject.Forms.HMSMain.TSBSalesF12.PerformClick()
         Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
         S.Grid1.CurrentCell = S.Grid1.Rows(0).Cells(1)
-        Dim Lines As String = "", Items As String = ""
-        ' The editing dialog is read and closed once it is up and no message box is over it.
         Dim Closer As New Timer With {.Interval = 300}
         AddHandler Closer.Tick, Sub()
                                     Dim Open = Application.OpenForms.Cast(Of Form).ToList
                                     Dim E As Frm_EditKOT = Open.OfType(Of Frm_EditKOT).FirstOrDefault
                                     If E Is Nothing OrElse Not E.Visible OrElse Open.Any(Function(F) F.GetType.Name = "MessageBoxForm") Then Exit Sub
                                     Closer.Stop()
-                                    Items = E.ComboBoxItems.Text
-                                    If E.Grid1.Rows.Count > 0 Then Lines = CStr(E.Grid1.Rows(0).Cells("iname").Value)
-                                    ' Saved as it stands, with no part payment.
+                                    Read(E)
                                     E.ButtonNext.PerformClick()
                                     Harness.Answers.Enqueue(DialogResult.Yes)
                                     E.ButtonFinish.PerformClick()
                                 End Sub
         Closer.Start()
         S.TSMEdit.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ABillOfTheSalesReportOpensForEditingWithItsItems()
+        Dim Lines As String = "", Items As String = ""
+        EditTheTablesBill(Sub(E)
+                              Items = E.ComboBoxItems.Text
+                              If E.Grid1.Rows.Count > 0 Then Lines = CStr(E.Grid1.Rows(0).Cells("iname").Value)
+                          End Sub)
         Assert.Equal({"Can these changes be effected ?", "Modifications done successfully"}, Harness.Messages)
         ' The bill keeps its own mode (raised, not yet settled); a part payment's mode would go to pmode1.
         Assert.Equal(-1, CInt(Harness.Scalar("select pmode from kithist1")))
@@ -96,22 +102,8 @@ Public Class OpenedFormsRestaurantTests
 
     <Fact>
     Public Sub AnEditedBillKeepsItsItemPrices()
-        Harness.Scalar("exec spkblnew 1,'5'")
-        DalvaRen.net.My.MyProject.Forms.HMSMain.TSBSalesF12.PerformClick()
-        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
-        S.Grid1.CurrentCell = S.Grid1.Rows(0).Cells(1)
-        Dim Closer As New Timer With {.Interval = 300}
-        AddHandler Closer.Tick, Sub()
-                                    Dim Open = Application.OpenForms.Cast(Of Form).ToList
-                                    Dim E As Frm_EditKOT = Open.OfType(Of Frm_EditKOT).FirstOrDefault
-                                    If E Is Nothing OrElse Not E.Visible OrElse Open.Any(Function(F) F.GetType.Name = "MessageBoxForm") Then Exit Sub
-                                    Closer.Stop()
-                                    E.ButtonNext.PerformClick()
-                                    Harness.Answers.Enqueue(DialogResult.Yes)
-                                    E.ButtonFinish.PerformClick()
-                                End Sub
-        Closer.Start()
-        S.TSMEdit.PerformClick()
+        EditTheTablesBill(Sub(E)
+                          End Sub)
         Assert.Equal(80D, CDec(Harness.Scalar("select rate from kithist")))
     End Sub
 End Class
