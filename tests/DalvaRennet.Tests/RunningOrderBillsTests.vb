@@ -137,12 +137,13 @@ Public Class RunningOrderBillsTests
         Assert.Contains("ROTARY CLUB", Cells)
     End Sub
 
-    ' Runs Fill on the next dialog of type T once it shows, then closes it.
+    ' Runs Fill on the next dialog of type T once it shows, then closes it: from the dialog's own modal loop only (see
+    ' Screens.LoopForm; the restaurant window's timer runs a DoEvents that would take the closed dialog's quit).
     Private Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
         Dim Tm As New Timer With {.Interval = 100}
         AddHandler Tm.Tick, Sub()
                                 Dim D = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(X) X.Visible)
-                                If D Is Nothing Then Exit Sub
+                                If D Is Nothing OrElse Screens.LoopForm() IsNot D Then Exit Sub
                                 Tm.Stop()
                                 Fill(D)
                                 D.Close()
