@@ -75,6 +75,7 @@ Public Class Frm_TallyNew
             ComboBoxFY.DataSource = MyDs.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
             ' This needs at least one finyear row for the company.
+            If ComboBoxFY.Items.Count = 0 Then Exit Sub
             ComboBoxFY.SelectedIndex = 0
             DRV = CType(ComboBoxFY.SelectedItem, DataRowView)
             Me.M_FY = DRV.Item("fy")
@@ -142,12 +143,13 @@ Public Class Frm_TallyNew
     Private Sub DGV1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellContentClick
         ' Cells(1) is grno and Cells(0) is the date text, so this relies on the column order of
         ' the select in UpdtGrid.
-        G_GRNumber = DGV1.CurrentRow.Cells(1).Value
+        If e.RowIndex < 0 Then Exit Sub
+        G_GRNumber = DGV1.Rows(e.RowIndex).Cells(1).Value
         G_GRCompany = M_Company
         G_GRfy = M_FY
         ' A zero entry number does not open the edit form.
         If G_GRNumber = 0 Then Exit Sub
-        G_GrDate = DGV1.CurrentRow.Cells(0).Value
+        G_GrDate = DGV1.Rows(e.RowIndex).Cells(0).Value
         Frm_VCH_Edit.ShowDialog()
     End Sub
 
