@@ -285,7 +285,7 @@ Public Class Frm_TeleDir
     End Sub
 
     Private Sub PbList1_KeyDown1(ByRef sender As Object, ByRef e As System.Windows.Forms.KeyEventArgs) Handles PbList1.KeyDown1
-        If e.KeyCode = Keys.Enter Then BT_Edit_Click(sender, e)
+        If e.KeyCode = Keys.Enter AndAlso BT_Edit.Enabled Then BT_Edit_Click(sender, e)
     End Sub
 
     ''' <summary>
