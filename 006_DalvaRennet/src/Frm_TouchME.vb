@@ -43,13 +43,13 @@ Public Class Frm_TouchME
         Dim y As Integer = (Screen.PrimaryScreen.WorkingArea.Height - sizectrl.Height) / 2
         Dim pnt2 As New Point(x, y)
         Me.ListView1.Location = pnt2
+        Call UpDtLV()
         For i As Integer = 0 To Me.ListView1.Items.Count - 1
             Me.ListView1.Items(i).UseItemStyleForSubItems = False
         Next i
         For i As Integer = 0 To Me.ListView1.Items.Count - 1
             Me.ListView1.Items(i).BackColor = Drawing.Color.Cyan
         Next i
-        Call UpDtLV()
         ' G_TouchMode 1, 2 and 3 mean table, room and door delivery, and the matching label is
         ' marked Goldenrod; any other value leaves all three Gold.
         If G_TouchMode = 1 Then
