@@ -96,14 +96,17 @@ Public Class Frm_TouchTableNew
                 Using gridBackColorPen As New Pen(gridLineBrush)
                     Dim rect As New Rectangle
 
-                    ' The fill is shifted 10 px up and left, and is 40 px narrower and 10 px
-                    ' shorter. A 60x30 cell at (60, 30) gives a 20x20 fill at (50, 20).
+                    ' The fill is shifted 10 px down and right, and is 40 px narrower and 10 px
+                    ' shorter. A 60x30 cell at (60, 30) gives a 20x20 fill at (70, 40).
                     rect = e.CellBounds
-                    rect.X = rect.X - 10
-                    rect.Y = rect.Y - 10
+                    rect.X = rect.X + 10
+                    rect.Y = rect.Y + 10
                     rect.Width = rect.Width - 40
                     rect.Height = rect.Height - 10
+                    e.PaintBackground(e.ClipBounds, True)
                     e.Graphics.FillRectangle(backColorBrush, rect)
+                    e.PaintContent(e.ClipBounds)
+                    e.Handled = True
                 End Using
             End Using
         End Using
