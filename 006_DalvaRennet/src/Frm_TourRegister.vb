@@ -165,6 +165,7 @@ Public Class Frm_TourRegister
                 ' Single quotes in the user name are doubled so the name stays one SQL string
                 ' literal.
                 ExecuteSQL("exec ta_delentry " & DGV1.CurrentRow.Cells("ctrlno").Value & ",'" & Replace(User.Name, "'", "''") & "'", 0, 999999999, "org")
+                BRefresh()
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -211,12 +212,14 @@ Public Class Frm_TourRegister
     End Sub
 
     Private Sub PrintBillToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintBillToolStripMenuItem.Click
+        If IsNothing(DGV1.CurrentRow) Then Exit Sub
         If Not PWCheck(913, 0, 0, "None", 0) Then Exit Sub
         G_TACtrlno = DGV1.CurrentRow.Cells("ctrlno").Value
         PrintTABill(G_TACtrlno, 1)
     End Sub
 
     Private Sub DeleteBillToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteBillToolStripMenuItem.Click
+        If IsNothing(DGV1.CurrentRow) Then Exit Sub
         If Not PWCheck(914, 0, 0, "None", 0) Then Exit Sub
         ' Only Yes goes on; No and Cancel both abort.
         If MsgBox("Are you sure to Delete the bill?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
