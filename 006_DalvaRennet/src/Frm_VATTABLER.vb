@@ -79,13 +79,13 @@ Public Class Frm_VATTABLER
           " insert into vattabler " & _
           " (outlet,sdt,edt,vat) values (" & SN & ")" & _
           " set nocount off" & _
-          " select cnt=ident_current('vattabler') "
+          " select cnt=scope_identity() "
         Dim DR As DataRow
         DR = GetDR(SQL, 0, 1000000)
         If Not IsNothing(DR) Then
-            ' The log text is read from the row with the highest ctrlno, which is taken as the row
+            ' The log text is read from the row whose ctrlno the insert returned, which is the row
             ' just inserted.
-            DR = GetDR("select convert(varchar(20),sdt) + '-' + convert(varchar(20),edt) + '-' + str(vat) cnt from vattabler  where ctrlno=(select max(ctrlno) from vattabler)", 0, 1000000)
+            DR = GetDR("select convert(varchar(20),sdt) + '-' + convert(varchar(20),edt) + '-' + str(vat) cnt from vattabler  where ctrlno=" & DR("cnt"), 0, 1000000)
             Dim CHG As String
             CHG = DR("cnt")
             ' Quotes in the outlet name are doubled so the narration stays a valid SQL literal.
