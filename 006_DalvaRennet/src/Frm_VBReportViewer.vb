@@ -67,7 +67,7 @@ Public Class Frm_VBReportViewer
             PPC1.Document = PD2
             Application.DoEvents()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
