@@ -32,6 +32,7 @@ Partial Class Frm_VPost_New
                 MSSQLConnection.Close()
             End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -70,16 +71,19 @@ Partial Class Frm_VPost_New
         ' The button flags add up to 3, which shows Yes, No and Cancel buttons, so vbYes can be
         ' returned.
         If MsgBox("Are you sure to save the entries in this form?" & vbCr & "Please note : The previous entries stored, if any, will be deleted even if there are no entries posted in this form", vbOKCancel + vbAbortRetryIgnore + vbCritical, "WARNING") = vbYes Then
+            ReDim Pre_Vou(-1)
+            Dim n As Integer = 0
             For i As Integer = 0 To Grid1.Rows.Count - 1
                 ' Rows with an empty column 3 are not copied.
                 If IsNothing(Grid1(3, i).Value) = False Then
-                    ReDim Preserve Pre_Vou(i)
-                    ' Each saved row holds 14 slots, numbered 0 to 13, so this copy assumes the
-                    ' grid has at most 14 columns.
-                    ReDim Preserve Pre_Vou(i)(13)
-                    For j As Integer = 0 To Grid1.Columns.Count - 1
-                        Pre_Vou(i)(j) = Grid1(j, i).Value
+                    ReDim Preserve Pre_Vou(n)
+                    ' Each saved row holds 14 slots, numbered 0 to 13, so only the first 14 of the
+                    ' grid's columns are copied.
+                    ReDim Preserve Pre_Vou(n)(13)
+                    For j As Integer = 0 To 13
+                        Pre_Vou(n)(j) = Grid1(j, i).Value
                     Next
+                    n += 1
                 End If
             Next i
             Bwrite()

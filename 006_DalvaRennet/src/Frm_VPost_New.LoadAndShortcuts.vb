@@ -47,6 +47,8 @@ Partial Public Class Frm_VPost_New
                         If DT > DateTimePicker1.MaxDate Then DT = DateTimePicker1.MaxDate
                         If DT < DateTimePicker1.MinDate Then DT = DateTimePicker1.MinDate
                         DateTimePicker1.Value = DT
+                        ' A file saved with no entries holds the date line only.
+                        If EOF(1) Then OVR = False : Exit While
                     End If
                     ReDim Preserve Pre_Vou(I)
                     ReDim Preserve Pre_Vou(I)(14)
