@@ -234,7 +234,7 @@ Partial Public Class Frm_VPost_New
         If e.KeyCode = Keys.F9 Then
             F9()
         End If
-        If e.KeyCode = Keys.F6 Then
+        If e.KeyCode = Keys.F6 And Not e.Alt Then
             Try
                 ' A step past MinDate or MaxDate throws. The error is ignored, so the date stays
                 ' at the boundary.
@@ -370,6 +370,8 @@ Partial Public Class Frm_VPost_New
             Catch ex As Exception
 
             End Try
+            DateTimePicker1.MaxDate = EofyFY(m_FY).Date
+            DateTimePicker1.MinDate = BOFYFY(m_FY).Date
 
             PbList1.Width = Grid1.Columns(1).Width
             Initializing = False
@@ -407,12 +409,14 @@ Partial Public Class Frm_VPost_New
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Then
             Grid1.Item(1, RNO).Value = PbList1.LSTWords.Text
             DRV = PbList1.DRV
-            Grid1.Rows(RNO).Cells("cgp_actno").Value = DRV("cgp_actno")
-            Grid1.Rows(RNO).Cells("tdno").Value = DRV("tdno")
-            Grid1.Rows(RNO).Cells("asset").Value = DRV("asset")
-            Grid1.Rows(RNO).Cells("onac").Value = DRV("onac")
-            Grid1.Rows(RNO).Cells("balance").Value = PUTBAL(DRV("balance"), 11, 0, 0)
-            Grid1.Rows(RNO).Cells("flag").Value = DRV("flag")
+            If Not IsNothing(DRV) Then
+                Grid1.Rows(RNO).Cells("cgp_actno").Value = DRV("cgp_actno")
+                Grid1.Rows(RNO).Cells("tdno").Value = DRV("tdno")
+                Grid1.Rows(RNO).Cells("asset").Value = DRV("asset")
+                Grid1.Rows(RNO).Cells("onac").Value = DRV("onac")
+                Grid1.Rows(RNO).Cells("balance").Value = PUTBAL(DRV("balance"), 11, 0, 0)
+                Grid1.Rows(RNO).Cells("flag").Value = DRV("flag")
+            End If
             Grid1.Rows(RNO).Cells("already").Value = ""
             Grid1.CurrentCell = Grid1.Item(3, RNO)
             Grid1.Focus()
