@@ -194,9 +194,9 @@ Partial Public Class Frm_VPost_New
                             ' The totals are named crosswise: Credit rows add to DR, all other
                             ' rows add to CR.
                             If Grid1.Item(0, i).Value.ToUpper = "CREDIT" Then
-                                DR += Grid1.Rows(i).Cells("amount").Value
+                                DR += Val(GiveNull(Grid1.Rows(i).Cells("amount").Value, 0, 0))
                             Else
-                                CR += Grid1.Rows(i).Cells("amount").Value
+                                CR += Val(GiveNull(Grid1.Rows(i).Cells("amount").Value, 0, 0))
                             End If
                         End If
                     End If
