@@ -12,8 +12,8 @@ Partial Public Class Frm_VPost_New
             If Grid1.CurrentCell.ColumnIndex = 3 Then
                 ' Bill matching opens when an asset "D" line is credited or an asset "C" line is
                 ' debited, and only while the line's "already" cell is blank.
-                If ((Grid1.CurrentRow.Cells("asset").Value = "D" And Grid1.CurrentRow.Cells("crdr").Value = "Credit") _
-                Or (Grid1.CurrentRow.Cells("asset").Value = "C" And Grid1.CurrentRow.Cells("crdr").Value = "Debit")) And GiveNull(Grid1.CurrentRow.Cells("already").Value, "", 0) = "" Then
+                If ((GiveNull(Grid1.CurrentRow.Cells("asset").Value, "", 0) = "D" And GiveNull(Grid1.CurrentRow.Cells("crdr").Value, "", 0) = "Credit") _
+                Or (GiveNull(Grid1.CurrentRow.Cells("asset").Value, "", 0) = "C" And GiveNull(Grid1.CurrentRow.Cells("crdr").Value, "", 0) = "Debit")) And GiveNull(Grid1.CurrentRow.Cells("already").Value, "", 0) = "" Then
                     Frm_Bill2BillNew.ShowDialog()
                 ElseIf Grid1.CurrentRow.Cells("flag").Value = 29 And (ComboBoxType.SelectedIndex = 1 Or ComboBoxType.SelectedIndex = 2 And Grid1.CurrentRow.Cells("crdr").Value = "Credit") Then
                     G_VPDateForm = 4
@@ -168,7 +168,6 @@ Partial Public Class Frm_VPost_New
             ' new ones.
             If DS.Tables.Contains("fy") = True Then DS.Tables("fy").Clear()
             DA34.Fill(DS, "FY")
-            Initializing1 = False
             ComboBoxFY.DataSource = DS.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
             ComboBoxFY.ValueMember = "fy"
