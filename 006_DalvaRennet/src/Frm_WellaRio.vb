@@ -35,30 +35,30 @@ Public Class Frm_WellaRio
     End Sub
     Dim DRV As DataRowView
     Private Sub CBComputer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBComputer.SelectedIndexChanged
-        ' If no row is selected or a value fails to convert, the failing lines are skipped and
-        ' those boxes keep their previous text.
+        ' If no row is selected, the failing lines are skipped and those boxes keep their
+        ' previous text. Null values are shown as blank.
         On Error Resume Next
         DRV = CBComputer.SelectedItem
-        G_SHANTISTART1.Text = DRV.Item("g_shantistart1")
-        G_SHANTISTART2.Text = DRV.Item("g_shantistart2")
-        G_SHANTISTART3.Text = DRV.Item("g_shantistart3")
-        G_SHANTISTART4.Text = DRV.Item("g_shantistart4")
-        G_SHANTIW1.Text = DRV.Item("g_shantiw1")
-        G_SHANTIW2.Text = DRV.Item("g_shantiw2")
-        G_SHANTIW3.Text = DRV.Item("g_shantiw3")
-        G_SHANTIW4.Text = DRV.Item("g_shantiw4")
-        G_SHANTIW5.Text = DRV.Item("g_shantiw5")
-        G_SHANTIW6.Text = DRV.Item("g_shantiw6")
-        G_SHANTIW7.Text = DRV.Item("g_shantiw7")
-        G_SHANTIW8.Text = DRV.Item("g_shantiw8")
-        G_FONT7.Text = DRV.Item("g_font7")
-        G_FONT8.Text = DRV.Item("g_font8")
-        G_FONT9.Text = DRV.Item("g_font9")
-        G_FONT10.Text = DRV.Item("g_font10")
-        G_SHANTIQTY.Text = DRV.Item("g_shantiqty")
-        G_SHANTIRATE.Text = DRV.Item("g_shantirate")
-        G_SHANTIAMT.Text = DRV.Item("g_shantiamt")
-        DESCRIPTION.Text = DRV.Item("description")
+        G_SHANTISTART1.Text = Convert.ToString(DRV.Item("g_shantistart1"))
+        G_SHANTISTART2.Text = Convert.ToString(DRV.Item("g_shantistart2"))
+        G_SHANTISTART3.Text = Convert.ToString(DRV.Item("g_shantistart3"))
+        G_SHANTISTART4.Text = Convert.ToString(DRV.Item("g_shantistart4"))
+        G_SHANTIW1.Text = Convert.ToString(DRV.Item("g_shantiw1"))
+        G_SHANTIW2.Text = Convert.ToString(DRV.Item("g_shantiw2"))
+        G_SHANTIW3.Text = Convert.ToString(DRV.Item("g_shantiw3"))
+        G_SHANTIW4.Text = Convert.ToString(DRV.Item("g_shantiw4"))
+        G_SHANTIW5.Text = Convert.ToString(DRV.Item("g_shantiw5"))
+        G_SHANTIW6.Text = Convert.ToString(DRV.Item("g_shantiw6"))
+        G_SHANTIW7.Text = Convert.ToString(DRV.Item("g_shantiw7"))
+        G_SHANTIW8.Text = Convert.ToString(DRV.Item("g_shantiw8"))
+        G_FONT7.Text = Convert.ToString(DRV.Item("g_font7"))
+        G_FONT8.Text = Convert.ToString(DRV.Item("g_font8"))
+        G_FONT9.Text = Convert.ToString(DRV.Item("g_font9"))
+        G_FONT10.Text = Convert.ToString(DRV.Item("g_font10"))
+        G_SHANTIQTY.Text = Convert.ToString(DRV.Item("g_shantiqty"))
+        G_SHANTIRATE.Text = Convert.ToString(DRV.Item("g_shantirate"))
+        G_SHANTIAMT.Text = Convert.ToString(DRV.Item("g_shantiamt"))
+        DESCRIPTION.Text = Convert.ToString(DRV.Item("description"))
     End Sub
     Private Sub ButtonUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdate.Click
 
