@@ -23,14 +23,14 @@ Public Class Frm_WhatsappConsolidation
         SDT = Format(ActivedpNet1.DP1.Value, "dd MMM yyyy")
         EDT = Format(ActivedpNet1.DP2.Value, "dd MMM yyyy")
 
-        ' Grouping is by month number, so MIN() only picks that group's month name. MonthStart
+        ' Grouping is by year and month number, so MIN() only picks that group's month name. MonthStart
         ' rounds the earliest check-in down to the 1st of its month and EOMONTH gives that month's
         ' last day. Comparing day counts from a fixed base drops any time of day in ci_date, so
         ' both end days count in full.
         SQL = "SELECT MIN(DATENAME(MONTH,CI_DATE)) month,COUNT(*) cnt,DATEADD(MONTH, DATEDIFF(MONTH, 0, min(ci_Date)), 0) AS MonthStart,    EOMONTH(min(ci_date)) AS MonthEnd " &
               "FROM GUEST " &
               "WHERE WHATSAPP='Y' and datediff(d,'1/1/2000',ci_date) between datediff(d,'1/1/2000','" & SDT & "') and datediff(d,'1/1/2000','" & EDT & "') " &
-              "GROUP BY MONTH(CI_DATE) "
+              "GROUP BY YEAR(CI_DATE), MONTH(CI_DATE) "
         ModuleJALLELIN.ExecuteSQLDs(DS, SQL, "1", 10000000, 0, "org")
 
         ' These column names must match the aliases in the query.
@@ -52,6 +52,7 @@ Public Class Frm_WhatsappConsolidation
 
     Private Sub Print_Click() Handles Print.Click
         ' Report 135 runs the query last built by Generate.
+        If String.IsNullOrEmpty(SQL) Then Button1_Click()
         G_Cry.CryNo = 135
         G_Cry.CryPara1 = SQL
         G_Cry.CryPara3 = GetCOName(1)
@@ -67,15 +68,21 @@ Public Class Frm_WhatsappConsolidation
         ' There is no current row while the grid is empty.
         If DGV1.CurrentRow Is Nothing Then Exit Sub
 
-        ' The list covers the whole range of the last Generate.
+        ' The list covers the clicked row's month within the range of the last Generate.
+        Dim MSD As Date = CDate(DGV1.CurrentRow.Cells("MonthStart").Value)
+        Dim MED As Date = CDate(DGV1.CurrentRow.Cells("MonthEnd").Value)
+        If MSD < CDate(SDT) Then MSD = CDate(SDT)
+        If MED > CDate(EDT) Then MED = CDate(EDT)
+        Dim MST As String = Format(MSD, "dd MMM yyyy")
+        Dim MET As String = Format(MED, "dd MMM yyyy")
         G_Cry.CryNo = 136
         G_Cry.CryPara1 = "SELECT ci_date,Name,Phone " &
                          "FROM GUEST " &
                          "WHERE WHATSAPP='Y' " &
-                         "and datediff(d,'1/1/2000',ci_date) between datediff(d,'1/1/2000','" & SDT & "') and datediff(d,'1/1/2000','" & EDT & "') " &
+                         "and datediff(d,'1/1/2000',ci_date) between datediff(d,'1/1/2000','" & MST & "') and datediff(d,'1/1/2000','" & MET & "') " &
                          "order by ci_date"
         G_Cry.CryPara3 = GetCOName(1)
-        G_Cry.CryPara2 = "Period from " & SDT & " to " & EDT
+        G_Cry.CryPara2 = "Period from " & MST & " to " & MET
         Frm_Cry_ReportViewer.ShowDialog()
 
     End Sub
