@@ -17,6 +17,12 @@ Public Class Frm__PBACCSTReport
     End Sub
 
     Private Sub Frm__BACCSTReport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim OldRPT As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CV1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        CV1.ReportSource = Nothing
+        If OldRPT IsNot Nothing Then
+            OldRPT.Close()
+            OldRPT.Dispose()
+        End If
         Me.Dispose()
     End Sub
 
