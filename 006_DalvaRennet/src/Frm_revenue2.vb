@@ -64,6 +64,7 @@ Public Class Frm_revenue2
         Dim lClName As String = CBClientCo.Text
         If Not Started Then Exit Sub
         Try
+            ButtonPrint.Enabled = False
             Dim wrMOP As String = ""
             Dim wrCO, wrSPL As String
             wrCO = ""
@@ -266,6 +267,7 @@ Public Class Frm_revenue2
             FreezeBand(6)
 
         Catch ex As Exception
+            ButtonPrint.Enabled = False
             MsgBox(ex.Message)
         End Try
 
