@@ -121,7 +121,8 @@ Public Class Frm_sectionManager
         TBName.Focus()
     End Sub
     Public Sub BUpdate()
-        If TBName.Text = "" Then
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
+        If TBName.Text.Trim = "" Then
             MsgBox("The name can not be blank")
             Exit Sub
         End If
