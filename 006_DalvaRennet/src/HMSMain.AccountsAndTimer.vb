@@ -356,6 +356,7 @@ Partial Public Class HMSMain
                         CHKAUTOCHEQ = True
                         Try
                             For i As Integer = 0 To EXTBED.Tables("exbroom").Rows.Count - 1
+                              Try
                                 ' The extra-bed charge needs the global g_exbed setting on, the
                                 ' room's stopextra off, and more heads than capacity. For example,
                                 ' 3 guests in a room of capacity 2 calls spexro with head 3.
@@ -368,9 +369,13 @@ Partial Public Class HMSMain
                                     End If
                                 End If
                                 If EXTBED.Tables("exbroom").Rows(i)!autobill = "Y" Then ExecuteSQL("exec spautobill " & EXTBED.Tables("exbroom").Rows(i)!gno & ",'" & Format(Now, "dd MMM yyyy") & "'", 1, 999999999, "org")
+                              Catch rowEx As Exception
+                                System.Diagnostics.Trace.TraceError("Room posting failed for row " & i & ": " & rowEx.Message)
+                              End Try
                             Next
                             CHKAUTOCHEQ = False
                         Catch ex As Exception
+                            System.Diagnostics.Trace.TraceError("Room posting failed: " & ex.Message)
                             CHKAUTOCHEQ = False
                         End Try
                     End If
