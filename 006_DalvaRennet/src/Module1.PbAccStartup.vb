@@ -25,6 +25,7 @@ Partial Public Module Module1
         Dim cn1 As SqlClient.SqlConnection
         cm1 = New SqlClient.SqlCommand
         cn1 = New SqlClient.SqlConnection(CnString)
+        Try
         cn1.Open()
         cm1.Connection = cn1
         ' ErrMsg is set to a step code before each stage, so its value at a failure shows the
@@ -184,6 +185,9 @@ Partial Public Module Module1
             G_KITPrinterType(5) = di("printertype")
         End If
         di.Close()
+        Finally
+            cn1.Dispose()
+        End Try
         ErrMsg = "10046"
 
         ' ''---------------------------------------Mail Password--------------------------------------------------
