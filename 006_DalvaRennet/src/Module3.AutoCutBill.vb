@@ -139,15 +139,15 @@ Partial Module Module3
             rskithist1 = cmkithist1.ExecuteReader
 
             If Not rsco_rest_ol1.Read Then
-                Err.Raise(1, "4- Error in data")
+                Err.Raise(1, , "4- Error in data")
             End If
 
             If Not rsoutlet.Read Then
-                Err.Raise(1, "5- Error in data")
+                Err.Raise(1, , "5- Error in data")
             End If
 
             If Not rskithist1.Read Then
-                Err.Raise(1, "6- Error in data")
+                Err.Raise(1, , "6- Error in data")
             End If
 
             dr4 = GetDR("select * from room where rno=(select rno from guest where gno=" & rskithist1("gno") & ")", 0, 1000000)
@@ -730,7 +730,7 @@ Partial Module Module3
                             If Not IsDBNull(rsguest("marriageday")) Then
                                 m_d = rsguest("marriageday")
                                 If DateDiff("YYYY", m_d, Now) < 62 Then
-                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) < 7 Then
+                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) >= 0 AndAlso DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) < 7 Then
                                         Print.Write(m_strprinter & "")
                                         Print.Write(m_strprinter & "* * * Happy Marriage Anniversary * * *")
                                     End If
@@ -740,7 +740,7 @@ Partial Module Module3
                             If Not IsDBNull(rsguest("birthday")) Then
                                 m_d = rsguest("birthday")
                                 If DateDiff("YYYY", m_d, Now) < 60 Then
-                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) < 7 Then
+                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) >= 0 AndAlso DateDiff("d", Now, DateSerial(Year(Now), Month(m_d), m_d.Day)) < 7 Then
                                         Print.Write(m_strprinter & "")
                                         Print.Write(m_strprinter & "* * * * * Happy Birth Day * * * * *")
                                     End If
@@ -805,16 +805,22 @@ Partial Module Module3
                 cnKit.Close()
                 cncurrentkot.Close()
                 cnguest.Close()
+                cnco_rest_ol1.Close()
+                cnKitHist1.Close()
+                cnOutlet.Close()
+                If Not IsNothing(rsco_rest_ol1) Then rsco_rest_ol1.Close()
+                If Not IsNothing(rsoutlet) Then rsoutlet.Close()
+                If Not IsNothing(rskithist1) Then rskithist1.Close()
             Catch exp As Exception
             End Try
 
         End Try
 
         Try
-            rsKit.Close()
-            rsco_rest_ol1.Close()
-            rsoutlet.Close()
-            rskithist1.Close()
+            If Not IsNothing(rsKit) Then rsKit.Close()
+            If Not IsNothing(rsco_rest_ol1) Then rsco_rest_ol1.Close()
+            If Not IsNothing(rsoutlet) Then rsoutlet.Close()
+            If Not IsNothing(rskithist1) Then rskithist1.Close()
             If IsNothing(rskititem) Then
             Else
                 rskititem.Close()
