@@ -190,7 +190,7 @@ Partial Module Module3
                 "'  details,payment1 = case when mop=1 then 'Cash Payment' when mop=2 then " &
                 "'Credit Card  :' + crnum + ', ' + crname  + ', ' + crbank when mop=3 then 'DD/Cheque : '  + crnum + ', ' + crname  + ', ' + crbank " &
                 "when mop=4 then 'GL Account : " & gldr.Item("cgp_desc").ToString.Trim.Replace("'", "''") & "' else '***Unknon***' end,'" & paidby.Replace("'", "''") & "' as payment from " &
-                "onacrc join glprimld on onacrc.txnglno=glprimld.cgp_actno and onacrc.fy=glprimld.fy where onacrc.ctrlno=" & mCno
+                "onacrc join glprimld on onacrc.txnglno=glprimld.cgp_actno and onacrc.fy=glprimld.fy and onacrc.company=glprimld.company where onacrc.ctrlno=" & mCno
             G_Cry.CryStr1 = "select companylogo.logodata,companylogo.footerdata,company.*,ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) a1,case when add3 is null then city else ltrim(rtrim(isnull(add3,''))) + ',' + ltrim(rtrim(city)) end a2 from company Join companylogo on companylogo.company=company.company where company.company = " & compone
 
             G_Cry.CryCompany = dr.Item("company") : G_Cry.CryFy = GetFY(dr.Item("company"), dr.Item("txndt"), "")
@@ -255,7 +255,7 @@ Partial Module Module3
             ' ESC @ resets the printer, Chr(15) selects condensed print, and ESC G / ESC H switch
             ' double-strike on and off around the store name.
             Print.Write(Chr(27) & "@" & Chr(15) & Chr(27) & "G" & Trim(ds.Tables("rs2").Rows(0).Item("storename")) & Chr(27) & "H")
-            Print.Write(IIf(ds.Tables("rs").Rows(0).Item("adjust") = "N", "Delivery", "Adjust-Dr") & " Chalan : " & ds.Tables("rs").Rows(0).Item("chlno").ToString & " Date : " & Format(ds.Tables("rs").Rows(0).Item("txndt"), "dd/MM/yy") & IIf(Dup = 0, " Duplicate", ""))
+            Print.Write(IIf(ds.Tables("rs").Rows(0).Item("adjust") = "N", "Delivery", "Adjust-Dr") & " Chalan : " & ds.Tables("rs").Rows(0).Item("chlno").ToString & " Date : " & Format(ds.Tables("rs").Rows(0).Item("txndt"), "dd/MM/yy") & IIf(Dup <> 0, " Duplicate", ""))
 
             ' Without a matching outlet row the recipient prints as "Unknown"; it is printed only
             ' for issues, not adjustments.
