@@ -71,9 +71,9 @@ Partial Module Module3
             If Dup = 1 Then
                 ' "Comp." appears when the split code is found within "FC", compared
                 ' case-insensitively, such as "F" or "c".
-                Print.Write(padR(Trim(dr("payment")), 20, " ") + padL(IIf(InStr("FC", J, CompareMethod.Text) <> 0, "Comp.", "") + "      Duplicate", 20, " "))
+                Print.Write(padR(Trim(dr("payment")), 20, " ") + padL(IIf(J <> "" AndAlso InStr("FC", J, CompareMethod.Text) <> 0, "Comp.", "") + "      Duplicate", 20, " "))
             Else
-                Print.Write(padR(Trim(dr("payment")), 20, " ") + padL(IIf(InStr("FC", J, CompareMethod.Text) <> 0, "Comp.", ""), 20, " "))
+                Print.Write(padR(Trim(dr("payment")), 20, " ") + padL(IIf(J <> "" AndAlso InStr("FC", J, CompareMethod.Text) <> 0, "Comp.", ""), 20, " "))
             End If
 
             Print.Write(replicate("-", 40))
