@@ -142,7 +142,6 @@ Partial Module Module3
                     pd1 = Application.StartupPath & "\" & ThisComputerName & ".png"
                     GenerateQRCode(r.Item("qrcode"), pd1)
                     pd = pd1
-                End If
                 Dim imageToSave As Image = Image.FromFile(pd)
                 ' The QR is scaled to 100x100 and centred by starting 50 left of the page middle.
                 ' YMarg then advances by the same 100.
@@ -150,7 +149,9 @@ Partial Module Module3
                 p1 = Page_Width / 2
                 e.Graphics.DrawImage(thumbnail, p1 - 50, YMarg)
                 thumbnail.Dispose()
+                imageToSave.Dispose()
                 YMarg = 100 + YMarg
+                End If
             End If
         Catch ex As Exception
             MsgBox(Responsejson & vbCr & ex.Message)
@@ -163,51 +164,51 @@ Partial Module Module3
         ' Centring uses x = (Page_Width - text width) / 2. For example, width 280 and text 120
         ' give x 80.
         p1 = (Page_Width - (e.Graphics.MeasureString(Narr,
-               New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+               New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
 
         bs = pph.Item("stname")
         Narr = Trim(pph.Item("coname"))
-        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
         Narr = Trim(GiveNull(pph.Item("coadd1"), "", 0))
-        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
         Narr = Trim(GiveNull(pph.Item("coadd2"), "", 0))
-        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
         Narr = Trim(GiveNull(pph.Item("cocity"), "", 0))
-        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
         Narr = Trim(GiveNull(pph.Item("cophone"), "", 0))
-        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+        p1 = (Page_Width - (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(Narr, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(Narr, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
 
         OName = "POS Outlet : " & Trim(pph.Item("olname"))
         p1 = (Page_Width - (e.Graphics.MeasureString(OName,
-                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(OName, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(OName, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
         OName = "GSTIN : " & GetGSTIN(pph.Item("Company"))
         p1 = (Page_Width - (e.Graphics.MeasureString(OName,
-                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(OName, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(OName, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
         OName = "SAC : " & Trim(pph.Item("sac"))
         p1 = (Page_Width - (e.Graphics.MeasureString(OName,
-                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width) / 2)
+                     New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Width)) / 2
         e.Graphics.DrawString(OName, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, p1, YMarg)
         YMarg = YMarg + (e.Graphics.MeasureString(OName, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
 
@@ -216,7 +217,7 @@ Partial Module Module3
         If PHDup = 1 Then
             ' "Comp." is added when split is found inside "FC", such as "F", "C" or "FC". Option
             ' Compare Text makes this test case-insensitive.
-            OName = "MOP : " & Trim(pph.Item("payment")) + IIf(InStr("FC", pd) <> 0, "Comp.", "")
+            OName = "MOP : " & Trim(pph.Item("payment")) + IIf(pd <> "" AndAlso InStr("FC", pd) <> 0, "Comp.", "")
         Else
             OName = "MOP : " & Trim(pph.Item("payment"))
         End If
@@ -358,7 +359,7 @@ Partial Module Module3
             ListHeight = e.Graphics.MeasureString(OName, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height * 10
 
         Next
-        YMarg = YMarg + (ListHeight - stcount)
+        If ListHeight > stcount Then YMarg = YMarg + (ListHeight - stcount)
         e.Graphics.DrawLine(Pens.Black, XMarg, YMarg, Page_Width - 10, YMarg)
         YMarg = YMarg + 2
         ' This is the subtotal of the item lines only, before charges and discount.
@@ -421,7 +422,9 @@ Partial Module Module3
             Else
                 OName = "Ser.Tax " & GetSTRPercentage(Format(pph.Item("txndt"), "dd MMM yyyy"), 1, pph.Item("STTableNo"), 0)
 
-                OName = OName + " " + Trim(Format(st, "#0.00").PadLeft(10))
+                OName = OName + " " + Trim(Format(stamt, "#0.00").PadLeft(10))
+                e.Graphics.DrawString(OName, New Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold), Brushes.Black, XMarg, YMarg)
+                YMarg = YMarg + (e.Graphics.MeasureString(OName, New System.Drawing.Font(G_KOTFontName, LeftMarginDesc, FontStyle.Bold)).Height) - 2
             End If
         End If
 
