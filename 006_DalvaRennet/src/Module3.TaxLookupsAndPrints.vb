@@ -64,6 +64,7 @@ EndFunct:
         Dim dr1 As DataRow
         dr1 = GetDR("select top 1 * from sttabler where sttableno=" & tno & _
                         " and datediff(d,'1/1/2000','" & Replace(dt, "'", "''") & "') between datediff(d,'1/1/2000',sdt) and  datediff(d,'1/1/2000',edt) ", 0, 1000000)
+        If IsNothing(dr1) Then Return ""
         GetInvoicename = dr1("invoicename")
     End Function
     Public Function POPRINT(ByVal pono As Integer, Optional ByVal DPOK As Integer = 0)
@@ -226,6 +227,7 @@ EndFunct:
                                 cmd5.CommandText = "select *,kitgroup.name grpname,txndt=getdate(),case when pend_type=2 then (select rno from guest where gno=pend_code) else 0 end as rno from currentkot_v11 " & _
                                                     "join kitmast on currentkot_v11.code=kitmast.code join kitprime on kitmast.icode=kitprime.icode join kitgroup on kitprime.grp=kitgroup.code WHERE cur_BNO in  (" & m_Bno & ") ORDER BY GRP"
                             End If
+                            rd2.Close()
                             rd2 = cmd5.ExecuteReader()
                             Dim MGRP, MPREFERENCE
                             Dim Loop1 As Boolean = rd2.Read()
@@ -267,6 +269,17 @@ EndFunct:
                     ''End kot Print
                 End If
             Catch ex As Exception
+            Finally
+                If rd1 IsNot Nothing Then rd1.Close()
+                If rd2 IsNot Nothing Then rd2.Close()
+                If rd3 IsNot Nothing Then rd3.Close()
+                If rd4 IsNot Nothing Then rd4.Close()
+                cncstr.Dispose()
+                cncstr2.Dispose()
+                cncstr3.Dispose()
+                cncstr4.Dispose()
+                cncstr5.Dispose()
+                CncStr6.Dispose()
             End Try
         End With
 EndFunc:
