@@ -31,14 +31,15 @@ Partial Module Module3
 		' allowed.
 		If mRNO <> 0 Then
 			dr = GetDR("select * from guest where gno=(select gno from room where rno=" & mRNO & ")", 0, 1000000)
-			If dr("stopservice") = 1 Then
+			If Not IsNothing(dr) AndAlso dr("stopservice") = 1 Then
 				MsgBox("You can not post the SERVICE BILLS to this room account" & vbCr & "Please Collect Direct from Guest", MsgBoxStyle.Critical, "Room No:" & mRNO)
 				Return False
 			End If
 		ElseIf mGNO <> "0" Then
 			dr = GetDR("select * from guest where gno=" & Val(mGNO), 0, 1000000)
-			If dr("stopservice") = 1 Then
-				MsgBox("You can not post the SERVICE BILLS to this room account" & vbCr & "Please Collect Direct from Guest", MsgBoxStyle.Critical, "Room No:" & GetDR("select rno from room where gno=" & Val(mGNO), 0, 1000000)("rno"))
+			If Not IsNothing(dr) AndAlso dr("stopservice") = 1 Then
+				Dim drRoom As DataRow = GetDR("select rno from room where gno=" & Val(mGNO), 0, 1000000)
+				MsgBox("You can not post the SERVICE BILLS to this room account" & vbCr & "Please Collect Direct from Guest", MsgBoxStyle.Critical, "Room No:" & If(IsNothing(drRoom), "", drRoom("rno").ToString))
 				Return False
 			End If
 		End If
@@ -75,12 +76,12 @@ Partial Module Module3
 			' One row per group per day starts at 0 and is incremented before being read, so the
 			' first call for a group each day returns 1.
 			Dim cm As New SqlCommand("set nocount on " & _
-									 "if not exists (select * from kitgrpsno where grp = " & GRP & " and datediff(d,getdate(),'" & _
+									 "if not exists (select * from kitgrpsno where grp = " & GRP & " and datediff(d,txndt,'" & _
 									 Format(TxnDT, "dd MMM yyyy") & "') = 0) insert into kitgrpsno (grp,txndt,sno) values (" & GRP & ",'" & _
 									 Format(TxnDT, "dd MMM yyyy") & "',0) " & _
-									 "update kitgrpsno set sno=sno+1 where grp=" & GRP & " and datediff(d,getdate(),'" & _
+									 "update kitgrpsno set sno=sno+1 where grp=" & GRP & " and datediff(d,txndt,'" & _
 									 Format(TxnDT, "dd MMM yyyy") & "')=0 set nocount off " & _
-									 "select cnt=sno from kitgrpsno where grp=" & GRP & " and datediff(d,getdate(),'" & _
+									 "select cnt=sno from kitgrpsno where grp=" & GRP & " and datediff(d,txndt,'" & _
 									 Format(TxnDT, "dd MMM yyyy") & "')=0", sqlConn)
 			Dim rdr As SqlDataReader = cm.ExecuteReader()
 			If rdr.Read() Then
