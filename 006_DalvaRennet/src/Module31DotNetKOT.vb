@@ -162,6 +162,8 @@ Module Module31DotNetKOT
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            RemoveHandler PD2.PrintPage, AddressOf PrintKitchenBillProcORG
         End Try
     End Sub
     ''' <summary>
@@ -386,11 +388,12 @@ Module Module31DotNetKOT
             End If
             If shanticopy = 0 Then
                 If IO.File.Exists(Application.StartupPath & "\restlogo.jpg") Then
-                    Dim objImage As Image = Image.FromFile(Application.StartupPath & "\restlogo.jpg")
-                    ' This centres the 70-unit logo; for example, a page 280 wide gives x = 105.
-                    Dim x As Integer = ((KOTWIDTH - 70) / 2)
-                    e.Graphics.DrawImage(objImage, x, X1, 70, 70)
-                    X1 += 75
+                    Using objImage As Image = Image.FromFile(Application.StartupPath & "\restlogo.jpg")
+                        ' This centres the 70-unit logo; for example, a page 280 wide gives x = 105.
+                        Dim x As Integer = ((KOTWIDTH - 70) / 2)
+                        e.Graphics.DrawImage(objImage, x, X1, 70, 70)
+                        X1 += 75
+                    End Using
                 End If
 
             End If
@@ -605,7 +608,7 @@ Module Module31DotNetKOT
                     End If
                     greetline = (greetline & Trim(GiveNull(drhead.Item("waiter"), "Unknown", 0)) & Space(20)).Substring(0, 15)
                 Else
-                    greetline = (greetline & Trim(GiveNull(drhead.Item("wname"), "Unknown", 0)) & Space(20)).Substring(0, 15)
+                    greetline = (Trim(GiveNull(drhead.Item("wname"), "Unknown", 0)) & Space(20)).Substring(0, 15)
                 End If
                 ' pn3x, like kotnonameX, is a right edge; the text ends there.
                 posi = pn3x - e.Graphics.MeasureString(greetline, New Font(G_KOTFontName, font1Size, font1style)).Width
@@ -660,7 +663,7 @@ Module Module31DotNetKOT
                 If PMODE > 2 Then
                     If GiveNull(txntype, 0, 0) <> 0 Then
                         greetline = drhead.Item("crname")
-                        X1 = X1 * 2
+                        X1 += e.Graphics.MeasureString(greetline, New Font(G_KOTFontName, font1Size, font1style)).Height
                         e.Graphics.DrawString(greetline, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, posi, X1, SF)
                     End If
                 End If
@@ -682,7 +685,7 @@ Module Module31DotNetKOT
                 ' is the minimum across the group.
                 SQL = "select min(name) name , min(waiter) waiter,min(bno) bno,sum(qty) qty, min(rate) rate,min(strate) strate," & _
                 " sum(tax)tax ,sum(discount) discount, max(kot) kot,min(drate) drate,sum(roamt) roamt,max(scamt) scamt, max(servicetax) servicetax, max(cess) cess,sum(st1) st1,sum(cess1) cess1,sum(sc1) sc1 , sum(cess2) cess21 " & _
-                " from kitsale31 where bno in (" & G_KITBILL.BNo & ") group by icode  order by bno "
+                " from kitsale31 where bno in (" & m_Bno & ") group by icode  order by bno "
             Else
                 ' For interim bills, currentkot is first grouped by bno and code, then filtered to
                 ' m_Bno. The item and waiter names are looked up on the grouped rows.
@@ -784,7 +787,7 @@ Module Module31DotNetKOT
                     kotname = kotname & "," & LTrim(Str(dr1!kot)) & ","
                     If ctaxapp = False Then str2.Append(",")
                     ctaxapp = False
-                    str2.Append(LTrim(Str(drhead.Item("kot"))))
+                    str2.Append(LTrim(Str(dr1!kot)))
 
                 End If
                 aa1 = dr1.Item("name").ToString.Trim
@@ -1298,7 +1301,7 @@ Module Module31DotNetKOT
             ' The move to the next DScont row must happen before HasMorePages is set, because the
             ' next page event reads its bill number from GCBNO.
             GCBNO += 1
-            KOTPAGEHasMore = GCBNO < DScont.Tables("1").Rows.Count - 1
+            KOTPAGEHasMore = GCBNO < DScont.Tables("1").Rows.Count
             e.HasMorePages = KOTPAGEHasMore
         End If
     End Sub
