@@ -19,6 +19,7 @@ Partial Module Module3dotnet
         mKOTTimes = 0
         Dim BNO As String = G_KITBILL.BNo, KOTIntrim As Integer = G_KITBILL.KOTIntrim, PrintKOTs As Int16 = G_KITBILL.PrintKOTs, Dup As Integer = G_KITBILL.Dup, AddAmount As Decimal = G_KITBILL.AddAmt
         AddHandler PD1.PrintPage, AddressOf PrintkotsProc
+        Try
         Using cn As New SqlConnection(CnString)
             cn.Open()
             Dim cmd As New SqlCommand
@@ -42,9 +43,9 @@ Partial Module Module3dotnet
 
                     Else
                         If GetCatelog("frm_setprinter", 1009, 0) = 1 Then
-                            cmd.CommandText = "select distinct grp from currentKOT_v11 a  order by grp"
+                            cmd.CommandText = "select distinct grp from currentKOT_v11 a where bno in (" + BNO + ") order by grp"
                         Else
-                            cmd.CommandText = "select top 1 grp from currentKOT_v11"
+                            cmd.CommandText = "select top 1 grp from currentKOT_v11 where bno in (" + BNO + ")"
                         End If
                     End If
                     DR1 = cmd.ExecuteReader
@@ -123,12 +124,14 @@ Partial Module Module3dotnet
                                 End If
                             End While
                         End Using
-                        PD1.Print()
+                        If STRCut1 <> "" Then PD1.Print()
                     End While
                 End If
             End If
         End Using
+        Finally
         RemoveHandler PD1.PrintPage, AddressOf PrintkotsProc
+        End Try
         PD1.Dispose()
     End Sub
     Function GetDirectTOKitchen(ByVal ol As Integer) As Integer
@@ -143,6 +146,7 @@ Partial Module Module3dotnet
     Sub PrintkotsProc(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim Y As Integer
         Dim X As Integer = 8
+        Dim KOTFont As New Font(G_KOTFontName, X, FontStyle.Bold)
         Dim PrintStr As String
         Dim value As Integer = GetCatelog("FRM_SetPrinter", 1005, 0)
         Y = e.PageBounds.Top + 20
@@ -152,18 +156,18 @@ Partial Module Module3dotnet
         Dim i, P As Int32, ARR2, ARR3 As Array
         For i = 0 To arr.GetUpperBound(0)
             PrintStr = arr(i)
-            e.Graphics.DrawString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold), Brushes.Black, 0, Y)
-            Y = Y + (e.Graphics.MeasureString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold)).Height - 2)
+            e.Graphics.DrawString(PrintStr, KOTFont, Brushes.Black, 0, Y)
+            Y = Y + (e.Graphics.MeasureString(PrintStr, KOTFont).Height - 2)
 
         Next
         Y = Y + 5
         e.Graphics.DrawLine(Pens.Black, 0, Y, e.PageBounds.Width, Y)
         PrintStr = "Qty"
-        e.Graphics.DrawString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold), Brushes.Black, 0, Y)
+        e.Graphics.DrawString(PrintStr, KOTFont, Brushes.Black, 0, Y)
         PrintStr = "Item Name(T)"
         P = 20
-        e.Graphics.DrawString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold), Brushes.Black, P, Y)
-        Y = Y + (e.Graphics.MeasureString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold)).Height - 2)
+        e.Graphics.DrawString(PrintStr, KOTFont, Brushes.Black, P, Y)
+        Y = Y + (e.Graphics.MeasureString(PrintStr, KOTFont).Height - 2)
         Y = Y + 8
         e.Graphics.DrawLine(Pens.Black, 0, Y, e.PageBounds.Width, Y)
         arr = Split(STRCut1, "!!!!!!", , CompareMethod.Text)
@@ -172,20 +176,21 @@ Partial Module Module3dotnet
             ARR3 = Split(ARR2(0).ToString, "&&&&&&", , CompareMethod.Text)
             Y = Y + 5
             PrintStr = ARR3(0) & "....." & ARR3(1)
-            e.Graphics.DrawString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold), Brushes.Black, 0, Y)
+            e.Graphics.DrawString(PrintStr, KOTFont, Brushes.Black, 0, Y)
             Y = Y + 10
-            ARR3 = ARR2(1).ToString.Split("@")
+            ARR3 = Split(ARR2(1).ToString, "@@@@@@", , CompareMethod.Text)
 
             For j As Integer = 0 To ARR3.GetUpperBound(0)
                 PrintStr = ARR3(j).ToString
-                P = e.PageBounds.Width - e.Graphics.MeasureString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold)).Width - 100
-                e.Graphics.DrawString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold), Brushes.Black, P, Y)
-                Y = Y + (e.Graphics.MeasureString(PrintStr, New Font(G_KOTFontName, X, FontStyle.Bold)).Height - 2)
+                P = e.PageBounds.Width - e.Graphics.MeasureString(PrintStr, KOTFont).Width - 100
+                e.Graphics.DrawString(PrintStr, KOTFont, Brushes.Black, P, Y)
+                Y = Y + (e.Graphics.MeasureString(PrintStr, KOTFont).Height - 2)
                 Y = Y + 5
             Next
         Next
         Y = Y + value * 10
         e.Graphics.DrawLine(Pens.Black, 0, Y, e.PageBounds.Width, Y)
+        KOTFont.Dispose()
         If RSSETTING("G_EtherNetPrint") Then
             GetPageAsString("http://" + RSSETTING("gbuzzerip").ToString.Trim + "/@3", "", 2000)
         End If
