@@ -114,15 +114,19 @@ Module Module3dotnet
                 mtop = e.PageBounds.Top() + 70
                 ReDim Mpic(-1)
                 ' The voucher summary is drawn only when the format's date row has PrintVou = 1.
-                ' This branch needs a companylogo row for the voucher's company.
-                If PrintVou = 1 Then
-                    Mpic = RowHCOMPL("logodata")
+                ' The logo is drawn only when the voucher's company has one in companylogo.
+                If PrintVou = 1 AndAlso Not IsNothing(RowHCOMP) Then
+                    If Not IsNothing(RowHCOMPL) AndAlso Not IsDBNull(RowHCOMPL("logodata")) Then
+                        Mpic = RowHCOMPL("logodata")
 
-                    Dim MemStream As New System.IO.MemoryStream(Mpic)
-                    Dim cimage = System.Drawing.Image.FromStream(MemStream)
-                    Dim mLogoLeft As Integer
-                    mLogoLeft = (mWidth - 70) / 2
-                    e.Graphics.DrawImage(cimage, mleft, mtop, 70, 70)
+                        Dim MemStream As New System.IO.MemoryStream(Mpic)
+                        Dim cimage = System.Drawing.Image.FromStream(MemStream)
+                        Dim mLogoLeft As Integer
+                        mLogoLeft = (mWidth - 70) / 2
+                        e.Graphics.DrawImage(cimage, mleft, mtop, 70, 70)
+                        cimage.Dispose()
+                        MemStream.Dispose()
+                    End If
 
                     mtop = mtop + 15
                     Dim tcomp As String
@@ -187,6 +191,7 @@ Module Module3dotnet
                         ' The particulars are wrapped over as many lines as needed. The returned y
                         ' is already past mDateTop if wrapping was cut short.
                         mtop = PrintNarration(sender, e, tstr, mtop, mFont, mFontSize, mleft, mDateTop)
+                        If mtop > mDateTop Then GoTo skipp
 
                         tstr = Format(drow("amt"), "#0.00")
 
@@ -240,6 +245,7 @@ Module Module3dotnet
                         mFontStyle = New FontStyle
                         tstr = Trim(drow("partic"))
                         mtop = PrintNarration(sender, e, tstr, mtop, mFont, mFontSize, mleft, mDateTop)
+                        If mtop > mDateTop Then GoTo skipp
 
 
                         tstr = Format(drow("amt"), "#0.00")
@@ -312,6 +318,7 @@ skipp:
                 ' "Hundred Only".
                 While LenCentre > mNarr1Width
                     inte = InStrRev(fNarr, " ")
+                    If inte = 0 Then Exit While
                     fNarr = Trim(Mid(OsValue, 1, inte))
                     Mfnarr2 = Trim(Mid(OsValue, inte))
                     LenCentre = e.Graphics.MeasureString(fNarr, New Font(mFont, mFontSize, mFontStyle)).Width
@@ -361,6 +368,7 @@ skipp:
             ' The line is shortened at its last space until its measured width is within MaxChar.
             Do While mlen > MaxChar
                 inte = InStrRev(Fnarr, " ")
+                If inte = 0 Then inte = Fnarr.Length + 1 : Exit Do
                 Fnarr = Trim(Mid(Fnarr, 1, inte)) ' First line
                 mlen = e.Graphics.MeasureString(Fnarr, New Font(mFont, mFontSize, mFontStyle)).Width
             Loop
