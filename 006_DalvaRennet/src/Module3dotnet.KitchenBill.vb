@@ -194,6 +194,7 @@ Partial Module Module3dotnet
             Exit Sub
 
         Catch ex As Exception
+            RemoveHandler PD2.PrintPage, AddressOf PrintKitchenBillProc
             If ZalveviaCNN.State = ConnectionState.Open Then
                 ZalveviaCNN.Close()
             End If
