@@ -262,6 +262,8 @@ Partial Module Module3dotnet
                         ' below it.
                         PosX = (PageWidth - 70) / 2
                         e.Graphics.DrawImage(Image1, PosX, X1, 70, 70)
+                        Image1.Dispose()
+                        Mstream.Dispose()
                         X1 += 75
                     End If
                 End If
@@ -285,15 +287,15 @@ Partial Module Module3dotnet
                     Dim drIRN As DataRow = GetDR("SELECT * FROM KITHISTIRN WHERE CNO=" & row11("BNO"))
                     ' The IRN is printed over two centred lines, split near half its length.
                     ' HalfLen is an Integer, so the half is rounded to even on .5; for
-                    ' example, a 65-character IRN gives 32. The first line is cut from the
-                    ' "IRN : "-prefixed text, so the prefix counts toward its HalfLen
-                    ' characters.
+                    ' example, a 65-character IRN gives 32. The first line holds the
+                    ' "IRN : " prefix and the first HalfLen characters; the second holds
+                    ' the rest.
                     Dim HalfLen As Integer = drIRN("IRN").ToString.Length / 2
                     m_Text = "IRN : " & drIRN("IRN")
-                    m_Text = m_Text.Substring(0, HalfLen)
+                    m_Text = m_Text.Substring(0, HalfLen + "IRN : ".Length)
                     e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow), System.Drawing.Brushes.Black, (PageWidth - e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow)).Width) * 0.5, X1, strformat)
                     X1 += linesp + e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow)).Height + x1space
-                    m_Text = drIRN("IRN").ToString.Substring(HalfLen + 1)
+                    m_Text = drIRN("IRN").ToString.Substring(HalfLen)
                     e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow), System.Drawing.Brushes.Black, (PageWidth - e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow)).Width) * 0.5, X1, strformat)
                     X1 += linesp + e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow)).Height + x1space
                     Dim drQR As DataRow
@@ -312,6 +314,7 @@ Partial Module Module3dotnet
                     Dim MidX As Integer = PageWidth / 2
                     e.Graphics.DrawImage(imgThumb, MidX - 50, X1)
                     imgThumb.Dispose()
+                    imgQR.Dispose()
                     X1 += 100
                 End If
             Catch exQR As Exception
@@ -714,7 +717,7 @@ Partial Module Module3dotnet
                     End If
                     m_Text = (m_Text & Trim(GiveNull(DRS2("waiter"), "Unknown", 0)) & Space(20)).Substring(0, 15)
                 Else
-                    m_Text = (m_Text & Trim(GiveNull(DRS2("wname"), "Unknown", 0)) & Space(20)).Substring(0, 15)
+                    m_Text = (Trim(GiveNull(DRS2("wname"), "Unknown", 0)) & Space(20)).Substring(0, 15)
                 End If
                 ErrMsg = "23"
                 PosX = DmpW4 - e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle)).Width
@@ -781,7 +784,7 @@ Partial Module Module3dotnet
                 If Paym1 > 2 Then
                     If GiveNull(W_ptype, 0, 0) <> 0 Then
                         m_Text = DRS2("crname")
-                        X1 = X1 * 2
+                        X1 += e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle)).Height + x1space
                         e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle), System.Drawing.Brushes.Black, PosX, X1, strformat)
                     End If
                 End If
@@ -903,6 +906,7 @@ Partial Module Module3dotnet
                     m_KOT1 = ""
                     TAXSTR = ""
                     m_KOT = ""
+                    FirstKOT = True
                     DICT1.RemoveALL()
                     m_TOT = 0
                     m_DC = 0
@@ -1109,7 +1113,7 @@ Partial Module Module3dotnet
                             Else
                                 m_Text = stname & " @" & Format(Val(TaxRates(I)), "#0.00") & "%" & IIf(drowo("vatonst") = 1, " + ST", "")
                             End If
-                            e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle), System.Drawing.Brushes.Black, DmpW8, X1, strformat)
+                            e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle), System.Drawing.Brushes.Black, IIf(DMPMode = 0, LeftMargin, DmpW8), X1, strformat)
 
                             m_Text = Trim(Format(Val(DICT1(strRate)), "#0.00").PadLeft(10))
                             If DMPMode = 0 Then
@@ -1342,7 +1346,7 @@ Partial Module Module3dotnet
                         End If
                     End If
                     If DMPMode = 0 Then
-                        e.Graphics.DrawLine(System.Drawing.Pens.Black, LeftMargin, z2, PageWidth, z2)
+                        e.Graphics.DrawLine(System.Drawing.Pens.Black, LeftMargin, X1, PageWidth, X1)
                     Else
                         e.Graphics.DrawLine(System.Drawing.Pens.Black, DmpRate, X1, PageWidth, X1)
                     End If
@@ -1577,7 +1581,7 @@ Partial Module Module3dotnet
                                 ' for it.
                                 bday = GiveNull(rdrDoor("marriageday"), #1/1/1900#, 0)
                                 If DateDiff("YYYY", bday, Now) < 62 Then
-                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) < 7 Then
+                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) < 7 AndAlso DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) >= 0 Then
                                         m_Text = " "
                                         e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle), System.Drawing.Brushes.Black, LeftMargin, X1, strformat)
                                         X1 += e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle)).Height + x1space
@@ -1588,7 +1592,7 @@ Partial Module Module3dotnet
                                 End If
                                 bday = GiveNull(rdrDoor("birthday"), #1/1/1900#, 0)
                                 If DateDiff("YYYY", bday, Now) < 62 Then
-                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) < 7 Then
+                                    If DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) < 7 AndAlso DateDiff("d", Now, DateSerial(Year(Now), Month(bday), bday.Day)) >= 0 Then
                                         m_Text = ""
                                         e.Graphics.DrawString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle), System.Drawing.Brushes.Black, (PageWidth - e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle)).Width) * 0.5, X1, strformat)
                                         X1 += e.Graphics.MeasureString(m_Text, New Font(G_KOTFontName, FontSizeNow, fStyle)).Height + x1space
