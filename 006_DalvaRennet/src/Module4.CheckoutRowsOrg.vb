@@ -301,7 +301,7 @@ Partial Module Module4
                         End If
                         dr1.Close()
 
-                        otrate1 = GetTariff(m_rentaty, lrno, NonRooms, CIDateNoon, 0)
+                        otrate1 = GetTariff(m_rentaty, lrno, NonRooms, DT1, 0)
                     End Using
                 End If
 
@@ -338,7 +338,7 @@ Partial Module Module4
                     ron = IIf(Val(StrArr(X)(1)) = 0, 0, StrArr(X)(1))
                 End If
 
-                If G_SC_AFTERDISC = True Then ron = ron - StrArr(X)(2)
+                If G_SC_AFTERDISC = True Then ron = ron - StrArr(X)(3)
                 ' Base 2500 at 10 percent gives 250.00.
                 StrArr(X)(15) = Format(ron * SCH / 100, "#0.00")
             Next
