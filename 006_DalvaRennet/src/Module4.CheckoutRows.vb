@@ -591,10 +591,10 @@ Partial Module Module4
                             End If
                             ErrorNo = 19
                             'First half of the stay change only
-                            If (m_arr(CDay)(0) = CI_Date) And G_FirstHalf = "Y" And CDay = 0 Then
+                            If DateDiff(DateInterval.Day, CDate(m_arr(CDay)(0)), Cotime2) > 0 And G_FirstHalf = "Y" And CDay = 0 Then
                                 m_arr(CDay)(1) = IIf(RentingType = 1 Or RentingType = 3, (m_pax * G_HalfRent), G_HalfRent)
-                                m_arr(LoopIndex)(2) = Format(FindExbed(m_GNo, r_exbed, tempci) / 2, "#0.00")
-                                m_arr(LoopIndex)(4) = Format(r_food, "#0.00")
+                                m_arr(CDay)(2) = Format(FindExbed(m_GNo, r_exbed, tempci) / 2, "#0.00")
+                                m_arr(CDay)(4) = Format(r_food / 2, "#0.00")
                             End If
 
                             ErrorNo = 20
@@ -634,7 +634,7 @@ Partial Module Module4
                                 rno = rs3.Item("rno")
                             End If
                             rs3.Close()
-                            ExRent = GetTariff(N, rno, m_pax, CITime, 0)
+                            ExRent = GetTariff(N, rno, m_pax, tempci2, 0)
                         End Using
 
 
@@ -683,11 +683,12 @@ Partial Module Module4
 
                     ' After discount has applied
                     If G_SC_AFTERDISC Then
-                        q_Rent = q_Rent - m_arr(CDay)(2)
+                        q_Rent = q_Rent - m_arr(CDay)(7)
                     End If
-                    ' Service charge is base × sc percent / 100, times pax for renting type 2 or
-                    ' more. Example: base 2000.00, 2 pax, type 2, sc 10 gives 400.00.
-                    m_arr(CDay)(15) = Format((IIf(RentingType >= 2, (m_pax * q_Rent), q_Rent) * q_Sc) / 100, "#0.00")
+                    ' Service charge is base × sc percent / 100. Under the long-stay rules the base
+                    ' is per person, so it is multiplied by pax for renting type 2 or more.
+                    ' Example: base 2000.00, 2 pax, type 2, sc 10 gives 400.00.
+                    m_arr(CDay)(15) = Format((IIf(RentingType >= 2 And G_SC_LTRULES = True, (m_pax * q_Rent), q_Rent) * q_Sc) / 100, "#0.00")
                 Next
             End Using
             ' The last outer slot is always empty. Readers must stop at GetUpperBound(0) - 1.
