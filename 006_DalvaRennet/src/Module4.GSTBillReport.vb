@@ -218,7 +218,7 @@ Partial Module Module4
             cmd.CommandText = "select company.COMPANY,NAME,add1,add2,city,phone,email,website,info1,info2,ADVRNO,ADVRDT,BNO,BDT,BNO1,BDT1,BNO2,BDT2,encryption," _
                 & "add3,country,logo,g_finalbillul,link,fax,dbo.getlic1(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic2," _
                             & "dbo.getlic3(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic3,serialno,billprefix,GSTIN," _
-                            & "ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3=null then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, " _
+                            & "ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3<>'' then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, " _
                             & "companylogo.logodata, companylogo.footerdata " _
                             & " from company join companylogo " _
                            & "on company.company=companylogo.company where company.company=" & cbnf
@@ -278,7 +278,7 @@ Partial Module Module4
             End If
 
             If str1rooms.Trim <> "" Then
-                If ExecuteSQLDs(ds, "select distinct roomtype roomtype from room where rnoa in ('" & str1rooms.Replace("'", "") & "')", "rnostr", 10000000, 0, "org") Then
+                If ExecuteSQLDs(ds, "select distinct roomtype roomtype from room where rnoa in ('" & Regex.Replace(str1rooms.Replace("'", "").Trim, "\s*,\s*", "','") & "')", "rnostr", 10000000, 0, "org") Then
                     CRY.Subreports(1).SetDataSource(ds.Tables("rnostr"))
                 End If
             End If
@@ -339,6 +339,7 @@ Partial Module Module4
                     Dim objBitmap1 As Image = objBitmap.GetThumbnailImage(500, 500, Nothing, IntPtr.Zero)
                     objBitmap.Dispose()
                     objBitmap1.Save(FName)
+                    objBitmap1.Dispose()
 
                     CRY.SetParameterValue("pic", FName)
                 End If
