@@ -4,11 +4,15 @@ Option Explicit On
 Imports System.Data.SqlClient
 Partial Module Module4
     Public Sub GenerateQRCode(ByVal data As String, ByVal filePath As String)
-        Dim qrGenerator As New QRCoder.QRCodeGenerator()
-        Dim qrCodeData As QRCoder.QRCodeData = qrGenerator.CreateQrCode(data, QRCoder.QRCodeGenerator.ECCLevel.Q)
-        Dim qrCode As New QRCoder.QRCode(qrCodeData)
-        Dim qrCodeImage As Bitmap = qrCode.GetGraphic(10)
-        qrCodeImage.Save(filePath, System.Drawing.Imaging.ImageFormat.Png)
+        Using qrGenerator As New QRCoder.QRCodeGenerator()
+            Using qrCodeData As QRCoder.QRCodeData = qrGenerator.CreateQrCode(data, QRCoder.QRCodeGenerator.ECCLevel.Q)
+                Using qrCode As New QRCoder.QRCode(qrCodeData)
+                    Using qrCodeImage As Bitmap = qrCode.GetGraphic(10)
+                        qrCodeImage.Save(filePath, System.Drawing.Imaging.ImageFormat.Png)
+                    End Using
+                End Using
+            End Using
+        End Using
     End Sub
     Public Function NettRent(MedRent As Object, ByVal Heads%, rno As Object, _
                       Optional ByVal OnTariff% = 0, Optional ByVal dt As Object = "", Optional pSCRate As Object = 0, _
@@ -163,7 +167,7 @@ Partial Module Module4
                     mCess = r("Cess") - (r("Cess") * r("discount") / 100)
                 Else
                     mSTR = r("rate")
-                    mCess = mCess
+                    mCess = r("Cess")
                 End If
             End If
         End If
@@ -195,7 +199,7 @@ Partial Module Module4
                     mCess = r("cess2") - (r("cess2") * r("discount") / 100)
                 Else
                     mSTR = r("rate")
-                    mCess = mCess
+                    mCess = r("cess2")
                 End If
             End If
         End If
@@ -223,7 +227,7 @@ Partial Module Module4
                     mCess = r("Cess") - (r("Cess") * r("discount") / 100)
                 Else
                     mSTR = r("rate")
-                    mCess = mCess
+                    mCess = r("Cess")
                 End If
             End If
 
@@ -241,7 +245,7 @@ Partial Module Module4
                     Mcess2 = r("cess2") - (r("cess2") * r("discount") / 100)
                 Else
                     mSTR = r("rate")
-                    Mcess2 = Mcess2
+                    Mcess2 = r("cess2")
                 End If
             End If
         End If
