@@ -105,6 +105,7 @@ Partial Module Module4
 
             For k = 1 To mnocount
                 msg = msg & k
+                Jsontopost = Jsontopost.Replace("SLNOSLNOSLNO" & k & "C", k.ToString)
             Next
 
             total = GetDR("select sum(item1+item2+item3+item4+item5+item6+item7+item8+item9+item10) total1  from billhist where cno=" & G_GCNo, 0, 1000000)
@@ -115,10 +116,10 @@ Partial Module Module4
 
 
             Jsontopost = Jsontopost.Replace("BDTBDTBDT", Format(STs("TXNDT"), "dd/MM/yyyy"))
-            companyrow = GetDR("select * from company where company=1", 0, 1000000)  'company no 1
+            companyrow = GetDR("select * from company where company=" & E_INVOICECOMPANY, 0, 1000000)  'e-invoice company
             Jsontopost = Jsontopost.Replace("MYGSTIN", E_INVOICEGSTIN)
             Jsontopost = Jsontopost.Replace("SELLERGSTINNAME", EscapeJsonText(companyrow("GSTINNAME").ToString.Trim))
-            Jsontopost = Jsontopost.Replace("SELLERNAME", EscapeJsonText(GetCOName(1).Trim))
+            Jsontopost = Jsontopost.Replace("SELLERNAME", EscapeJsonText(GetCOName(E_INVOICECOMPANY).Trim))
             Jsontopost = Jsontopost.Replace("SELLERADDR1", EscapeJsonText(companyrow("ADD1").ToString.Trim))
             Jsontopost = Jsontopost.Replace("SELLERADDR2", EscapeJsonText(companyrow("ADD2").ToString.Trim))
             Jsontopost = Jsontopost.Replace("SELLERCITY", EscapeJsonText(companyrow("CITY").ToString.Trim))
@@ -127,19 +128,19 @@ Partial Module Module4
             statepos = E_INVOICEGSTIN.ToString.Substring(0, 2)
             Jsontopost = Jsontopost.Replace("SELLERPHONE", EscapeJsonText(companyrow("PHONE").ToString.Trim))
             Jsontopost = Jsontopost.Replace("SELLEREMAIL", EscapeJsonText(companyrow("EMAIL").ToString.Trim))
-            Jsontopost = Jsontopost.Replace("HISGSTIN", EscapeJsonText(DtBill("GSTIN")))
+            Jsontopost = Jsontopost.Replace("HISGSTIN", EscapeJsonText(DtBill("GSTIN").ToString))
             Jsontopost = Jsontopost.Replace("BUYERGSTINNAME", EscapeJsonText(DtBill("NAME").ToString.Trim))
             Jsontopost = Jsontopost.Replace("BUYERHOTELNAME", EscapeJsonText(DtBill("NAME").ToString.Trim))
             Jsontopost = Jsontopost.Replace("ADDR1ADDR1ADDR1", EscapeJsonText(DtBill("ADD1").ToString.Trim))
             Jsontopost = Jsontopost.Replace("ADDR2ADDR2ADDR2", EscapeJsonText(DtBill("ADD2").ToString.Trim))
             Jsontopost = Jsontopost.Replace("CITYCITYCITY", EscapeJsonText(DtBill("CITY").ToString.Trim))
-            Jsontopost = Jsontopost.Replace("PINPINPIN", EscapeJsonText(DtBill("PIN")))
+            Jsontopost = Jsontopost.Replace("PINPINPIN", EscapeJsonText(DtBill("PIN").ToString))
             Jsontopost = Jsontopost.Replace("BUYERSTATECODE", EscapeJsonText(DtBill("GSTIN").ToString.Substring(0, 2)))
             statebuy = DtBill("GSTIN").ToString.Substring(0, 2)
             pos = statepos
             Jsontopost = Jsontopost.Replace("POSPOSPOS", pos)  'supply code goes in pos also in json
-            Jsontopost = Jsontopost.Replace("PHPHPH", EscapeJsonText(DtBill("PHONE")))
-            Jsontopost = Jsontopost.Replace("EMEMEM", EscapeJsonText(DtBill("EMAIL")))
+            Jsontopost = Jsontopost.Replace("PHPHPH", EscapeJsonText(DtBill("PHONE").ToString))
+            Jsontopost = Jsontopost.Replace("EMEMEM", EscapeJsonText(DtBill("EMAIL").ToString))
 
             taxcode = "RENT"
             k = 0
@@ -380,7 +381,7 @@ Partial Module Module4
 
                 servicetot = 0
             Else
-                servicetot = rmrent("servicetot")
+                servicetot = GiveNull(rmrent("servicetot"), 0, 0)
 
             End If
 
