@@ -52,7 +52,7 @@ Partial Module Module4
 
         RECCOUNT = 0
         For A As Integer = 0 To DSEINV.Tables("BH").Rows.Count - 1
-            RECCOUNT = RECCOUNT + 1
+            If DSEINV.Tables("BH").Rows(A)("TOTALVAL") <> 0 Then RECCOUNT = RECCOUNT + 1
             If DSEINV.Tables("BH").Rows(A)("sc") <> 0 Then
                 RECCOUNT = RECCOUNT + 1
             End If
@@ -111,10 +111,12 @@ Partial Module Module4
                 Jsontopost = System.IO.File.ReadAllText(Application.StartupPath + "\json19.json")
             Case 20
                 Jsontopost = System.IO.File.ReadAllText(Application.StartupPath + "\json20.json")
+            Case Else
+                MsgBox("No e-invoice template for " & RECCOUNT & " lines") : Exit Sub
         End Select
         Dim SLNOFIELD As String = Nothing
 
-        ' This joins 1 to 5 into "12345", and every line's serial placeholder gets that same text.
+        ' This joins 1 to 5 into "12345". Each line's serial placeholder gets its own line number.
         For C As Integer = 1 To 5
             SLNOFIELD = SLNOFIELD & C
         Next
@@ -168,7 +170,7 @@ Partial Module Module4
         Dim KTRATE, KTVAL As Decimal
         For A = 0 To DSEINV.Tables("BH").Rows.Count - 1
             If DSEINV.Tables("BH").Rows(A)("TOTALVAL") = 0 Then Continue For
-            ITEMNOCOUNT = A + 1
+            ITEMNOCOUNT = ITEMNOCOUNT + 1
             DRKT = DSEINV.Tables("BH").Rows(A)
             ' The rate is rounded before the value is built, e.g. rate 112.456 and qty 3 give
             ' 112.46 * 3 = 337.38.
@@ -220,7 +222,7 @@ Partial Module Module4
             IGSTTOP = IGSTTOP + IGST
             ' The trailing "C" ends each numbered placeholder, so item 1 replaces only "...1C" and
             ' leaves "...10C" to "...19C" for later lines.
-            Jsontopost = Jsontopost.Replace("SLNOSLNOSLNO" & ITEMNOCOUNT & "C", SLNOFIELD)
+            Jsontopost = Jsontopost.Replace("SLNOSLNOSLNO" & ITEMNOCOUNT & "C", ITEMNOCOUNT.ToString)
             Jsontopost = Jsontopost.Replace("DAYSDAYSDAYS" & ITEMNOCOUNT & "C", "QUANTITY")
             Jsontopost = Jsontopost.Replace("TOTALVALTOTALVALTOTALVAL" & ITEMNOCOUNT & "C", Format(TOTALVALPLUSTAXES, "#0.00"))
             Jsontopost = Jsontopost.Replace("OTHERCHRGOTHERCHRGOTHERCHRG" & ITEMNOCOUNT & "C", Format(0, "#0.00"))
@@ -300,7 +302,7 @@ Partial Module Module4
                 ' the charge alone.
                 Dim TOTALVALPLUSTAXES As Decimal = DISCVAL + CGSTVAL
 
-                Jsontopost = Jsontopost.Replace("SLNOSLNOSLNO" & ITEMNOCOUNT & "C", SLNOFIELD)
+                Jsontopost = Jsontopost.Replace("SLNOSLNOSLNO" & ITEMNOCOUNT & "C", ITEMNOCOUNT.ToString)
                 Jsontopost = Jsontopost.Replace("DAYSDAYSDAYS" & ITEMNOCOUNT & "C", "QUANTITY")
                 Jsontopost = Jsontopost.Replace("TOTALVALTOTALVALTOTALVAL" & ITEMNOCOUNT & "C", Format(TOTALVALPLUSTAXES, "#0.00"))
                 Jsontopost = Jsontopost.Replace("OTHERCHRGOTHERCHRGOTHERCHRG" & ITEMNOCOUNT & "C", Format(0, "#0.00"))
@@ -333,12 +335,12 @@ Partial Module Module4
         Jsontopost = Jsontopost.Replace("BILLVALUEBILLVALUEBILLVALUE", Format(DR2("FINALAMT"), "#0.00"))
         ' A negative round-off goes into the discount as its absolute value, and other charges are
         ' packing charges alone. For example ROAMT -0.40 and packing 20 give 0.40 and 20.00. A
-        ' positive round-off goes into the discount and is also added to packing charges.
+        ' positive round-off is added to packing charges and the discount is zero.
         If DR2("ROAMT") < 0 Then
             Jsontopost = Jsontopost.Replace("DISCDISCDISC", Format(Math.Abs(DR2("ROAMT")), "#0.00"))
             Jsontopost = Jsontopost.Replace("OTHERCHGSOTHERCHGSOTHERCHGS", Format(DR2("PACKINGCHGS"), "#0.00"))
         Else
-            Jsontopost = Jsontopost.Replace("DISCDISCDISC", Format(DR2("roamt"), "#0.00"))
+            Jsontopost = Jsontopost.Replace("DISCDISCDISC", Format(0, "#0.00"))
             Jsontopost = Jsontopost.Replace("OTHERCHGSOTHERCHGSOTHERCHGS", Format(DR2("PACKINGCHGS") + DR2("ROAMT"), "#0.00"))
         End If
 
