@@ -124,10 +124,10 @@ Partial Module Module4
         Jsontopost = Jsontopost.Replace("ADDR2ADDR2ADDR2", GiveNull(drhismc("ADD2"), "", 0))
         Jsontopost = Jsontopost.Replace("CITYCITYCITY", GiveNull(drhismc("CITY"), "", 0))
         Jsontopost = Jsontopost.Replace("PINPINPIN", GiveNull(drhismc("PIN"), "", 0))
-        Jsontopost = Jsontopost.Replace("BUYERSTATECODE", drhismc("GSTIN").ToString().Substring(0, 2))
+        Jsontopost = Jsontopost.Replace("BUYERSTATECODE", vb.Left(drhismc("GSTIN").ToString(), 2))
         Dim sq2 As String
         Dim sq3 As String
-        sq2 = drhismc("GSTIN").ToString.Substring(0, 2)
+        sq2 = vb.Left(drhismc("GSTIN").ToString, 2)
         sq3 = sqlo
         Jsontopost = Jsontopost.Replace("POSPOSPOS", sq3)
         Jsontopost = Jsontopost.Replace("PHPHPH", GiveNull(drhismc("PHONE"), "", 0).ToString.Trim)
