@@ -43,7 +43,7 @@ Module ModuleCreateBill
         mAmt = 0
         CRT = 0
         DRT = 0
-        PGNo = 1
+        PGNo = 0
         J = 0
         ' BM bounds the space for rows. A footer image (G_Footer2) takes space from the bottom,
         ' and formats other than 0 use a much shorter area.
@@ -65,6 +65,7 @@ Module ModuleCreateBill
         ' consolidation box has not yet been moved to a new page.
         DoCont1 = True
         ConYES = True
+        DOCont = False
         If ppc = 1 Then
             ExecuteSQLDs(DS, "exec createbill " & G_GCNo & "," & RSSETTING("newbillformat3"), "bill", 10000000, 0, "org")
             Return PD1
@@ -287,12 +288,13 @@ Module ModuleCreateBill
                 If DS.Tables("gimages").Rows.Count > 0 Then
                     Dim ig() As Byte = New Byte() {}
                     ig = DS.Tables("gimages").Rows(0)("picdata")
-                    Dim m As New MemoryStream(ig)
-                    If Image.FromStream(m) IsNot Nothing Then
-                        If Image.FromStream(m).Width > 0 Then
-                            If Image.FromStream(m).Height > 0 Then e.Graphics.DrawImage(Image.FromStream(m), 50, X1 + 5, 100, 100)
+                    Using m As New MemoryStream(ig), pimg As Image = Image.FromStream(m)
+                        If pimg IsNot Nothing Then
+                            If pimg.Width > 0 Then
+                                If pimg.Height > 0 Then e.Graphics.DrawImage(pimg, 50, X1 + 5, 100, 100)
+                            End If
                         End If
-                    End If
+                    End Using
                 End If
             End If
             If G_GuestSignature = 1 Then
@@ -529,6 +531,7 @@ Module ModuleCreateBill
                         ' disposed before the thumbnail overwrites the same path.
                         img.Dispose()
                         ThumbNail.Save(filePath)
+                        ThumbNail.Dispose()
                     End If
                 End If
             End If
@@ -615,14 +618,14 @@ Module ModuleCreateBill
         QRSpace = 0
         If P_EInvoice Then If YesSpace Then QRSpace = 150
         If Not RSSETTING("newbillformat3") = 2 Then
-            Y1 = 161 + IIf(YesSpace, 30, 0)
+            Y1 = 161 + IIf(YesSpace, 70, 0)
             ' For example, GSTHEIGHT = 13 with a QR code gives 172 + 13 + 150 = 335.
             X1 = 172 + GSTHEIGHT + QRSpace
         Else
             Y1 = 61 + IIf(YesSpace, 30, 0)
             X1 = 77 + GSTHEIGHT + QRSpace
-            ' These overwrite the two lines above, so format 2 ends with the same Y1 and X1 as the
-            ' other formats.
+            ' These overwrite the two lines above, so format 2 ends with the same X1 as the other
+            ' formats.
             Y1 = 161 + IIf(YesSpace, 30, 0)
             X1 = 172 + GSTHEIGHT + QRSpace
         End If
@@ -909,7 +912,8 @@ Module ModuleCreateBill
                             End If
                         End If
                     End If
-
+                    footerimage.Dispose()
+                    mm.Dispose()
                 End If
             End If
         End If
@@ -970,6 +974,7 @@ Module ModuleCreateBill
         BPGNo += 1
         Txt = "www.jallelinsoftware.example" & IIf(DOCont, " Book Page No." & BPGNo, "")
         e.Graphics.DrawString(Txt, mFont, Brushes.DarkGray, LMargin, TX1)
+        br.Dispose()
 
     End Sub
     Dim mFont As Font = New Font("Tahoma Narrow", 9)
