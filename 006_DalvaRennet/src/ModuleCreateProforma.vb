@@ -34,6 +34,7 @@ Module ModuleCreateProforma
         PD1 = New PrintDocument
         PD1.DefaultPageSettings.PaperSize = MyPaperSize
         AddHandler PD1.PrintPage, AddressOf PrintCreatedPF
+        AddHandler PD1.BeginPrint, AddressOf ResetCreatedPF
 
         mAmt = 0 : CRT = 0 : DRT = 0 : PGNo = 1 : J = 0
 
@@ -50,8 +51,12 @@ Module ModuleCreateProforma
         Else
             PD1.Print()
             RemoveHandler PD1.PrintPage, AddressOf PrintCreatedPF
+            RemoveHandler PD1.BeginPrint, AddressOf ResetCreatedPF
         End If
     End Function
+    Private Sub ResetCreatedPF(ByVal sender As Object, ByVal e As PrintEventArgs)
+        mAmt = 0 : CRT = 0 : DRT = 0 : PGNo = 1 : J = 0
+    End Sub
     Friend Sub PrintCreatedPF(ByVal sender As Object, ByVal e As PrintPageEventArgs)
 
         RE = e.PageBounds.Width - RMargin
@@ -69,7 +74,7 @@ Module ModuleCreateProforma
         G_FinalBillTotalPgs = TotalPages
 
         Dim I As Integer
-        For I = J To J + TLines
+        For I = J To J + TLines - 1
             If I > DS.Tables("bill").Rows.Count - 1 Then Exit For
             If PF = True Then CreatePFHeader(sender, e)
             PF = False
@@ -343,6 +348,8 @@ Module ModuleCreateProforma
             Dim oMS As New System.IO.MemoryStream(imagebytearray)
             Dim oImg As Image = Image.FromStream(oMS)
             e.Graphics.DrawImage(oImg, 0, e.PageBounds.Height - 250, e.PageBounds.Width, 150)
+            oImg.Dispose()
+            oMS.Dispose()
         End If
 
         FontName = "Tahoma" : Fontsize = 8 : FS = System.Drawing.FontStyle.Regular : mFont = New Font(FontName, Fontsize, FS)
@@ -382,6 +389,7 @@ Module ModuleCreateProforma
         FontName = "arial" : Fontsize = 9 : FS = System.Drawing.FontStyle.Regular : mFont = New Font(FontName, Fontsize, FS)
         Txt = "www.vendor-site.example"
         e.Graphics.DrawString(Txt, mFont, Brushes.DarkGray, LMargin, TX1)
+        myBrush.Dispose() : F.Dispose()
 
     End Sub
 
