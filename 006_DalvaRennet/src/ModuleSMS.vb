@@ -76,7 +76,7 @@ Module ModuleSMS
                             cmd.CommandText = xsms
                             reader = cmd.ExecuteReader
                             If reader.Read Then
-                                msg4 = rsblank1("smsinfophones")
+                                msg4 = GiveNull(rsblank1("smsinfophones"), " ", 0).ToString
                                 ' Each comma-separated number gets g_prefix in front. For example,
                                 ' prefix "91" with "123,456" gives "91123,91456,".
                                 Dim infophones As Object = IIf(IsDBNull(msg4), " ", msg4).ToString.Split(",")
@@ -112,7 +112,7 @@ Module ModuleSMS
                                 ' 66666 still unfilled, and each later message reuses it.
                                 msg2 = msg4
                                 msg4 = msg3
-                                msg3 = msg4.Replace("66666", msg2)
+                                msg3 = msg4.Replace("66666", Uri.EscapeDataString(msg2))
                                 ' All the values have already been read, so the reader is closed
                                 ' before the slow gateway call of up to 60 seconds.
                                 reader.Close()
@@ -129,18 +129,18 @@ Module ModuleSMS
                                 ' The collection, monthly and weekly texts are sent whatever the
                                 ' first result was, and their replies are not checked.
                                 msg2 = CollectionSMS()
-                                msg3 = msg4.Replace("66666", msg2)
+                                msg3 = msg4.Replace("66666", Uri.EscapeDataString(msg2))
                                 strresult = GetPageAsString(msg3, "", 60000)
 
                                 msg2 = FunctionMonthlySales()
                                 If msg2 <> "" Then
-                                    msg3 = msg4.Replace("66666", msg2)
+                                    msg3 = msg4.Replace("66666", Uri.EscapeDataString(msg2))
                                     strresult = GetPageAsString(msg3, "", 60000)
                                 End If
 
                                 msg2 = FunctionWeeklySales()
                                 If msg2 <> "" Then
-                                    msg3 = msg4.Replace("66666", msg2)
+                                    msg3 = msg4.Replace("66666", Uri.EscapeDataString(msg2))
                                     strresult = GetPageAsString(msg3, "", 60000)
                                 End If
                             End If
@@ -189,6 +189,7 @@ Module ModuleSMS
             rsblank = GetDR(xsql, 0, 1000000)
             If Not IsNothing(rsblank) Then
                 msg = co("name").ToString.Trim + vbCr + co("city").ToString.Trim + vbCr + "Weekly Sales - Between " & xdt1 & " and " & xdt2 & " - " & Format(GiveNull(rsblank("amt"), 0, 0), "#0.00")
+                ExecuteSQL("update infosent set weekly=1 where datediff(d,txndt,getdate())=0", 0, 999999999, "org")
             End If
         End If
         ' If no row came back, msg was never assigned and stays Nothing. The caller's <> "" test
@@ -291,8 +292,7 @@ Module ModuleSMS
             cord = cocmd.ExecuteReader
             While cord.Read
                 ' group turns False only in the outlet, banquet and sptbrs_rn loops. Totals from
-                ' the billhist1 and advance queries reach tbl only if one of those loops also
-                ' returned a row.
+                ' the billhist1 and advance queries reach tbl when any of them is not zero.
                 group = True
                 coname = cord("name")
                 scmcash = 0
@@ -582,7 +582,7 @@ Module ModuleSMS
 
                 ' One row is added for each company that qualified. tbl is used only to sum those
                 ' rows.
-                If group = False Then
+                If group = False OrElse scmcash <> 0 OrElse scmccard <> 0 OrElse scmddch <> 0 OrElse scmgl <> 0 OrElse scmrs <> 0 OrElse scmbill <> 0 OrElse scmcompl <> 0 Then
                     Dim rw As DataRow = tbl.Rows.Add()
                     rw("name") = cord("name")
                     rw("cash") = scmcash
