@@ -25,9 +25,12 @@ Module ModuleServiceC
         ' Attached just before Print and removed right after, so repeated calls do not stack
         ' handlers and print the slip twice.
         AddHandler PD3.PrintPage, AddressOf PrintCChalanProc
-        PD3.Print()
-        RemoveHandler PD3.PrintPage, AddressOf PrintCChalanProc
-        PD3.Dispose()
+        Try
+            PD3.Print()
+        Finally
+            RemoveHandler PD3.PrintPage, AddressOf PrintCChalanProc
+            PD3.Dispose()
+        End Try
 
     End Sub
     Public Sub PrintCChalanProc(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -69,9 +72,10 @@ Module ModuleServiceC
 
 
             ' The header reads only the first row returned.
+            If ds.Tables("ph").Rows.Count = 0 Then Exit Sub
             dr = ds.Tables("ph").Rows(0)
             mstr = "EXTRA SERVICE CHALAN"
-            centermargin = (xmid - e.Graphics.MeasureString(mstr, New Font(G_KOTFontName, fsize, FontStyle.Bold)).Width) / 2
+            centermargin = (xmid - e.Graphics.MeasureString(mstr, New Font(G_KOTFontName, fsize, FontStyle.Italic)).Width) / 2
             e.Graphics.DrawString(mstr, New Font(G_KOTFontName, fsize, FontStyle.Italic), Brushes.Black, centermargin, lineheight)
             ' Each line advances by the measured text height less 2, to keep lines tight on the
             ' roll.
