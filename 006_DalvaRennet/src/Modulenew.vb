@@ -153,7 +153,7 @@ Module Modulenew
             cmd.CommandText = "select company.name,company.email,company.website,company.phone,dbo.getlic1(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic2,ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3=null then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, companylogo.logodata, companylogo.footerdata from company join companylogo on company.company=companylogo.company where company.company=" & onebillatatime
 
 
-            cmd.CommandText = "select company.COMPANY,NAME,add1,add2,city,phone,email,website,info1,info2,ADVRNO,ADVRDT,BNO,BDT,BNO1,BDT1,BNO2,BDT2,encryption,add3,country,logo,g_finalbillul,link,fax,dbo.getlic1(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic2,dbo.getlic3(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic3,serialno,billprefix,GSTIN,ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3=null then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, companylogo.logodata, companylogo.footerdata  from company join companylogo on company.company=companylogo.company where company.company=" & onebillatatime
+            cmd.CommandText = "select company.COMPANY,NAME,add1,add2,city,phone,email,website,info1,info2,ADVRNO,ADVRDT,BNO,BDT,BNO1,BDT1,BNO2,BDT2,encryption,add3,country,logo,g_finalbillul,link,fax,dbo.getlic1(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic2,dbo.getlic3(company.company,'" & Format(m_co_date, "dd MMM yyyy") & "') lic3,serialno,billprefix,GSTIN,ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when isnull(add3,'')<>'' then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, companylogo.logodata, companylogo.footerdata  from company join companylogo on company.company=companylogo.company where company.company=" & onebillatatime
             da.SelectCommand = cmd
             da.Fill(rs3, "company")
 
@@ -568,7 +568,7 @@ Module Modulenew
     Function GETLIC(ByVal m_company As Integer, ByVal m_txndt As Date)
 
         Dim dr = GetDR("select * from company where company=" & m_company, 0, 1000000)
-        If dr("gstin") = "" Then
+        If dr("gstin").ToString = "" Then
             Return (GetDR("select lic1=dbo.getlic1(" & m_company & ",'" & Format(m_txndt, "dd MMM yyyy") & "')", 0, 1000000)("lic1"))
         Else
             Return dr("gstin").ToString.ToUpper
