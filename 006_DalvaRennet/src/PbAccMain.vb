@@ -87,9 +87,12 @@ Public Class PbAccMain
         ToolStripStatusDBName.Text = DataBaseName
         ToolStripStatusDBName.BackColor = Color.PaleTurquoise
         If Not DataBaseName.ToLower = "dalvaren" Then
+            If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
             Me.BackgroundImage = Nothing
         Else
+            Dim OldImage As Image = Me.BackgroundImage
             Me.BackgroundImage = Image.FromFile("pbacc1.jpg")
+            If OldImage IsNot Nothing Then OldImage.Dispose()
         End If
         Application.DoEvents()
 
@@ -394,6 +397,7 @@ Public Class PbAccMain
         For i = 0 To ds.Tables("1").Rows.Count - 1
             conf = ds.Tables("1").Rows(i)("ctrlno1")
             dr1 = GetDRWEB("select * from hr where ctrlno1=" & conf, 0, 10000)
+            If IsNothing(dr1) Then Continue For
             amt = ds.Tables("1").Rows(i)("amt")
             gst = ds.Tables("1").Rows(i)("gst")
             tdt = ds.Tables("1").Rows(i)("txndt")
