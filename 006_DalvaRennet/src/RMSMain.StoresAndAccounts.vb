@@ -467,9 +467,9 @@ Partial Public Class RMSMain
         If br >= 7 Then br = 0
 
 
-        TSSLNum.Enabled = GetKeyState(144) = 1
-        TSSLINS.Enabled = GetKeyState(45) = 1
-        TSSLCAPS.Enabled = GetKeyState(20) = 1
+        TSSLNum.Enabled = (GetKeyState(144) And 1) = 1
+        TSSLINS.Enabled = (GetKeyState(45) And 1) = 1
+        TSSLCAPS.Enabled = (GetKeyState(20) And 1) = 1
 
         TSSLStatus.BackColor = IIf(NO2Items, Color.DarkCyan, Color.White)
 
