@@ -44,7 +44,7 @@ Public Class frm_mis2
         "'noshow'+sptbrs.name,sptbrs_noshow.txndt,sno,case when mop=1 then amount else 0 end, case when mop=2 then amount else 0 end, " & _
         "case when mop=3 then amount else 0 end, case when mop=4 then amount else 0 end, case when mop=5 then 0 else 0 end, " & _
         "case when mop=6 then 0 else 0 end from sptbrs_noshow join sptbrs on sptbrs.ctrlno=sptbrs_noshow.ctrlno where " & _
-        "datediff(d,'1/1/2000',sptbrs_noshow.txndt) between datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') "
+        "datediff(d,'1/1/2000',sptbrs_noshow.txndt) between datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') and 1=" & mCompany & " "
 
         ' Outlet sales give one row per day per outlet, and bno is 0 because no single bill
         ' applies.
@@ -60,7 +60,7 @@ Public Class frm_mis2
         ' Any banquet advance is subtracted from the bill. A 10000 bill with a 4000 advance shows
         ' 6000, and a bill with no advance shows in full.
         SQL = SQL & " union select 5,'BANQUET',datediff(d,'1/1/2000',min(billdate)),min(banquet.name) name,min(billdate),min(banquet.ctrlno) ctrlno,cash=sum(case when BANQUET.MOP=0 then billamount else 0 end) ,rs=sum(case when BANQUET.MOP=2 then billamount else 0 end) ,gl=sum(case when BANQUET.MOP=3 then billamount else 0 end) ,br=sum(case when BANQUET.MOP=6 then billamount else 0 end) ,cr=sum(case when BANQUET.MOP=1 then billamount else 0 end) ,comp=sum(case when BANQUET.MOP=6 then billamount else 0 end) from " & _
-             "(SELECT BANQUET.NAME,BANQUET.BNQNO,BANQUET.CTRLNO,BILLDATE,BANQUET.MOP,BILLAMOUNT  - ISNULL((SELECT AMOUNT FROM BANQADV WHERE BANQADV.BNQCTRLNO=BANQUET.CTRLNO),0) BILLAMOUNT FROM BANQUET WHERE datediff(d,'1/1/2000',billdate)  between  datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') and bnqno in  (select bnqno from banqmaster where company=" & mCompany & " )) AS BANQUET"
+             "(SELECT BANQUET.NAME,BANQUET.BNQNO,BANQUET.CTRLNO,BILLDATE,BANQUET.MOP,BILLAMOUNT  - ISNULL((SELECT SUM(AMOUNT) FROM BANQADV WHERE BANQADV.BNQCTRLNO=BANQUET.CTRLNO),0) BILLAMOUNT FROM BANQUET WHERE datediff(d,'1/1/2000',billdate)  between  datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') and bnqno in  (select bnqno from banqmaster where company=" & mCompany & " )) AS BANQUET group by BANQUET.CTRLNO"
 
         ' Travel desk rows are grouped by final date, and the bill formula depends on the value
         ' dbo.ttsttype returns.
@@ -146,6 +146,7 @@ Public Class frm_mis2
         ' fail. The error is ignored, mCompany keeps its old value, and Generate still runs.
         On Error Resume Next
         mCompany = CInt(PbCompany.SelectedValue)
+        On Error GoTo 0
         Generate()
     End Sub
 
