@@ -27,9 +27,8 @@ Public Class Frm_RentRate
 
     Private Sub Frm_RentRate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim ds = New DataSet
-        ' Distinct covers the rates too, so a type whose rooms hold different rates appears more
-        ' than once.
-        Call ExecuteSQLDs(ds, "select distinct roomtype,rentrate21,rentrate22 from room order by roomtype", "1", 10000000, 0, "org")
+        ' Grouped by type, so each type appears once even when its rooms hold different rates.
+        Call ExecuteSQLDs(ds, "select roomtype,rentrate21=max(rentrate21),rentrate22=max(rentrate22) from room group by roomtype order by roomtype", "1", 10000000, 0, "org")
         With ComboBox1
             .DataSource = ds.Tables("1")
             .DisplayMember = "roomtype"
@@ -42,7 +41,12 @@ Public Class Frm_RentRate
     Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click
         ' Sets the same two rates on every room of the selected type, and a quote in the type name
         ' is doubled so the literal stays valid.
-        Call ExecuteSQL("update room set rentrate21=" & TB1.Text & ",rentrate22=" & TB2.Text & " where roomtype='" & ComboBox1.Text.Replace("'", "''") & "'", 0, 999999999, "org")
+        Dim r21, r22 As Decimal
+        If Not Decimal.TryParse(TB1.Text, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, r21) OrElse Not Decimal.TryParse(TB2.Text, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, r22) Then
+            MsgBox("Enter a valid rent in both boxes.")
+            Exit Sub
+        End If
+        Call ExecuteSQL("update room set rentrate21=" & r21.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",rentrate22=" & r22.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where roomtype='" & ComboBox1.Text.Replace("'", "''") & "'", 0, 999999999, "org")
         Call BRetrieve()
     End Sub
 End Class
