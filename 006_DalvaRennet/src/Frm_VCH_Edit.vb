@@ -15,6 +15,7 @@ Public Class Frm_VCH_Edit
     Private bSetNavigation As Boolean
     Private m_ChannelCode As String
     Private m_OldTxndt As Date
+    Private m_Posted As Boolean
     Dim Started, Initializing1 As Boolean
     Private Sub Frm_VCH_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
@@ -206,6 +207,7 @@ Public Class Frm_VCH_Edit
 
     End Sub
     Sub PostThisVoucher()
+        m_Posted = False
         If IsNothing(Grid1.CurrentRow) Then Exit Sub
         If MsgBox("amount " & Grid1.CurrentRow.Cells(4).Value & " be changed ", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         Try
@@ -231,7 +233,7 @@ Public Class Frm_VCH_Edit
                 Cmd.Parameters.AddWithValue("@SELLERNAME", GiveNull(Grid1.CurrentRow.Cells("SELLERNAME").Value, 0, 0).ToString)
                 Cmd.Parameters.AddWithValue("@GSTIN", GiveNull(Grid1.CurrentRow.Cells("GSTIN").Value, 0, 0).ToString)
                 Cmd.Parameters.AddWithValue("@BILLNO", GiveNull(Grid1.CurrentRow.Cells("BILLNO").Value, 0, 0).ToString)
-                Cmd.Parameters.AddWithValue("@BILLDATE", GiveNull(Grid1.CurrentRow.Cells("BILLDATE").Value, "1/1/2000", 0).ToString)
+                Cmd.Parameters.AddWithValue("@BILLDATE", IIf(Grid1.CurrentRow.Cells("BILLDATE").Value = "01 Jan 2000", DBNull.Value, GiveNull(Grid1.CurrentRow.Cells("BILLDATE").Value, "1/1/2000", 0).ToString))
                 Cmd.Parameters.AddWithValue("@TOTAMT", GiveNull(Grid1.CurrentRow.Cells("TOTAMT").Value, 0, 0))
                 Cmd.Parameters.AddWithValue("@PERCENTAGE", GiveNull(Grid1.CurrentRow.Cells("PERCENTAGE").Value, 0, 0))
                 Cmd.Parameters.AddWithValue("@ACTNO", GiveNull(Grid1.CurrentRow.Cells("ACTNO").Value, "", 0).ToString)
@@ -239,6 +241,7 @@ Public Class Frm_VCH_Edit
                 Cmd.Parameters.AddWithValue("@CASHPURCHASE", GiveNull(Grid1.CurrentRow.Cells("CASHPURCHASE").Value, 0, 0))
                 Cmd.Parameters.AddWithValue("@txnno", Grid1.CurrentRow.Cells(13).Value)
                 Cmd.ExecuteNonQuery()
+                m_Posted = True
                 BRefresh()
             End Using
         Catch ex As Exception
@@ -304,7 +307,7 @@ Public Class Frm_VCH_Edit
                         Else
                             SQL = SQL & ",'" & GiveNull(Grid1.Rows(J).Cells("BILLDATE").Value, "", 0).ToString.Replace("'", "''") & "'"
                         End If
-                        SQL = SQL & "," & 0
+                        SQL = SQL & "," & Val(GiveNull(Grid1.Rows(J).Cells("taxtype").Value, 0, 0))
                         SQL = SQL & ",@TOTAMT"
                         SQL = SQL & ",@PERCENTAGE"
                         SQL = SQL & ",'" & GiveNull(Grid1.Rows(J).Cells("ACTNO").Value, "", 0).ToString.Replace("'", "''") & "'"
@@ -588,12 +591,12 @@ Public Class Frm_VCH_Edit
     Private Sub UpdateTDSDetailsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UpdateTDSDetailsToolStripMenuItem.Click
 
         PostThisVoucher()
-        MsgBox("Done")
+        If m_Posted Then MsgBox("Done")
     End Sub
 
     Private Sub UpdateGSTDetailsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UpdateGSTDetailsToolStripMenuItem.Click
 
         PostThisVoucher()
-        MsgBox("Done")
+        If m_Posted Then MsgBox("Done")
     End Sub
 End Class
