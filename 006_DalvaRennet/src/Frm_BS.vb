@@ -335,6 +335,7 @@ Public Class Frm_BS
             ComboBoxFY.DataSource = DS.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
             ' After a company change the newest year is picked; the saved FY index is not used.
+            If ComboBoxFY.Items.Count = 0 Then Exit Sub
             ComboBoxFY.SelectedIndex = 0
             DRV = ComboBoxFY.SelectedItem
             M_FY = DRV("fy")
