@@ -166,6 +166,7 @@ Public Class Frm_SearchVoucher
             ComboBoxFY.DataSource = DS.Tables("fy")
             ComboBoxFY.DisplayMember = "fyname"
             ' This needs at least one financial year for the company, or setting index 0 fails.
+            If ComboBoxFY.Items.Count = 0 Then Initializing1 = False : Exit Sub
             ComboBoxFY.SelectedIndex = 0
 
             DRV = ComboBoxFY.SelectedItem
