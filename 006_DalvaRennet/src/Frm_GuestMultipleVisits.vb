@@ -42,6 +42,7 @@ Public Class Frm_GuestMultipleVisits
     End Sub
 
     Private Sub DGV1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         If IsNothing(DGV1.CurrentRow) = True Then Exit Sub
         ' The details form reads the phone from this shared value, so it must be set before
         ' ShowDialog.
