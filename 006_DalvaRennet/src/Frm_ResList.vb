@@ -59,12 +59,14 @@ Public Class Frm_ResList
     End Sub
 
     Private Sub DGV1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         G_RS_myCtrlNo = DGV1.CurrentRow.Cells("myctrlno").Value
         CalledByReservation = 4
         Frm_ResCancell.ShowDialog()
     End Sub
 
     Private Sub DGV1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         G_RS_myCtrlNo = DGV1.CurrentRow.Cells("myctrlno").Value
         CalledByReservation = 4
         Frm_ResCancell.ShowDialog()
