@@ -147,6 +147,22 @@ Public Class StoresFormsTests
     End Sub
 
     <Fact>
+    Public Sub DeletedTourLeavesTheRegister()
+        Harness.Scalar("insert into ta_itinerary (name,outlet,tc,billed,txndt) values ('KERALA TOUR',1,20000,'N',getdate()) " &
+            "insert into ta_itinerary (name,outlet,tc,billed,txndt) values ('GOA TOUR',1,15000,'N',getdate())")
+        User.OneTime = True
+        Dim F As Frm_TourRegister = DalvaRen.net.My.MyProject.Forms.Frm_TourRegister
+        F.Show()
+        F.RBAll.Checked = True
+        Assert.Equal(2, F.DGV1.Rows.Count)
+        F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells("name")
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.DeleteThisEntryToolStripMenuItem.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from ta_itinerary")))
+        Assert.Equal(1, F.DGV1.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub AdjustmentIsKeptApartFromIssuesAndNotBelowNil()
         Dim FY As Integer = GetFY(1, Now)
         Harness.Scalar("insert into store (storeno,storename,company) values (1,'MAIN STORE',1) " &
