@@ -76,7 +76,7 @@ Partial Public Class Frm_VPost_New
                     ' Pre_Vou gets an entry for every grid row, each with Columns.Count + 1 slots.
                     ' Rows that are skipped keep empty slots.
                     ReDim Preserve Pre_Vou(r)
-                    ReDim Preserve Pre_Vou(r)(Grid1.Columns.Count)
+                    ReDim Pre_Vou(r)(Grid1.Columns.Count)
                     If IsNothing(Grid1(4, r).Value) = False Then
                         If IsNothing(Grid1.Rows(r).Cells("cgp_actno").Value) = False Then
                             If IsNothing(Grid1.Rows(r).Cells("narration").Value) = False Then
