@@ -181,4 +181,30 @@ Public Class VoucherPostingTests
         Assert.Equal(1200D, CDec(Rows(0).Cells("Liabilities").Value))
         Assert.Equal(1200D, CDec(Rows(1).Cells("Assets").Value))
     End Sub
+    ' "Save these entries for Recap" keeps the lines that have a narration; "Retrieve Saved Entries" brings them back.
+    <Fact>
+    Public Sub EntriesSavedForRecapAreRetrieved()
+        Dim F As Frm_VPost_New = Posting(1)
+        Line(F, 1, "", "MISCELLANEOUS EXPENSES", "OFFICE TEA", 400)
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        F.Button4.PerformClick()
+        F.Button8.PerformClick()
+        F.Button5.PerformClick()
+        Assert.Empty(Harness.Messages.Where(Function(M) Not M.StartsWith("Are you sure")))
+        Assert.Equal({"OFFICE TEA"}, F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("narration").Value)).ToArray)
+    End Sub
+
+    ' Alt+F5 repeats the last journal posted: its empty first line stays empty, not the first line of the journal before.
+    <Fact>
+    Public Sub AltF5RepeatsTheLastJournalOnly()
+        Dim F As Frm_VPost_New = Posting(2)
+        Line(F, 0, "Debit", "MISCELLANEOUS EXPENSES", "OFFICE TEA", 400)
+        Line(F, 1, "Credit", "HOTEL ACCOUNT CREDIT A/C", "OFFICE TEA", 400)
+        Save(F)
+        Line(F, 1, "Debit", "MISCELLANEOUS EXPENSES", "COFFEE", 50)
+        Line(F, 2, "Credit", "HOTEL ACCOUNT CREDIT A/C", "COFFEE", 50)
+        Save(F)
+        GetType(Frm_VPost_New).GetMethod("Frm_VPost_New_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F, New KeyEventArgs(Keys.F5 Or Keys.Alt)})
+        Assert.Equal({"", "COFFEE", "COFFEE"}, F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) "" & R.Cells("narration").Value).ToArray)
+    End Sub
 End Class
