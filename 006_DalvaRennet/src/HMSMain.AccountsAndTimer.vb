@@ -384,9 +384,9 @@ Partial Public Class HMSMain
         End If
         ' Virtual-key codes: 144 is Num Lock, 45 is Insert and 20 is Caps Lock. A label is enabled
         ' only when the call returns exactly 1.
-        TSSLNum.Enabled = JalroDex.Win32API.GetKeyState(144) = 1
-        TSSLINS.Enabled = JalroDex.Win32API.GetKeyState(45) = 1
-        TSSLCAPS.Enabled = JalroDex.Win32API.GetKeyState(20) = 1
+        TSSLNum.Enabled = (JalroDex.Win32API.GetKeyState(144) And 1) = 1
+        TSSLINS.Enabled = (JalroDex.Win32API.GetKeyState(45) And 1) = 1
+        TSSLCAPS.Enabled = (JalroDex.Win32API.GetKeyState(20) And 1) = 1
         ' The title is rebuilt on every tick, so a change of user or cash box user shows up
         ' without reopening the window.
         Me.Text = G_HotelName & "-" & "User:" & User.Name & IIf(G_CashBox = 1, " :: Cash Box User : " + CBUser, "")
