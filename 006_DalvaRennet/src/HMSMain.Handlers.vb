@@ -621,9 +621,9 @@ Partial Public Class HMSMain
         TSSL1.Text = TSSL1Text
         TSSL1Text = TSSL1Text.Substring(1, TSSL1Text.Length - 1) & TSSL1Text.Substring(0, 1)
         CashBoxSTATUS()
-        TSSLNum.Enabled = JalroDex.Win32API.GetKeyState(144) = 1
-        TSSLINS.Enabled = JalroDex.Win32API.GetKeyState(45) = 1
-        TSSLCAPS.Enabled = JalroDex.Win32API.GetKeyState(20) = 1
+        TSSLNum.Enabled = (JalroDex.Win32API.GetKeyState(144) And 1) = 1
+        TSSLINS.Enabled = (JalroDex.Win32API.GetKeyState(45) And 1) = 1
+        TSSLCAPS.Enabled = (JalroDex.Win32API.GetKeyState(20) And 1) = 1
     End Sub
 
     Private Sub TSSL1_MouseHover(sender As Object, e As EventArgs) Handles TSSL1.MouseHover
@@ -635,7 +635,7 @@ Partial Public Class HMSMain
     End Sub
 
     Private Sub TSSLCAPS_Click(sender As Object, e As EventArgs) Handles TSSLCAPS.Click
-        TSSLCAPS.Enabled = JalroDex.Win32API.GetKeyState(20) = 1
+        TSSLCAPS.Enabled = (JalroDex.Win32API.GetKeyState(20) And 1) = 1
     End Sub
 
     ''' <summary>
