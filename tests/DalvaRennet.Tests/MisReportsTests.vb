@@ -61,14 +61,14 @@ Public Class MisReportsTests
     End Sub
 
     ' B - Collection Report MIS2 lists the day's on-account receipt, whose room and complimentary columns
-    ' read 0, and the totals row (the banquets' branch sums without grouping, so it gives its empty row too).
+    ' read 0, and the totals row (no banquet in the range gives no banquet row).
     <Fact>
     Public Sub CollectionReportMIS2ListsAnOnAccountReceipt()
         FrontOfficeSteps.OnAccountReceipts("1250.50")
         Main.BCollectionReportMIS2ToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of frm_mis2).Single
         F.ButtonGenerate.PerformClick()
-        Assert.Equal({"BANQUET///", "ON A/C Receipt/1250.50/0.00/0.00", "/1250.50/0.00/0.00"}, Rows(F.DGV1, "TYPE", "cash", "roomac", "complimentary"))
+        Assert.Equal({"ON A/C Receipt/1250.50/0.00/0.00", "/1250.50/0.00/0.00"}, Rows(F.DGV1, "TYPE", "cash", "roomac", "complimentary"))
     End Sub
 
     <Fact>
