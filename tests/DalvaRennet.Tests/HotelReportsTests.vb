@@ -99,6 +99,20 @@ Public Class HotelReportsTests
         Assert.Equal("RESTAURANT", F.DGV1.Columns(12).HeaderText)
     End Sub
 
+    ' Once every payment mode is unticked the grid is cleared, and Print no longer offers the last fill's report.
+    <Fact>
+    Public Sub RevenueReports2PrintIsOffOnceNoModeIsTicked()
+        Main.RevenueReports2ToolStripMenuItem.PerformClick()
+        Dim F = Application.OpenForms.OfType(Of Frm_revenue2).Single
+        F.ButtonRefresh.PerformClick()
+        Assert.True(F.ButtonPrint.Enabled)
+        For Each I As ListViewItem In F.ListView1.Items
+            I.Checked = False
+        Next
+        Assert.Null(F.DGV1.DataSource)
+        Assert.False(F.ButtonPrint.Enabled)
+    End Sub
+
     <Fact>
     Public Sub RoomOccupancyRateEndsWithTheTotalOfAllRooms()
         FrontOfficeSteps.EnterRooms()
