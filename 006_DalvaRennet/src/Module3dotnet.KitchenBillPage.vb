@@ -305,7 +305,6 @@ Partial Module Module3dotnet
                         ' folder, so each workstation overwrites only its own file.
                         qrfile = Application.StartupPath & "\" & ThisComputerName & ".png"
                         GenerateQRCode(drQR("qrcode"), qrfile)
-                    End If
                     Dim imgQR As System.Drawing.Image = System.Drawing.Image.FromFile(qrfile)
                     ' The QR is scaled to 100 x 100 and centred, with its left edge at
                     ' PageWidth / 2 - 50; on a 280-wide page that is 90. The position then
@@ -316,6 +315,7 @@ Partial Module Module3dotnet
                     imgThumb.Dispose()
                     imgQR.Dispose()
                     X1 += 100
+                    End If
                 End If
             Catch exQR As Exception
                 MsgBox(Responsejson & vbCr & exQR.Message)
