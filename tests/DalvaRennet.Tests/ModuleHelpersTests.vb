@@ -52,4 +52,14 @@ Public Class ModuleHelpersTests
         ThisComputerName = "OTHERPC"
         Assert.Equal(0, CInt(GetCatelog("frm_settings", 10, 0)))
     End Sub
+
+    ' A group's KOT order numbers start again at 1 each day: yesterday's count isn't carried on.
+    <Fact>
+    Public Sub GetKSNo_StartsAGroupsNumbersAgainEachDay()
+        StartWatcher()
+        NewDatabase()
+        Scalar("insert into kitgrpsno (grp,txndt,sno) values (7,'" & Format(Today.AddDays(-1), "dd MMM yyyy") & "',5)")
+        Assert.Equal(1, GetKSNo(7, Now))
+        Assert.Equal(2, GetKSNo(7, Now))
+    End Sub
 End Class
