@@ -110,6 +110,7 @@ Partial Module Module3dotnet
 
     Public Sub PrintKOT(ByVal mKOTconst As Object)
         AddHandler PD1.PrintPage, AddressOf PrintkotsProc
+        Try
         Dim KOTLs As Integer = GetCatelog("FRM_SetPrinter", 1005, 0)
         Dim X As Integer
         Dim gNo As Integer
@@ -330,6 +331,9 @@ Partial Module Module3dotnet
 
 
         End If
+        Finally
+        RemoveHandler PD1.PrintPage, AddressOf PrintkotsProc
+        End Try
 
     End Sub
 End Module
