@@ -785,8 +785,8 @@ Module Module31DotNetKOT
                 ' whole numbers only, and KOT 1 is not mistaken for part of ",12,".
                 If InStr(kotname, "," & LTrim(Str(dr1!kot)) & ",") = 0 Then
                     kotname = kotname & "," & LTrim(Str(dr1!kot)) & ","
-                    If ctaxapp = False Then str2.Append(",")
-                    ctaxapp = False
+                    If ctaxapp Then str2.Append(",")
+                    ctaxapp = True
                     str2.Append(LTrim(Str(dr1!kot)))
 
                 End If
@@ -1024,7 +1024,7 @@ Module Module31DotNetKOT
                 X1 = X1 + e.Graphics.MeasureString(greetline, New Font(G_KOTFontName, font1Size, font1style)).Height
             End If
             If shanticopy = 0 Then
-                e.Graphics.DrawLine(Pens.Black, 0, z2, KOTWIDTH, z2)
+                e.Graphics.DrawLine(Pens.Black, 0, X1, KOTWIDTH, X1)
             Else
                 e.Graphics.DrawLine(Pens.Black, CESS1Mx, X1, KOTWIDTH, X1)
             End If
