@@ -207,4 +207,20 @@ Public Class VoucherPostingTests
         GetType(Frm_VPost_New).GetMethod("Frm_VPost_New_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F, New KeyEventArgs(Keys.F5 Or Keys.Alt)})
         Assert.Equal({"", "COFFEE", "COFFEE"}, F.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(R) "" & R.Cells("narration").Value).ToArray)
     End Sub
+
+    ' A cheque whose bank's format prints the voucher summary, for the first company: it has a companylogo row but no
+    ' picture in it. The summary prints without the logo (the company's name heads it), then the cheque.
+    <Fact>
+    Public Sub ChequeWithTheVoucherSummaryPrintsForACompanyWithoutALogo()
+        Harness.Scalar("insert into glprimld (company,fy,cgp_actno,cgp_desc) values (1," & FY & ",9001,'CANARA BANK') " &
+            "insert into chqmatch (bankname,chqmodel) values ('CANARA BANK','CNB') " &
+            "insert into chqformat (iname,item,itop,ileft,printvou,e1width) values ('CNB','date',700,600,1,400) " &
+            "insert into vouchers (company,fy,grno,txnno,txnno2,actnum,amt,amttyp,payee,partic,txndt) values (1," & FY & ",7,7,7,9001,1500,'C','RAVI TRADERS','CHEQUE 7','" & Format(BOFYFY(FY), "dd MMM yyyy") & "')")
+        G_KITBILL.BNo = 7
+        Using Page As New Bitmap(850, 1100), G = Graphics.FromImage(Page)
+            G.Clear(Color.White)
+            PrintCHQ1(Nothing, New Printing.PrintPageEventArgs(G, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), New Printing.PageSettings))
+            Assert.Contains(True, From X In Enumerable.Range(150, 200), Y In Enumerable.Range(85, 25) Select Page.GetPixel(X, Y).R < 128)
+        End Using
+    End Sub
 End Class
