@@ -152,14 +152,13 @@ Module ModuleCreateBill
         ' Rows per page come from the space left under BM after taking off 350. For example, with
         ' BM = 900 and a measured line height of 15, this gives Floor(550 / 15) = 36.
         TLines = Math.Floor((BM - 350) / e.Graphics.MeasureString(Txt, mFont).Height)
-        ' With 40 rows and TLines = 36, Ceiling(40 / 36) = 2. This is an estimate stored for other
-        ' code, not the count actually used by the loop.
+        ' With 40 rows and TLines = 36, Ceiling(40 / 36) = 2.
         TotalPages = Math.Ceiling(DS.Tables("bill").Rows.Count / TLines)
         G_FinalBillTotalPgs = TotalPages
         Dim JX As Integer
-        ' The range is inclusive, so up to TLines + 1 rows are drawn on one page. J carries the
-        ' first unprinted row index from page to page.
-        For JX = J To J + TLines
+        ' Up to TLines rows are drawn on one page. J carries the first unprinted row index from
+        ' page to page.
+        For JX = J To J + TLines - 1
             If JX > DS.Tables("bill").Rows.Count - 1 Then Exit For
             ' The header is drawn once per page, and only when at least one row remains.
             If AddChkinDT Then
@@ -213,8 +212,8 @@ Module ModuleCreateBill
             e.Graphics.DrawString(Txt, mFont, Brushes.Black, W1, X1)
             X1 += (e.Graphics.MeasureString(Txt, mFont).Height)
         Next
-        ' After Exit For, JX is the first index past the data. After a full pass it is J + TLines
-        ' + 1. Either way it is the next row to print.
+        ' After Exit For, JX is the first index past the data. After a full pass it is J + TLines.
+        ' Either way it is the next row to print.
         J = JX
         ' Rows remain, so this page ends with a continuation note. DoCont1 = False keeps a batch
         ' run on the same bill for the next page instead of loading the next one.
