@@ -172,20 +172,23 @@ Partial Module Module3
         ' The handler is added for each call and removed after printing, so repeated calls never
         ' stack handlers.
         AddHandler PD3.PrintPage, AddressOf PrintPHWINProc
-        If G_PHContPrint = 0 Then
+        Try
+            If G_PHContPrint = 0 Then
 
-            PD3.Print()
+                PD3.Print()
 
-        Else
-            ExecuteSQLDs(PHCont, G_PHContSQL, "1", 10000000, 0, "org")
+            Else
+                ExecuteSQLDs(PHCont, G_PHContSQL, "1", 10000000, 0, "org")
 
-            ' Continuous printing loads PHCont first and restarts the bill counter before the
-            ' print run.
-            GPHBNO = 0
-            PD3.Print()
-        End If
-        RemoveHandler PD3.PrintPage, AddressOf PrintPHWINProc
-        PD3.Dispose()
+                ' Continuous printing loads PHCont first and restarts the bill counter before the
+                ' print run.
+                GPHBNO = 0
+                PD3.Print()
+            End If
+        Finally
+            RemoveHandler PD3.PrintPage, AddressOf PrintPHWINProc
+            PD3.Dispose()
+        End Try
     End Sub
 
 End Module
