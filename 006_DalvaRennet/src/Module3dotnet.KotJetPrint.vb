@@ -200,7 +200,10 @@ Partial Module Module3dotnet
         If MsgBox("Is the Cheque Leaf and Cheque printer are ready?", MsgBoxStyle.OkCancel, "Cheque Printing -" + G_CHEQUEPRINTER) <> MsgBoxResult.Ok Then Exit Sub
         AddHandler PD1.PrintPage, AddressOf PrintCHQ1
         G_KITBILL.BNo = txnno
-        PD1.Print()
-        RemoveHandler PD1.PrintPage, AddressOf PrintCHQ1
+        Try
+            PD1.Print()
+        Finally
+            RemoveHandler PD1.PrintPage, AddressOf PrintCHQ1
+        End Try
     End Sub
 End Module
