@@ -62,4 +62,12 @@ Public Class ModuleHelpersTests
         Assert.Equal(1, GetKSNo(7, Now))
         Assert.Equal(2, GetKSNo(7, Now))
     End Sub
+
+    <Fact>
+    Public Sub GETLIC_FallsBackToTheLicenceLineWhenTheGstinIsNull()
+        StartWatcher()
+        NewDatabase()
+        Scalar("update company set gstin=null where company=1 insert into companylic (company,fromdate,lic1) values (1,'1 Apr 2024','32AAAAA1111A1Z1')")
+        Assert.Equal("32AAAAA1111A1Z1", GETLIC(1, Now))
+    End Sub
 End Class
