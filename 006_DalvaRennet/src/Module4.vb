@@ -247,7 +247,7 @@ Partial Module Module4
             DRST = GetDR("select * from sttable where '" & dt & "' between sdt and edt")
             mSTOnTariff = DRST("OnTariff")
             DRRoom = GetDR("select * from room where rno = " & rno)
-            If mLTOnTariff = 0 Then
+            If mLTOnTariff <> "True" Then
                 mSingle = GetTariff(mRentType, rno, 1, dt, 0)
                 mDouble = GetTariff(mRentType, rno, 2, dt, 0)
             Else
@@ -306,7 +306,7 @@ Partial Module Module4
         Dim mTariff As Decimal = 0
         ' findrent takes rnoa, so the room row is read first to map rno to rnoa.
         Dim DRRoom As DataRow = GetDR("select * from room where rno=" & mRNo)
-        DRRoom = GetDR("set nocount off declare @tariff decimal exec findrent " & mRtype & "," & DRRoom("rnoa") & "," & mHeads & ",'" & Format(mDT, "dd MMM yyyy") & "'," & mINET & ",@tariff out set nocount on select tariff=@tariff")
+        DRRoom = GetDR("set nocount off declare @tariff money exec findrent " & mRtype & "," & DRRoom("rnoa") & "," & mHeads & ",'" & Format(mDT, "dd MMM yyyy") & "'," & mINET & ",@tariff out set nocount on select tariff=@tariff")
         ' A missing result row or a null tariff gives 0.
         If Not IsNothing(DRRoom) Then mTariff = GiveNull(DRRoom("tariff"), 0, 0)
         Return mTariff

@@ -715,7 +715,7 @@ SET NOCOUNT ON
 UPDATE linker SET fy = dbo.findfy(company, @dt)
 GO
 -- findrent: the tariff of a room for a rent type on a date: the rents (rentmaster) of that rent type's period the date falls in, the single rent for one head, double for more (the internet rents renti1/renti2 when @inet is 1); caller: Module4.vb GetTariff.
-CREATE PROCEDURE findrent @rtype int, @rnoa varchar(20), @heads int, @dt datetime, @inet int = 0, @tariff decimal(18,0) = NULL OUTPUT
+CREATE PROCEDURE findrent @rtype int, @rnoa varchar(20), @heads int, @dt datetime, @inet int = 0, @tariff money = NULL OUTPUT
 AS
 SET NOCOUNT ON
 SELECT TOP 1 @tariff = CASE WHEN isnull(@heads, 1) <= 1 THEN CASE WHEN @inet = 1 THEN renti1 ELSE rent1 END ELSE CASE WHEN @inet = 1 THEN renti2 ELSE rent2 END END
