@@ -264,7 +264,7 @@ Partial Module Module4
             ' period covering dt.
             DRLRate = GetDR("select TOP 1 lrate from lttable where EAMT >= " & mRent & " AND tno =  (select tno from ltmaster where '" & dt & "' between sdt and edt)")
             Dim mLT As Decimal = mRent * DRLRate("lrate") / 100
-            If mSTOnTariff = 0 Then
+            If mSTOnTariff <> "Y" Then
                 mSingle = GetTariff(mRentType, rno, 1, dt, 0)
                 mDouble = GetTariff(mRentType, rno, 2, dt, 0)
             Else
