@@ -126,7 +126,7 @@ Partial Module Module4
         Dim DR6 As DataRow = GetDR("select * from company where company=" & DR3("company"), 0, 1000000)
         Jsontopost = Jsontopost.Replace("MYGSTIN", E_INVOICEGSTIN)
         Jsontopost = Jsontopost.Replace("SELLERGSTINNAME", DR6("GSTINNAME").ToString.Trim)
-        Jsontopost = Jsontopost.Replace("SELLERNAME", GetCOName(1).Trim)
+        Jsontopost = Jsontopost.Replace("SELLERNAME", GetCOName(DR3("company")).Trim)
         Jsontopost = Jsontopost.Replace("SELLERADDR1", DR6("ADD1").ToString.Trim)
         Jsontopost = Jsontopost.Replace("SELLERADDR2", DR6("ADD2").ToString.Trim)
         Jsontopost = Jsontopost.Replace("SELLERCITY", DR6("CITY").ToString.Trim)
