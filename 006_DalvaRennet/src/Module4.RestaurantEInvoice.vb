@@ -144,9 +144,9 @@ Partial Module Module4
         Jsontopost = Jsontopost.Replace("ADDR2ADDR2ADDR2", GiveNull(DR2("ADD2"), "", 0))
         Jsontopost = Jsontopost.Replace("CITYCITYCITY", GiveNull(DR2("CITY"), "", 0))
         Jsontopost = Jsontopost.Replace("PINPINPIN", GiveNull(DR2("PIN"), "", 0))
-        ' The bill must carry a buyer GSTIN of at least two characters, or Substring throws here.
-        Jsontopost = Jsontopost.Replace("BUYERSTATECODE", DR2("GSTIN").ToString.Substring(0, 2))
-        Dim GSTOFBUYER As String = DR2("GSTIN").ToString.Substring(0, 2)
+        ' A bill without a buyer GSTIN (not B2B) gives an empty state code.
+        Jsontopost = Jsontopost.Replace("BUYERSTATECODE", Left(DR2("GSTIN").ToString, 2))
+        Dim GSTOFBUYER As String = Left(DR2("GSTIN").ToString, 2)
         Dim PLACEOFSUPPLY As String
         ' Place of supply is always the seller's state code, so B2B bills always take the
         ' CGST/SGST branch. Only non-B2B bills whose buyer GSTIN starts with a different state

@@ -135,8 +135,8 @@ Partial Module Module4
             Jsontopost = Jsontopost.Replace("ADDR2ADDR2ADDR2", EscapeJsonText(DtBill("ADD2").ToString.Trim))
             Jsontopost = Jsontopost.Replace("CITYCITYCITY", EscapeJsonText(DtBill("CITY").ToString.Trim))
             Jsontopost = Jsontopost.Replace("PINPINPIN", EscapeJsonText(DtBill("PIN").ToString))
-            Jsontopost = Jsontopost.Replace("BUYERSTATECODE", EscapeJsonText(DtBill("GSTIN").ToString.Substring(0, 2)))
-            statebuy = DtBill("GSTIN").ToString.Substring(0, 2)
+            Jsontopost = Jsontopost.Replace("BUYERSTATECODE", EscapeJsonText(Left(DtBill("GSTIN").ToString, 2)))
+            statebuy = Left(DtBill("GSTIN").ToString, 2)
             pos = statepos
             Jsontopost = Jsontopost.Replace("POSPOSPOS", pos)  'supply code goes in pos also in json
             Jsontopost = Jsontopost.Replace("PHPHPH", EscapeJsonText(DtBill("PHONE").ToString))
