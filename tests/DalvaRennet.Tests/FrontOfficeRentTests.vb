@@ -5,12 +5,12 @@ Imports Xunit
 Public Class FrontOfficeRentTests
     Inherits HotelWindowTest
 
-    ' The room's check-out, its window's day rows (date, rent, extra bed) as the settlement opens.
+    ' The room's check-out, its window's day rows (date, rent, extra bed, service charge) as the settlement opens.
     Private Function CheckOutDays(ByVal Rno As String) As List(Of Object())
         Dim Days As New List(Of Object())
         Dim P = DalvaRen.net.My.MyProject.Forms.Frm_FinalPayment
         AddHandler P.Load, Sub() Days.AddRange(CType(DalvaRen.net.My.MyProject.Forms.Frm_Checkout.DGV1.DataSource, DataTable).Rows.Cast(Of DataRow).
-            Where(Function(R) IsDate(R("Date"))).Select(Function(R) New Object() {CDate(R("Date")), CDec(R("Rent")), CDec(R("Extra Bed"))}))
+            Where(Function(R) IsDate(R("Date"))).Select(Function(R) New Object() {CDate(R("Date")), CDec(R("Rent")), CDec(R("Extra Bed")), CDec(R("Service Charge"))}))
         CheckOut(Rno, False)
         Return Days
     End Function
@@ -87,6 +87,24 @@ Public Class FrontOfficeRentTests
         Dim Days = CheckOutDays("101")
         Assert.NotEmpty(Days)
         Assert.All(Days, Sub(D) Assert.Equal(500D, CDec(D(2))))
+    End Sub
+
+    ' With service charge after discount (HMS Configuration), a guest at 1500 with 10% discount and 10% service charge (the
+    ' chart's "Edit Rent, Discount etc") pays 135.00 service charge a day at the check-out.
+    <Fact>
+    Public Sub ServiceChargeAfterDiscountIsTakenOnTheDiscountedRent()
+        EnterRooms()
+        Main.HMSConfigurationToolStripMenuItem.PerformClick()
+        Dim C = Application.OpenForms.OfType(Of Frm_Settings).Single
+        C.CHK_SC_AfterDISC.Checked = True
+        C.ButtonUpdate.PerformClick()
+        C.Close()
+        QuickCheckIn("101", "RAVI KUMAR")
+        OccupancyTests.AnswerInputBox("1500,10,10")
+        ChartAt("101").EditRentDiscountEtcToolStripMenuItem.PerformClick()
+        Dim Days = CheckOutDays("101")
+        Assert.NotEmpty(Days)
+        Assert.All(Days, Sub(D) Assert.Equal(135D, CDec(D(3))))
     End Sub
 
     ' Quick Check-In's Rent + Other Charges (LT option 2) takes the room's tariff for the guests entered: rent2 for two.
