@@ -127,4 +127,17 @@ Public Class MisReportsTests
         Dim F = BusinessTodayOfTwoGuestsInSinceYesterday()
         Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
     End Sub
+
+    ' A slab's cess of 1% (not on the tax, no discount) is charged beside its 12%: 1500 and 13% for each room.
+    <Fact>
+    Public Sub BusinessTodayAddsTheSlabsCess()
+        Main.ServiceTaxToolStripMenuItem.PerformClick()
+        Dim S = Application.OpenForms.OfType(Of Frm_STTable).Single
+        Dim R = CType(S.DGV1.DataSource, DataTable).Rows.Add()
+        R("sdt") = Now.Date.AddDays(-1) : R("edt") = Now.Date.AddDays(30) : R("samt") = 0 : R("eamt") = 99999 : R("rate") = 12 : R("cess") = 1
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        S.ButtonUpdate.PerformClick()
+        Dim F = BusinessTodayOfTwoGuestsInSinceYesterday()
+        Assert.Equal({"Ravi Kumar/101/1695.00", "Anil Menon/102/1695.00", "//3390.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
+    End Sub
 End Class
