@@ -51,26 +51,27 @@ Public Class ReportsPermissionsTests
         Assert.Contains("400.0000", Cells)
         Assert.Contains("250.0000", Cells)
     End Sub
-    <Fact>
-    Public Sub DailyInfoSmsReachesTheGatewayAndTheDayIsMarkedSent()
+    ' Sends the daily info SMS through the gateway set up with the given info phones, and gives the line the gateway got.
+    Private Function SendInfoSms(ByVal Phones As String) As String
         MyHTTP = "http://127.0.0.1:8091/"
         Harness.Scalar("insert into smssername (smsusername,smspassword,smssenderid,smsheadernumber,smsflash,g_prefix,smsinfophones,restaurantonly,g_result) " &
-            "values ('hotel','pw',55,'HOTELS','0','91','9847000001',0,'message sent') insert into smslink (typename,strvar) values ('id','17')")
+            "values ('hotel','pw',55,'HOTELS','0','91'," & Phones & ",0,'message sent') insert into smslink (typename,strvar) values ('id','17')")
         DoInfoSMS()
         Assert.Empty(Harness.Messages)
-        Dim Sent As String = IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath, "webservices", "sms.txt")).Last(Function(L) L.Contains("NightsSold"))
+        Return IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath, "webservices", "sms.txt")).Last(Function(L) L.Contains("NightsSold"))
+    End Function
+
+    <Fact>
+    Public Sub DailyInfoSmsReachesTheGatewayAndTheDayIsMarkedSent()
+        Dim Sent As String = SendInfoSms("'9847000001'")
         Assert.Contains("user=hotel|pass=pw|to=919847000001|sender=55|header=HOTELS|flash=0|text=MY HOTEL-", Sent)
         Assert.Equal("Y", Harness.Scalar("select smssent from infosent where datediff(d,txndt,getdate()-1)=0"))
     End Sub
 
     <Fact>
     Public Sub DailyInfoSmsKeepsAnAmpersandInTheCompanyName()
-        MyHTTP = "http://127.0.0.1:8091/"
-        Harness.Scalar("update company set name='SUN & SAND' where company=1 insert into smssername (smsusername,smspassword,smssenderid,smsheadernumber,smsflash,g_prefix,smsinfophones,restaurantonly,g_result) " &
-            "values ('hotel','pw',55,'HOTELS','0','91',null,0,'message sent') insert into smslink (typename,strvar) values ('id','17')")
-        DoInfoSMS()
-        Assert.Empty(Harness.Messages)
-        Dim Sent As String = IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath, "webservices", "sms.txt")).Last(Function(L) L.Contains("NightsSold"))
+        Harness.Scalar("update company set name='SUN & SAND' where company=1")
+        Dim Sent As String = SendInfoSms("null")
         Assert.Contains("|to=91|sender=55|header=HOTELS|flash=0|text=SUN & SAND-", Sent)
     End Sub
 End Class
