@@ -18,17 +18,17 @@ partial class Session
         return Db.Columns(table);
     }
 
-    static string TypeText(DataTypeReference d) => Tr.TypeText(d);
+    static string TypeText(DataTypeReference d) => Translator.TypeText(d);
 
     // ---- SELECT
-    string WithCtes(SelectStatement s, Tr tr)
+    string WithCtes(SelectStatement s, Translator tr)
     {
         var w = s.WithCtesAndXmlNamespaces;
         if (w == null || w.CommonTableExpressions.Count == 0) return "";
         return "WITH " + string.Join(", ", w.CommonTableExpressions.Select(c => Q(c.ExpressionName.Value) + (c.Columns.Count > 0 ? "(" + string.Join(", ", c.Columns.Select(x => Q(x.Value))) + ")" : "") + " AS (" + tr.Query(c.QueryExpression, false) + ")")) + " ";
     }
 
-    (List<Col> cols, List<object[]> rows) Query(string sql, Tr tr)
+    (List<Col> cols, List<object[]> rows) Query(string sql, Translator tr)
     {
         using var c = Cmd(sql, tr);
         using var r = c.ExecuteReader();
@@ -72,7 +72,7 @@ partial class Session
 
     void RunSelect(SelectStatement s, Ctx ctx)
     {
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var q = s.QueryExpression;
         var sql = WithCtes(s, tr) + tr.Query(q);
         if (s.Into != null) { SelectInto(TableName(s.Into, ctx), sql, tr, ctx); return; }
@@ -106,7 +106,7 @@ partial class Session
     public static string DeclOf(string type, object sample) =>
         type != null ? ColInfo.Encode(type) : sample switch { long => "INT_int", double => "DOUBLE_float", byte[] => "BLOB_varbinary_max", _ => "TEXT_nvarchar_max" };
 
-    void SelectInto(string target, string sql, Tr tr, Ctx ctx)
+    void SelectInto(string target, string sql, Translator tr, Ctx ctx)
     {
         if (Db.ObjectType(target) != null) throw new SqlError(2714, $"There is already an object named '{Unmangle(target)}' in the database.");
         List<string> decls = new(); List<string> names = new();
@@ -158,7 +158,7 @@ partial class Session
         bool addId = ic != null && !explicitId;
         var idExpr = "tsql_ident(" + "'" + tn.Replace("'", "''") + "')";
         var colSql = "(" + string.Join(", ", (addId ? names.Prepend(ic.Name) : names).Select(Q)) + ")";
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         string sql;
         switch (ins.InsertSource)
         {
@@ -196,7 +196,7 @@ partial class Session
                     foreach (var (_, rows) in c2.Capture)
                         foreach (var row in rows)
                         {
-                            var t2 = new Tr(this, ctx);
+                            var t2 = new Translator(this, ctx);
                             for (int i = 0; i < row.Length; i++) t2.Params["@__p" + i] = row[i];
                             var vals = Enumerable.Range(0, names.Count).Select(i => "@__p" + i);
                             total += NonQuery($"INSERT INTO {Q(tn)} {colSql} VALUES ({string.Join(", ", addId ? vals.Prepend(idExpr) : vals)})", t2);
@@ -220,14 +220,14 @@ partial class Session
     }
 
     // A date stored into a text column becomes text as SQL Server writes it (style 0).
-    static string DateToText(Tr tr, ScalarExpression e, ColInfo c)
+    static string DateToText(Translator tr, ScalarExpression e, ColInfo c)
     {
         var x = tr.Expr(e);
         return c.Decl.StartsWith("TEXT_") && !c.IsDate && tr.IsDate(e) ? $"tsql_convert('{c.Type}', {x}, NULL, 'datetime')" : x;
     }
 
     // ---- UPDATE / DELETE
-    (string tn, string alias, string from) Target(TableReference target, FromClause fromClause, Tr tr, Ctx ctx)
+    (string tn, string alias, string from) Target(TableReference target, FromClause fromClause, Translator tr, Ctx ctx)
     {
         string b, tn;
         switch (target)
@@ -260,7 +260,7 @@ partial class Session
 
     void RunUpdate(UpdateSpecification u, Ctx ctx)
     {
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var sets = u.SetClauses.Select(c => c as AssignmentSetClause ?? throw new SqlError(50000, "Unsupported SET")).ToList();
         if (sets.Any(c => c.Column == null)) throw new SqlError(50000, "The SQL Server stand-in does not support SET @variable in UPDATE");
         string sql, filter;
@@ -313,7 +313,7 @@ partial class Session
 
     static SchemaObjectName Son(string name) { var s = new SchemaObjectName(); s.Identifiers.Add(new Identifier { Value = name }); return s; }
 
-    string RowIds(string filter, Tr tr)
+    string RowIds(string filter, Translator tr)
     {
         var l = new List<string>();
         using (var c = Cmd(filter, tr)) using (var r = c.ExecuteReader()) while (r.Read()) l.Add(r.GetInt64(0).ToString());
@@ -322,7 +322,7 @@ partial class Session
 
     void RunDelete(DeleteSpecification d, Ctx ctx)
     {
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var (tn, alias, from) = Target(d.Target, d.FromClause, tr, ctx);
         if (ColumnsOf(tn) == null) throw new SqlError(208, $"Invalid object name '{Unmangle(tn)}'.");
         if (from == null) { tr.TableRef(new NamedTableReference { SchemaObject = Son(tn), Alias = new Identifier { Value = alias } }); from = Q(tn) + " AS " + Q(alias); }
@@ -585,7 +585,7 @@ partial class Session
         {
             if (f.ReturnType is SelectFunctionReturnType sr)
             {
-                var tr = new Tr(this, c2);
+                var tr = new Translator(this, c2);
                 var sql = WithCtes(sr.SelectStatement, tr) + tr.Query(sr.SelectStatement.QueryExpression);
                 var cc = new Ctx { W = new TokenWriter(Tds), Capture = new() };
                 SelectInto(tn, sql, tr, cc);
@@ -614,7 +614,7 @@ partial class Session
     // ---- DDL
     string ColumnDef(ColumnDefinition cd, Ctx ctx, bool alter)
     {
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         string type = cd.DataType != null ? TypeText(cd.DataType) : null;
         var sb = new StringBuilder(Q(cd.ColumnIdentifier.Value));
         if (cd.ComputedColumnExpression != null)
@@ -681,7 +681,7 @@ partial class Session
             {
                 var col = ColumnsOf(t).FirstOrDefault(c => c.Name.Equals(dc.Column.Value, StringComparison.OrdinalIgnoreCase));
                 if (col == null) throw new SqlError(1752, $"Column '{dc.Column.Value}' in table '{t}' is invalid for creating a default constraint.");
-                var expr = new Tr(this, ctx).Expr(dc.Expression);
+                var expr = new Translator(this, ctx).Expr(dc.Expression);
                 Rebuild(t, col.Name, ColDefFrom(col, expr));
             }
             else if (tc is UniqueConstraintDefinition u)
@@ -763,7 +763,7 @@ partial class Session
     void CreateView(SchemaObjectName name, SelectStatement sel, IList<Identifier> cols, Ctx ctx, bool replace)
     {
         var n = name.BaseIdentifier.Value;
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var sql = WithCtes(sel, tr) + tr.Query(sel.QueryExpression);
         if (tr.Params.Count > 0) throw new SqlError(50000, "Variables are not allowed in views");
         if (replace) Db.Exec($"DROP VIEW IF EXISTS {Q(n)}");

@@ -547,26 +547,26 @@ partial class Session
                 if (ctx.Vars.TryGetValue(v.Name, out var vv)) return vv.Value;
                 throw new SqlError(137, $"Must declare the scalar variable \"{v.Name}\".", 1, 15);
         }
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var sql = "SELECT " + tr.Expr(e);
         return Scalar(sql, tr, ctx);
     }
 
     bool Cond(BooleanExpression b, Ctx ctx)
     {
-        var tr = new Tr(this, ctx);
+        var tr = new Translator(this, ctx);
         var sql = "SELECT CASE WHEN " + tr.Bool(b) + " THEN 1 ELSE 0 END";
         return Conv.ToLong(Scalar(sql, tr, ctx)) == 1;
     }
 
-    object Scalar(string sql, Tr tr, Ctx ctx)
+    object Scalar(string sql, Translator tr, Ctx ctx)
     {
         using var c = Cmd(sql, tr);
         var r = c.ExecuteScalar();
         return r is DBNull ? null : r;
     }
 
-    SqliteCommand Cmd(string sql, Tr tr)
+    SqliteCommand Cmd(string sql, Translator tr)
     {
         if (Program.Trace) Console.WriteLine($"[{Tds.Spid}]   sqlite: {sql}");
         var c = Db.Conn.CreateCommand();
@@ -575,7 +575,7 @@ partial class Session
         return c;
     }
 
-    int NonQuery(string sql, Tr tr) { using var c = Cmd(sql, tr); return c.ExecuteNonQuery(); }
+    int NonQuery(string sql, Translator tr) { using var c = Cmd(sql, tr); return c.ExecuteNonQuery(); }
 
     // ---- names
     public string TableName(SchemaObjectName n, Ctx ctx) => TableName(n.BaseIdentifier.Value, ctx);

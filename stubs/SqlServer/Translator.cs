@@ -3,7 +3,7 @@ using System.Text;
 using Microsoft.SqlServer.TransactSql.ScriptDom;
 
 // Translates T-SQL expressions and queries (ScriptDom) into SQLite SQL.
-class Tr
+class Translator
 {
     readonly Session s;
     readonly Ctx ctx;
@@ -15,7 +15,7 @@ class Tr
     int aliasN;
     static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-    public Tr(Session s, Ctx ctx) { this.s = s; this.ctx = ctx; scopes.Add(new()); }
+    public Translator(Session s, Ctx ctx) { this.s = s; this.ctx = ctx; scopes.Add(new()); }
 
     static string Q(string id) => Session.Q(id);
     static string Lit(string v) => "'" + v.Replace("'", "''") + "'";
@@ -199,7 +199,7 @@ class Tr
             case JoinParenthesisTableReference p: return "(" + TableRef(p.Join) + ")";
             case QueryDerivedTable d:
                 {
-                    var inner = new Tr(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
+                    var inner = new Translator(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
                     var sql = inner.Query(d.QueryExpression);
                     foreach (var kv in inner.Params) Params[kv.Key] = kv.Value;
                     var types = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
@@ -266,7 +266,7 @@ class Tr
                 {
                     var op = sc.ComparisonType switch { BooleanComparisonType.Equals => "=", BooleanComparisonType.GreaterThan => ">", BooleanComparisonType.LessThan => "<", BooleanComparisonType.GreaterThanOrEqualTo => ">=", BooleanComparisonType.LessThanOrEqualTo => "<=", _ => "<>" };
                     var e = Expr(sc.Expression);
-                    var inner = new Tr(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
+                    var inner = new Translator(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
                     var sq = inner.Query(sc.Subquery.QueryExpression);
                     foreach (var kv in inner.Params) Params[kv.Key] = kv.Value;
                     var first = inner.Cols?.FirstOrDefault().Name;
@@ -305,7 +305,7 @@ class Tr
 
     string SubQuery(QueryExpression q)
     {
-        var inner = new Tr(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
+        var inner = new Translator(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
         var sql = inner.Query(q);
         foreach (var kv in inner.Params) Params[kv.Key] = kv.Value;
         return sql;
@@ -556,7 +556,7 @@ class Tr
             case IIfCall ii: return TypeOf(ii.ThenExpression) ?? TypeOf(ii.ElseExpression);
             case ScalarSubquery sq:
                 {
-                    var inner = new Tr(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
+                    var inner = new Translator(s, ctx); inner.scopes.Clear(); inner.scopes.AddRange(scopes);
                     try { inner.Query(sq.QueryExpression); return inner.Cols?.FirstOrDefault().Type; } catch { return null; }
                 }
             case GlobalVariableExpression g: return g.Name.ToUpperInvariant() is "@@SERVERNAME" or "@@VERSION" or "@@LANGUAGE" ? "nvarchar" : g.Name.ToUpperInvariant() == "@@IDENTITY" ? "decimal(38,0)" : "int";
