@@ -367,10 +367,10 @@ partial class Session
                 var c2 = new Ctx { W = ctx.W, InProc = true, Depth = ctx.Depth + 1, Text = t.Body };
                 c2.Pseudo["inserted"] = ins ?? empty; c2.Pseudo["deleted"] = deleted ?? empty;
                 if (c2.Depth > 32) throw new SqlError(217, "Maximum stored procedure, function, trigger, or view nesting level exceeded (limit 32).");
-                bool nc = NoCount; long rc = RowCount; long li = LastIdentity;
+                bool nc = NoCount; int rc = RowCount;
                 try { RunList(body.StatementList.Statements, c2); }
                 catch (ReturnEx) { }
-                finally { NoCount = nc; RowCount = (int)rc; }
+                finally { NoCount = nc; RowCount = rc; }
             }
         }
         finally
