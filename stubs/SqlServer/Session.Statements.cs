@@ -522,11 +522,10 @@ partial class Session
                 {
                     var text = string.Concat(sl.Strings.Select(x => Conv.ToStr(Eval(x, ctx)) ?? ""));
                     var c2 = new Ctx { W = ctx.W, InProc = ctx.InProc, Depth = ctx.Depth + 1, Capture = ctx.Capture };
-                    bool aborted;
                     var old = cur;
                     var before = new HashSet<string>(temps, StringComparer.OrdinalIgnoreCase);
                     bool nc = NoCount;
-                    try { RunText(text, c2, out aborted); } finally { cur = old; DropTempsSince(before); NoCount = nc; }
+                    try { RunText(text, c2, out _); } finally { cur = old; DropTempsSince(before); NoCount = nc; }
                     break;
                 }
             case ExecutableProcedureReference pr:
