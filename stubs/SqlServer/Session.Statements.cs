@@ -285,7 +285,7 @@ partial class Session
         if (from == null)
         {
             // scope of the target for column types
-            tr.TableRef(new NamedTableReference { SchemaObject = Son(tn), Alias = new Identifier { Value = alias } });
+            tr.TableRef(new NamedTableReference { SchemaObject = SchemaObjectNameOf(tn), Alias = new Identifier { Value = alias } });
             where = u.WhereClause?.SearchCondition != null ? " WHERE " + tr.Bool(u.WhereClause.SearchCondition) : "";
             var setSql = string.Join(", ", sets.Select(c => Q(c.Column.MultiPartIdentifier.Identifiers.Last().Value) + " = " + SetExpr(c)));
             sql = $"UPDATE {Q(tn)} AS {Q(alias)} SET {setSql}{where}";
@@ -311,7 +311,7 @@ partial class Session
         Done(ctx, n, true);
     }
 
-    static SchemaObjectName Son(string name) { var s = new SchemaObjectName(); s.Identifiers.Add(new Identifier { Value = name }); return s; }
+    static SchemaObjectName SchemaObjectNameOf(string name) { var s = new SchemaObjectName(); s.Identifiers.Add(new Identifier { Value = name }); return s; }
 
     string RowIds(string filter, Translator tr)
     {
@@ -325,7 +325,7 @@ partial class Session
         var tr = new Translator(this, ctx);
         var (tn, alias, from) = Target(d.Target, d.FromClause, tr, ctx);
         if (ColumnsOf(tn) == null) throw new SqlError(208, $"Invalid object name '{Unmangle(tn)}'.");
-        if (from == null) { tr.TableRef(new NamedTableReference { SchemaObject = Son(tn), Alias = new Identifier { Value = alias } }); from = Q(tn) + " AS " + Q(alias); }
+        if (from == null) { tr.TableRef(new NamedTableReference { SchemaObject = SchemaObjectNameOf(tn), Alias = new Identifier { Value = alias } }); from = Q(tn) + " AS " + Q(alias); }
         var where = d.WhereClause?.SearchCondition != null ? " WHERE " + tr.Bool(d.WhereClause.SearchCondition) : "";
         var filter = $"SELECT {Q(alias)}.rowid FROM {from}{where}" + (d.TopRowFilter != null ? " LIMIT " + tr.Expr(d.TopRowFilter.Expression) : "");
         var trig = Triggers(tn, "Delete");
