@@ -168,7 +168,7 @@ partial class Session
             Db.Current = this;
             var ctx = new Ctx { W = w, InProc = true };
             bool failed = false; object status = 0L; bool nc = NoCount;
-            var args = pars.Select(p => (p.Name, (object)p.Value, p.Output)).ToList();
+            var args = pars.Select(p => (p.Name, p.Value, p.Output)).ToList();
             Dictionary<string, object> outs = null;
             try { status = ExecProc(proc.Split('.').Last().Trim('[', ']'), args, ctx, out outs); }
             catch (SqlError e) { failed = true; w.Error(e.Number, e.Message, e.State, e.Class); Error = e.Number; }
