@@ -81,7 +81,7 @@ class TdsSession
                             break;
                         }
                     case 0x03: Rpc(data, w); break;
-                    case 0x0E: Tm(data, w); break;
+                    case 0x0E: TransactionManagerRequest(data, w); break;
                     case 0x06: w.Done(0xFD, 0x20, 0, 0); break;
                     default: w.Error(0, "Unsupported TDS packet type " + type); w.Done(0xFD, 2, 0, 0); break;
                 }
@@ -137,7 +137,7 @@ class TdsSession
         w.Done(0xFD, 0, 0, 0);
     }
 
-    void Tm(byte[] d, TokenWriter w)
+    void TransactionManagerRequest(byte[] d, TokenWriter w)
     {
         int p = AllHeaders(d);
         int req = BitConverter.ToUInt16(d, p);
