@@ -53,10 +53,10 @@ Public Class CheckoutAdvanceTests
                                End Sub)
         Tick.Stop()
         Assert.Equal({2, 3}, Printed.OrderBy(Function(C) C))
-        Dim Main1 As Decimal = CDec(Harness.Scalar("select sum(total) from billhist where cno>1")) - 300D
-        Assert.Equal({"Split", "-700.00", Format(Main1, "#0.00")}, Rows)
+        Dim MainBillTotal As Decimal = CDec(Harness.Scalar("select sum(total) from billhist where cno>1")) - 300D
+        Assert.Equal({"Split", "-700.00", Format(MainBillTotal, "#0.00")}, Rows)
         Dim Bills As String = "select ltrim(str(m.advance))+' '+convert(varchar,m.total1)+' '+ltrim(str(s.advance))+' '+convert(varchar,s.total1) from billhist1 m, billhist1 s where m.cno>1 and m.split='N' and s.split='Y'"
-        Assert.Equal("300 " & Format(Main1, "0.00") & " 700 -700.00", CStr(Harness.Scalar(Bills)))
+        Assert.Equal("300 " & Format(MainBillTotal, "0.00") & " 700 -700.00", CStr(Harness.Scalar(Bills)))
         ' Each bill's reprint and its payment voucher come to its total1.
         Dim Agree = Sub()
                         For Each Cno As Integer In {2, 3}
@@ -82,7 +82,7 @@ Public Class CheckoutAdvanceTests
         MoveToOtherSide("700.00")
         Assert.Empty(Harness.Messages)
         Assert.Equal({2, 0}, {CInt(Harness.Scalar(Receipts & "'N')")), CInt(Harness.Scalar(Receipts & "'Y')"))})
-        Assert.Equal("1000 " & Format(Main1 - 700D, "0.00") & " 0 0.00", CStr(Harness.Scalar(Bills)))
+        Assert.Equal("1000 " & Format(MainBillTotal - 700D, "0.00") & " 0 0.00", CStr(Harness.Scalar(Bills)))
         Agree()
     End Sub
 
