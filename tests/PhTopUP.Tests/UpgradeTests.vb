@@ -52,7 +52,7 @@ Public Class UpgradeTests
         Assert.Equal(1, CInt(Scalar(F, "select count(*) from sysobjects where name='updtbal'")))
         Dim PWO As New HMS_Shell.net.PasswordCodec
         Dim Code2 As String = Scalar(F, "select code2 from basic").ToString
-        Assert.Equal(F.FirstPassword, PWO.FINDPW(F.FirstUser, PWO.UNDUMP(Code2.Trim)).ToString.Trim)
+        Assert.Equal(F.FirstPassword, PWO.FINDPW(F.FirstUser, PWO.UNDUMP(Code2.Trim)).Trim)
     End Sub
 
     <Fact>
