@@ -149,11 +149,11 @@ CREATE VIEW billview AS
 SELECT h.[cno], h.[bno], convert(int, h.[brno]) AS [brno], (SELECT TOP 1 g.[gno] FROM guest g WHERE g.brno = h.brno) AS [gno], h.[company], h.[split], c.[name] AS [compname], h.[txndt], h.[total1]
 FROM billhist1 h LEFT JOIN company c ON c.company = h.company
 GO
--- bhtot: each room bill (billhist1) with the total of its day lines (billhist, under the main bill's cno); read with billhist1 by Frm_GuestFrq and the bill prints (Module4.4, Modulenew, ModuleCreateBill).
+-- bhtot: each room bill (billhist1) with the total of its day lines (billhist, under the main bill's cno); read with billhist1 by Frm_GuestFrq and the bill prints (Module4.GSTBillReport, Modulenew, ModuleCreateBill).
 CREATE VIEW bhtot AS
 SELECT h.[cno], isnull(sum(b.[total]), 0) AS [total] FROM billhist1 h LEFT JOIN billhist b ON b.cno = h.cno GROUP BY h.cno
 GO
--- guest_view1: each guest (guest) with the name of the guest's company (gcompany); read by MIS Reports' Check Ins and Occupancy Chart (Frm_MIS.6, its print Frm_MIS.5, through Frm_MIS's VIEW).
+-- guest_view1: each guest (guest) with the name of the guest's company (gcompany); read by MIS Reports' Check Ins and Occupancy Chart (Frm_MIS.ReportGrid, its print Frm_MIS.RunReports, through Frm_MIS's VIEW).
 CREATE VIEW guest_view1 AS
 SELECT g.*, c.[name] AS [gcompany] FROM guest g LEFT JOIN gcompany c ON c.comno = g.company
 GO
@@ -165,35 +165,35 @@ GO
 CREATE VIEW acclogdup AS
 SELECT [computer], [gno], [narration], [txntrace], [txntype], [username], [usernm], [txndt] FROM acclog
 GO
--- kititem: each line of a raised restaurant bill (kithist) with its bill (kithist1: outlet, mode, serial, date and its day dtd), its item's name (iname) and group (grp, grpname) from kitmast/kitprime/kitgroup and its amount (qty by rate); read by the KOTs printed at billing (Module3.2, Module3.6, Module3dotnet) and the sale adjustments (Frm_SaleAdjust, Frm_SaleAdjust1).
+-- kititem: each line of a raised restaurant bill (kithist) with its bill (kithist1: outlet, mode, serial, date and its day dtd), its item's name (iname) and group (grp, grpname) from kitmast/kitprime/kitgroup and its amount (qty by rate); read by the KOTs printed at billing (Module3.AutoCutBill, Module3.TaxLookupsAndPrints, Module3dotnet) and the sale adjustments (Frm_SaleAdjust, Frm_SaleAdjust1).
 CREATE VIEW kititem AS
 SELECT h.[bno], k.[outlet], k.[pmode], k.[sno], k.[txndt], convert(varchar(10), k.[txndt], 112) AS [dtd], h.[code], h.[name], p.[name] AS [iname], h.[preference], p.[grp], g.[name] AS [grpname], h.[qty], h.[rate], h.[tax], isnull(h.[qty], 0) * isnull(h.[rate], 0) AS [amt]
 FROM kithist h JOIN kithist1 k ON k.bno = h.bno LEFT JOIN kitmast m ON m.code = h.code AND m.outlet = k.outlet LEFT JOIN kitprime p ON p.icode = m.icode LEFT JOIN kitgroup g ON g.code = p.grp
 GO
--- roomduesvcon: the dues of rooms checked out to a room (roomdues), by the guest whose bill took them and the company; the settlement puts them on the main bill (split N); read by the bill prints (Module4.4, Modulenew).
+-- roomduesvcon: the dues of rooms checked out to a room (roomdues), by the guest whose bill took them and the company; the settlement puts them on the main bill (split N); read by the bill prints (Module4.GSTBillReport, Modulenew).
 CREATE VIEW roomduesvcon AS
 SELECT [gno], isnull([amount], 0) AS [amount], [company], 'N' AS [split] FROM roomdues
 GO
--- roomduesbh1: each room bill (billhist1) with the room dues that came onto it (roomduesvcon of its guests, company and split; 0 when none); read with bhtot by the bills' consolidation lists (ModuleCreateBill, Module4.4, Modulenew).
+-- roomduesbh1: each room bill (billhist1) with the room dues that came onto it (roomduesvcon of its guests, company and split; 0 when none); read with bhtot by the bills' consolidation lists (ModuleCreateBill, Module4.GSTBillReport, Modulenew).
 CREATE VIEW roomduesbh1 AS
 SELECT h.[cno], isnull((SELECT sum(r.[amount]) FROM roomduesvcon r WHERE r.company = h.company AND r.split = h.split AND r.gno IN (SELECT g.gno FROM guest g WHERE g.brno = h.brno)), 0) AS [roomdues] FROM billhist1 h
 GO
--- ph_mis: each Service B bill (phone) with its outlet's name and company (phoutlet), its mode (pmode: 1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary) and amount; read by the day's collections (Frm_MIS.6, its print Frm_MIS.5, ModuleSMS CollectionSMS).
+-- ph_mis: each Service B bill (phone) with its outlet's name and company (phoutlet), its mode (pmode: 1 cash, 2 room, 3 bill receivable, 4 GL, 5 card, 6 complementary) and amount; read by the day's collections (Frm_MIS.ReportGrid, its print Frm_MIS.RunReports, ModuleSMS CollectionSMS).
 CREATE VIEW ph_mis AS
 SELECT p.[outlet], o.[name], o.[company], p.[pmode] AS [mop], isnull(p.[finalamt], 0) AS [amount], p.[txndt] FROM phone p LEFT JOIN phoutlet o ON o.outlet = p.outlet
 GO
--- onacrc: each on-account receipt, which Frm_OnAcRc posts as a voucher: the party's credit line on an on-account account (onac O or S, as Frm_OnAcReg reads them) whose voucher debits cash (mop 1) or a bank (flag 29: mop 3, DD/cheque); onacrcno is the journal (grno), txnglno the party; read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS) and frm_mis2's collection report.
+-- onacrc: each on-account receipt, which Frm_OnAcRc posts as a voucher: the party's credit line on an on-account account (onac O or S, as Frm_OnAcReg reads them) whose voucher debits cash (mop 1) or a bank (flag 29: mop 3, DD/cheque); onacrcno is the journal (grno), txnglno the party; read by the day's collections (Frm_MIS.ReportGrid, Frm_MIS.RunReports, ModuleSMS CollectionSMS) and frm_mis2's collection report.
 CREATE VIEW onacrc AS
 SELECT v.[ctrlno], v.[company], v.[fy], v.[grno] AS [onacrcno], v.[actnum] AS [txnglno], v.[user] AS [username], CASE WHEN d.[actnum] = 1 THEN 1 ELSE 3 END AS [mop], v.[amt] AS [amount], '' AS [crbank], '' AS [crname], '' AS [crnum], v.[partic] AS [details], v.[txndt]
 FROM vouchers v JOIN glprimld g ON g.company = v.company AND g.fy = v.fy AND g.cgp_actno = v.actnum
 JOIN vouchers d ON d.company = v.company AND d.fy = v.fy AND d.grno = v.grno AND d.amttyp = 'D' JOIN glprimld b ON b.company = d.company AND b.fy = d.fy AND b.cgp_actno = d.actnum
 WHERE v.amttyp = 'C' AND g.onac IN ('O', 'S') AND (d.actnum = 1 OR b.flag = 29)
 GO
--- bnqadv_mis: each banquet advance (banqadv; mop 0 cash, 1 card, 2 bill receivable, 3 GL) with its banquet's party (bnqname) and company; read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS).
+-- bnqadv_mis: each banquet advance (banqadv; mop 0 cash, 1 card, 2 bill receivable, 3 GL) with its banquet's party (bnqname) and company; read by the day's collections (Frm_MIS.ReportGrid, Frm_MIS.RunReports, ModuleSMS CollectionSMS).
 CREATE VIEW bnqadv_mis AS
 SELECT a.[advrno], b.[name] AS [bnqname], b.[company], a.[mop], a.[amount], a.[txndt] FROM banqadv a JOIN banquet b ON b.ctrlno = a.bnqctrlno
 GO
--- sptbrs_rn: the reservations' no-show receipts (sptbrs_noshow, type 1, with their mode) and advance refunds (sptbrs_refund, type 2, paid in cash), by reservation (ctrlno1); read by the day's collections (Frm_MIS.6, Frm_MIS.5, ModuleSMS CollectionSMS).
+-- sptbrs_rn: the reservations' no-show receipts (sptbrs_noshow, type 1, with their mode) and advance refunds (sptbrs_refund, type 2, paid in cash), by reservation (ctrlno1); read by the day's collections (Frm_MIS.ReportGrid, Frm_MIS.RunReports, ModuleSMS CollectionSMS).
 CREATE VIEW sptbrs_rn AS
 SELECT n.[ctrlno] AS [ctrlno1], 0 AS [glactno], n.[mop], n.[amount], n.[txndt], 1 AS [type] FROM sptbrs_noshow n
 UNION ALL SELECT r.[ctrlno], 0, 1, r.[amount], r.[txndt], 2 FROM sptbrs_refund r
@@ -202,7 +202,7 @@ GO
 CREATE VIEW room_guest AS
 SELECT r.[rnoa], r.[rno], r.[gno], g.[name], r.[grpname], g.[qcheck], g.[ci_date] FROM guest g JOIN room r ON r.gno = g.gno
 GO
--- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.2 PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
+-- co_rest_ol1: each restaurant outlet with its company (cocode, coname, address, phone) and channel (rcode, chname), its GST number (saletaxno) and the bill's footer lines (line1, line2, printed when not blank); read by the bill prints (Module3.AutoCutBill PrintAutoCutDMP, Module3dotnet, Module31DotNetKOT), Frm_KOT_Final, Frm_KOT_Pymt, Frm_ManagerReport, Frm_SaleAdjust1, frm_mis2.
 CREATE VIEW co_rest_ol1 AS
 SELECT o.[code] AS [ocode], o.[name] AS [olname], o.[company] AS [cocode], c.[name] AS [coname], o.[channel] AS [rcode], r.[name] AS [chname], c.[add1], c.[add2], c.[city], c.[phone], o.[saletaxno], o.[line1], o.[line2]
 FROM outlet o LEFT JOIN company c ON c.company = o.company LEFT JOIN restco r ON r.channel = o.channel
@@ -212,7 +212,7 @@ CREATE VIEW tt_chalan_ol AS
 SELECT c.*, o.[name] AS [olname], o.[company], co.[name] AS [coname], co.[add1] AS [coadd1], co.[add2] AS [coadd2], co.[add3] AS [coadd3], co.[city] AS [cocity], co.[phone] AS [cophone], co.[gstin] AS [cogstin]
 FROM chalan c JOIN toutlet o ON o.outlet = c.outlet LEFT JOIN company co ON co.company = o.company
 GO
--- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.2 PrintAutoCutDMP, Module3.6, Module3dotnet, Module31DotNetKOT).
+-- kitsale31: one row per line of a raised restaurant bill (kithist) with its bill's header (kithist1), the room guest's title and name and the waiter's name; read by the bill prints (Module3.AutoCutBill PrintAutoCutDMP, Module3.TaxLookupsAndPrints, Module3dotnet, Module31DotNetKOT).
 CREATE VIEW kitsale31 AS
 SELECT k.[bno], k.[outlet], k.[sno], k.[txndt], k.[txntime], k.[tno], k.[ptype], k.[gno], k.[crname], k.[gstin], k.[wno], k.[pax], k.[roamt], k.[scamt], k.[servicetax], k.[cess], k.[ppcouponamt], k.[drate],
 g.[address], g.[name] AS [guestname], (SELECT TOP 1 name FROM waiter WHERE code = k.wno) AS [waiter],
@@ -224,7 +224,7 @@ CREATE VIEW kitmast_v AS
 SELECT kitmast.outlet, kitmast.code, kitmast.rate, kitmast.tax, kitmast.notaxcategory, kitmast.rate1, kitmast.rate2, kitmast.status, kitmast.icode, kitprime.name, kitprime.class, kitprime.grp, kitprime.rcode, kitprime.subclass, kitprime.norate, kitprime.shcode, kitprime.preference, kitprime.shcodeud, kitprime.hsn, kitprime.taxorgst
 FROM kitmast INNER JOIN kitprime ON kitmast.icode = kitprime.icode
 GO
--- currentkot_v11: each unbilled KOT line (currentkot; cur_bno is its interim bill) with its item's name, group and group name (kitmast, kitprime, kitgroup), its waiter's name (waiter and wname, as kitsale31 gives it to the bill print; the code in wno), its outlet's name (olname), print settings and company (cocode, coname, address) and channel (chname); read by Frm_KOT_Final (Grid2, Show Bill), Frm_KOT_Pymt, Frm_TouchSettle and the KOT and interim bill prints (Module3.2, Module3.6, Module31DotNetKOT, Module3dotnet).
+-- currentkot_v11: each unbilled KOT line (currentkot; cur_bno is its interim bill) with its item's name, group and group name (kitmast, kitprime, kitgroup), its waiter's name (waiter and wname, as kitsale31 gives it to the bill print; the code in wno), its outlet's name (olname), print settings and company (cocode, coname, address) and channel (chname); read by Frm_KOT_Final (Grid2, Show Bill), Frm_KOT_Pymt, Frm_TouchSettle and the KOT and interim bill prints (Module3.AutoCutBill, Module3.TaxLookupsAndPrints, Module31DotNetKOT, Module3dotnet).
 CREATE VIEW currentkot_v11 AS
 SELECT c.[kotctrlno], c.[outlet], c.[kot], c.[code], c.[qty], c.[rate], c.[strate], c.[tax], c.[pend_type], c.[pend_code], c.[bno], c.[bno] AS [cur_bno], c.[billtime], (SELECT TOP 1 name FROM waiter WHERE code = c.waiter) AS [waiter], c.[waiter] AS [wno], c.[drate], c.[damt], c.[scrate], c.[scamt], c.[roamt], c.[ratetype], c.[sno], c.[sqno], c.[nett], c.[txndt], c.[preference], c.[servicetax], c.[cess], c.[cess1], c.[cess2], c.[cess21], c.[st1], c.[sc1], c.[ppcouponamt], c.[packingchgs], c.[kotconstant],
 p.[name], p.[name] AS [iname], p.[grp], g.[name] AS [grpname], (SELECT TOP 1 name FROM waiter WHERE code = c.waiter) AS [wname],
