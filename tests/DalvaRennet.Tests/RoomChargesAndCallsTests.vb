@@ -45,8 +45,8 @@ Public Class RoomChargesAndCallsTests
         LogCall("101", 40)
         Main.EPBXCallDetailsToolStripMenuItem.PerformClick()
         Dim E = Application.OpenForms.OfType(Of Frm_EPBX).Single
-        Dim Call1 = E.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow)
-        Assert.Equal("101 9876543210 40.00", Trim(Call1.Cells("e_extn").Value) & " " & Trim(Call1.Cells("phone_num").Value) & " " & Format(Call1.Cells("amount").Value, "#0.00"))
+        Dim LoggedCall = E.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow)
+        Assert.Equal("101 9876543210 40.00", Trim(LoggedCall.Cells("e_extn").Value) & " " & Trim(LoggedCall.Cells("phone_num").Value) & " " & Format(LoggedCall.Cells("amount").Value, "#0.00"))
         E.Close()
         CallToRoom("101")
         Main.FGuestDuesNewToolStripMenuItem.PerformClick()
