@@ -78,7 +78,7 @@ Public Class Frm_Adding_Machine
         If IsNumeric(e.KeyChar.ToString) Then
             If st.Contains(".") Then
                 If New Decimal(st.Substring(st.LastIndexOf(".")).Length - 1) >= NUD1.Value AndAlso CType(sender, TextBox).SelectionStart > st.LastIndexOf(".") Then
-                    If Val(CType(st, String)) = 0 Then
+                    If Val(st) = 0 Then
                         e.Handled = False
                     Else
 

@@ -10,8 +10,8 @@ Public Class Frm_CashBoxPost
 
         Me.Text = "Cash Box - " & ThisComputerName
         Label1.Text = "Computer : " & ThisComputerName
-        Label2.Text = "User     : " & CType(User.Name, String)
-        DRUSer = GetDR("select * from cashboxuser where computername='" & ThisComputerName & "' and usernm='" & Replace(CType(User.Name, String), "'", "''") & "' and status<>'N'", 0, 1000000)
+        Label2.Text = "User     : " & User.Name
+        DRUSer = GetDR("select * from cashboxuser where computername='" & ThisComputerName & "' and usernm='" & Replace(User.Name, "'", "''") & "' and status<>'N'", 0, 1000000)
         DRCASHBOX = GetDR("select * from cashbox where ctrlno=" & DRUSer("Cashboxno"), 0, 1000000)
         ' The grid code addresses columns by position, so keep this column order. The hidden
         ' ctrlno and txnno columns are still read by the Delete key handler.
@@ -81,14 +81,14 @@ Public Class Frm_CashBoxPost
         Else
             Dim DRUSer As DataRow
             Dim AmtTp As String
-            DRUSer = GetDR("select * from cashboxuser where computername='" & ThisComputerName & "' and usernm='" & Replace(CType(User.Name, String), "'", "''") & "' and status<>'N'", 0, 1000000)
+            DRUSer = GetDR("select * from cashboxuser where computername='" & ThisComputerName & "' and usernm='" & Replace(User.Name, "'", "''") & "' and status<>'N'", 0, 1000000)
             ' Combo index 0 ("Payments") posts as 'C' and index 1 ("Receipts") as 'D', matching
             ' how the grid query splits amounts into its two columns.
             AmtTp = CType(IIf(ComboBox1.SelectedIndex = 0, "C", "D"), String)
 
             ExecuteSQL("Insert Into cashboxhist (cashboxno,computername,usernm,txndt,partic,amt,amttyp,txnno) values (" _
                        & DRUSer("Cashboxno") _
-                       & ",'" & ThisComputerName & "','" & Replace(CType(User.Name, String), "'", "''") & "',getdate(),'" & Replace(TB1.Text, "'", "''") _
+                       & ",'" & ThisComputerName & "','" & Replace(User.Name, "'", "''") & "',getdate(),'" & Replace(TB1.Text, "'", "''") _
                        & "'," & CType(Val(TB2.Text), String) & _
                        ",'" & AmtTp & "',0)", 0, 999999999, "org")
             ' Refreshing also resets the combo to index 0, so the next entry defaults to Payments.
