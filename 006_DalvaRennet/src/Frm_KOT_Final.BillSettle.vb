@@ -172,20 +172,20 @@ Partial Public Class Frm_KOT_Final
                 End If
             End If
         End If
-        Dim gkk As DataRow
-        gkk = GetDR("select * from guest where gno=" & Gno, 0, 1000000)
+        Dim GnoGuestRow As DataRow
+        GnoGuestRow = GetDR("select * from guest where gno=" & Gno, 0, 1000000)
         If TabNo = 2 Then
             If CheckBoxFreeFood.Checked = False Then
-                If gkk("stopservice") = 1 Then
+                If GnoGuestRow("stopservice") = 1 Then
                     MsgBox("You can not post the SERVICE BILLS to this room account" & Chr(13) & "Please Collect Direct from Guest", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             End If
             Dim str1 As String = "", ComName As String = ""
-            If GiveNull(gkk("company"), 0, 0) <> 0 Then
+            If GiveNull(GnoGuestRow("company"), 0, 0) <> 0 Then
                 For iii As Integer = 0 To (Grid3.Rows.Count - 1)
-                    ComName = GetDR("select * from gcompany where comno=" & gkk("company"), 0, 1000000)("name")
-                    DR = GetDR("select * from gcompanyfooddiscount where comno=" & gkk("company") & " and outlet=" & Grid3.Rows(iii).Cells("code").Value, 0, 1000000)
+                    ComName = GetDR("select * from gcompany where comno=" & GnoGuestRow("company"), 0, 1000000)("name")
+                    DR = GetDR("select * from gcompanyfooddiscount where comno=" & GnoGuestRow("company") & " and outlet=" & Grid3.Rows(iii).Cells("code").Value, 0, 1000000)
                     If IsNothing(DR) = False Then
                         If DR("FoodDiscount") <> 0 Then
                             If GiveNull(Val(Grid3.Rows(iii).Cells("discount").Value), 0, 0) = 0 Then

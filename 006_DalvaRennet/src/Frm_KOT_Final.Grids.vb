@@ -173,20 +173,20 @@ Partial Public Class Frm_KOT_Final
     End Sub
 
     Sub UpDateGrid2()
-        Dim NMEF As Integer
-        Dim OCIX As Integer
-        Dim OFRDSI As Integer
+        Dim KeepPosition As Integer
+        Dim OldRowIndex As Integer
+        Dim OldFirstRowIndex As Integer
         Dim DR_tax As DataRow
 
         ' UpDateGrid2 needs a selected order, because every query is keyed on its pend_code.
         If Grid1.CurrentRow Is Nothing Then Exit Sub
 
         UpDateGrid3()
-        NMEF = 0
+        KeepPosition = 0
         If IsNothing(Grid2.CurrentRow) = False Then
-            NMEF = 1
-            OCIX = Grid2.CurrentRow.Index
-            OFRDSI = Grid2.FirstDisplayedScrollingRowIndex
+            KeepPosition = 1
+            OldRowIndex = Grid2.CurrentRow.Index
+            OldFirstRowIndex = Grid2.FirstDisplayedScrollingRowIndex
         End If
 
         SQL = "select KOT,Name,Qty,CAST(qty*rate AS decimal(14,2)) as [Amount],cast(Tax as decimal(12,2)) as Tax,kotctrlno,'+' AS '+','-' AS '-',kotconstant from currentkot_V11 where pend_code = @pendcode and pend_type = " & ComboServiceType.SelectedIndex + 1 & " ORDER BY KOT"
@@ -219,11 +219,11 @@ Partial Public Class Frm_KOT_Final
         ' Restores the scroll position and current row after a reload, so deleting an item does
         ' not jump back to the top. The bounds checks cover a grid that has fewer rows than
         ' before.
-        If NMEF = 1 Then 'Post Click SYC
+        If KeepPosition = 1 Then 'Post Click SYC
 
-            If OFRDSI < Grid2.Rows.Count Then
-                Grid2.FirstDisplayedScrollingRowIndex = OFRDSI
-                If OCIX < Grid2.Rows.Count Then Grid2.CurrentCell = Grid2(If(Grid2.FirstDisplayedCell Is Nothing, 0, Grid2.FirstDisplayedCell.ColumnIndex), OCIX)
+            If OldFirstRowIndex < Grid2.Rows.Count Then
+                Grid2.FirstDisplayedScrollingRowIndex = OldFirstRowIndex
+                If OldRowIndex < Grid2.Rows.Count Then Grid2.CurrentCell = Grid2(If(Grid2.FirstDisplayedCell Is Nothing, 0, Grid2.FirstDisplayedCell.ColumnIndex), OldRowIndex)
             End If
         End If
         ' Only door-delivery orders carry a GSTIN, read from doorcust.
