@@ -381,30 +381,30 @@ Public Class Frm_BS
         If Grid1.CurrentCell.ColumnIndex <> 1 And Grid1.CurrentCell.ColumnIndex <> 5 Then Exit Sub
         If Grid1.CurrentCell.Value = "" Then Exit Sub
         Dim im As Decimal
-        Dim gryr As Integer
+        Dim GrpNo As Integer
         If Grid1.CurrentCell.ColumnIndex = 1 Then
             im = 0
             Select Case Grid1.CurrentRow.Index
-                Case Is = 0 : gryr = 1
-                Case Is = 2 : gryr = 3
-                Case Is = 4 : gryr = 5
-                Case Is = 6 : gryr = 11 : im = 1
-                Case Is = 8 : gryr = 7
+                Case Is = 0 : GrpNo = 1
+                Case Is = 2 : GrpNo = 3
+                Case Is = 4 : GrpNo = 5
+                Case Is = 6 : GrpNo = 11 : im = 1
+                Case Is = 8 : GrpNo = 7
             End Select
         Else
             Select Case Grid1.CurrentRow.Index
-                Case Is = 0 : gryr = 2
-                Case Is = 2 : gryr = 4
-                Case Is = 4 : gryr = 8
-                Case Is = 6 : gryr = 9
-                Case Is = 8 : gryr = 6
-                Case Is = 10 : gryr = 11 : im = 2
-                Case Is = 12 : gryr = 7
+                Case Is = 0 : GrpNo = 2
+                Case Is = 2 : GrpNo = 4
+                Case Is = 4 : GrpNo = 8
+                Case Is = 6 : GrpNo = 9
+                Case Is = 8 : GrpNo = 6
+                Case Is = 10 : GrpNo = 11 : im = 2
+                Case Is = 12 : GrpNo = 7
             End Select
         End If
         ' The details read the per-host view, so they reflect the range of the last rebuild rather
         ' than the current date pickers.
-        G_Cry.Crystr = "select flgname as [GL Category], case when opgbal >= 0 then cast(abs(opgbal) as varchar(20)) + ' Cr' else cast(abs(opgbal) as varchar(20)) + ' Dr' end  as [Opg.Balance],cgp_desc as [Title of the Account],case when balance < 0 then crdr else '' end as Debits,case when balance > 0 then crdr else '' end as Credits   ,cgp_actno from " & m_Temp & " where grp = " & gryr & " and abs(balance)+abs(opgbal) <> 0 order by flgname,cgp_desc"
+        G_Cry.Crystr = "select flgname as [GL Category], case when opgbal >= 0 then cast(abs(opgbal) as varchar(20)) + ' Cr' else cast(abs(opgbal) as varchar(20)) + ' Dr' end  as [Opg.Balance],cgp_desc as [Title of the Account],case when balance < 0 then crdr else '' end as Debits,case when balance > 0 then crdr else '' end as Credits   ,cgp_actno from " & m_Temp & " where grp = " & GrpNo & " and abs(balance)+abs(opgbal) <> 0 order by flgname,cgp_desc"
         G_Cry.CryStr1 = Grid1.CurrentCell.Value
         Frm_BSG.ShowDialog()
     End Sub
