@@ -190,7 +190,7 @@ Public Class Frm_BillClientWise
 
                 ' The recipient comes from the client currently picked in PbtbList1, and the
                 ' checkbox passes 1 or 0 for the copy flag.
-                SendThis("JalleLin-Bill (" & PbtbList1.TXTSelection.Text.ToString.Replace(",", "").Trim & ")", "Bill Attached", "info@billing.example", DRV("email").ToString.Trim, MSC, IIf(CheckBox1.Checked, 1, 0), 0)
+                SendThis("JalleLin-Bill (" & PbtbList1.TXTSelection.Text.Replace(",", "").Trim & ")", "Bill Attached", "info@billing.example", DRV("email").ToString.Trim, MSC, IIf(CheckBox1.Checked, 1, 0), 0)
                 EMailSent = True
 
 

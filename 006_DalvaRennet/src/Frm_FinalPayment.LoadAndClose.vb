@@ -444,7 +444,7 @@ Partial Public Class Frm_FinalPayment
                             mline = True
                             ' Uses each guest's memo lines from the newest gm_master entry only,
                             ' with the room number as text in the first column.
-                            Gno_Str &= " select '" & MkSQLStr(listitems(i).Text.ToString.Trim) & "' as [Room No.],[Details]=details from guest_memo where ctrlno_ref = (select top 1 ctrlno from gm_master where gno =" & mgno & " order by ctrlno desc ) union "
+                            Gno_Str &= " select '" & MkSQLStr(listitems(i).Text.Trim) & "' as [Room No.],[Details]=details from guest_memo where ctrlno_ref = (select top 1 ctrlno from gm_master where gno =" & mgno & " order by ctrlno desc ) union "
                         End If
 
 
