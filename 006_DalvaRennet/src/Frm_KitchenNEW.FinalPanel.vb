@@ -15,16 +15,16 @@ Partial Public Class Frm_KitchenNEW
     ''' or 27 (Esc) return to column 2 of the grid. 45 (Insert) opens the final panel.
     ''' </summary>
     Private Sub CheckedListBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CheckedListBox1.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If Grid1.CurrentCell.RowIndex = Grid1.Rows.Count - 1 Then
                 Grid1.CurrentCell = Grid1.Item(0, Grid1.NewRowIndex)
             Else
                 Grid1.CurrentCell = Grid1.Item(0, Grid1.CurrentCell.RowIndex + 1)
             End If
-        ElseIf e.KeyCode = 37 Or e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Left Or e.KeyCode = Keys.Escape Then
             Grid1.CurrentCell = Grid1.Item(2, Grid1.CurrentCell.RowIndex)
             Grid1.Focus()
-        ElseIf e.KeyCode = 45 Then
+        ElseIf e.KeyCode = Keys.Insert Then
             ' The default packing charge is fetched only when neither an amount nor a percentage
             ' is entered, so a typed one is kept.
             If Val(TBPCAmt.Text) = 0 And Val(TBPCP.Text) = 0 Then
@@ -168,15 +168,15 @@ Partial Public Class Frm_KitchenNEW
     ''' goes straight to the final panel without filling a default packing charge.
     ''' </summary>
     Private Sub TextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If Grid1.CurrentCell.RowIndex = Grid1.Rows.Count - 1 Then
                 Grid1.CurrentCell = Grid1.Item(0, Grid1.NewRowIndex)
             Else
                 Grid1.CurrentCell = Grid1.Item(0, Grid1.CurrentCell.RowIndex + 1)
             End If
-        ElseIf e.KeyCode = 37 Or e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Left Or e.KeyCode = Keys.Escape Then
             Grid1.CurrentCell = Grid1.Item(3, Grid1.CurrentCell.RowIndex)
-        ElseIf e.KeyCode = 45 Then
+        ElseIf e.KeyCode = Keys.Insert Then
             FocusControlsF()
         End If
     End Sub
@@ -198,17 +198,17 @@ Partial Public Class Frm_KitchenNEW
             ' and Backspace are the exceptions and keep it. Tag is cleared after that first key
             ' either way.
             If ((.Tag = 1)) Then
-                If Not (e.KeyCode = 13 Or e.KeyCode = 39 Or e.KeyCode = 37 Or e.KeyCode = 27 Or e.KeyCode = 8 Or e.KeyCode = 13) Then
+                If Not (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Back Or e.KeyCode = Keys.Enter) Then
                     .Text = ""
                 End If
                 .Tag = 0
             End If
         End With
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Grid1.Focus()
         End If
         ' Enter moves forward to the next field that is shown: waiter, discount, service charge, then pax.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If CheckBoxWaiter.Checked Then
                 WaiterText.Focus()
             ElseIf CheckBoxDiscount.Checked Then
@@ -227,7 +227,7 @@ Partial Public Class Frm_KitchenNEW
         LabelWaiterBorder.Visible = True
     End Sub
     Private Sub WaiterText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles WaiterText.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If CheckBoxDiscount.Checked Then
                 DiscountText.Focus()
             ElseIf G_SHOWSC Then
@@ -235,7 +235,7 @@ Partial Public Class Frm_KitchenNEW
             Else
                 MEB_Pax.Focus()
             End If
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             If CheckBoxKOT.Checked Then
                 KOTText.Focus()
             Else
@@ -249,19 +249,19 @@ Partial Public Class Frm_KitchenNEW
     Private Sub DiscountText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DiscountText.KeyDown
         With DiscountText
             If ((.Tag = 1)) Then
-                If Not (e.KeyCode = 13 Or e.KeyCode = 39 Or e.KeyCode = 37 Or e.KeyCode = 27 Or e.KeyCode = 8 Or e.KeyCode = 13) Then
+                If Not (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Back Or e.KeyCode = Keys.Enter) Then
                     .Text = ""
                 End If
                 .Tag = 0
             End If
         End With
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If G_SHOWSC Then
                 TBSC.Focus()
             Else
                 MEB_Pax.Focus()
             End If
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             If CheckBoxWaiter.Checked Then
                 WaiterText.Focus()
             ElseIf CheckBoxKOT.Checked Then
@@ -277,7 +277,7 @@ Partial Public Class Frm_KitchenNEW
     Private Sub MEB_Pax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MEB_Pax.KeyDown
         With MEB_Pax
             If ((.Tag = 1)) Then
-                If Not (e.KeyCode = 13 Or e.KeyCode = 39 Or e.KeyCode = 37 Or e.KeyCode = 27 Or e.KeyCode = 8 Or e.KeyCode = 13) Then
+                If Not (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Back Or e.KeyCode = Keys.Enter) Then
                     .Text = ""
                 End If
                 .Tag = 0
@@ -285,9 +285,9 @@ Partial Public Class Frm_KitchenNEW
         End With
         ' Enter goes on to the packing percentage. Esc steps back through whichever optional
         ' fields are shown.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             TBPCP.Focus()
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             If G_SHOWSC Then
                 TBSC.Focus()
             Else
@@ -511,6 +511,6 @@ Partial Public Class Frm_KitchenNEW
     Private Sub KitPayment1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles KitPayment1.KeyPress
     End Sub
     Private Sub KitPayment1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KitPayment1.KeyDown
-        If e.KeyCode = 13 Then BtnGenerate.Focus()
+        If e.KeyCode = Keys.Enter Then BtnGenerate.Focus()
     End Sub
 End Class
