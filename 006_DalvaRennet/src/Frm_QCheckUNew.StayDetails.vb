@@ -347,7 +347,7 @@ Partial Public Class Frm_QCheckUNew
        Dim dd As Date = DateTimePickerArrivalDate.Value
        ' Val turns an empty or non-numeric stay into 0, so departure falls on the arrival day. A
        ' fraction such as 2.5 adds half a day before the time is cut off below.
-       Dim Newdate As Date = dd.AddDays(Val(TbNumber2StayPeriodinDays.Text.ToString))
+       Dim Newdate As Date = dd.AddDays(Val(TbNumber2StayPeriodinDays.Text))
        ' DateSerial keeps only the date, so the arrival time of day never shifts departure.
        ' Arrival 10 Mar 15:30 with a stay of 2 becomes 12 Mar 00:00 before the hours are added.
        Newdate = DateSerial(Newdate.Year, Newdate.Month, Newdate.Day)

@@ -96,11 +96,11 @@ Public Class Frm_SaleTimeWise
                 Exit Sub
             End If
 
-            T1 = "[" & Me.TbNumber1.Text.ToString.Trim & " hrs-" & Me.TbNumber2.Text.ToString.Trim & " hrs]"
-            T2 = "[" & Me.TbNumber3.Text.ToString.Trim & " hrs-" & Me.TbNumber4.Text.ToString.Trim & " hrs]"
-            T3 = "[" & Me.TbNumber5.Text.ToString.Trim & " hrs-" & Me.TbNumber6.Text.ToString.Trim & " hrs]"
-            T4 = "[" & Me.TbNumber7.Text.ToString.Trim & " hrs-" & Me.TbNumber8.Text.ToString.Trim & " hrs]"
-            T5 = "[" & Me.TbNumber9.Text.ToString.Trim & " hrs-" & Me.TbNumber10.Text.ToString.Trim & " hrs]"
+            T1 = "[" & Me.TbNumber1.Text.Trim & " hrs-" & Me.TbNumber2.Text.Trim & " hrs]"
+            T2 = "[" & Me.TbNumber3.Text.Trim & " hrs-" & Me.TbNumber4.Text.Trim & " hrs]"
+            T3 = "[" & Me.TbNumber5.Text.Trim & " hrs-" & Me.TbNumber6.Text.Trim & " hrs]"
+            T4 = "[" & Me.TbNumber7.Text.Trim & " hrs-" & Me.TbNumber8.Text.Trim & " hrs]"
+            T5 = "[" & Me.TbNumber9.Text.Trim & " hrs-" & Me.TbNumber10.Text.Trim & " hrs]"
 
             Sql1 = "select outlet.name olname,kitgroup.name grpname,*,(qty*kithist.rate) amt,convert(varchar(20),txndt,106) + ' ' + txntime txndate from kithist join kitmast on kithist.code=kitmast.code join kitprime on kitmast.icode=kitprime.icode join kitgroup on kitprime.grp= kitgroup.code join kithist1 on kithist.bno=kithist1.bno join outlet on kithist1.outlet = outlet.code where kithist.bno in (select bno from kithist1"
 
@@ -211,11 +211,11 @@ Public Class Frm_SaleTimeWise
             Exit Sub
         End If
 
-        T1 = "[" & Me.TbNumber1.Text.ToString.Trim & " hrs-" & Me.TbNumber2.Text.ToString.Trim & " hrs]"
-        T2 = "[" & Me.TbNumber3.Text.ToString.Trim & " hrs-" & Me.TbNumber4.Text.ToString.Trim & " hrs]"
-        T3 = "[" & Me.TbNumber5.Text.ToString.Trim & " hrs-" & Me.TbNumber6.Text.ToString.Trim & " hrs]"
-        T4 = "[" & Me.TbNumber7.Text.ToString.Trim & " hrs-" & Me.TbNumber8.Text.ToString.Trim & " hrs]"
-        T5 = "[" & Me.TbNumber9.Text.ToString.Trim & " hrs-" & Me.TbNumber10.Text.ToString.Trim & " hrs]"
+        T1 = "[" & Me.TbNumber1.Text.Trim & " hrs-" & Me.TbNumber2.Text.Trim & " hrs]"
+        T2 = "[" & Me.TbNumber3.Text.Trim & " hrs-" & Me.TbNumber4.Text.Trim & " hrs]"
+        T3 = "[" & Me.TbNumber5.Text.Trim & " hrs-" & Me.TbNumber6.Text.Trim & " hrs]"
+        T4 = "[" & Me.TbNumber7.Text.Trim & " hrs-" & Me.TbNumber8.Text.Trim & " hrs]"
+        T5 = "[" & Me.TbNumber9.Text.Trim & " hrs-" & Me.TbNumber10.Text.Trim & " hrs]"
 
         If RBQty.Checked = True Then
             SqlHead = "select name,sum(qty1)" & T1 & ",sum(qty2) " & T2 & " ,sum(qty3)  " & T3 & " ,sum(qty4)  " & T4 & " ,sum(qty5)  " & T5 & " ,sum(qty) [Total] from "

@@ -45,7 +45,7 @@ Partial Public Class Frm_Settings
             CN.Open()
             Dim STR002 As String = "select * from glprimld where cgp_actno<>58 and cgp_desc=@desc"
             Dim CMD As New SqlClient.SqlCommand(STR002, CN)
-            CMD.Parameters.AddWithValue("@desc", TBFoodBill.Text.ToString)
+            CMD.Parameters.AddWithValue("@desc", TBFoodBill.Text)
             Dim RD As SqlClient.SqlDataReader = CMD.ExecuteReader
             If RD.Read Then
                 MsgBox("There is already one account with the same TITLE : " & TBFoodBill.Text & " in the General Ledger Accounts" & vbCr & "So duplicate name will not be allowed to be updated" & vbCr & "Please give a new name to the New Account")

@@ -260,7 +260,7 @@ Public Class Frm_revenue2
                 STRSQL(2) = STRSQL(2) & " :: Client Company - " & lClName.Trim
             End If
             If CHKMKTMGR.Checked = True Then
-                STRSQL(2) = STRSQL(2) & " :: MarketingManager - " & CBMKTMGR.Text.ToString.Trim
+                STRSQL(2) = STRSQL(2) & " :: MarketingManager - " & CBMKTMGR.Text.Trim
             End If
             ' The checked payment mode names follow the "&&&&" marker in the print title.
             STRSQL(2) &= "&&&&" & wrMOPN
