@@ -19,8 +19,7 @@ Partial Class Frm_Settings
             If TypeOf oList1(i) Is CheckBox Then UPARR(oList1(i).Name, CType(oList1(i), CheckBox).Checked, oList1(i).Text, opt)
             If TypeOf oList1(i) Is ComboBox Then
                 If oList1(i).Name.ToUpper() <> "CBPRINTERLIST" Then
-                    Dim RL As ComboBox = CType(oList1(i), ComboBox)
-                    UPARR(oList1(i).Name, RL.Text, CStr(oList1(i).Tag), opt)
+                    UPARR(oList1(i).Name, oList1(i).Text, CStr(oList1(i).Tag), opt)
                 End If
             End If
             If TypeOf oList1(i) Is RadioButton Then UPARR(oList1(i).Name, CType(oList1(i), RadioButton).Checked, oList1(i).Text, opt)

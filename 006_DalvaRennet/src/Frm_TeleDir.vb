@@ -174,8 +174,7 @@ Public Class Frm_TeleDir
         End Try
     End Sub
     Private Sub TeleIndx_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        Dim ch As Keys = e.KeyCode
-        Select Case ch
+        Select Case e.KeyCode
             Case Keys.Escape
                 BT_Cancel_Click(sender, e)
         End Select
