@@ -33,7 +33,7 @@ Partial Public Class Frm_StoreEditPurchase
                 ' Cgst AMOUNT AFTER DISCOUNT
                 .Rows(X).Cells(COLCGSTAMT).Value = Format((Val(.Rows(X).Cells(8).Value - Val(.Rows(X).Cells(COLDAMT).Value)) * Val(.Rows(X).Cells(COLCGSTRATE).Value)) / 100, "#0.00")
                 ' Sgst AMOUNT AFTER DISCOUNT
-                .Rows(X).Cells(COLSGSTAMT).Value = Format(((Val(.Rows(X).Cells(8).Value) - Val(.Rows(X).Cells(COLDAMT).Value)) * Val(.Rows(X).Cells(16).Value)) / 100, "#0.00")
+                .Rows(X).Cells(COLSGSTAMT).Value = Format(((Val(.Rows(X).Cells(8).Value) - Val(.Rows(X).Cells(COLDAMT).Value)) * Val(.Rows(X).Cells(COLSGSTRATE).Value)) / 100, "#0.00")
                 'IGST
                 .Rows(X).Cells(COLIGSTAMT).Value = Format(((Val(.Rows(X).Cells(8).Value) - Val(.Rows(X).Cells(COLDAMT).Value)) * Val(.Rows(X).Cells(COLIGSTRATE).Value)) / 100, "#0.00")
                 'EXCISE
