@@ -153,7 +153,7 @@ Partial Public Class Frm_POCreate
         If e.Button = Windows.Forms.MouseButtons.Left And My.Computer.Keyboard.CtrlKeyDown Then
             ListBox1.Cursor = System.Windows.Forms.Cursors.SizeAll
             ListBox1.Capture = False
-            Dim m As System.Windows.Forms.Message = System.Windows.Forms.Message.Create(ListBox1.Handle, &HA1, New System.IntPtr(&H2), System.IntPtr.Zero)
+            Dim m As System.Windows.Forms.Message = System.Windows.Forms.Message.Create(ListBox1.Handle, WM_NCLBUTTONDOWN, New System.IntPtr(HTCAPTION), System.IntPtr.Zero)
             Me.DefWndProc(m)
         End If
     End Sub

@@ -220,9 +220,9 @@ Partial Public Class Frm_StorePurchase
             ' Capture must be released first, or the control keeps the mouse and the move never
             ' starts.
             ListBox1.Capture = False
-            ' &HA1 with &H2 is WM_NCLBUTTONDOWN on HTCAPTION. The default window procedure treats
+            ' WM_NCLBUTTONDOWN on HTCAPTION: the default window procedure treats
             ' the press as a title-bar drag.
-            Dim m As System.Windows.Forms.Message = System.Windows.Forms.Message.Create(ListBox1.Handle, &HA1, New System.IntPtr(&H2), System.IntPtr.Zero)
+            Dim m As System.Windows.Forms.Message = System.Windows.Forms.Message.Create(ListBox1.Handle, WM_NCLBUTTONDOWN, New System.IntPtr(HTCAPTION), System.IntPtr.Zero)
             Me.DefWndProc(m)
         End If
     End Sub
