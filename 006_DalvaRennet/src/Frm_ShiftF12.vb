@@ -177,11 +177,11 @@ Public Class Frm_ShiftF12
 
             ' The link text is split at "?", then "&", then "=". For "x?a=5&b=102", the year is 5
             ' and the account is 102.
-            Dim y = s.ToString.Split("?")
-            Dim z = y(1).ToString.Split("&")
-            Dim w = z(0).ToString.Split("=")
+            Dim y = s.Split("?")
+            Dim z = y(1).Split("&")
+            Dim w = z(0).Split("=")
             Dim fydate As Integer = w(1)
-            w = z(1).ToString.Split("=")
+            w = z(1).Split("=")
             Dim actno As Integer = w(1)
 
 
@@ -216,11 +216,11 @@ Public Class Frm_ShiftF12
         Dim cell As DataGridViewCell = DGV1.Item(DGV1.CurrentCell.ColumnIndex - 1, DGV1.CurrentCell.RowIndex)
         s = cell.Value
 
-        Dim y = s.ToString.Split("?")
-        Dim z = y(1).ToString.Split("&")
-        Dim w = z(0).ToString.Split("=")
+        Dim y = s.Split("?")
+        Dim z = y(1).Split("&")
+        Dim w = z(0).Split("=")
         G_GRfy = w(1)
-        w = z(1).ToString.Split("=")
+        w = z(1).Split("=")
         G_GRActno = w(1)
         Using cn As New SqlConnection(CnString)
             cn.Open()
