@@ -355,16 +355,16 @@ Partial Public Module Module1
         ' SetLocaleInfo writes the user's regional settings, so the currency symbol, "." decimal
         ' separator and day-first short date apply to every program for this user and persist
         ' after the application exits.
-        lcid = JalroDex.Win32API.GetSystemDefaultLCID()
+        lcid = Win32API.GetSystemDefaultLCID()
         ErrMsg = "1005"
-        JalroDex.Win32API.SetLocaleInfo(lcid, 20, G_ShortCurrency)
+        Win32API.SetLocaleInfo(lcid, 20, G_ShortCurrency)
         ' The broadcast of WM_SETTINGCHANGE to all top-level windows lets running programs reload
         ' the changed locale. It is repeated after each change.
-        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
 
-        JalroDex.Win32API.SetLocaleInfo(lcid, 14, ".")
-        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
-        JalroDex.Win32API.SetLocaleInfo(lcid, 31, strSDate)
-        JalroDex.Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        Win32API.SetLocaleInfo(lcid, 14, ".")
+        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
+        Win32API.SetLocaleInfo(lcid, 31, strSDate)
+        Win32API.PostMessage(&HFFFF, &H1A, 0, 0)
     End Sub
 End Module
