@@ -796,11 +796,11 @@ Module Module31DotNetKOT
                 ' 26-character name print 20 + 6. Qty, rate and amount then sit on the second
                 ' line.
                 If aa1.Length > G_KOTBillItemLength Then
-                    Dim hette As String = aa1.Substring(0, G_KOTBillItemLength)
-                    e.Graphics.DrawString(hette, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, 0, X1, SF)
+                    Dim NameStart As String = aa1.Substring(0, G_KOTBillItemLength)
+                    e.Graphics.DrawString(NameStart, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, 0, X1, SF)
                     X1 = X1 + e.Graphics.MeasureString(dr1.Item("name").ToString.Trim, New Font(G_KOTFontName, font1Size, font1style)).Height
-                    Dim huttm As String = aa1.Substring(G_KOTBillItemLength, aa1.Length - G_KOTBillItemLength)
-                    e.Graphics.DrawString(huttm, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, 0, X1, SF)
+                    Dim NameRest As String = aa1.Substring(G_KOTBillItemLength, aa1.Length - G_KOTBillItemLength)
+                    e.Graphics.DrawString(NameRest, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, 0, X1, SF)
                 Else
                     greetline = aa1
                     e.Graphics.DrawString(greetline, New Font(G_KOTFontName, font1Size, font1style), Brushes.Black, 0, X1, SF)
