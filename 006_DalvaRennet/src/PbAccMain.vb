@@ -403,7 +403,7 @@ Public Class PbAccMain
             tdt = ds.Tables("1").Rows(i)("txndt")
             dr = GetDR("select * from clients where hrsno=" & dr1("ctrlno"), 0, 1000000)
             If Not IsNothing(dr) Then
-                Dim Bakey As Integer = dr("ctrlno")
+                Dim ClientCtrlNo As Integer = dr("ctrlno")
                 Dim ClientName As String = dr("name")
                 DROPfile(D)
 
@@ -411,7 +411,7 @@ Public Class PbAccMain
                 ExecuteSQL("insert into " & D & "(sno,narration,amount,amttyp) values (" & 1 & ",'AMC for For period from " & Format(dr1("ddate"), "dd MMM yyyy") & " to " & Format(ds.Tables("1").Rows(i)("ddate"), "dd MMM yyyy") & "'," & amt & ",'C')", 0, 999999999, "org")
 
                 Dim sql As String = "set nocount on " &
-                   "declare @ctrlno numeric exec billnew " & Bakey & ",'" & Format(tdt, "dd MMM yyyy") & "',0," &
+                   "declare @ctrlno numeric exec billnew " & ClientCtrlNo & ",'" & Format(tdt, "dd MMM yyyy") & "',0," &
                                     "'" & D & "'," & Decimal.Add(amt, gst) & "," & amt & "," & Val(gst) & "," & 0 & "," & 0 & ", @ctrlno out set nocount off select cnt=ctrlno,bno from bills where ctrlno=@ctrlno"
 
                 dr = GetDR(sql, 0, 1000000)
