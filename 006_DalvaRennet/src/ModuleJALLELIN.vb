@@ -183,7 +183,7 @@ Module ModuleJALLELIN
         If IsDBNull(fname) Then Return
         If Trim(fname) = "" Then Return
         Dim SQL As String = "if not exists (select * from temptables where computer=@computer and tname = @tname) insert into temptables (computer,tname) values (@computer,@tname)"
-        ExecuteSQLParams(SQL, New SqlClient.SqlParameter("@computer", CStr("" & ThisComputerName)), New SqlClient.SqlParameter("@tname", CStr("" & fname)))
+        ExecuteSQLParams(SQL, New SqlClient.SqlParameter("@computer", "" & ThisComputerName), New SqlClient.SqlParameter("@tname", CStr("" & fname)))
     End Sub
     Public Function replicate(ByVal c1 As String, ByVal n1 As Integer) As String
         replicate = ""
