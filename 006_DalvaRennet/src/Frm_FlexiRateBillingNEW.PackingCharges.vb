@@ -110,11 +110,11 @@ Partial Public Class Frm_FlexiRateBillingNEW
         'Standard code, moves window
         If e.Button = Windows.Forms.MouseButtons.Left And My.Computer.Keyboard.CtrlKeyDown Then
             ListBox1.Cursor = Cursors.SizeAll
-            ' Capture is released so the default window procedure can take over the drag. &HA1
-            ' with 2 makes the press act as a title-bar drag, moving the window with Ctrl+left
+            ' Capture is released so the default window procedure can take over the drag. WM_NCLBUTTONDOWN
+            ' on HTCAPTION makes the press act as a title-bar drag, moving the window with Ctrl+left
             ' button.
             ListBox1.Capture = False
-            Dim m As Message = Message.Create(ListBox1.Handle, &HA1, New IntPtr(2), IntPtr.Zero)
+            Dim m As Message = Message.Create(ListBox1.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(m)
         End If
     End Sub

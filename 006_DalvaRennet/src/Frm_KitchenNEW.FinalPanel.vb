@@ -336,12 +336,12 @@ Partial Public Class Frm_KitchenNEW
 
     Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
         ' Ctrl plus the left button drags the list box. Mouse capture is released, then the
-        ' non-client button-down message (&HA1) is sent with the caption hit-test (2). Windows
+        ' non-client button-down message (WM_NCLBUTTONDOWN) is sent with the caption hit-test (HTCAPTION). Windows
         ' then moves the control as if its title bar were dragged.
         If e.Button = MouseButtons.Left And My.Computer.Keyboard.CtrlKeyDown Then
             ListBox1.Cursor = Cursors.SizeAll
             ListBox1.Capture = False
-            Dim m As Message = Message.Create(ListBox1.Handle, &HA1, New IntPtr(2), IntPtr.Zero)
+            Dim m As Message = Message.Create(ListBox1.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(m)
         End If
     End Sub

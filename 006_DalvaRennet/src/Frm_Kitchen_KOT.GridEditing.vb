@@ -156,7 +156,7 @@ Partial Public Class Frm_Kitchen_KOT
             ListBox1.Capture = False
             ' Ctrl+left-drag moves the list box. Capture is released first so the default window
             ' procedure can take over the mouse and run the move itself.
-            Dim msg As Message = Message.Create(ListBox1.Handle, &HA1, New IntPtr(&H2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(ListBox1.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(msg)
         End If
     End Sub
