@@ -291,7 +291,6 @@ Public Class Frm_F12Sales
 
         Dim Total, RoomSrv, BillsRec, GLAC, CreditCard, Complementary As Decimal
         Dim pc As Integer
-        ' A return value of 2 is Cancel.
         If MsgBox("C h e c k  t h e   p r i n t e r   f o r   o n l i n e", MsgBoxStyle.OkCancel, G_GENERALPRINTER) = MsgBoxResult.Cancel Then Exit Sub
         Print.Open(G_GENERALPRINTER)
 

@@ -203,7 +203,7 @@ Partial Public Class Frm_FlexiRateBillingNEW
     End Sub
     Private Sub PBList1_KeyDown1(ByRef sender As Object, ByRef e As System.Windows.Forms.KeyEventArgs) Handles PBList1.KeyDown1
 
-        ' Key code 13 is Enter. Enter or Right commits the highlighted item to the current row.
+        ' Enter or Right commits the highlighted item to the current row.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Then
             Dim CurrentRow As Integer = Grid1.CurrentCell.RowIndex
             Grid1(0, CurrentRow).Value = PBList1.LSTWords.Text

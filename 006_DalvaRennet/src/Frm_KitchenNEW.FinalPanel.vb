@@ -11,8 +11,8 @@ Partial Public Class Frm_KitchenNEW
     Private m_STTableNo As Integer
 
     ''' <summary>
-    ''' Key codes: 13 (Enter) moves to the next row, or to the new row from the last one. 37 (Left)
-    ''' or 27 (Esc) return to column 2 of the grid. 45 (Insert) opens the final panel.
+    ''' Enter moves to the next row, or to the new row from the last one. Left or Esc return to
+    ''' column 2 of the grid. Insert opens the final panel.
     ''' </summary>
     Private Sub CheckedListBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CheckedListBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
