@@ -63,7 +63,7 @@ Public Class FrmServiceCBilling
             DGV1.CurrentCell = DGV1.Item(2, R)
             PbList1.Visible = False
             DGV1.Focus()
-        ElseIf e.KeyCode = 45 Then
+        ElseIf e.KeyCode = Keys.Insert Then
             UpdateData()
         End If
     End Sub
@@ -141,7 +141,7 @@ Public Class FrmServiceCBilling
 
     Private Sub DGV1_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV1.KeyDown
         If doing Then Return
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             If DGV1.CurrentCell.ColumnIndex = 1 Then
                 DGV1.CurrentCell = DGV1(DGV1.CurrentCell.ColumnIndex + 1, DGV1.CurrentCell.RowIndex)
             ElseIf DGV1.CurrentCell.ColumnIndex = 2 Then
@@ -164,7 +164,7 @@ Public Class FrmServiceCBilling
             If DGV1.CurrentCell.RowIndex > 0 Then
                 DGV1.CurrentCell = DGV1.Item(2, DGV1.CurrentCell.RowIndex - 1)
             End If
-        ElseIf e.KeyCode = 45 Then
+        ElseIf e.KeyCode = Keys.Insert Then
             UpdateData()
         End If
     End Sub

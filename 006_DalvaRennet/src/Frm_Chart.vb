@@ -177,7 +177,7 @@ Public Class Frm_Chart
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
         ' Marking the key handled keeps Enter from moving the grid to the next row before editing
         ' starts.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             BtnEdit()
         End If
@@ -207,9 +207,9 @@ Public Class Frm_Chart
     End Sub
 
     Private Sub TBFlag_KeyDown(sender As Object, e As KeyEventArgs) Handles TBFlag.KeyDown
-        If e.KeyCode = 13 Then ComboBoxFlag.Focus()
+        If e.KeyCode = Keys.Enter Then ComboBoxFlag.Focus()
         ' Esc leaves edit mode and reloads the grid, discarding typed changes.
-        If e.KeyCode = 27 Then BtnCancel()
+        If e.KeyCode = Keys.Escape Then BtnCancel()
     End Sub
 
     Private Sub TBFlag_TextChanged(sender As Object, e As EventArgs) Handles TBFlag.TextChanged
@@ -217,7 +217,7 @@ Public Class Frm_Chart
     End Sub
 
     Private Sub ComboBoxFlag_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBoxFlag.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ' In New or Edit mode only one of Save and Update is enabled, so Enter moves focus to
             ' the right one.
             If ButtonUpdate.Enabled Then ButtonUpdate.Focus()
