@@ -857,13 +857,13 @@ Partial Public Class Frm_MIS
 
                 ExecuteSQLDs(DS, SQL1, "mis2", 10000000, 0, "org")
 
-                Dim onersent As Decimal
+                Dim OneDayRent As Decimal
                 For R = 0 To DS.Tables("mis2").Rows.Count - 1
 
                     ' gno must stay in the SELECT because the per-guest rent lookup needs it.
-                    onersent = GetGuestOneDayRent(DS.Tables("mis2").Rows(R).Item("gno"), #1/1/2000#)
+                    OneDayRent = GetGuestOneDayRent(DS.Tables("mis2").Rows(R).Item("gno"), #1/1/2000#)
 
-                    DS.Tables("mis2").Rows(R).Item("Final Rent") = Math.Round(onersent, 2)
+                    DS.Tables("mis2").Rows(R).Item("Final Rent") = Math.Round(OneDayRent, 2)
 
                 Next
                 Grid1.DataSource = DS.Tables("mis2")

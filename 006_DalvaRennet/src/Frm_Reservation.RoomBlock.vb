@@ -38,7 +38,7 @@ Partial Public Class Frm_Reservation
 
             'populate list view of non arrived rooms
             rrySel = Microsoft.VisualBasic.Strings.Split(rryIdsSel, ",", , CompareMethod.Text)
-            Dim borne As Integer = 0
+            Dim SelectedCount As Integer = 0
             ' The stay starts at the first picker's time, but its end takes only the date from the
             ' second picker and the hour from ComboBoxHours.
             strFrom = FormatDate(DateTimePicker1.Value, "dd MMM yyyy HH:mm tt")
@@ -102,7 +102,7 @@ Partial Public Class Frm_Reservation
                     Next
                     If isSelected Then
                         itm.Checked = True
-                        borne += 1
+                        SelectedCount += 1
                     End If
 
                 End While
@@ -116,7 +116,7 @@ Partial Public Class Frm_Reservation
             End Try
 
             ' The label shows picked rooms over free rooms.
-            LabelSelection.Text = borne & " / " & ListView1.Items.Count
+            LabelSelection.Text = SelectedCount & " / " & ListView1.Items.Count
 
         Catch ex As Exception
 
@@ -139,7 +139,7 @@ Partial Public Class Frm_Reservation
         'v2.9.27
 
         Dim strchecks As String = ""
-        Dim borne As Integer = 0
+        Dim SelectedCount As Integer = 0
         Dim I As Integer
 
         ' The cell is rebuilt from every ticked item, not only the one that changed.
@@ -147,7 +147,7 @@ Partial Public Class Frm_Reservation
 
             If ListView1.Items(I).Checked = True Then
                 strchecks = strchecks & ListView1.Items(I).Text.Trim & ","
-                borne += 1
+                SelectedCount += 1
             End If
 
         Next I
@@ -158,7 +158,7 @@ Partial Public Class Frm_Reservation
 
         End If
 
-        LabelSelection.Text = borne & " / " & ListView1.Items.Count
+        LabelSelection.Text = SelectedCount & " / " & ListView1.Items.Count
 
         GridBlock.CurrentRow.Cells(2).Value = strchecks
 

@@ -274,12 +274,12 @@ Public Class Frm_SUBGL_Reversal
             Next
             PbtbList1.RefreshDRV()
             SQL = "begin transaction "
-            Dim juchurn_ie, mosamt As Decimal
-            juchurn_ie = 0
+            Dim AmountToReverse, mosamt As Decimal
+            AmountToReverse = 0
             mosamt = 0
             For I = 0 To DGV1.Rows.Count - 1
                 If Val(DGV1.Rows(I).Cells("reverseamt").Value) <> 0 Then
-                    juchurn_ie += Val(DGV1.Rows(I).Cells("reverseamt").Value)
+                    AmountToReverse += Val(DGV1.Rows(I).Cells("reverseamt").Value)
                     ' The balance comes from the database at update time rather than from the
                     ' grid, which may be out of date.
                     DR = GetDR("select totamt_balance from vouchers  where txnno=" & NumLiteral(DGV1.Rows(I).Cells("txnno").Value), 0, 1000000)
@@ -304,9 +304,9 @@ Public Class Frm_SUBGL_Reversal
                     ' Each ticked voucher is reduced by the whole remaining reversed total,
                     ' floored at 0, and the total then drops by that row's grid balance, not below 0. Example:
                     ' total 250 with ticked balances 200 and 100 leaves 0 and 50.
-                    SQL = SQL & " update vouchers set totamt_balance= CASE WHEN TOTAMT_BALANCE >=" & NumLiteral(juchurn_ie) & " THEN totamt_balance-(" & NumLiteral(juchurn_ie) & ") else 0 end, billdate_closedate=getdate() where txnno=" & NumLiteral(DGV2.Rows(I).Cells("ctxnno").Value) & " if @@error<>0 goto e_error "
-                    juchurn_ie = juchurn_ie - Val(DGV2.Rows(I).Cells("BALANCEC").Value)
-                    If juchurn_ie < 0 Then juchurn_ie = 0
+                    SQL = SQL & " update vouchers set totamt_balance= CASE WHEN TOTAMT_BALANCE >=" & NumLiteral(AmountToReverse) & " THEN totamt_balance-(" & NumLiteral(AmountToReverse) & ") else 0 end, billdate_closedate=getdate() where txnno=" & NumLiteral(DGV2.Rows(I).Cells("ctxnno").Value) & " if @@error<>0 goto e_error "
+                    AmountToReverse = AmountToReverse - Val(DGV2.Rows(I).Cells("BALANCEC").Value)
+                    If AmountToReverse < 0 Then AmountToReverse = 0
                 End If
             Next
             ' "begin transaction " alone is 18 characters, so the commit and rollback tail is
