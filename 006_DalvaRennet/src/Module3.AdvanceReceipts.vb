@@ -138,7 +138,7 @@ Partial Module Module3
     Public Sub PrintOnAcRc(mCno As Int32, Optional ByVal dup As Short = 0)
         Dim dr, gldr, cmddr, glddr As DataRow : Dim cmd As String
         Dim cn As New SqlConnection(CnString)
-        Dim RcAyt As String : Dim paidby As String : Dim compone As Integer
+        Dim ReceiptText As String : Dim paidby As String : Dim compone As Integer
         Dim amount As Decimal
         Try
             cn.Open()
@@ -177,16 +177,16 @@ Partial Module Module3
 
             cmd1.CommandText = "select * from glprimld where company = " & Str(dr.Item("company")) & " and fy = " & Str(GetFY(dr.Item("company"), dr.Item("TxnDT"), "")) & " and cgp_actno= " & Str(dr.Item("txnglno"))
             cmda.Fill(ds, "rs2") : glddr = ds.Tables("rs2").Rows(0)
-            RcAyt = "Received with thanks from M/s " & Trim(glddr.Item("cgp_desc").ToString) & ", " &
+            ReceiptText = "Received with thanks from M/s " & Trim(glddr.Item("cgp_desc").ToString) & ", " &
                 Trim(glddr.Item("add1").ToString) & ", " &
                 Trim(glddr.Item("add2").ToString) & ", " &
                 Trim(glddr.Item("city").ToString) & " a sum of " & G_ShortCurrency & Format(dr.Item("Amount"), "#0.00") & " (" & English(dr.Item("Amount"), 0) &
                 ")  vide mode of payment " & MOPAdv(dr.Item("Mop")) & " (" & paidby & ") being on account payment to the credit of their account with us." & Chr(13) & dr.Item("details")
 
             amount = dr.Item("amount") : compone = dr.Item("company")
-            ' RcAyt is built in code and placed in the query as a literal, so its quotes are
+            ' ReceiptText is built in code and placed in the query as a literal, so its quotes are
             ' doubled.
-            G_Cry.Crystr = "select title='On Account Receipt',onacrc.onacrcno as ano,onacrc.txndt,onacrc.amount ,'" & RcAyt.Replace("'", "''") &
+            G_Cry.Crystr = "select title='On Account Receipt',onacrc.onacrcno as ano,onacrc.txndt,onacrc.amount ,'" & ReceiptText.Replace("'", "''") &
                 "'  details,payment1 = case when mop=1 then 'Cash Payment' when mop=2 then " &
                 "'Credit Card  :' + crnum + ', ' + crname  + ', ' + crbank when mop=3 then 'DD/Cheque : '  + crnum + ', ' + crname  + ', ' + crbank " &
                 "when mop=4 then 'GL Account : " & gldr.Item("cgp_desc").ToString.Trim.Replace("'", "''") & "' else '***Unknon***' end,'" & paidby.Replace("'", "''") & "' as payment from " &

@@ -126,7 +126,7 @@ EndFunct:
         Dim mptype As Integer, mTblno As String
         Dim ChaliNo As Integer
         Dim drruser As DataRow
-        Dim drshpala As DataRow
+        Dim DRWellaRio As DataRow
         Dim m_WellaRio As Integer
         Dim m_kitbilldate As Date
         Dim m_billprefix As String
@@ -138,8 +138,8 @@ EndFunct:
         G_KITBILL.KOTIntrim = KOTIntrim
         mdr = GetDR("select top 1 * from kithist1 where bno in (" & m_Bno & ")", 0, 1000000)
         m_kitbilldate = CDate(mdr("txndt"))
-        drshpala = GetDR("select * from WELLARIO where computername='" & Replace(ThisComputerName, "'", "''") & "' and outlet=" & mdr("outlet"), 0, 1000000)
-        If Not IsNothing(drshpala) Then m_WellaRio = CInt(drshpala("g_zalvevia"))
+        DRWellaRio = GetDR("select * from WELLARIO where computername='" & Replace(ThisComputerName, "'", "''") & "' and outlet=" & mdr("outlet"), 0, 1000000)
+        If Not IsNothing(DRWellaRio) Then m_WellaRio = CInt(DRWellaRio("g_zalvevia"))
         If CDbl(G_BILLPRINTER) = 1 Then
             mPrintFormat = Chr(15)
         Else

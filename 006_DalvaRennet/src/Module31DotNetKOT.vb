@@ -240,7 +240,7 @@ Module Module31DotNetKOT
         Dim basey As Integer = 50
         Dim pn1y As Integer = 100
         Dim pn2Y As Integer = 800
-        Dim razory As Integer = 370
+        Dim TotalsTop As Integer = 370
         Dim pn1x As Integer = 0
         Dim stnameX As Integer = 0
         Dim qtynameX As Integer = 0
@@ -317,7 +317,7 @@ Module Module31DotNetKOT
             If Not IsNothing(drsetting) Then
                 ' On the preprinted path, every position and font size comes from the WELLARIO row
                 ' for this computer and outlet. basey is the header line, pn2Y the room/table
-                ' block, pn1y the first item row, and razory the start of the totals.
+                ' block, pn1y the first item row, and TotalsTop the start of the totals.
                 basey = drsetting("g_shantistart1")
                 pn1y = drsetting("g_shantistart2")
                 pn2Y = drsetting("g_shantistart3")
@@ -337,7 +337,7 @@ Module Module31DotNetKOT
                 qtyname = drsetting("G_FONT8")
                 vat = drsetting("g_font9")
                 u2 = drsetting("g_font10")
-                razory = drsetting("g_shantistart4")
+                TotalsTop = drsetting("g_shantistart4")
                 Exit While
             Else
                 ExecuteSQL("insert into wellario select top 1 * from wellario", 0, 999999999, "org")
@@ -859,9 +859,9 @@ Module Module31DotNetKOT
             e.Graphics.DrawLine(Pens.Black, G_KOTBillQTYMargin - 1, x2, G_KOTBillQTYMargin - 1, z2)
             e.Graphics.DrawLine(Pens.Black, G_KOTBillRateMargin - 1, x2, G_KOTBillRateMargin - 1, z2)
         Else
-            ' On preprinted stationery the totals always start at razory, however many items
+            ' On preprinted stationery the totals always start at TotalsTop, however many items
             ' printed.
-            z2 = razory
+            z2 = TotalsTop
             font1Size = vat
         End If
 

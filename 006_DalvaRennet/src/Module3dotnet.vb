@@ -122,7 +122,7 @@ Partial Module Module3dotnet
         Dim dr, rk, rsat As DataRow
         Dim mKOT As Object
         Dim mptype As Object, mPCode As Object
-        Dim kop As String
+        Dim KOTPrinter As String
         Dim pp As String
         Dim DrOCS As DataRow
         Dim Fname As String
@@ -280,17 +280,17 @@ Partial Module Module3dotnet
                     End Select
                     KitPrinters_sno.Item(Trim(Str$(rsat("GRP")))) = CDbl(KitPrinters_sno(Trim(Str$(rsat("GRP"))))) + 1
                     gNo = GetKSNo(rsat("GRP"), rsat("TxnDT"))
-                    kop = ""
+                    KOTPrinter = ""
                     ' An unset printer name, or C:\text1.txt, sends each group to its own file:
                     ' C:\KOT0.TXT, C:\KOT1.TXT and so on. Numbering restarts at 0 on every call.
                     If GiveNull(rsat("prnname"), "C:\text1.txt", 0).ToString.ToUpper = "C:\TEXT1.TXT" Then
-                        kop = "C:\KOT" & itmc & ".TXT"
+                        KOTPrinter = "C:\KOT" & itmc & ".TXT"
                         itmc = itmc + 1
                     Else
-                        kop = rsat("PRNNAME")
+                        KOTPrinter = rsat("PRNNAME")
                     End If
 
-                    Print.Open(kop)
+                    Print.Open(KOTPrinter)
                     ' KOTLs blank lines are written before and after the body as a margin.
                     For X = 1 To KOTLs
                         Print.Write("")

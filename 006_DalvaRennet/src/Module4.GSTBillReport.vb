@@ -52,7 +52,7 @@ Partial Module Module4
         Dim FBill As String = ""
         Dim billst As String
         Dim printername As String
-        Dim cbnf As Integer = 1
+        Dim BillCompany As Integer = 1
         Dim heads1 As String = ""
         Dim BrnoSQl As String = ""
         Cursor.Current = Cursors.WaitCursor
@@ -206,14 +206,14 @@ Partial Module Module4
             cmd.CommandText = "select sum(total) total,sum(discount) discount from billhist where cno=" & G_GCno
             da.Fill(ds, "rsh")
 
-            ' cbnf now holds the bill's company. Company 1 is handled separately below for shifted
+            ' BillCompany now holds the bill's company. Company 1 is handled separately below for shifted
             ' rooms, rent suppression and consolidated dues.
-            cbnf = ds.Tables("rsh1").Rows(0).Item("company")
+            BillCompany = ds.Tables("rsh1").Rows(0).Item("company")
             cmd.CommandText = "select company.name,company.email,company.website,company.phone," _
                             & "dbo.getlic1(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic2," _
                             & "ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3=null then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, " _
                             & "companylogo.logodata, companylogo.footerdata from company join companylogo " _
-                            & "on company.company=companylogo.company where company.company=" & cbnf
+                            & "on company.company=companylogo.company where company.company=" & BillCompany
 
             cmd.CommandText = "select company.COMPANY,NAME,add1,add2,city,phone,email,website,info1,info2,ADVRNO,ADVRDT,BNO,BDT,BNO1,BDT1,BNO2,BDT2,encryption," _
                 & "add3,country,logo,g_finalbillul,link,fax,dbo.getlic1(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic1,dbo.getlic2(company.company,'" & Format(co_date, "dd MMM yyyy") & "') lic2," _
@@ -221,7 +221,7 @@ Partial Module Module4
                             & "ltrim(rtrim(add1)) + ',' + ltrim(rtrim(add2)) addressline,case when add3<>'' then ltrim(rtrim(add3)) + ','  else '' end + ltrim(rtrim(city)) addressline1, " _
                             & "companylogo.logodata, companylogo.footerdata " _
                             & " from company join companylogo " _
-                           & "on company.company=companylogo.company where company.company=" & cbnf
+                           & "on company.company=companylogo.company where company.company=" & BillCompany
 
             da.SelectCommand = cmd
             da.Fill(ds, "company")
@@ -285,14 +285,14 @@ Partial Module Module4
 
             CO = CRY.ReportDefinition.ReportObjects("TextPax")
             CO.Text = heads1
-            Dim cbnp As String
-            cbnp = ds.Tables("rsh1").Rows(0).Item("split")
+            Dim BillSplit As String
+            BillSplit = ds.Tables("rsh1").Rows(0).Item("split")
             GetHotelMop(ds.Tables("rsh1").Rows(0).Item("mop"), "N")
             CO = CRY.ReportDefinition.ReportObjects("payment")
             ' Splits 'Y' and 'N' show the payment mode name, and every other split shows
             ' "Complementary". Card details are added except for 'C' and 'F', and mop 4 adds the
             ' ledger entry number.
-            CO.Text = "Mode of Payment : " & IIf(cbnp = "Y" Or cbnp = "N", GetHotelMop(ds.Tables("rsh1").Rows(0).Item("mop"), "N"), "Complementary") & IIf(Not (cbnp = "C" Or cbnp = "F"), "-" & ds.Tables("rsh1").Rows(0).Item("crdetail"), "") & IIf(ds.Tables("rsh1").Rows(0).Item("mop") = 4, " Entry No." & ds.Tables("rsh1").Rows(0).Item("glactno"), "")
+            CO.Text = "Mode of Payment : " & IIf(BillSplit = "Y" Or BillSplit = "N", GetHotelMop(ds.Tables("rsh1").Rows(0).Item("mop"), "N"), "Complementary") & IIf(Not (BillSplit = "C" Or BillSplit = "F"), "-" & ds.Tables("rsh1").Rows(0).Item("crdetail"), "") & IIf(ds.Tables("rsh1").Rows(0).Item("mop") = 4, " Entry No." & ds.Tables("rsh1").Rows(0).Item("glactno"), "")
 
             Dim roomducol As Decimal
             Dim advance As Decimal
@@ -316,8 +316,8 @@ Partial Module Module4
             ' take their number from dbo.getgstbillno, and G_BillPreFix is set for that company
             ' and date.
             If DateDiff(DateInterval.Day, DateSerial(2017, 6, 30), co_date) > 0 Then
-                G_BillPreFix = BillPreFIx(cbnf, co_date)
-                CO.Text = GetDR("SELECT BNO = dbo.getgstbillno(" & cbnf & "," & GiveNull(ds.Tables("rsh1").Rows(0).Item("bno"), 0, 0) & ",'" & Format(co_date, "dd MMM yyyy") & "','" & cbnp.Replace("'", "''") & "')", 0, 1000000)("BNO")
+                G_BillPreFix = BillPreFIx(BillCompany, co_date)
+                CO.Text = GetDR("SELECT BNO = dbo.getgstbillno(" & BillCompany & "," & GiveNull(ds.Tables("rsh1").Rows(0).Item("bno"), 0, 0) & ",'" & Format(co_date, "dd MMM yyyy") & "','" & BillSplit.Replace("'", "''") & "')", 0, 1000000)("BNO")
             Else
                 CO.Text = BillNoStr
             End If
@@ -368,7 +368,7 @@ Partial Module Module4
 
             ' A split code other than N, Y, C or F leaves InEng unchanged, so "supp" then shows
             ' the Amount Due or Refund Amount label.
-            Select Case cbnp
+            Select Case BillSplit
                 Case "N"
                     InEng = ""
                 Case "Y" : InEng = "Supplementary"
@@ -379,7 +379,7 @@ Partial Module Module4
             CO.Text = InEng
 
             CO = CRY.ReportDefinition.ReportObjects("delhi")
-            CO.Text = GetFBUL(cbnf)
+            CO.Text = GetFBUL(BillCompany)
 
             CO = CRY.ReportDefinition.ReportObjects("discountheader")
             ' When there is a discount, the header keeps the text from the report design.
@@ -393,7 +393,7 @@ Partial Module Module4
             CO = CRY.ReportDefinition.ReportObjects("txtshrooms")
             CO.Text = ""
 
-            If cbnf = 1 Then
+            If BillCompany = 1 Then
                 cmd.CommandText = "set nocount on declare @str1 varchar(1500) set @str1 = dbo.shfrooms(" & G_GCno & ") select top 1 str1=@str1,rno from room"
                 dr = cmd.ExecuteReader
 
@@ -422,7 +422,7 @@ Partial Module Module4
             ' srsuppress 0 shows the consolidation subreport and 1 hides it. The default comes
             ' from G_BillConsolidation, or from g_billconsolidationsplit for supplementary bills.
             If RSSETTING("G_BillConsolidation") = "Y" Then srsuppress = 0 Else srsuppress = 1
-            If cbnp = "Y" Then
+            If BillSplit = "Y" Then
                 If RSSETTING("g_billconsolidationsplit") = "Y" Then
                     srsuppress = 0
                 Else
@@ -434,7 +434,7 @@ Partial Module Module4
             ' inverted otherwise. Here every split other than "N", including C and F, is tested
             ' against the split setting.
             If Not IsNothing(ConsolidationSetting) Then
-                If cbnp = "N" Then
+                If BillSplit = "N" Then
                     If RSSETTING("g_billconsolidation") = "Y" Then
                         srsuppress = ConsolidationSetting
                     Else
@@ -489,7 +489,7 @@ Partial Module Module4
             CRY.SetParameterValue("photosupress", RSSETTING("G_PhotoOnBill"))
             CRY.SetParameterValue("grpnamesuppress", ds.Tables("rsh1").Rows(0).Item("nogroupname"))
             ' Rent is suppressed unless the bill is company 1 and the main ('N') split.
-            CRY.SetParameterValue("supressRENT", (cbnf = 1 And cbnp <> "N" Or Not (cbnf = 1)))
+            CRY.SetParameterValue("supressRENT", (BillCompany = 1 And BillSplit <> "N" Or Not (BillCompany = 1)))
             CRY.SetParameterValue("g_conrent", G_ConRent)
 
             CRY.SetParameterValue("footer", G_Footer2)
@@ -510,12 +510,12 @@ Partial Module Module4
                 End If
             End If
 
-            If (cbnf = 1 And cbnp <> "N" Or Not (cbnf = 1)) Then
+            If (BillCompany = 1 And BillSplit <> "N" Or Not (BillCompany = 1)) Then
                 CO = CRY.ReportDefinition.ReportObjects("TEXT30")
                 CO.Text = ""
             End If
 
-            CRY.SetParameterValue("supressRENT", (cbnf = 1 And cbnp <> "N" Or Not (cbnf = 1)))
+            CRY.SetParameterValue("supressRENT", (BillCompany = 1 And BillSplit <> "N" Or Not (BillCompany = 1)))
             ' Crystal Reports positions are in twips. With the logo hidden, the company header
             ' fields all move to the same left offset.
             If G_LOGO = 0 Then
@@ -539,7 +539,7 @@ Partial Module Module4
             ' Totals the dues of one credit party across the consolidated bills. Summing starts
             ' only after a company 1 row with mop 3, and its crname becomes the party name.
             ' Earlier rows are not counted.
-            If cbnf = 1 And cbnp = "N" And srsuppress = 0 Then
+            If BillCompany = 1 And BillSplit = "N" And srsuppress = 0 Then
 
                 cmd.CommandText = ""
                 For rcna As Integer = 0 To ds.Tables("sr1").Rows.Count - 1

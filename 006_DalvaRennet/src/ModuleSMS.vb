@@ -260,7 +260,7 @@ Module ModuleSMS
         Dim group As Boolean
         Dim fullgroup As Boolean
         Dim xco As String
-        Dim xselo As String
+        Dim SelectSql As String
         Dim xoutlet As Integer
         Dim acno As String
         Dim glcd As Integer
@@ -304,7 +304,7 @@ Module ModuleSMS
                 scmddch = 0
                 ' glcd is used only in the sptbrs_rn details lookups.
                 glcd = GetFY(cord("company"), xdt, "")
-                xselo = " (select  rno=(select top 1 rno from guest where gno in (select gno from guest where brno=billhist1.brno))," &
+                SelectSql = " (select  rno=(select top 1 rno from guest where gno in (select gno from guest where brno=billhist1.brno))," &
                     "eno=(select top 1 eno from guest where gno in (select gno from guest where brno=billhist1.brno))" &
                     ",split,mop,txndt,company,bno,brno,advance,spldiscount,foodbill" &
                     ",total=isnull((select sum(total) from billhist where billhist.cno=billhist1.cno),0)" &
@@ -315,13 +315,13 @@ Module ModuleSMS
                 ' The amount is total + foodbill + roomdues - spldiscount - advance, for example
                 ' 1000+200+300-100-400 = 1000. Cash counts only for split N or Y, and
                 ' complementary only for split F.
-                xselo = "select *,[billtype]=case when split='N' then 'CO Main Bill' when split='Y' then 'CO Split Bill' else 'Complementary Bill' end, [BillDate]=txndt,[BillNo]=" & IIf(useeno, "ltrim(str(eno))", "ltrim(str(bno))") & "+ '/' + ltrim(str(rno)),cash=case when split='N' or split='Y' then case when mop=0 then total+foodbill+roomdues-spldiscount-advance else 0 end else 0 end,creditcard=case when mop=1 then total+foodbill+roomdues-spldiscount-advance else 0 end" & _
+                SelectSql = "select *,[billtype]=case when split='N' then 'CO Main Bill' when split='Y' then 'CO Split Bill' else 'Complementary Bill' end, [BillDate]=txndt,[BillNo]=" & IIf(useeno, "ltrim(str(eno))", "ltrim(str(bno))") & "+ '/' + ltrim(str(rno)),cash=case when split='N' or split='Y' then case when mop=0 then total+foodbill+roomdues-spldiscount-advance else 0 end else 0 end,creditcard=case when mop=1 then total+foodbill+roomdues-spldiscount-advance else 0 end" & _
                               ",ddch=case when mop=2 then total+foodbill+roomdues-spldiscount-advance else 0 end,glaccts=case when mop=3 then total+foodbill+roomdues-spldiscount-advance else 0 end" & _
                               ",otherroom=case when mop=4 then total+foodbill+roomdues-spldiscount-advance else 0 end" & _
-                              ",complementary=case when split='F' then total+foodbill+roomdues-spldiscount-advance else 0 end from " & xselo
+                              ",complementary=case when split='F' then total+foodbill+roomdues-spldiscount-advance else 0 end from " & SelectSql
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -336,11 +336,11 @@ Module ModuleSMS
                     cn.Close()
                 End Using
                 ' For advances, mop runs 1 cash, 2 card, 3 DD/cheque and 4 GL.
-                xselo = "select " & IIf(useeno, "ltrim(str(eno))", "ltrim(str(ano))") & " + '/' + ltrim(str(rno)) ano,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end ,ddch=case when mop=3 then amount else 0 end ,glaccts=case when mop=4 then amount else 0 end,details=ltrim(rtrim(isnull(narration,'')))+'-'+ltrim(rtrim(crcardnum))+'-'+ltrim(rtrim(crcardname))+'-'+ltrim(rtrim(crcardbank)) from guest_view_adv " & _
+                SelectSql = "select " & IIf(useeno, "ltrim(str(eno))", "ltrim(str(ano))") & " + '/' + ltrim(str(rno)) ano,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end ,ddch=case when mop=3 then amount else 0 end ,glaccts=case when mop=4 then amount else 0 end,details=ltrim(rtrim(isnull(narration,'')))+'-'+ltrim(rtrim(crcardnum))+'-'+ltrim(rtrim(crcardname))+'-'+ltrim(rtrim(crcardbank)) from guest_view_adv " & _
                                      " where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     While reader.Read
                         scmcash += reader("Cash")
@@ -353,10 +353,10 @@ Module ModuleSMS
                 ' sptbrs_ad has no company filter, so its rows are counted only once, under
                 ' company 1.
                 If cord("company") = 1 Then
-                    xselo = "select RECEIPTNo,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end ,ddch=case when mop=3 then amount else 0 end ,glaccts=case when mop=4 then amount else 0 end,details=ltrim(rtrim(crnum))+'-'+ltrim(rtrim(crname))+'-'+ltrim(rtrim(crtype)) from sptbrs_ad where datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
+                    SelectSql = "select RECEIPTNo,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end ,ddch=case when mop=3 then amount else 0 end ,glaccts=case when mop=4 then amount else 0 end,details=ltrim(rtrim(crnum))+'-'+ltrim(rtrim(crname))+'-'+ltrim(rtrim(crtype)) from sptbrs_ad where datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                     Using cn As New SqlClient.SqlConnection(CnString)
                         cn.Open()
-                        command = New SqlClient.SqlCommand(xselo, cn)
+                        command = New SqlClient.SqlCommand(SelectSql, cn)
                         reader = command.ExecuteReader
                         While reader.Read
                             scmcash += reader("Cash")
@@ -367,12 +367,12 @@ Module ModuleSMS
                         cn.Close()
                     End Using
                 End If
-                xselo = "select onacrcno ,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end,ddch=case when mop=3 then amount else 0 end " & _
+                SelectSql = "select onacrcno ,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end,ddch=case when mop=3 then amount else 0 end " & _
                         ",glaccts=case when mop=4 then amount else 0 end,details=rtrim(isnull(details,''))+ '-'+ltrim(rtrim(crnum))+'-'+ltrim(rtrim(crname))+'-'+ltrim(rtrim(crbank)) " & _
                         "from onacrc where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     While reader.Read
                         scmcash += reader("Cash")
@@ -386,7 +386,7 @@ Module ModuleSMS
                 ' partpayment goes to pmode1. For example, 500 with 200 part-paid, pmode 1 and
                 ' pmode1 5 gives cash 300 and card 200. Room service (pmode 2) always takes the
                 ' whole finalamt.
-                xselo = "select outlet,(select name from outlet where code=kithist1.outlet) as olname, " & _
+                SelectSql = "select outlet,(select name from outlet where code=kithist1.outlet) as olname, " & _
                        "case when pmode=6 then sum(finalamt-partpayment) else 0 end + case when pmode1=6 then sum(partpayment) else 0 end as Complementary,  " & _
                        "case when pmode=5 then sum(finalamt-partpayment) else 0 end + case when pmode1=5 then sum(partpayment) else 0 end   as CreditCard, " & _
                        "case when pmode=4 then  sum(finalamt-partpayment) else 0 end +  case when pmode1=4 then  sum(partpayment) else 0 end as GLAccts," & _
@@ -395,12 +395,12 @@ Module ModuleSMS
                        "case when pmode=1 then sum(finalamt-partpayment) else 0 end + case when pmode1=1 then sum(partpayment) else 0 end as Cash "
                 ' Only rows whose bno still exists in kithist are counted. Grouping by pmode and
                 ' pmode1 keeps the two CASE parts apart.
-                xselo = xselo + " from kithist1 where (select company from restco where channel=(select channel from outlet where code=kithist1.outlet))=" & cord("company") & " and " & _
+                SelectSql = SelectSql + " from kithist1 where (select company from restco where channel=(select channel from outlet where code=kithist1.outlet))=" & cord("company") & " and " & _
                     "datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "') and exists(select bno from kithist where kithist.bno=kithist1.bno) " & _
                     " group by outlet,pmode,pmode1 order by outlet"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -423,10 +423,10 @@ Module ModuleSMS
                 End Using
                 ' ph_mis uses 1 cash, 2 room service, 3 bill receivable, 4 GL, 5 card and 6
                 ' complementary.
-                xselo = "select outlet,name,complementary=case when mop=6 then amount else 0 end,roomservice=case when mop=2 then amount else 0 end,billrec=case when mop=3 then amount else 0 end,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=5 then amount else 0 end,glaccts=case when mop=4 then amount else 0 end from ph_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
+                SelectSql = "select outlet,name,complementary=case when mop=6 then amount else 0 end,roomservice=case when mop=2 then amount else 0 end,billrec=case when mop=3 then amount else 0 end,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=5 then amount else 0 end,glaccts=case when mop=4 then amount else 0 end from ph_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -447,10 +447,10 @@ Module ModuleSMS
                 End Using
 
                 ' TT_mis uses the same mode numbers as ph_mis but is dated by FINALDATE.
-                xselo = "select outlet,name,ROOMSERVICE=case when mop=2 then amount else 0 end,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=5 then amount else 0 end,glaccts=case when mop=4 then amount else 0 end, COMPLEMENTARY=case when mop=6 then amount else 0 end, BILLREC=case when mop=3 then amount else 0 end from TT_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',FINALDATE)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
+                SelectSql = "select outlet,name,ROOMSERVICE=case when mop=2 then amount else 0 end,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=5 then amount else 0 end,glaccts=case when mop=4 then amount else 0 end, COMPLEMENTARY=case when mop=6 then amount else 0 end, BILLREC=case when mop=3 then amount else 0 end from TT_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',FINALDATE)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -470,10 +470,10 @@ Module ModuleSMS
                     cn.Close()
                 End Using
                 ' Banquet advances use 0 cash, 1 card, 2 bill receivable and 3 GL.
-                xselo = "select advrno,bnqname name,ROOMSERVICE=0,cash=case when mop=0 then amount else 0 end,creditcard=case when mop=1 then amount else 0 end,glaccts=case when mop=3 then amount else 0 end, COMPLEMENTARY=0, BILLREC=case when mop=2 then amount else 0 end  from bnqadv_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
+                SelectSql = "select advrno,bnqname name,ROOMSERVICE=0,cash=case when mop=0 then amount else 0 end,creditcard=case when mop=1 then amount else 0 end,glaccts=case when mop=3 then amount else 0 end, COMPLEMENTARY=0, BILLREC=case when mop=2 then amount else 0 end  from bnqadv_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',txndt)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -491,10 +491,10 @@ Module ModuleSMS
                 ' A banquet cancelled yesterday adds the negated sum of its advances, as cash when
                 ' cancellmop is 0 or as GL when it is 1. Banquets whose advances sum to zero are
                 ' skipped.
-                xselo = "select ctrlno, name,roomservice=0,creditcard=0,complementary=0,billrec=0,cash=case when cancellmop=0 then (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) else 0 end,glaccts=case when cancellmop=1 then (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) else 0 end  from banquet where bnqno in (select bnqno from banqmaster where company=" & cord("company") & ") and datediff(d,cancelledon,'" & FormatDate(xdt, "dd MMM yyyy") & "')=0 and (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) <> 0"
+                SelectSql = "select ctrlno, name,roomservice=0,creditcard=0,complementary=0,billrec=0,cash=case when cancellmop=0 then (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) else 0 end,glaccts=case when cancellmop=1 then (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) else 0 end  from banquet where bnqno in (select bnqno from banqmaster where company=" & cord("company") & ") and datediff(d,cancelledon,'" & FormatDate(xdt, "dd MMM yyyy") & "')=0 and (select sum(-amount) from banqadv where bnqctrlno=banquet.ctrlno) <> 0"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -513,10 +513,10 @@ Module ModuleSMS
                 acno = "select mop,ctrlno,billno,bnqname name,billamt amount,advamt =  isnull((select sum(isnull(amount,0)) amt from banqadv where bnqctrlno=bnq_mis.ctrlno),0)  from bnq_mis where company= " & Str(cord("company")) & " and datediff(d,'1/1/80',billDATE)=datediff(d,'1/1/80','" & FormatDate(xdt, "dd MMM yyyy") & "')"
                 ' Advances are subtracted so that only the balance at billing is counted. For
                 ' example, billamt 10000 with 4000 in advances counts 6000 under its mop.
-                xselo = "select billno, name,ROOMSERVICE=0,cash=case when mop=0 then amount-advamt else 0 end,creditcard=case when mop=1 then amount-advamt else 0 end,glaccts=case when mop=3 then amount-advamt else 0 end, COMPLEMENTARY=0, BILLREC=case when mop=2 then amount-advamt else 0 end  from (" & acno & ") a"
+                SelectSql = "select billno, name,ROOMSERVICE=0,cash=case when mop=0 then amount-advamt else 0 end,creditcard=case when mop=1 then amount-advamt else 0 end,glaccts=case when mop=3 then amount-advamt else 0 end, COMPLEMENTARY=0, BILLREC=case when mop=2 then amount-advamt else 0 end  from (" & acno & ") a"
                 Using cn As New SqlClient.SqlConnection(CnString)
                     cn.Open()
-                    command = New SqlClient.SqlCommand(xselo, cn)
+                    command = New SqlClient.SqlCommand(SelectSql, cn)
                     reader = command.ExecuteReader
                     fullgroup = reader.Read
                     While fullgroup
@@ -533,12 +533,12 @@ Module ModuleSMS
                 End Using
                 If cord("company") = 1 Then
                     ' Receipts (type 1) are counted with plus sign, for company 1 only.
-                    xselo = "select billno=ctrlno1,name=(select top 1 name from sptbrs_v1 where ctrlno=sptbrs_rn.ctrlno1),roomservice=0,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end" &
+                    SelectSql = "select billno=ctrlno1,name=(select top 1 name from sptbrs_v1 where ctrlno=sptbrs_rn.ctrlno1),roomservice=0,cash=case when mop=1 then amount else 0 end,creditcard=case when mop=2 then amount else 0 end" &
                             ",glaccts=case when mop=4 then amount else 0 end, COMPLEMENTARY=0" &
                             ", BILLREC=case when mop=3 then amount else 0 end,details=(select cgp_desc from glprimld where fy=" & glcd & " and cgp_actno=sptbrs_rn.glactno) from sptbrs_rn where datediff(d,txndt,'" & FormatDate(xdt, "dd MMM yyyy") & "')=0 and type=1"
                     Using cn As New SqlClient.SqlConnection(CnString)
                         cn.Open()
-                        command = New SqlClient.SqlCommand(xselo, cn)
+                        command = New SqlClient.SqlCommand(SelectSql, cn)
                         reader = command.ExecuteReader
                         fullgroup = reader.Read
                         While fullgroup
@@ -558,12 +558,12 @@ Module ModuleSMS
                 If cord("company") = 1 Then
                     ' Payments (type 2) are counted as negative cash (mop 1) or GL (mop 2), for
                     ' company 1 only.
-                    xselo = "select billno=ctrlno1,name=(select top 1 name from sptbrs_v1 where ctrlno=sptbrs_rn.ctrlno1),roomservice=0,cash=case when mop=1 then -amount else 0 end,creditcard=0" & _
+                    SelectSql = "select billno=ctrlno1,name=(select top 1 name from sptbrs_v1 where ctrlno=sptbrs_rn.ctrlno1),roomservice=0,cash=case when mop=1 then -amount else 0 end,creditcard=0" & _
                             ",glaccts=case when mop=2 then -amount else 0 end, COMPLEMENTARY=0" & _
                             ", BILLREC=0,details=(select cgp_desc from glprimld where fy=" & glcd & " and cgp_actno=sptbrs_rn.glactno) from sptbrs_rn where datediff(d,txndt,'" & FormatDate(xdt, "dd MMM yyyy") & "')=0 and type=2"
                     Using cn As New SqlClient.SqlConnection(CnString)
                         cn.Open()
-                        command = New SqlClient.SqlCommand(xselo, cn)
+                        command = New SqlClient.SqlCommand(SelectSql, cn)
                         reader = command.ExecuteReader
                         fullgroup = reader.Read
                         While fullgroup
