@@ -38,7 +38,7 @@ Public Class Frm_PowerBrain
         ' Saved before connecting, so the entries are remembered even if the query then fails.
         SetCatelog(Me, 1, Nothing, ServerName.Text.Trim)
         SetCatelog(Me, 2, Nothing, DatabaseName.Text.Trim)
-        PBCNString = "Server=" + ServerName.Text + ";Database=" + DatabaseName.Text + ";User ID=sa;Password=YOUR_PASSWORD;Trusted_Connection=False;"
+        PBCNString = "Server=" + ServerName.Text + ";Database=" + DatabaseName.Text + ";User ID=" + DatabaseUser + ";Password=" + DatabasePassword + ";Trusted_Connection=False;"
         ' Indexes follow the combo's item order: 0 lists all bills, 1 service bills (btype=0), 2
         ' sales bills (btype=1). Reordering the items changes the filter.
         Select Case ComboBox1.SelectedIndex

@@ -9,7 +9,7 @@ Partial Class Frm_VPost_New
         Dim SMyConnection As String
         Dim sSelectCMD, sSelectMSSQLCMD As String
         Try
-            SMyConnection = "Server=" & PowerBrainSqlServer & ";Database=" & "powerbrain" & ";User ID=sa;Password=<password>;Trusted_Connection=False;"
+            SMyConnection = "Server=" & PowerBrainSqlServer & ";Database=" & "powerbrain" & ";User ID=" & DatabaseUser & ";Password=" & DatabasePassword & ";Trusted_Connection=False;"
             ' The date filter keeps cheques dated no more than 59 days before the start of the
             ' financial year, or any time after it. For example, if the year starts on the first
             ' of April, a cheque dated 60 days earlier is excluded and one dated 59 days earlier
