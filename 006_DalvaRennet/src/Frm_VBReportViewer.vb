@@ -148,7 +148,11 @@ Public Class Frm_VBReportViewer
             Dim SourceFile As String = Application.StartupPath & "\Bill-" & FormatDate(Now, "yyyyMMdd") & ".pdf"
             Dim collAttach As New Collection
             RemoveHandler PD2.PrintPage, AddressOf PrintCreatedBill
-            CreateBill(2, SourceFile, "", 0)
+            If VBBillPrintType = 0 Then
+                CreateBill(2, SourceFile, "", 0)
+            Else
+                CreatePF(VH.v1, VH.v2, VH.v3, VH.v4, VH.v5, VH.v6, 2, SourceFile)
+            End If
             Label3.Text = "Please wait..email is being sent"
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()

@@ -16,7 +16,7 @@ Module ModuleCreateProforma
     Dim STRGNo As String
     Dim STRRNo As String
 
-    Public Function CreatePF(ByVal TGNO As String, ByVal TTemp As String, ByVal TCompany As String, ByVal TSplit As Char, ByVal TDT As String, ByVal TRNO As String, Optional Direct2Print As Integer = 0) As PrintDocument
+    Public Function CreatePF(ByVal TGNO As String, ByVal TTemp As String, ByVal TCompany As String, ByVal TSplit As Char, ByVal TDT As String, ByVal TRNO As String, Optional Direct2Print As Integer = 0, Optional FName As String = "") As PrintDocument
         C1 = 30 : C2 = 180 : C3 = 550 : C4 = 650 : C5 = 750
         STRGNo = TGNO
         STRRNo = TRNO
@@ -49,6 +49,23 @@ Module ModuleCreateProforma
         If Direct2Print = 0 Then
             Return PD1
         Else
+            ' Mode 2 prints to the file FName through Microsoft Print to PDF, as CreateBill's mode 2 does.
+            If Direct2Print = 2 Then
+                Dim MPrinterFound As Boolean
+                For Each prn As String In PrinterSettings.InstalledPrinters
+                    If prn = "Microsoft Print to PDF" Then
+                        MPrinterFound = True
+                        PD1.PrinterSettings.PrinterName = prn
+                    End If
+                Next
+                If MPrinterFound = False Then
+                    MsgBox("It needs Microsoft Print to PDF Printer")
+                    Return Nothing
+                End If
+                PD1.DocumentName = FName
+                PD1.PrinterSettings.PrintFileName = FName
+                PD1.PrinterSettings.PrintToFile = True
+            End If
             PD1.Print()
             RemoveHandler PD1.PrintPage, AddressOf PrintCreatedPF
             RemoveHandler PD1.BeginPrint, AddressOf ResetCreatedPF
