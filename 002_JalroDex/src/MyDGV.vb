@@ -79,19 +79,22 @@ Public Class MyDGV
 #End Region
 
     Protected Overrides Function [ProcessCmdKey](ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        If keyData <> Keys.Enter And keyData <> Keys.Left And keyData <> Keys.Right And keyData <> Keys.Up And keyData <> (Keys.Down) Then
+        If keyData <> Keys.Enter And keyData <> Keys.Left And keyData <> Keys.Right And keyData <> Keys.Up And keyData <> (Keys.Down) And keyData <> Keys.Delete Then
             ' The effective length of TextBoxes.([0..9][.])
             If Me.NumOnly = 1 Then
                 ' Values of 255 and up carry modifier bits, so Shift or Ctrl combinations skip the
                 ' filter.
                 If keyData < 255 Then
-                    ' The key code is compared as a character, so the digit-row keys 0 to 9 match.
-                    If InStr("0123456789.", Chr(keyData)) = 0 Then
+                    ' The key code is compared as a character, so the digit-row keys 0 to 9 match;
+                    ' the period and keypad decimal keys stand for the period.
+                    Dim KeyChar As String = Chr(keyData)
+                    If keyData = Keys.OemPeriod Or keyData = Keys.Decimal Then KeyChar = "."
+                    If InStr("0123456789.", KeyChar) = 0 Then
                         'For numeric
                         keyData = CType(Nothing, Keys)
                     End If
                     If InStr(GiveNullLIB(IIf(IsNothing(Me.CurrentCell.Value), "", Me.CurrentCell.Value), "").ToString, ".") <> 0 Then
-                        If CStr(Chr(keyData)) = "." Then
+                        If KeyChar = "." Then
                             'Input period after a period has been input.
                             keyData = CType(Nothing, Keys)
                         Else

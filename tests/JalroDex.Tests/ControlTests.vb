@@ -143,6 +143,32 @@ Public Class ControlTests
         End Using
     End Sub
 
+    ' With the numeric filter on, the period and keypad decimal keys pass as the period, and Delete passes after a period.
+    <Fact>
+    Public Sub MyDGV_NumOnly_PeriodKeysPassAndDeleteIsNoPeriod()
+        Using F As New Form
+            Dim G As New MyDGV
+            F.Controls.Add(G)
+            F.Show()
+            G.Columns.Add("amt", "amt")
+            G.Rows.Add("1.5")
+            G.CurrentCell = G.Rows(0).Cells(0)
+            G.NumOnly = 1
+            G.DecLen = 2
+            Dim Passes = Function(K As Keys) As Boolean
+                             Dim Msg As Message = Message.Create(G.Handle, &H100, New IntPtr(CInt(K)), IntPtr.Zero)
+                             Dim Args() As Object = {Msg, K}
+                             GetType(MyDGV).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(G, Args)
+                             Return CType(Args(0), Message).WParam.ToInt32 = CInt(K)
+                         End Function
+            Assert.True(Passes(Keys.Delete))
+            G.Rows(0).Cells(0).Value = "1"
+            Assert.True(Passes(Keys.OemPeriod))
+            Assert.True(Passes(Keys.Decimal))
+            Assert.False(Passes(Keys.A))
+        End Using
+    End Sub
+
     ' Frm_EditKOT sets CRName from the stored bill and then calls ReSetValues; in room mode it is the free-food flag.
     <Fact>
     Public Sub KITPayment_ReSetValues_RestoresStoredFreeFoodFlag()
