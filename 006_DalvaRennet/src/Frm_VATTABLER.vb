@@ -225,7 +225,11 @@ Public Class Frm_VATTABLER
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
         If IsNothing(DGV1.CurrentRow) Then Exit Sub
         If e.KeyCode = Keys.Delete Then
-            ' The Delete key removes the selected period by ctrlno and then reloads the grid.
+            If Not PWCheck(833, 0, 0, "None", 0) Then Exit Sub
+            If MsgBox("Are You Sure", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "Deletion") <> MsgBoxResult.Yes Then Exit Sub
+            ' The Delete key removes the selected period by ctrlno, logs its old values and then
+            ' reloads the grid.
+            ACCLOG("VAT Table - " & ComboBoxOutlets.Text & " Data Deleted - " & DGV1.CurrentRow.Cells("sdt").Value & "-" & DGV1.CurrentRow.Cells("edt").Value & "-" & DGV1.CurrentRow.Cells("vat").Value, 302)
             ExecuteSQL("delete from vattabler where ctrlno=" & DGV1.CurrentRow.Cells("ctrlno").Value, 0, 999999999, "org")
             UpDtDGV1()
         End If

@@ -285,6 +285,26 @@ Public Class RunningOrderTests
         Assert.Equal(211D, CDec(Harness.Scalar("select finalamt from kithist1")))
     End Sub
 
+    ' The VAT table's Delete key asks first: answered No the period stays, answered Yes it goes and is logged.
+    <Fact>
+    Public Sub AVATPeriodIsDeletedOnlyWhenConfirmed()
+        Main.BVATTableSettingToolStripMenuItem.PerformClick()
+        Dim V As Frm_VATTABLER = DalvaRen.net.My.MyProject.Forms.Frm_VATTABLER
+        V.ButtonNEW.PerformClick()
+        V.DateTimePicker2.Value = Now.Date.AddYears(1)
+        V.ComboBoxVAT.SelectedIndex = 1
+        V.ButtonSAVE.PerformClick()
+        Dim KeyDown = GetType(Frm_VATTABLER).GetMethod("DGV1_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        V.DGV1.CurrentCell = V.DGV1.Rows(0).Cells("sdt")
+        Harness.Answers.Enqueue(DialogResult.No)
+        KeyDown.Invoke(V, {V.DGV1, New KeyEventArgs(Keys.Delete)})
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from vattabler")))
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        KeyDown.Invoke(V, {V.DGV1, New KeyEventArgs(Keys.Delete)})
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from vattabler")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from acclog where txntype=302 and narration like '%Deleted%'")))
+    End Sub
+
     ' 4 - Running Order - Billing opened again after it was closed with an order unbilled.
     ' Table T7's order: closed unbilled, the window opens again as a new one.
     <Fact>
