@@ -100,7 +100,7 @@ Partial Public Class Frm_GST1Addon
         SQL = SQL & " Left Join phone on phone.gno in (select gno from billhist where billhist.cno=a.cno)  And PHONE.split='N' AND PHONE.OUTLET IN "
         ' Invoice Date is text by now, so sorting by its day count gives date order rather than
         ' alphabetical order.
-        SQL = SQL & " (SELECT OUTLET FROM PHOUTLET WHERE COMPANY=" & M_COMPANY & ") Left Join roomdues on roomdues.gno=a.gno And roomdues.company=1 order by datediff(d,'1/1/2000',[invoice date]),[Invoice number]"
+        SQL = SQL & " (SELECT OUTLET FROM PHOUTLET WHERE COMPANY=" & M_COMPANY & ") Left Join roomdues on roomdues.gno=a.gno And roomdues.company=" & M_COMPANY & " order by datediff(d,'1/1/2000',[invoice date]),[Invoice number]"
         SQL = SQL
     End Sub
 
