@@ -194,7 +194,15 @@ Public Class Frm_KOT_Pymt
     Private Sub Frm_KOT_Pymt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         WindowState = FormWindowState.Maximized
         Try
+            ' The list is filled again on each activation, the return from this window's own confirmations too: the bill
+            ' and the item picked stay picked, for the settlement or deletion that the confirmation goes on with.
+            Dim Bill As String = If(Grid1.CurrentRow Is Nothing, "", Grid1.CurrentRow.Cells("pend_type").Value & "," & Grid1.CurrentRow.Cells("pend_Code").Value)
+            Dim Item As Integer = If(DGV1.CurrentRow Is Nothing, -1, DGV1.CurrentRow.Index)
             updateGrid1()
+            For Each R As DataGridViewRow In Grid1.Rows
+                If R.Cells("pend_type").Value & "," & R.Cells("pend_Code").Value = Bill Then Grid1.CurrentCell = R.Cells("pend_code1")
+            Next
+            If Item >= 0 AndAlso Item < DGV1.Rows.Count Then DGV1.CurrentCell = DGV1(0, Item)
         Catch ex As Exception
         End Try
     End Sub

@@ -332,6 +332,28 @@ Public Class RunningOrderTests
         Assert.Empty(Harness.Messages.Where(Function(M) M.StartsWith("Exception")))
     End Sub
 
+    ' Tables 5 and T7 billed; T7's bill picked in the settlement list and settled in cash while the window is activated
+    ' again (as it is when its confirmation closes): T7's bill is the one settled.
+    <Fact>
+    Public Sub TheBillPickedIsSettledWhenTheWindowIsActivatedOnTheConfirmation()
+        SetUpRestaurant()
+        Main.TableListToolStripMenuItem.PerformClick()
+        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("T7")
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
+        Tb.ButtonSave.PerformClick()
+        Tb.Close()
+        Order("5", "1", Tuple.Create("TOMATO SOUP", 2))
+        Order("T7", "2", Tuple.Create("LIME SODA", 1))
+        Bill("5")
+        Bill("T7")
+        Dim P = Settle("T7", 0)
+        P.BeginInvoke(New MethodInvoker(Sub() GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})))
+        P.ButtonGenerate.PerformClick()
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from currentkot where pend_code='T7'")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_code='5'")))
+    End Sub
+
     ' Transfer Table from table 5 to table 5 (Frm_KOT_Final) leaves the table's order as it was.
     <Fact>
     Public Sub ATableTransferredToItselfKeepsItsOrder()
