@@ -292,10 +292,10 @@ Partial Public Class Frm_KOT_Final
                                         AddTextParameter(CMD21, "@gstinsplit", GstinSplit)
                                         CMD21.ExecuteNonQuery()
                                         CheckTB2()
-                                        PrintKit(BillNumberOne, 0, ServiceTax, IIf(CheckBox1.Checked = True, 0, GiveNull(DR11("g_cutter1"), 0, 0)), 0)
+                                        If G_KOTMerge = 0 Then PrintKit(BillNumberOne, 0, ServiceTax, IIf(CheckBox1.Checked = True, 0, GiveNull(DR11("g_cutter1"), 0, 0)), 0)
                                     Else
                                         CheckTB2()
-                                        PrintKit(BillNumberOne, 0, ServiceTax, IIf(CheckBox1.Checked = True, 0, GiveNull(DR11("g_cutter1"), 0, 0)), 1)
+                                        If G_KOTMerge = 0 Then PrintKit(BillNumberOne, 0, ServiceTax, IIf(CheckBox1.Checked = True, 0, GiveNull(DR11("g_cutter1"), 0, 0)), 1)
                                     End If
                                 End If
                                 CN2.Close()
