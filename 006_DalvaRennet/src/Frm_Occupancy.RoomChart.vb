@@ -225,7 +225,9 @@ Partial Public Class Frm_Occupancy
                                 DV = New DataView(DS.Tables("OCC"))
                                 DV.Sort = "RNOA"
 
-                                GetDrv()
+                                ' A number that no room holds any more keeps the plain white cell;
+                                ' DRV would still hold the previous room's row, or nothing.
+                                If GetDrv() = False Then Continue For
                                 ' A non-blank status gives a status colour and strikeout. A is the
                                 ' code counted as uncleaned, and B to F are the codes counted as
                                 ' under repair in the counters query.

@@ -86,6 +86,17 @@ Public Class OccupancyTests
         Assert.Equal("2", F.LabelAvailable.Text)
     End Sub
 
+    ' A number in the layout that no room holds stays a plain cell, and the rooms after it are still coloured.
+    <Fact>
+    Public Sub ChartLeavesANumberWithoutARoomPlain()
+        Harness.Scalar("update occupancy set c1='104' insert into occupancy (c1,c2) values ('103','105')")
+        Dim F = OpenChart()
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(Color.White, F.Grid1(0, 0).Style.BackColor)
+        Assert.Equal(Color.Cyan, F.Grid1(3, 0).Style.BackColor)
+        Assert.Equal(Color.White, F.Grid1(1, 1).Style.BackColor)
+    End Sub
+
     <Fact>
     Public Sub QuickCheckInOfANewGuestIsSaved()
         Dim F = QuickCheckIn("101")
