@@ -82,7 +82,7 @@ Partial Public Class Frm_MIS
                         End If
                         TRNS = GetTariff(RentTo, Rno, Beds, CDate(Txndt), 0)
                         DR3 = GetDR("select * from sttable where '" & Txndt & "' between sdt and edt", 0, 1000000)
-                        If DR3("OnTariff") = "Y" Then
+                        If Not IsNothing(DR3) AndAlso DR3("OnTariff") = "Y" Then
                             TR = TRNS
                         Else
                             TR = Rent1 - DaysChgs
@@ -114,7 +114,7 @@ Partial Public Class Frm_MIS
 
                         ' ltds
                         dr2 = GetDR("select ltontariff from ltontariff where datediff(d,'1/1/90','" & Txndt & "') between datediff(d,'1/1/90',sdt) and datediff(d,'1/1/90',edt)", 0, 1000000)
-                        TR1 = IIf(dr2("ltontariff") = "Y", IIf(TRNS > Rent1, TRNS, Rent1), Rent1)
+                        TR1 = IIf(Not IsNothing(dr2) AndAlso dr2("ltontariff") = "Y", IIf(TRNS > Rent1, TRNS, Rent1), Rent1)
                         If RSSETTING("g_disc_ltrules") = 0 Then
                             LTAMT = TR1 - DaysChgs
                         Else
@@ -239,7 +239,7 @@ Partial Public Class Frm_MIS
 
                     ' On dates that sttable marks as on tariff, service tax is charged on the room
                     ' tariff instead of the discounted rent.
-                    If DRST("ontariff") = "Y" Then
+                    If Not IsNothing(DRST) AndAlso DRST("ontariff") = "Y" Then
                         TR = TRNS
                     End If
                     ' The two rates from GetStRate are added; a base of 1800 at a combined 12

@@ -128,6 +128,13 @@ Public Class MisReportsTests
         Assert.Equal({"Ravi Kumar/101/1680.00", "Anil Menon/102/1680.00", "//3360.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
     End Sub
 
+    ' The same report on a day that "Service Tax" has no slab for: the rooms are listed at their rent alone.
+    <Fact>
+    Public Sub BusinessTodayListsTheDaysRoomsWithoutAServiceTaxSlab()
+        Dim F = BusinessTodayOfTwoGuestsInSinceYesterday()
+        Assert.Equal({"Ravi Kumar/101/1500.00", "Anil Menon/102/1500.00", "//3000.00"}, Rows(F.Grid1, "Guest Name", "Room No.", "Final Amount").Take(3))
+    End Sub
+
     ' A slab's cess of 1% (not on the tax, no discount) is charged beside its 12%: 1500 and 13% for each room.
     <Fact>
     Public Sub BusinessTodayAddsTheSlabsCess()
