@@ -51,17 +51,8 @@ Module ModuleCreateProforma
         Else
             ' Mode 2 prints to the file FName through Microsoft Print to PDF, as CreateBill's mode 2 does.
             If Direct2Print = 2 Then
-                Dim MPrinterFound As Boolean
-                For Each prn As String In PrinterSettings.InstalledPrinters
-                    If prn = "Microsoft Print to PDF" Then
-                        MPrinterFound = True
-                        PD1.PrinterSettings.PrinterName = prn
-                    End If
-                Next
-                If MPrinterFound = False Then
-                    MsgBox("It needs Microsoft Print to PDF Printer")
-                    Return Nothing
-                End If
+                PD1.PrinterSettings.PrinterName = "Microsoft Print to PDF"
+                If Not PD1.PrinterSettings.IsValid Then MsgBox("It needs Microsoft Print to PDF Printer") : Return Nothing
                 PD1.DocumentName = FName
                 PD1.PrinterSettings.PrintFileName = FName
                 PD1.PrinterSettings.PrintToFile = True

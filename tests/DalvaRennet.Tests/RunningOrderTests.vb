@@ -252,17 +252,23 @@ Public Class RunningOrderTests
         Assert.Equal(285D, CDec(D.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Room").Value) = "101").Cells("Bills on Room").Value))
     End Sub
 
-    ' With VAT on for the outlet (its VAT table), a cold coffee at 60 with VAT 12 %, ordered twice and raised to three
-    ' with '+', is billed with the VAT of three: 180 + 21.60 + GST 9.00 = 210.60, rounded to 211.
-    <Fact>
-    Public Sub ARaisedQuantityIsBilledWithItsVAT()
-        SetUpRestaurant()
+    ' A VAT period of the outlet, from today to a year ahead with VAT on, saved from "VAT Table Setting".
+    Private Function SaveVATPeriod() As Frm_VATTABLER
         Main.BVATTableSettingToolStripMenuItem.PerformClick()
         Dim V As Frm_VATTABLER = DalvaRen.net.My.MyProject.Forms.Frm_VATTABLER
         V.ButtonNEW.PerformClick()
         V.DateTimePicker2.Value = Now.Date.AddYears(1)
         V.ComboBoxVAT.SelectedIndex = 1
         V.ButtonSAVE.PerformClick()
+        Return V
+    End Function
+
+    ' With VAT on for the outlet (its VAT table), a cold coffee at 60 with VAT 12 %, ordered twice and raised to three
+    ' with '+', is billed with the VAT of three: 180 + 21.60 + GST 9.00 = 210.60, rounded to 211.
+    <Fact>
+    Public Sub ARaisedQuantityIsBilledWithItsVAT()
+        SetUpRestaurant()
+        Dim V As Frm_VATTABLER = SaveVATPeriod()
         V.Close()
         Main.CreateEditItemsToolStripMenuItem.PerformClick()
         Dim M As Frm_MenuList = DalvaRen.net.My.MyProject.Forms.Frm_MenuList
@@ -288,12 +294,7 @@ Public Class RunningOrderTests
     ' The VAT table's Delete key asks first: answered No the period stays, answered Yes it goes and is logged.
     <Fact>
     Public Sub AVATPeriodIsDeletedOnlyWhenConfirmed()
-        Main.BVATTableSettingToolStripMenuItem.PerformClick()
-        Dim V As Frm_VATTABLER = DalvaRen.net.My.MyProject.Forms.Frm_VATTABLER
-        V.ButtonNEW.PerformClick()
-        V.DateTimePicker2.Value = Now.Date.AddYears(1)
-        V.ComboBoxVAT.SelectedIndex = 1
-        V.ButtonSAVE.PerformClick()
+        Dim V As Frm_VATTABLER = SaveVATPeriod()
         Dim KeyDown = GetType(Frm_VATTABLER).GetMethod("DGV1_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         V.DGV1.CurrentCell = V.DGV1.Rows(0).Cells("sdt")
         Harness.Answers.Enqueue(DialogResult.No)
@@ -305,17 +306,22 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from acclog where txntype=302 and narration like '%Deleted%'")))
     End Sub
 
-    ' 4 - Running Order - Billing opened again after it was closed with an order unbilled.
-    ' Table T7's order: closed unbilled, the window opens again as a new one.
-    <Fact>
-    Public Sub TheBillingWindowClosedWithAnOrderUnbilledOpensAgainAndBillsIt()
-        SetUpRestaurant()
+    ' Table T7 added from "Table List", beside table 5.
+    Private Sub AddTableT7()
         Main.TableListToolStripMenuItem.PerformClick()
         Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
         CType(Tb.DGV1.DataSource, DataTable).Rows.Add("T7")
         CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
         Tb.ButtonSave.PerformClick()
         Tb.Close()
+    End Sub
+
+    ' 4 - Running Order - Billing opened again after it was closed with an order unbilled.
+    ' Table T7's order: closed unbilled, the window opens again as a new one.
+    <Fact>
+    Public Sub TheBillingWindowClosedWithAnOrderUnbilledOpensAgainAndBillsIt()
+        SetUpRestaurant()
+        AddTableT7()
         Order("T7", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
         Main.RunningOrderBillingToolStripMenuItem.PerformClick()
         DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final.Close()
@@ -337,12 +343,7 @@ Public Class RunningOrderTests
     <Fact>
     Public Sub TheBillPickedIsSettledWhenTheWindowIsActivatedOnTheConfirmation()
         SetUpRestaurant()
-        Main.TableListToolStripMenuItem.PerformClick()
-        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
-        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("T7")
-        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
-        Tb.ButtonSave.PerformClick()
-        Tb.Close()
+        AddTableT7()
         Order("5", "1", Tuple.Create("TOMATO SOUP", 2))
         Order("T7", "2", Tuple.Create("LIME SODA", 1))
         Bill("5")
