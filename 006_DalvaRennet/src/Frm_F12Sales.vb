@@ -384,7 +384,7 @@ L0:
         If IsNothing(Grid1.CurrentRow.Index) Then Exit Sub
         Dim Total As Decimal = 0
         Try
-            For I As Int16 = 1 To 7
+            For I As Int16 = 1 To 6
 
                 Total = Total + Grid1(I, Grid1.CurrentRow.Index).Value
 

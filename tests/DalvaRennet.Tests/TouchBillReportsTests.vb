@@ -24,6 +24,18 @@ Public Class TouchBillReportsTests
         Assert.Contains("RAJU", Printed)
     End Sub
 
+    ' F12's "merged" print of the touch bill (its context menu) adds up the bill's amount columns and prints it with no error box.
+    <Fact>
+    Public Sub F12sMergedPrintOfATouchBillShowsNoError()
+        Dim T = TouchScreenTests.OrderAtTable5()
+        TouchScreenTests.GenerateBill(T)
+        DalvaRen.net.My.MyProject.Forms.RMSMain.DailySalesReportOutletwiseToolStripMenuItem.PerformClick()
+        Dim S As Frm_F12Sales = DalvaRen.net.My.MyProject.Forms.Frm_F12Sales
+        Harness.Messages.Clear()
+        S.TSMPRint2.PerformClick()
+        Assert.Empty(Harness.Messages.Where(Function(M) Not M.StartsWith("c h e c k")))
+    End Sub
+
     ' 2 TOMATO SOUP at 105.50 and a LIME SODA at 60: the bill window shows the total and final amount of the bill it saves.
     <Fact>
     Public Sub TheTouchBillWindowShowsTheBillItSaves()
