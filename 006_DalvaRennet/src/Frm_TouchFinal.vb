@@ -398,9 +398,6 @@ Public Class Frm_TouchFinal
                 drtmp = GetDR("select sum((qty*rate)+tax-damt) amt,max(roamt) roamt,sum(scamt) scamt ,max(servicetax) servicetax,max(cess) cess " _
                & ",max(ppcouponamt) ppcouponamt " _
                & "from currentkot where bno = " & m_Bno, 0, 1000000)
-                ' Amount accumulates across all bills read so far, not per bill.
-                Amount = Amount + CDec(drtmp("amt")) + CDec(drtmp("roamt")) + CDec(drtmp("scamt")) + CDec(drtmp("servicetax")) + CDec(drtmp("cess")) - CDec(drtmp("ppcouponamt"))
-
                 ' In merge mode, every bill number gets the full list and one print is made for
                 ' them all, with amount 0.
                 If i = ds.Tables("t").Rows.Count - 1 Then
@@ -427,6 +424,8 @@ Public Class Frm_TouchFinal
                         PrintKit(m_Bno, 0, Amount, 1, 1)
                     End If
                 End If
+                ' Amount holds the bills printed before this one, as the bill's "Total of All Bills" adds its own.
+                Amount = Amount + CDec(drtmp("amt")) + CDec(drtmp("roamt")) + CDec(drtmp("scamt")) + CDec(drtmp("servicetax")) + CDec(drtmp("cess")) - CDec(drtmp("ppcouponamt"))
 
             Next
             Me.Dispose()

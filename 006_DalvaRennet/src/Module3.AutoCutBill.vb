@@ -626,7 +626,7 @@ Partial Module Module3
 
                     If AddAmt <> 0 Then
                         m_SN = m_SN + 1
-                        Print.Write(m_strprinter & " " & "Total of All Bills :" + padL(Format(AddAmt, "#0.00"), 10, " "))
+                        Print.Write(m_strprinter & " " & "Total of All Bills :" + padL(Format(AddAmt + m_NoTest + m_totrat + m_totscharge + m_RoDiff + m_totctrstx + m_tostc + m_totcess + m_packingcharges - m_Rt1st - m_discount, "#0.00"), 10, " "))
 
                     End If
 

@@ -61,4 +61,24 @@ Public Class TouchScreenTests
         Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
         Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
     End Sub
+
+    ' Table 5's order is of one outlet, so one bill: printed to the bill printer set in "A-Set DMP Printers" (the printer on), it shows
+    ' no "Total of All Bills", which adds the bills printed before it.
+    <Fact>
+    Public Sub ATouchOrderOfOneOutletPrintsItsBillWithNoTotalOfOtherBills()
+        Dim T = OrderAtTable5()
+        DalvaRen.net.My.MyProject.Forms.RMSMain.ASetDMPPrintersToolStripMenuItem.PerformClick()
+        Dim P As Frm_SetPrinter = DalvaRen.net.My.MyProject.Forms.Frm_SetPrinter
+        P.LabelPriner3.Text = "TOUCHBILLS"
+        P.ButtonUpdate.PerformClick()
+        P.Close()
+        Dim Bills As String = IO.Path.Combine(Application.StartupPath, "spool", "TOUCHBILLS.txt")
+        IO.File.Delete(Bills)
+        Harness.Answers.Enqueue(DialogResult.OK)
+        GenerateBill(T)
+        Dim Printed As String = IO.File.ReadAllText(Bills)
+        IO.File.Delete(Bills)
+        Assert.Contains("TOMATO SOUP", Printed)
+        Assert.DoesNotContain("Total of All Bills", Printed)
+    End Sub
 End Class
