@@ -487,14 +487,14 @@ Module ModuleJALLELIN
         flds.Item(schema & "smtpserver") = SMTP_SERVER
         flds.Item(schema & "smtpserverport") = SMTP_PORT
         flds.Item(schema & "smtpauthenticate") = 1
-        flds.Item(schema & "sendusername") = G_MailPW.Split("#")(0)
-        flds.Item(schema & "sendpassword") = MySplit(G_MailPW, "###")(1)
+        flds.Item(schema & "sendusername") = SMTP_USERNAME
+        flds.Item(schema & "sendpassword") = SMTP_PASSWORD
         flds.Item(schema & "smtpusessl") = 2
         flds.Update()
         Try
             With msg
                 .To = SendTO
-                .From = G_MailPW.Split("#")(0)
+                .From = SMTP_USERNAME
                 .Subject = EMSubject
                 .HTMLBody = EMBody
                 .Configuration = cfg
