@@ -129,7 +129,7 @@ Partial Class Frm_einvoiceheader
         Me.TBPassword.ReadOnlyBackcolor = System.Drawing.Color.WhiteSmoke
         Me.TBPassword.Size = New System.Drawing.Size(245, 20)
         Me.TBPassword.TabIndex = 5
-        Me.TBPassword.TextCase = JalroDex.TBNUmber.TextCase1.Upper
+        Me.TBPassword.TextCase = JalroDex.TBNUmber.TextCase1.AsTyped
         '
         'Label4
         '
@@ -192,7 +192,7 @@ Partial Class Frm_einvoiceheader
         Me.TBAPISecret.ReadOnlyBackcolor = System.Drawing.Color.WhiteSmoke
         Me.TBAPISecret.Size = New System.Drawing.Size(245, 20)
         Me.TBAPISecret.TabIndex = 8
-        Me.TBAPISecret.TextCase = JalroDex.TBNUmber.TextCase1.Upper
+        Me.TBAPISecret.TextCase = JalroDex.TBNUmber.TextCase1.AsTyped
         '
         'Label7
         '

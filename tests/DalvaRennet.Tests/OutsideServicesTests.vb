@@ -98,6 +98,19 @@ Public Class OutsideServicesTests
         Assert.Equal(0, Harness.Scalar("select count(*) from kithistirn"))
     End Sub
 
+    ' The e-invoice service's password and API secret are case-sensitive: E-invoice Header Editing keeps them as typed.
+    <Fact>
+    Public Sub EInvoiceHeaderKeepsThePasswordAndApiSecretAsTyped()
+        Dim H As New Frm_einvoiceheader
+        H.Show()
+        H.ButtonNew.PerformClick()
+        H.TBSource.Text = "ERP" : H.TBGSTIN.Text = "32AAACH1234K1Z5" : H.TBUSERNAME.Text = "HOTEL" : H.TBPassword.Text = "Pw9xQ"
+        H.TBCustomerID.Text = "C1" : H.TBAPIID.Text = "A1" : H.TBAPISecret.Text = "sEcr3t" : H.TBEncryption.Text = "N"
+        H.ButtonSave.PerformClick()
+        H.Close()
+        Assert.Equal("Pw9xQ sEcr3t", CStr(Harness.Scalar("select rtrim(password) + ' ' + rtrim(apisecret) from einvoiceheader where company=1 and cno=1")))
+    End Sub
+
     <Fact>
     Public Sub PrintingAKotRingsTheNetworkBuzzer()
         Harness.Scalar("update setting set g_ethernetprint=1,gbuzzerip='127.0.0.1:8091'")
