@@ -277,15 +277,17 @@ Public Class Frm_AgeAnalysis
     End Sub
 
     ''' <summary>
-    ''' Debtors only, and acts only on right-clicks on rows whose S/O value is "S".
+    ''' Debtors only, and acts only on right-clicks on account rows whose S/O value is "S".
     ''' </summary>
     Private Sub DGV1_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DGV1.CellMouseDown
-        If CB1.SelectedIndex <> 0 Then Exit Sub
+        If CB1.SelectedIndex <> 0 Or e.RowIndex < 0 Then Exit Sub
         If e.Button = MouseButtons.Right Then
-            If (DGV1.Rows(e.RowIndex).Cells("S/O").Value = "S") Then
-                DRV = ComboBoxCompany.SelectedItem
-                SQL = "update tdmaster set onacbal=0 where company=" & DRV("Company") & " and tdno=" & DGV1.Rows(e.RowIndex).Cells("tdno").Value
-                ExecuteSQL(SQL, 0, 999999999, "org")
+            ' The totals row has no S/O.
+            If (GiveNull(DGV1.Rows(e.RowIndex).Cells("S/O").Value, "", 0) = "S") Then
+                DRV = PBCBCOMPANY.SelectedItem
+                ' The grid has no tdno: it is the account's, in the company's latest FY.
+                SQL = "update tdmaster set onacbal=0 where company=@company and tdno=(select tdno from glprimld where company=@company and cgp_actno=@actno and fy=(select max(fy) from finyear where company=@company))"
+                ExecuteSQLWithParams(SQL, New SqlClient.SqlParameter("@company", DRV("Company")), New SqlClient.SqlParameter("@actno", DGV1.Rows(e.RowIndex).Cells("CGP_ACTNO").Value))
                 UpDtGrid()
 
             End If

@@ -190,6 +190,26 @@ Public Class AccountsReportsTests
         Assert.Equal({5000D, 3000D, 0D, 2000D}, {"LESS THAN 30 DAYS", "Between 31 to 60 days", "Between 61 to 90 days", "above 91 days"}.Select(Function(C) CDec(R.Cells(C).Value)).ToArray)
     End Sub
 
+    ' A right-click on a bill-to-bill debtor clears its travel desk's on-account balance (no screen writes tdmaster or an
+    ' account's travel desk number, so they are set here by SQL).
+    <Fact>
+    Public Sub AgeAnalysisRightClickOnABillToBillDebtorClearsItsTravelDesksOnAccountBalance()
+        OpenAccount("CITY TOURS", 3, 1, 2)
+        Assert.True(PostJournal(Today.AddDays(-10), New Object() {"Debit", "CITY TOURS", "BILL", 5000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL", 5000}))
+        Harness.Scalar("update glprimld set tdno=7 where company=1 and cgp_desc='CITY TOURS' insert into tdmaster (company,onacbal,tdno) values (1,1500,7) insert into tdmaster (company,onacbal,tdno) values (1,800,8)")
+        Dim F As Frm_AgeAnalysis = DalvaRen.net.My.MyProject.Forms.Frm_AgeAnalysis
+        LoadForm(F)
+        F.CB1.SelectedIndex = 0
+        F.ButtonRefresh.PerformClick()
+        Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) "" & X.Cells("TITLE OF THE ACCOUNT").Value = "CITY TOURS")
+        ' The header, the totals row, then the account.
+        For Each Row As Integer In {-1, F.DGV1.Rows.Count - 1, R.Index}
+            GetType(Frm_AgeAnalysis).GetMethod("DGV1_CellMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.DGV1, New DataGridViewCellMouseEventArgs(0, Row, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
+        Next
+        Assert.Equal(0D, CDec(Harness.Scalar("select onacbal from tdmaster where tdno=7")))
+        Assert.Equal(800D, CDec(Harness.Scalar("select onacbal from tdmaster where tdno=8")))
+    End Sub
+
     <Fact>
     Public Sub CollectiveDuesListTheSundryDebtorsWithTheirBalances()
         OpenAccount("ABC TRAVELS", 3, 1, 2)
