@@ -59,8 +59,8 @@ Partial Module Module4
         Next
         Dim DRKT As DataRow
         Dim DRSERVICETAX As DataRow
-        ' This assumes the bill has at least one KITHIST row. An empty result throws here.
-        DRKT = DSEINV.Tables("BH").Rows(0)
+        ' A bill with no KITHIST row has no lines, and stops at the template choice below.
+        If RECCOUNT > 0 Then DRKT = DSEINV.Tables("BH").Rows(0)
         DRSERVICETAX = GetDR("SELECT * FROM  KITHIST1 WHERE BNO=" & G_GCNo, 0, 1000000)
 
 

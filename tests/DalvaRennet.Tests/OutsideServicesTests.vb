@@ -98,6 +98,17 @@ Public Class OutsideServicesTests
         Assert.Equal(0, Harness.Scalar("select count(*) from kithistirn"))
     End Sub
 
+    ' A restaurant bill with no items has no e-invoice lines: it is refused, not sent.
+    <Fact>
+    Public Sub EInvoiceForARestaurantBillWithNoItemsIsRefused()
+        Harness.Scalar("insert into outlet (code,channel,company,billprefix) values (3,2,1,'R') insert into restco (channel,company) values (2,1) " &
+            "insert into kithist1 (bno,outlet,txndt,split) values (44,3,'2026-12-10','N') update einvoiceaccess set access=1 where company=1")
+        User.OneTime = True
+        CreateEinvoiceSERVICEA(44)
+        Assert.Contains("No e-invoice template for 0 lines", Harness.Messages)
+        Assert.Equal("", CStr(Harness.Scalar("select einvoice from kithist1 where bno=44")).Trim)
+    End Sub
+
     ' The e-invoice service's password and API secret are case-sensitive: E-invoice Header Editing keeps them as typed.
     <Fact>
     Public Sub EInvoiceHeaderKeepsThePasswordAndApiSecretAsTyped()
