@@ -93,16 +93,16 @@ Public Class MyDGV
                         'For numeric
                         keyData = CType(Nothing, Keys)
                     End If
-                    If InStr(GiveNullLIB(IIf(IsNothing(Me.CurrentCell.Value), "", Me.CurrentCell.Value), "").ToString, ".") <> 0 Then
+                    If InStr(GiveNullLIB(IIf(IsNothing(Me.CurrentCell.EditedFormattedValue), "", Me.CurrentCell.EditedFormattedValue), "").ToString, ".") <> 0 Then
                         If KeyChar = "." Then
                             'Input period after a period has been input.
                             keyData = CType(Nothing, Keys)
                         Else
                             'Input following a period is longer than DecLen figures.
-                            Dim str As String = Me.CurrentCell.Value.ToString
-                            ' Example: DecLen 2 and value 1.234, three digits after the period,
-                            ' rejects the key.
-                            If str.Substring(str.IndexOf(".") + 1).Length > Me.DecLen Then
+                            Dim str As String = Me.CurrentCell.EditedFormattedValue.ToString
+                            ' Example: DecLen 2 and text 1.23 being typed, two digits after the
+                            ' period, rejects the key.
+                            If str.Substring(str.IndexOf(".") + 1).Length >= Me.DecLen Then
                                 keyData = CType(Nothing, Keys)
                             End If
                         End If

@@ -155,17 +155,39 @@ Public Class ControlTests
             G.CurrentCell = G.Rows(0).Cells(0)
             G.NumOnly = 1
             G.DecLen = 2
-            Dim Passes = Function(K As Keys) As Boolean
-                             Dim Msg As Message = Message.Create(G.Handle, &H100, New IntPtr(CInt(K)), IntPtr.Zero)
-                             Dim Args() As Object = {Msg, K}
-                             GetType(MyDGV).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(G, Args)
-                             Return CType(Args(0), Message).WParam.ToInt32 = CInt(K)
-                         End Function
-            Assert.True(Passes(Keys.Delete))
+            Assert.True(Passes(G, Keys.Delete))
             G.Rows(0).Cells(0).Value = "1"
-            Assert.True(Passes(Keys.OemPeriod))
-            Assert.True(Passes(Keys.Decimal))
-            Assert.False(Passes(Keys.A))
+            Assert.True(Passes(G, Keys.OemPeriod))
+            Assert.True(Passes(G, Keys.Decimal))
+            Assert.False(Passes(G, Keys.A))
+        End Using
+    End Sub
+
+    ' Whether the key K pressed in the grid G reaches it.
+    Private Shared Function Passes(ByVal G As MyDGV, ByVal K As Keys) As Boolean
+        Dim Msg As Message = Message.Create(G.Handle, &H100, New IntPtr(CInt(K)), IntPtr.Zero)
+        Dim Args() As Object = {Msg, K}
+        GetType(MyDGV).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(G, Args)
+        Return CType(Args(0), Message).WParam.ToInt32 = CInt(K)
+    End Function
+
+    ' With DecLen 2, a digit is taken while the text being typed has one digit after the period, and refused at two.
+    <Fact>
+    Public Sub MyDGV_NumOnly_DigitRefusedOnceTheTypedTextHasDecLenDecimals()
+        Using F As New Form
+            Dim G As New MyDGV
+            F.Controls.Add(G)
+            F.Show()
+            G.Columns.Add("amt", "amt")
+            G.Rows.Add("1")
+            G.CurrentCell = G.Rows(0).Cells(0)
+            G.NumOnly = 1
+            G.DecLen = 2
+            G.BeginEdit(False)
+            G.EditingControl.Text = "1.2"
+            Assert.True(Passes(G, Keys.D3))
+            G.EditingControl.Text = "1.23"
+            Assert.False(Passes(G, Keys.D4))
         End Using
     End Sub
 
