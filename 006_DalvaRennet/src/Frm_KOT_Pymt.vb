@@ -620,11 +620,12 @@ L0:
         Dim OL As String = ""
         Dim KType As Integer
         Dim a As String = ""
-        SQL = " select min(pend_type) cnt,min(outlet) ol from currentkot where pend_code=@pcode"
+        SQL = " select min(pend_type) cnt,min(outlet) ol from currentkot where pend_code=@pcode and pend_type=@ptype"
         Using cn As New SqlConnection(CnString)
             cn.Open()
             Dim cmd As New SqlCommand(SQL, cn)
             cmd.Parameters.AddWithValue("@pcode", CStr(Grid1.CurrentRow.Cells("pend_Code").Value))
+            cmd.Parameters.AddWithValue("@ptype", Grid1.CurrentRow.Cells("pend_type").Value)
             Dim reader As SqlDataReader = cmd.ExecuteReader()
             If reader.Read() Then
                 KType = reader("cnt")
@@ -646,8 +647,8 @@ L0:
                     OL = reader("olname")
                 End If
                 reader.Close()
-                SQL = "declare @bno numeric declare @kot numeric declare @amt money set @bno=0 set @kot=0 select @kot=max(kot),@amt=sum((qty*rate)+tax),@bno=max(bno) from currentkot where pend_code=@pcode" _
-                & " delete from kithist1 where bno in (select bno from  currentkot where pend_code=@pcode) Delete from currentkot where pend_code=@pcode" _
+                SQL = "declare @bno numeric declare @kot numeric declare @amt money set @bno=0 set @kot=0 select @kot=max(kot),@amt=sum((qty*rate)+tax),@bno=max(bno) from currentkot where pend_code=@pcode and pend_type=@ptype" _
+                & " delete from kithist1 where bno in (select bno from  currentkot where pend_code=@pcode and pend_type=@ptype) Delete from currentkot where pend_code=@pcode and pend_type=@ptype" _
                 & " declare @usernm varchar(50) select @usernm=usernm from comuser where computer=@computer" _
                 & " insert into acclog (usernm,narration,txntype,gno) values (@usernm,'Finalised KOT Deleted - Company: ' + @co + ' Outlet:' + @ol + ' " & a & " ' + @pcode" _
                 & " + ' For Amount ' +  convert(varchar(20),@amt) ,3," & IIf(KType = 2, "@pcode", "0") & ")"

@@ -355,6 +355,49 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_code='5'")))
     End Sub
 
+    ' Room 101's guest orders a soda, unbilled; the table of the guest's number orders a soup and is billed. Deleting the
+    ' table's bill in the settlement list leaves the room's order.
+    <Fact>
+    Public Sub DeletingATablesBillLeavesTheRoomOrderOfTheSameNumber()
+        FrontOfficeSteps.EnterRooms()
+        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
+        Next
+        SetUpRestaurant()
+        Dim Gno As String = CStr(Harness.Scalar("select gno from room where rno='101'")).Trim
+        Main.TableListToolStripMenuItem.PerformClick()
+        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add(Gno)
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
+        Tb.ButtonSave.PerformClick()
+        Tb.Close()
+        Main.ToolStripMenuItem7.PerformClick()
+        Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
+        K.ComboServiceType.SelectedIndex = 1
+        K.PbList2.txtSelection.Text = "101"
+        K.Grid1.CurrentCell = K.Grid1(0, 0)
+        K.PBList1.txtSelection.Text = ""
+        K.PBList1.txtSelection.Text = ".LIME SODA"
+        K.Grid1.CurrentCell = K.Grid1(2, 0)
+        K.Grid1.EditingControl.Text = "1"
+        K.Grid1.EndEdit()
+        K.Button2.PerformClick()
+        K.KOTText.Text = "1"
+        K.ButtonUpdate.PerformClick()
+        Order(Gno, "2", Tuple.Create("TOMATO SOUP", 2))
+        Bill(Gno)
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
+        Main.ToolStripMenuItem8.PerformClick()
+        Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
+        GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
+        P.Grid1.CurrentCell = P.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code1").Value).Trim = Gno).Cells("pend_code1")
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        P.ButtonDelete.PerformClick()
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
+    End Sub
+
     ' Transfer Table from table 5 to table 5 (Frm_KOT_Final) leaves the table's order as it was.
     <Fact>
     Public Sub ATableTransferredToItselfKeepsItsOrder()
