@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Public Class Frm_Waiter
     Dim SQL As String
     Dim DS As New DataSet
+    ' The code of the waiter that Edit opened, which Update renames whatever row is current then.
+    Dim EditCode As Object
 #Region "Refresh Grid..................."
     Public Sub RefreshGrid()
         Dim RIndex, FDIndex As Integer
@@ -20,7 +22,7 @@ Public Class Frm_Waiter
             DA.Fill(DS, "waiter")
             DGV1.DataSource = DS.Tables("waiter")
             DGV1.Focus()
-            ' Column 0 is the code; it stays in the grid, hidden, because UpdateData reads it from
+            ' Column 0 is the code; it stays in the grid, hidden, because EditWaiter reads it from
             ' the current row.
             DGV1.Columns(0).Visible = False
             DGV1.Columns(1).Width = 200
@@ -83,6 +85,7 @@ Public Class Frm_Waiter
         ButtonUpdate.Enabled = True
         ButtonCancel.Enabled = True
         TbNumber1.Text = DGV1.CurrentRow.Cells("name").Value.ToString.Trim
+        EditCode = DGV1.CurrentRow.Cells("code").Value
         TbNumber1.Focus()
     End Sub
 #End Region
@@ -125,12 +128,12 @@ Public Class Frm_Waiter
         Try
             Using CN As New SqlConnection(CnString)
                 CN.Open()
-                ' Rows carrying the current row's own code are excluded, so saving an unchanged
+                ' Rows carrying the edited waiter's own code are excluded, so saving an unchanged
                 ' name is not reported as a duplicate.
                 Dim CMD As New SqlCommand("if not exists (select * from waiter where name=@name and code<>@code)" & "Update waiter set name=@name where code=@rowcode else raiserror('Duplicate Name not allowed',16,-1)", CN)
                 CMD.Parameters.AddWithValue("@name", TbNumber1.Text)
-                CMD.Parameters.AddWithValue("@code", DGV1.CurrentRow.Cells("code").Value)
-                CMD.Parameters.AddWithValue("@rowcode", DGV1.CurrentRow.Cells(0).Value)
+                CMD.Parameters.AddWithValue("@code", EditCode)
+                CMD.Parameters.AddWithValue("@rowcode", EditCode)
                 CMD.ExecuteNonQuery()
             End Using
         Catch ex As Exception

@@ -1,7 +1,7 @@
 Imports DalvaRen.net
 Imports Xunit
 
-' Menu list (Frm_MenuList), channels and outlets (Frm_SelectKit), the travel desk's taxi
+' Menu list (Frm_MenuList), waiters (Frm_Waiter), channels and outlets (Frm_SelectKit), the travel desk's taxi
 ' chalan (Frm_Chalan1), the configuration window (Frm_Settings) and the touch-screen start (Frm_TSN_Starter).
 Public Class RestaurantSetupTests
     Implements IDisposable
@@ -16,7 +16,7 @@ Public Class RestaurantSetupTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf F Is Frm_MenuList Or TypeOf F Is Frm_SelectKit Or TypeOf F Is Frm_Chalan1 Or TypeOf F Is Frm_Settings Or TypeOf F Is Frm_TSN_Starter Then F.Close()
+            If TypeOf F Is Frm_MenuList Or TypeOf F Is Frm_Waiter Or TypeOf F Is Frm_SelectKit Or TypeOf F Is Frm_Chalan1 Or TypeOf F Is Frm_Settings Or TypeOf F Is Frm_TSN_Starter Then F.Close()
         Next
     End Sub
 
@@ -104,6 +104,27 @@ Public Class RestaurantSetupTests
         LoadForm(F)
         Return F
     End Function
+
+    ' RAJU opened for editing, then JOSE's row picked before Update: RAJU is the one renamed.
+    <Fact>
+    Public Sub TheWaiterOpenedForEditingIsRenamedThoughAnotherRowIsPicked()
+        Dim W As Frm_Waiter = DalvaRen.net.My.MyProject.Forms.Frm_Waiter
+        LoadForm(W)
+        For Each Name In {"JOSE", "RAJU"}
+            W.ButtonNew.PerformClick()
+            W.TbNumber1.Text = Name
+            W.ButtonSave.PerformClick()
+        Next
+        W.ButtonCancel.PerformClick()
+        Dim Row = Function(Name As String) W.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("name").Value).Trim = Name).Cells("name")
+        W.DGV1.CurrentCell = Row("RAJU")
+        W.ButtonEdit.PerformClick()
+        W.DGV1.CurrentCell = Row("JOSE")
+        W.TbNumber1.Text = "RAJAN"
+        W.ButtonUpdate.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from waiter where name='JOSE'")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from waiter where name='RAJAN'")))
+    End Sub
 
     <Fact>
     Public Sub NewChannelAndItsOutletsAreSaved()
