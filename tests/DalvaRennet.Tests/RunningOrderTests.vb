@@ -355,23 +355,15 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_code='5'")))
     End Sub
 
-    ' Room 101's guest orders a soda, unbilled; the table of the guest's number orders a soup and is billed. Deleting the
-    ' table's bill in the settlement list leaves the room's order.
-    <Fact>
-    Public Sub DeletingATablesBillLeavesTheRoomOrderOfTheSameNumber()
+    ' A guest checked in to room 101 and the restaurant set up; the guest's soda ordered to the room, unbilled. Returns the
+    ' guest's number, the room order's pend_code.
+    Private Shared Function RoomOrderAt101() As String
         FrontOfficeSteps.EnterRooms()
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
         Next
         SetUpRestaurant()
-        Dim Gno As String = CStr(Harness.Scalar("select gno from room where rno='101'")).Trim
-        Main.TableListToolStripMenuItem.PerformClick()
-        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
-        CType(Tb.DGV1.DataSource, DataTable).Rows.Add(Gno)
-        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
-        Tb.ButtonSave.PerformClick()
-        Tb.Close()
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
         K.ComboServiceType.SelectedIndex = 1
@@ -385,9 +377,25 @@ Public Class RunningOrderTests
         K.Button2.PerformClick()
         K.KOTText.Text = "1"
         K.ButtonUpdate.PerformClick()
+        K.Close()
+        Dim Gno As String = CStr(Harness.Scalar("select gno from room where rno='101'")).Trim
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
+        Return Gno
+    End Function
+
+    ' The table of the room guest's number orders a soup and is billed. Deleting the table's bill in the settlement list
+    ' leaves the room's order.
+    <Fact>
+    Public Sub DeletingATablesBillLeavesTheRoomOrderOfTheSameNumber()
+        Dim Gno As String = RoomOrderAt101()
+        Main.TableListToolStripMenuItem.PerformClick()
+        Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add(Gno)
+        CType(Tb.DGV1.DataSource, DataTable).Rows.Add("")
+        Tb.ButtonSave.PerformClick()
+        Tb.Close()
         Order(Gno, "2", Tuple.Create("TOMATO SOUP", 2))
         Bill(Gno)
-        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
         Main.ToolStripMenuItem8.PerformClick()
         Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
         GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
@@ -395,6 +403,20 @@ Public Class RunningOrderTests
         Harness.Answers.Enqueue(DialogResult.Yes)
         P.ButtonDelete.PerformClick()
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1")))
+        Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
+    End Sub
+
+    ' Transfer Room from room 101 with no room to transfer to picked (Frm_KOT_Final) is refused and leaves the room's order.
+    <Fact>
+    Public Sub ARoomTransferWithNoRoomToTransferToIsRefused()
+        Dim Gno As String = RoomOrderAt101()
+        Main.RunningOrderBillingToolStripMenuItem.PerformClick()
+        Dim F As Frm_KOT_Final = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Final
+        F.CBFromRoom.SelectedIndex = F.CBFromRoom.FindStringExact("101")
+        F.CBToROOM.SelectedIndex = -1
+        Harness.Answers.Enqueue(DialogResult.Yes)
+        GetType(Frm_KOT_Final).GetMethod("ButtonShiftRoom_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.ButtonShiftRoom, EventArgs.Empty})
+        Assert.Contains("Select the ROOM to transfer to", Harness.Messages)
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=2 and pend_code='" & Gno & "'")))
     End Sub
 
