@@ -683,7 +683,7 @@ L0:
         Amount = 0.0
         Dim RowZ, RowX As DataRow
 
-        SQL = " select distinct bno from currentkot where pend_code='" & Grid1.CurrentRow.Cells("pend_Code").Value & "'"
+        SQL = " select distinct bno from currentkot where pend_code='" & Grid1.CurrentRow.Cells("pend_Code").Value & "' and pend_type=" & Grid1.CurrentRow.Cells("pend_type").Value
         ExecuteSQLDs(dsx, SQL, "1", 10000000, 0, "org")
         Dim bnox As Integer
         For I As Integer = 0 To dsx.Tables("1").Rows.Count - 1

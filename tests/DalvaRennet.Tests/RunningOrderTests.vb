@@ -383,10 +383,10 @@ Public Class RunningOrderTests
         Return Gno
     End Function
 
-    ' The table of the room guest's number orders a soup and is billed. Deleting the table's bill in the settlement list
-    ' leaves the room's order.
+    ' The table of the room guest's number orders a soup and is billed. Printing the table's bill again from the settlement
+    ' list prints the table's bill alone, and deleting it leaves the room's order.
     <Fact>
-    Public Sub DeletingATablesBillLeavesTheRoomOrderOfTheSameNumber()
+    Public Sub PrintingAndDeletingATablesBillLeaveTheRoomOrderOfTheSameNumber()
         Dim Gno As String = RoomOrderAt101()
         Main.TableListToolStripMenuItem.PerformClick()
         Dim Tb As Frm_Tables = DalvaRen.net.My.MyProject.Forms.Frm_Tables
@@ -400,6 +400,13 @@ Public Class RunningOrderTests
         Dim P As Frm_KOT_Pymt = DalvaRen.net.My.MyProject.Forms.Frm_KOT_Pymt
         GetType(Frm_KOT_Pymt).GetMethod("Frm_KOT_Pymt_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {P, EventArgs.Empty})
         P.Grid1.CurrentCell = P.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("pend_code1").Value).Trim = Gno).Cells("pend_code1")
+        G_KOTBILLPRINTER = IO.Path.GetTempFileName
+        Harness.Answers.Enqueue(DialogResult.OK)
+        P.ButtonPrint.PerformClick()
+        Dim Printed As String = IO.File.ReadAllText(G_KOTBILLPRINTER)
+        IO.File.Delete(G_KOTBILLPRINTER)
+        Assert.Contains("TOMATO SOUP", Printed)
+        Assert.DoesNotContain("LIME SODA", Printed)
         Harness.Answers.Enqueue(DialogResult.Yes)
         P.ButtonDelete.PerformClick()
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from currentkot where pend_type=1")))
