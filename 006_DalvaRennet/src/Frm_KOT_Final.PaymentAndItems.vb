@@ -223,6 +223,7 @@ x:
 
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If CBFromTable.SelectedIndex < 0 Then MsgBox("Select the table to transfer") : Exit Sub
+        If CBToTable.SelectedIndex < 0 Then MsgBox("Select the table to transfer to") : Exit Sub
         If CBToTable.Text = CBFromTable.Text Then MsgBox("Select a different table to transfer to") : Exit Sub
 
 
