@@ -58,8 +58,9 @@ Public Class frm_mis2
                 " and phoutlet.outlet in (select outlet from phoutlet where company=" & mCompany & ") group by datediff(d,'1/1/2000',txndt) "
 
         ' Any banquet advance is subtracted from the bill. A 10000 bill with a 4000 advance shows
-        ' 6000, and a bill with no advance shows in full.
-        SQL = SQL & " union select 5,'BANQUET',datediff(d,'1/1/2000',min(billdate)),min(banquet.name) name,min(billdate),min(banquet.ctrlno) ctrlno,cash=sum(case when BANQUET.MOP=0 then billamount else 0 end) ,rs=sum(case when BANQUET.MOP=2 then billamount else 0 end) ,gl=sum(case when BANQUET.MOP=3 then billamount else 0 end) ,br=sum(case when BANQUET.MOP=6 then billamount else 0 end) ,cr=sum(case when BANQUET.MOP=1 then billamount else 0 end) ,comp=sum(case when BANQUET.MOP=6 then billamount else 0 end) from " & _
+        ' 6000, and a bill with no advance shows in full. Banquet mop codes are those of dbo.mop (0 cash,
+        ' 1 card, 2 bill receivable, 3 GL, 4 room a/c), and 6 is complimentary.
+        SQL = SQL & " union select 5,'BANQUET',datediff(d,'1/1/2000',min(billdate)),min(banquet.name) name,min(billdate),min(banquet.ctrlno) ctrlno,cash=sum(case when BANQUET.MOP=0 then billamount else 0 end) ,cr=sum(case when BANQUET.MOP=1 then billamount else 0 end) ,br=sum(case when BANQUET.MOP=2 then billamount else 0 end) ,gl=sum(case when BANQUET.MOP=3 then billamount else 0 end) ,rs=sum(case when BANQUET.MOP=4 then billamount else 0 end) ,comp=sum(case when BANQUET.MOP=6 then billamount else 0 end) from " & _
              "(SELECT BANQUET.NAME,BANQUET.BNQNO,BANQUET.CTRLNO,BILLDATE,BANQUET.MOP,BILLAMOUNT  - ISNULL((SELECT SUM(AMOUNT) FROM BANQADV WHERE BANQADV.BNQCTRLNO=BANQUET.CTRLNO),0) BILLAMOUNT FROM BANQUET WHERE datediff(d,'1/1/2000',billdate)  between  datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') and bnqno in  (select bnqno from banqmaster where company=" & mCompany & " )) AS BANQUET group by BANQUET.CTRLNO"
 
         ' Travel desk rows are grouped by final date, and the bill formula depends on the value

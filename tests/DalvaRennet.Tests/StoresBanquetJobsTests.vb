@@ -201,4 +201,23 @@ Public Class StoresBanquetJobsTests
         Assert.Equal("C", CStr(Harness.Scalar("select status from banquet where name='SEN WEDDING'")))
         Assert.Equal({"Raj Wedding"}, Reg.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) CStr(Row.Cells("Guest Name").Value)).ToArray)
     End Sub
+
+    ' "B - Collection Report MIS2" lists a banquet billed today by card and one billed complimentary (mode 6), each once,
+    ' in its own column. The project has no banquet billing screen, so the two bookings are billed by their rows.
+    <Fact>
+    Public Sub CollectionReportMIS2ListsEachBanquetBillOnceInItsColumn()
+        Dim M As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
+        Main = M
+        M.Show()
+        Application.DoEvents()
+        M.Starttimers(False)
+        Masters(M)
+        Book(M, "HALL A", "RAJ WEDDING", 5)
+        Book(M, "HALL B", "SEN WEDDING", 6)
+        Harness.Scalar("update banquet set billdate=getdate(),billamount=20000,mop=case when name='RAJ WEDDING' then 1 else 6 end")
+        Dim F = Open(Of frm_mis2)(M.BCollectionReportMIS2ToolStripMenuItem)
+        F.ButtonGenerate.PerformClick()
+        Assert.Equal({"BANQUET|0.00|20000.00|0.00|0.00|0.00|0.00", "BANQUET|0.00|0.00|0.00|0.00|0.00|20000.00", "|0.00|20000.00|0.00|0.00|0.00|20000.00"},
+                     F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) String.Join("|", {"TYPE", "cash", "creditcard", "billrec", "glac", "roomac", "complimentary"}.Select(Function(C) Convert.ToString(Row.Cells(C).FormattedValue).Trim))).ToArray)
+    End Sub
 End Class
