@@ -121,8 +121,9 @@ Public Class Frm_TA_RatePeriod
     End Sub
     Public Sub BRefresh()
         If Starting Then Exit Sub
-        ' An empty hotel list leaves the grid as it is. A missing selection clears the grid.
+        ' An empty hotel list or a missing selection clears the grid.
         If CB_Hotel.Items.Count <= 0 Then
+            DGV1.DataSource = Nothing
             Exit Sub
         End If
         If IsNothing(CB_Hotel.SelectedValue) Then

@@ -290,9 +290,10 @@ Public Class Frm_TA_RentSetting
         If Starting Then
             Exit Sub
         End If
-        ' An empty hotel list leaves DGV1 as it was, while a list with no selected value clears
-        ' it.
+        ' An empty hotel list or a list with no selected value clears DGV1, so no rent is saved
+        ' into the periods of a hotel listed before.
         If Me.CB_Hotel.Items.Count = 0 Then
+            Me.DGV1.DataSource = Nothing
             Exit Sub
         End If
         If IsNothing(Me.CB_Hotel.SelectedValue) Then

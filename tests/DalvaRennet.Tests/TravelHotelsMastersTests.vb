@@ -59,4 +59,38 @@ Public Class TravelHotelsMastersTests
         Assert.Equal("Deluxe", R.CB_RoomType.Text)
         Assert.Single(Harness.Messages)
     End Sub
+
+    ' A city with no hotels, chosen after a hotel's: neither form keeps the hotel's periods, and a rent typed is saved nowhere.
+    <Fact>
+    Public Sub ACityWithNoHotelsShowsNoPeriodsOfAnother()
+        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0) " &
+            "insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP')")
+        Dim T As Frm_TA_RoomTypes = DalvaRen.net.My.MyProject.Forms.Frm_TA_RoomTypes
+        LoadForm(T)
+        T.TBRoomType.Text = "DELUXE"
+        T.ButtonSave.PerformClick()
+        T.Close()
+        Dim C As Frm_TA_City = DalvaRen.net.My.MyProject.Forms.Frm_TA_City
+        LoadForm(C)
+        C.TBName.Text = "MUNNAR"
+        C.ButtonSave.PerformClick()
+        C.Close()
+        Dim P As Frm_TA_RatePeriod = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
+        LoadForm(P)
+        P.GetHotels()
+        P.BRefresh()
+        Assert.Equal(1, P.DGV1.Rows.Count)
+        P.CB_City.SelectedIndex = P.CB_City.FindStringExact("MUNNAR")
+        Assert.Equal(0, P.DGV1.Rows.Count)
+        Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
+        LoadForm(R)
+        R.GetHotels()
+        Assert.Equal(1, R.DGV1.Rows.Count)
+        R.CB_City.SelectedIndex = R.CB_City.FindStringExact("MUNNAR")
+        Assert.Equal(0, R.DGV1.Rows.Count)
+        R.ButtonNew.PerformClick()
+        R.TBRateSingle.Text = "2500"
+        R.ButtonSave.PerformClick()
+        Assert.Equal(0, CInt(Harness.Scalar("select count(*) from ta_rentperiod")))
+    End Sub
 End Class
