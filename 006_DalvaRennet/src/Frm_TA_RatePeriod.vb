@@ -76,7 +76,9 @@ Public Class Frm_TA_RatePeriod
     Public Sub BEdit()
         GetFirst()
         If First Then
+            ' A hotel with no periods has none to edit, so editing does not begin.
             DateTimePicker1.Value = #1/1/2000#
+            Exit Sub
         Else
             ' When the hotel has periods, the start date is taken from the selected row.
             ' DateTimePicker1 stays disabled, so only the end date can change.

@@ -39,6 +39,19 @@ Public Class TravelHotelsMastersTests
         Assert.Single(Harness.Messages)
     End Sub
 
+    ' Edit on a hotel with no rate periods yet does not begin an edit; New then offers the first period.
+    <Fact>
+    Public Sub EditOnAHotelWithNoPeriodsLeavesNewToStart()
+        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)")
+        Dim R As Frm_TA_RatePeriod = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
+        LoadForm(R)
+        R.GetHotels()
+        R.ButtonEdit.PerformClick()
+        Assert.False(R.ButtonUpdate.Enabled)
+        R.ButtonNew.PerformClick()
+        Assert.Equal(#1/1/2000#, R.DateTimePicker1.Value.Date)
+    End Sub
+
     <Fact>
     Public Sub ARoomTypeIsAddedOnceAndTheRentSettingsOfferIt()
         Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)")
