@@ -332,7 +332,10 @@ Public Class Frm_ShiftF12
                 .Crystr = SQL
                 .CryStr1 = "select * from glprimld where fy=" & m_Fy & " and cgp_actno=" & actno
                 .CryStr2 = "select company.*,logodata  from company join companylogo on companylogo.company=" & m_Company & " where  company.company=" & m_Company
-                .CryPara1 = RSSETTING("duelettertext").Replace("xxxxx", CInt(DateDiff("d", Now(), Now())).ToString.Trim)
+                ' The "xxxxx" placeholder, in any case (the settings box saves it as "Xxxxx"), becomes
+                ' the days since the newest bill listed, so every bill in the letter has been due at
+                ' least that long.
+                .CryPara1 = Replace(RSSETTING("duelettertext"), "xxxxx", CInt(DateDiff("d", DS.Tables("1").Compute("max(txndt)", ""), Now())).ToString.Trim)
                 Frm_Cry_ReportViewer.ShowDialog()
 
             End With

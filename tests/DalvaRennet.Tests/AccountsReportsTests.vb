@@ -210,6 +210,42 @@ Public Class AccountsReportsTests
         Assert.Equal(800D, CDec(Harness.Scalar("select onacbal from tdmaster where tdno=8")))
     End Sub
 
+    ' The letter text that a click opens the report window with (the window clears G_Cry as it closes).
+    Friend Shared Function LetterText(ByVal Click As Action) As Object
+        Dim Text As Object = Nothing
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim V = Application.OpenForms.OfType(Of Frm_Cry_ReportViewer).FirstOrDefault(Function(X) X.Visible)
+                               If V Is Nothing Then Exit Sub
+                               T.Stop()
+                               Text = G_Cry.CryPara1
+                               V.Close()
+                           End Sub
+        T.Start()
+        Click()
+        T.Stop()
+        Return Text
+    End Function
+
+    ' The due letter from a debtor's balance puts the days since his newest open bill for the letter text's "xxxxx"
+    ' (which the settings box saves in proper case).
+    <Fact>
+    Public Sub TheDueLetterCountsTheDaysSinceTheNewestBill()
+        OpenAccount("ABC TRAVELS", 3, 1, 2)
+        For Each Days As Integer In {60, 40}
+            Assert.True(PostJournal(Today.AddDays(-Days), New Object() {"Debit", "ABC TRAVELS", "BILL", 1000}, New Object() {"Credit", "MISCELLANEOUS INCOME", "BILL", 1000}))
+        Next
+        Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
+        LoadForm(S)
+        S.TBTEXT.Text = "Unpaid for more than xxxxx days."
+        S.ButtonUpdate.PerformClick()
+        S.Close()
+        Dim F As Frm_ShiftF12 = DalvaRen.net.My.MyProject.Forms.Frm_ShiftF12
+        LoadForm(F)
+        F.DGV1.CurrentCell = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(R) ("" & R.Cells(0).Value).Trim = "ABC TRAVELS").Cells(4)
+        Assert.Equal("Unpaid For More Than 40 Days.", LetterText(Sub() F.DueLetterPrint.PerformClick()))
+    End Sub
+
     <Fact>
     Public Sub CollectiveDuesListTheSundryDebtorsWithTheirBalances()
         OpenAccount("ABC TRAVELS", 3, 1, 2)
