@@ -126,8 +126,9 @@ Public Class Frm_BR
             ' is hidden. For example, a chosen date of 1 Mar with today 31 Mar gives 30. A future
             ' date gives a negative count.
             Dim days As Integer = DateDiff("d", DateTimePicker1.Value, Now)
-            ' The "xxxxx" placeholder in the letter text is replaced by the day count.
-            .CryPara1 = RSSETTING("duelettertext").Replace("xxxxx", days.ToString.Trim)
+            ' The "xxxxx" placeholder in the letter text, in any case (the settings box saves it as
+            ' "Xxxxx"), is replaced by the day count.
+            .CryPara1 = Replace(RSSETTING("duelettertext"), "xxxxx", days.ToString.Trim)
 
             Frm_Cry_ReportViewer.ShowDialog()
         End With

@@ -36,8 +36,8 @@ Public Class TravelAccountsMonoTests
         F.Close()
     End Sub
 
-    <Fact>
-    Public Sub TheDueLetterListsALinkedDebtorAndPrintsHisDues()
+    ' The accounts' window, with company 1's debtor RAVI TRADERS linked to company 2's and debited today for a tour.
+    Private Shared Function LinkedDebtorsTour() As PbAccMain
         Dim Main As PbAccMain = DalvaRen.net.My.MyProject.Forms.PbAccMain
         Main.Show()
         Application.DoEvents()
@@ -71,6 +71,12 @@ Public Class TravelAccountsMonoTests
         Harness.Answers.Enqueue(DialogResult.Yes)
         V.ButtonSave.PerformClick()
         V.Close()
+        Return Main
+    End Function
+
+    <Fact>
+    Public Sub TheDueLetterListsALinkedDebtorAndPrintsHisDues()
+        Dim Main = LinkedDebtorsTour()
         Dim B = Open(Of Frm_BR)(Main.DBillReceivableDueLetterPrintingToolStripMenuItem)
         Dim Actno = Harness.Scalar("select cgp_actno from glprimld where company=1 and cgp_desc='RAVI TRADERS'")
         ' The e-mail box (TBNUmber) gives its text in proper case.
@@ -79,5 +85,19 @@ Public Class TravelAccountsMonoTests
         Dim Printed = Screens.NextReport(Sub() B.Button3.PerformClick())
         Assert.Contains("MUNNAR TOUR", Printed)
         Assert.Empty(Harness.Messages)
+    End Sub
+
+    ' The letter puts its day count, from the date chosen (today), for the letter text's "xxxxx", which the settings box
+    ' saves in proper case.
+    <Fact>
+    Public Sub TheDueLetterPutsItsDaysForTheTextsPlaceholder()
+        Dim Main = LinkedDebtorsTour()
+        Dim S As Frm_Settings = DalvaRen.net.My.MyProject.Forms.Frm_Settings
+        LoadForm(S)
+        S.TBTEXT.Text = "Unpaid for more than xxxxx days."
+        S.ButtonUpdate.PerformClick()
+        S.Close()
+        Dim B = Open(Of Frm_BR)(Main.DBillReceivableDueLetterPrintingToolStripMenuItem)
+        Assert.Equal("Unpaid For More Than 0 Days.", AccountsReportsTests.LetterText(Sub() B.Button3.PerformClick()))
     End Sub
 End Class
