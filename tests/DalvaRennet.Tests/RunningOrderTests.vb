@@ -233,12 +233,7 @@ Public Class RunningOrderTests
 
     <Fact>
     Public Sub ARunningOrdersBillIsSettledToACheckedInGuestsRoom()
-        FrontOfficeSteps.EnterRooms()
-        FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
-        Next
-        SetUpRestaurant()
+        GuestAt101()
         Order("5", "1", Tuple.Create("TOMATO SOUP", 2), Tuple.Create("LIME SODA", 1))
         Bill("5")
         Dim P = Settle("5", 1)
@@ -355,15 +350,20 @@ Public Class RunningOrderTests
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from currentkot where pend_code='5'")))
     End Sub
 
-    ' A guest checked in to room 101 and the restaurant set up; the guest's soda ordered to the room, unbilled. Returns the
-    ' guest's number, the room order's pend_code.
-    Private Shared Function RoomOrderAt101() As String
+    ' A guest checked in to room 101, and the restaurant set up.
+    Private Shared Sub GuestAt101()
         FrontOfficeSteps.EnterRooms()
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             If F.GetType.Name <> "MessageBoxForm" AndAlso Not TypeOf F Is HMSMain Then F.Close() : F.Dispose()
         Next
         SetUpRestaurant()
+    End Sub
+
+    ' A guest checked in to room 101 and the restaurant set up; the guest's soda ordered to the room, unbilled. Returns the
+    ' guest's number, the room order's pend_code.
+    Private Shared Function RoomOrderAt101() As String
+        GuestAt101()
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
         K.ComboServiceType.SelectedIndex = 1

@@ -172,8 +172,8 @@ Public Class StoresBanquetJobsTests
         B.Close()
     End Sub
 
-    <Fact>
-    Public Sub TwoBookingsInTwoHallsAreListedAndOneIsCancelled()
+    ' The main window shown, the halls entered and two weddings booked, in halls A and B.
+    Private Function TwoBookings() As HMSMain
         Dim M As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
         Main = M
         M.Show()
@@ -182,6 +182,12 @@ Public Class StoresBanquetJobsTests
         Masters(M)
         Book(M, "HALL A", "RAJ WEDDING", 5)
         Book(M, "HALL B", "SEN WEDDING", 6)
+        Return M
+    End Function
+
+    <Fact>
+    Public Sub TwoBookingsInTwoHallsAreListedAndOneIsCancelled()
+        Dim M As HMSMain = TwoBookings()
         Assert.Equal(2, CInt(Harness.Scalar("select count(*) from banquet")))
         Dim Reg = Open(Of Frm_BnqReg)(M.ToolStripMenuItem15)
         Assert.Equal({"Raj Wedding", "Sen Wedding"}, Reg.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) CStr(Row.Cells("Guest Name").Value)).ToArray)
@@ -206,14 +212,7 @@ Public Class StoresBanquetJobsTests
     ' in its own column. The project has no banquet billing screen, so the two bookings are billed by their rows.
     <Fact>
     Public Sub CollectionReportMIS2ListsEachBanquetBillOnceInItsColumn()
-        Dim M As HMSMain = DalvaRen.net.My.MyProject.Forms.HMSMain
-        Main = M
-        M.Show()
-        Application.DoEvents()
-        M.Starttimers(False)
-        Masters(M)
-        Book(M, "HALL A", "RAJ WEDDING", 5)
-        Book(M, "HALL B", "SEN WEDDING", 6)
+        Dim M As HMSMain = TwoBookings()
         Harness.Scalar("update banquet set billdate=getdate(),billamount=20000,mop=case when name='RAJ WEDDING' then 1 else 6 end")
         Dim F = Open(Of frm_mis2)(M.BCollectionReportMIS2ToolStripMenuItem)
         F.ButtonGenerate.PerformClick()
