@@ -147,14 +147,7 @@ Public Class ControlTests
     <Fact>
     Public Sub MyDGV_NumOnly_PeriodKeysPassAndDeleteIsNoPeriod()
         Using F As New Form
-            Dim G As New MyDGV
-            F.Controls.Add(G)
-            F.Show()
-            G.Columns.Add("amt", "amt")
-            G.Rows.Add("1.5")
-            G.CurrentCell = G.Rows(0).Cells(0)
-            G.NumOnly = 1
-            G.DecLen = 2
+            Dim G As MyDGV = NumericGrid(F, "1.5")
             Assert.True(Passes(G, Keys.Delete))
             G.Rows(0).Cells(0).Value = "1"
             Assert.True(Passes(G, Keys.OemPeriod))
@@ -162,6 +155,19 @@ Public Class ControlTests
             Assert.False(Passes(G, Keys.A))
         End Using
     End Sub
+
+    ' A grid on the shown form F, its one cell holding Value and current, with the numeric filter on and two decimals.
+    Private Shared Function NumericGrid(ByVal F As Form, ByVal Value As String) As MyDGV
+        Dim G As New MyDGV
+        F.Controls.Add(G)
+        F.Show()
+        G.Columns.Add("amt", "amt")
+        G.Rows.Add(Value)
+        G.CurrentCell = G.Rows(0).Cells(0)
+        G.NumOnly = 1
+        G.DecLen = 2
+        Return G
+    End Function
 
     ' Whether the key K pressed in the grid G reaches it.
     Private Shared Function Passes(ByVal G As MyDGV, ByVal K As Keys) As Boolean
@@ -175,14 +181,7 @@ Public Class ControlTests
     <Fact>
     Public Sub MyDGV_NumOnly_DigitRefusedOnceTheTypedTextHasDecLenDecimals()
         Using F As New Form
-            Dim G As New MyDGV
-            F.Controls.Add(G)
-            F.Show()
-            G.Columns.Add("amt", "amt")
-            G.Rows.Add("1")
-            G.CurrentCell = G.Rows(0).Cells(0)
-            G.NumOnly = 1
-            G.DecLen = 2
+            Dim G As MyDGV = NumericGrid(F, "1")
             G.BeginEdit(False)
             G.EditingControl.Text = "1.2"
             Assert.True(Passes(G, Keys.D3))
