@@ -45,7 +45,7 @@ Partial Module Module4
             Case 3
                 bhist = GetDR("select * from banquet where Ctrlno=" & mcno)
                 COT = GetDR("select *  from banqmaster where bnqno=" & bhist!bnqno)
-                gstbno = GetDR("select bno=dbo.getgstbillnoservice(" & COT!company & "," & bhist!billno & "," & bhist!billdate & ", 3 ," & bhist!bnqno & ")")
+                gstbno = GetDR("select bno=dbo.getgstbillnoservice(" & COT!company & "," & bhist!billno & ",'" & Format(bhist!billdate, "dd MMM yyyy") & "', 3 ," & bhist!bnqno & ")")
                 Jsontopost = "docTYPE=INV&docNumber=" & gstbno!BNO & "&docDate=" & Format(bhist!Edof, "dd/MM/yyyy")
                 ' For banquets the key is the control number passed in, which matches
                 ' banquet.ctrlno.

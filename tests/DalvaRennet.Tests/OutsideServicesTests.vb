@@ -72,12 +72,16 @@ Public Class OutsideServicesTests
         Assert.Equal("Y", Harness.Scalar("select inetsmssent from guest where gno=7"))
     End Sub
 
+    ' Company 1's e-invoice credentials for the test API (cno 1) and its QR service (cno 3).
+    Private Const EInvoiceHeaders As String =
+        "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,1,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','','') " &
+        "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,3,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','text','qr') "
+
     <Fact>
     Public Sub EInvoiceForARestaurantBillStoresItsIrnAndQrAndACancelClearsIt()
         Harness.Scalar("insert into outlet (code,channel,company,billprefix) values (3,2,1,'R') insert into restco (channel,company) values (2,1) " &
             "insert into kithist1 (bno,outlet,txndt) values (42,3,'2026-12-10') update einvoiceaccess set access=1 where company=1 " &
-            "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,1,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','','') " &
-            "insert into einvoiceheader (company,cno,gstin,source,username,password,customerid,apiid,apisecret,encryption,format,type) values (1,3,'32AAACH1234K1Z5','ERP','u','p','c','a','s','N','text','qr')")
+            EInvoiceHeaders)
         einvoiceaccess = 1 : E_INVOICECOMPANY = 1 : m_Company = 1
         CreateRequest(42, 1)
         Dim Irn = BitConverter.ToString(Security.Cryptography.SHA256.Create.ComputeHash(Text.Encoding.UTF8.GetBytes("32AAACH1234K1Z52026INVR42"))).Replace("-", "").ToLower
@@ -107,6 +111,17 @@ Public Class OutsideServicesTests
         CreateEinvoiceSERVICEA(44)
         Assert.Contains("No e-invoice template for 0 lines", Harness.Messages)
         Assert.Equal("", CStr(Harness.Scalar("select einvoice from kithist1 where bno=44")).Trim)
+    End Sub
+
+    ' A banquet bill's request finds its GST bill number by the bill's date (here with the time it was billed), and stores the IRN it gets back.
+    <Fact>
+    Public Sub EInvoiceForABanquetBillStoresItsIrn()
+        Harness.Scalar("insert into banqmaster (bnqno,company) values ('5',1) insert into banquet (bnqno,billno,billdate,edof) values (5,61,'2026-12-10 18:30','2026-12-10') " &
+            "update einvoiceaccess set access=1 where company=1 " & EInvoiceHeaders)
+        einvoiceaccess = 1 : E_INVOICECOMPANY = 1 : m_Company = 1
+        CreateRequest(CInt(Harness.Scalar("select ctrlno from banquet where billno=61")), 3)
+        Assert.Equal("Y", Harness.Scalar("select einvoice from banquet where billno=61"))
+        Assert.Equal(1, Harness.Scalar("select count(*) from banquetirn"))
     End Sub
 
     ' The e-invoice service's password and API secret are case-sensitive: E-invoice Header Editing keeps them as typed.
