@@ -101,6 +101,10 @@ Partial Module Module4
                 Jsontopost = System.IO.File.ReadAllText(Application.StartupPath & "\json4.json")
             ElseIf mnocount = 5 Then
                 Jsontopost = System.IO.File.ReadAllText(Application.StartupPath & "\json5.json")
+            ElseIf mnocount > 5 And mnocount <= 20 Then
+                Jsontopost = System.IO.File.ReadAllText(Application.StartupPath & "\json" & mnocount & ".json")
+            Else
+                MsgBox("No e-invoice template for " & mnocount & " lines") : Exit Sub
             End If
 
             For k = 1 To mnocount

@@ -124,6 +124,30 @@ Public Class OutsideServicesTests
         Assert.Equal(1, Harness.Scalar("select count(*) from banquetirn"))
     End Sub
 
+    ' A room bill has an e-invoice line for each rate: one with no line is refused, and six rates go out on six lines.
+    <Fact>
+    Public Sub EInvoiceForARoomBillHasALineForEachRate()
+        Harness.Scalar("update einvoiceaccess set access=1 where company=1 update company set gstin='32AAACH1234K1Z5' where company=1 " & EInvoiceHeaders &
+            "insert into guest (gno,brno,name,txncat,co_date,gstin) values (71,9,'ANIL MENON','B2B','2026-12-10','32AAACA1111K1Z5') " &
+            "insert into billhist1 (brno,split,company,bno,cno,txndt) values ('9','N',1,'15',81,'2026-12-10')")
+        User.OneTime = True
+        G_CO_GNo = 71 : E_INVOICESPLIT = "N" : E_INVOICECOMPANY = 1 : m_Company = 1
+        CreateEinvoice(0)
+        Assert.Contains("No e-invoice template for 0 lines", Harness.Messages)
+        For R = 1 To 6
+            Harness.Scalar("insert into billhist (cno,rent,lrate) values (81," & 1000 + R * 100 & ",12)")
+        Next
+        ' The six-line template ships beside the program (the build copies it beside this test); the program's folder here is the runner's.
+        Dim Template = IO.Path.Combine(Application.StartupPath, "json6.json")
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(OutsideServicesTests).Assembly.Location), "json6.json"), Template, True)
+        CreateEinvoice(0)
+        IO.File.Delete(Template)
+        Dim Posted = CStr(Harness.Scalar("select jsontext from jsontopost where gcno=81"))
+        Assert.Contains("""SlNo"":""6""", Posted)
+        Assert.DoesNotContain("SLNOSLNOSLNO", Posted)
+        Assert.Equal(1, Harness.Scalar("select count(*) from billhistirn where cno=81"))
+    End Sub
+
     ' The e-invoice service's password and API secret are case-sensitive: E-invoice Header Editing keeps them as typed.
     <Fact>
     Public Sub EInvoiceHeaderKeepsThePasswordAndApiSecretAsTyped()
