@@ -203,8 +203,7 @@ Partial Public Module Module1
                         Dim stFootPict As New MemoryStream(bArr)
                         FootPic(rslogo!Company) = Image.FromStream(stFootPict)
 
-                        stLogoPict.Dispose() ' Must dispose of stream. 
-                        stFootPict.Dispose() ' Must dispose of stream. 
+                        ' The streams stay open: an image read from a stream needs it for the image's life.
 
                     Catch ex As Exception
 
