@@ -435,7 +435,7 @@ Module ModuleJALLELIN
                 .BCC = bcc
                 .Subject = subject
 
-                .AddAttachment(attachment)
+                If attachment <> "" Then .AddAttachment(attachment)
                 If Not isHtml Then
                     .TextBody = body
                 Else
