@@ -627,8 +627,7 @@ Module ModuleJALLELIN
         Dim cn, [CSTR] As String
         Dim da As SqlClient.SqlDataAdapter
         If ConnStringGroup = "org" Then
-            CnString = "Server=" & "devhost.example\mssqlserver01;Database=" & Database & ";User ID=" & DatabaseUser & ";Password=" & DatabasePassword & ";Trusted_Connection=False;"
-            [CSTR] = CnString
+            [CSTR] = "Server=" & "devhost.example\mssqlserver01;Database=" & Database & ";User ID=" & DatabaseUser & ";Password=" & DatabasePassword & ";Trusted_Connection=False;"
         Else
             [CSTR] = ConnStringGroup
         End If

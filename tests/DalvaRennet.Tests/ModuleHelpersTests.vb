@@ -70,4 +70,18 @@ Public Class ModuleHelpersTests
         Scalar("update company set gstin=null where company=1 insert into companylic (company,fromdate,lic1) values (1,'1 Apr 2024','32AAAAA1111A1Z1')")
         Assert.Equal("32AAAAA1111A1Z1", GETLIC(1, Now))
     End Sub
+
+    ' ExecuteSQLDs2 reads from its own server for the default group and leaves the suite's connection for later queries.
+    <Fact>
+    Public Sub ExecuteSQLDs2_LeavesTheSuitesConnectionStringAlone()
+        Dim Old As String = CnString, OldTimeOut As Integer = ConnectionTimeOut
+        ConnectionTimeOut = 15
+        Try
+            ExecuteSQLDs2(New DataSet, "select 1 x", "1", 15, 1)
+            Assert.Equal(Old, CnString)
+        Finally
+            CnString = Old
+            ConnectionTimeOut = OldTimeOut
+        End Try
+    End Sub
 End Class
