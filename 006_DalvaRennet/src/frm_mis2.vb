@@ -64,8 +64,9 @@ Public Class frm_mis2
              "(SELECT BANQUET.NAME,BANQUET.BNQNO,BANQUET.CTRLNO,BILLDATE,BANQUET.MOP,BILLAMOUNT  - ISNULL((SELECT SUM(AMOUNT) FROM BANQADV WHERE BANQADV.BNQCTRLNO=BANQUET.CTRLNO),0) BILLAMOUNT FROM BANQUET WHERE datediff(d,'1/1/2000',billdate)  between  datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "') and bnqno in  (select bnqno from banqmaster where company=" & mCompany & " )) AS BANQUET group by BANQUET.CTRLNO"
 
         ' Travel desk rows are grouped by final date, and the bill formula depends on the value
-        ' dbo.ttsttype returns.
-        SQL = SQL & " union select 6,'TRAVELDESK',datediff(d,'1/1/2000',billdate),min(name),min(billdate),min(chlno),cash=sum(case when chalan.MOP=0 then billamount else 0 end) ,rs=sum(case when chalan.MOP=2 then billamount else 0 end) ,gl=sum(case when chalan.MOP=3 then billamount else 0 end) ,br=sum(case when chalan.MOP=6 then billamount else 0 end) ,cr=sum(case when chalan.MOP=1 then billamount else 0 end) ,comp=sum(case when chalan.MOP=6 then billamount else 0 end) from " & _
+        ' dbo.ttsttype returns. Travel desk mop codes are those the ticketing chalan saves (0 cash,
+        ' 1 travel agent, on account as a bill receivable, 2 GL), and 6 is complimentary.
+        SQL = SQL & " union select 6,'TRAVELDESK',datediff(d,'1/1/2000',billdate),min(name),min(billdate),min(chlno),cash=sum(case when chalan.MOP=0 then billamount else 0 end) ,cr=0 ,br=sum(case when chalan.MOP=1 then billamount else 0 end) ,gl=sum(case when chalan.MOP=2 then billamount else 0 end) ,rs=0 ,comp=sum(case when chalan.MOP=6 then billamount else 0 end) from " & _
                 "(select mop,name,finaldate billdate,chlno,billamount=case when dbo.ttsttype(outlet,stype)=0 then finalbasic+otherchgs-discount+finalbata else finalbasic+otherchgs+finalbata-(finalbasic_t+finalbata_t+discount) end + finaltax from chalan where datediff(d,'1/1/2000',finaldate) between   datediff(d,'1/1/2000','" & tdt & "') and datediff(d,'1/1/2000','" & tdt1 & "')" & _
                 " and outlet in (select outlet from toutlet where company=" & mCompany & "))  chalan group by billdate"
 

@@ -208,15 +208,19 @@ Public Class StoresBanquetJobsTests
         Assert.Equal({"Raj Wedding"}, Reg.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) CStr(Row.Cells("Guest Name").Value)).ToArray)
     End Sub
 
-    ' "B - Collection Report MIS2" lists a banquet billed today by card and one billed complimentary (mode 6), each once,
-    ' in its own column. The project has no banquet billing screen, so the two bookings are billed by their rows.
+    ' "B - Collection Report MIS2" lists a banquet billed today by card and one billed complimentary (mode 6), and travel
+    ' desk tickets closed today through an agent (mode 1) and to a GL account (mode 2), each once, in its own column. The
+    ' project has no banquet billing or chalan closing screen, so the bookings are billed and the chalans closed by their rows.
     <Fact>
-    Public Sub CollectionReportMIS2ListsEachBanquetBillOnceInItsColumn()
+    Public Sub CollectionReportMIS2ListsEachBanquetBillAndTravelDeskChalanOnceInItsColumn()
         Dim M As HMSMain = TwoBookings()
-        Harness.Scalar("update banquet set billdate=getdate(),billamount=20000,mop=case when name='RAJ WEDDING' then 1 else 6 end")
+        Harness.Scalar("update banquet set billdate=getdate(),billamount=20000,mop=case when name='RAJ WEDDING' then 1 else 6 end " &
+            "insert into chalan (outlet,chlno,name,mop,stype,finalbasic,finaldate) values (1,1,'ANIL KUMAR',1,'2',4000,'" & Format(Today.AddHours(9), "dd MMM yyyy HH:mm") & "') " &
+            "insert into chalan (outlet,chlno,name,mop,stype,finalbasic,finaldate) values (1,2,'BINA DAS',2,'2',3000,'" & Format(Today.AddHours(10), "dd MMM yyyy HH:mm") & "')")
         Dim F = Open(Of frm_mis2)(M.BCollectionReportMIS2ToolStripMenuItem)
         F.ButtonGenerate.PerformClick()
-        Assert.Equal({"BANQUET|0.00|20000.00|0.00|0.00|0.00|0.00", "BANQUET|0.00|0.00|0.00|0.00|0.00|20000.00", "|0.00|20000.00|0.00|0.00|0.00|20000.00"},
+        Assert.Equal({"BANQUET|0.00|20000.00|0.00|0.00|0.00|0.00", "BANQUET|0.00|0.00|0.00|0.00|0.00|20000.00", "TRAVELDESK|0.00|0.00|4000.00|0.00|0.00|0.00",
+                      "TRAVELDESK|0.00|0.00|0.00|3000.00|0.00|0.00", "|0.00|20000.00|4000.00|3000.00|0.00|20000.00"},
                      F.DGV1.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) String.Join("|", {"TYPE", "cash", "creditcard", "billrec", "glac", "roomac", "complimentary"}.Select(Function(C) Convert.ToString(Row.Cells(C).FormattedValue).Trim))).ToArray)
     End Sub
 End Class
