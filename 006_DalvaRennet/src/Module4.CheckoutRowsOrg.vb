@@ -264,7 +264,9 @@ Partial Module Module4
                             StrArr(X)(18) = Format(dr1.Item("rno"), "#0")
                         End If
 
-                        If StrArr(X)(0) = CIDate And G_FirstHalf = "Y" And X = 0 Then StrArr(X)(1) = G_HalfRent
+                        ' The first row gets half rent when it is the early arrival's night, the day before
+                        ' check-in, and G_FirstHalf is Y.
+                        If DateDiff(DateInterval.Day, CDate(StrArr(X)(0)), SaveCIDate) = 1 And G_FirstHalf = "Y" And X = 0 Then StrArr(X)(1) = G_HalfRent
 
                         ' The last real row gets half rent when it falls on the checkout day and
                         ' G_SecondHalf is Y.

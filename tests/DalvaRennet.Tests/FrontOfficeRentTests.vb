@@ -48,6 +48,26 @@ Public Class FrontOfficeRentTests
         Assert.Equal(Days.Sum(Function(D) CDec(D(1))), CDec(Harness.Scalar("select total1 from billhist1")))
     End Sub
 
+    ' With the first-half rule on, a guest who came at 06:00 two days ago and whose rent changed today (so has GRENT rows)
+    ' gets the half rent on the early arrival's night, the day before check-in, and full rent on the check-in day.
+    <Fact>
+    Public Sub FirstHalfRentIsKeptOnTheEarlyArrivalsNightWithRentSegments()
+        EnterRooms()
+        QuickCheckIn("101", "RAVI KUMAR")
+        Dim CI As Date = Now.Date.AddDays(-2).AddHours(6)
+        OccupancyTests.AnswerInputBox(Format(CI, "dd MMM yyyy HH:mm"))
+        ChartAt("101").ChangeTheCheckInDateToolStripMenuItem.PerformClick()
+        OccupancyTests.AnswerInputBox("2500")
+        ChartAt("101").ChangeInRentDuringTheStayToolStripMenuItem.PerformClick()
+        G_FirstHalf = "Y" : G_HalfRent = 700
+        Try
+            Dim Rows As Object() = ChkOut1by1ORG(Harness.Scalar("select gno from guest where rno=101"), 2, 0)
+            Assert.Equal(Format(CI.AddDays(-1), "dd MMM yyyy") & " 700 1500", Rows(0)(0) & " " & Val(Rows(0)(1)) & " " & Val(Rows(1)(1)))
+        Finally
+            G_FirstHalf = Nothing : G_HalfRent = 0
+        End Try
+    End Sub
+
     ' Item 2: with RACK's first period ended yesterday and one from today at 2200 for room 101 (Rent Period Table),
     ' Quick Check-In offers 2200.
     <Fact>
