@@ -269,6 +269,8 @@ EndFunct:
                     ''End kot Print
                 End If
             Catch ex As Exception
+                Print.Close()
+                MsgBox(ex.Message)
             Finally
                 If rd1 IsNot Nothing Then rd1.Close()
                 If rd2 IsNot Nothing Then rd2.Close()

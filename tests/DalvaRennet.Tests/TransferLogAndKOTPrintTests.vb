@@ -74,4 +74,12 @@ Public Class TransferLogAndKOTPrintTests
         Assert.Matches("TOMATO SOUP +2", Printed)
         Assert.Matches("LIME SODA +1", Printed)
     End Sub
+
+    ' The DMP KOT print of a bill whose lines are missing says so instead of printing nothing without a word.
+    <Fact>
+    Public Sub TheDmpKOTPrintOfABillWithNoLinesSaysSo()
+        Harness.Scalar("insert into kithist1 (bno,outlet,txndt) values (42,1,getdate())")
+        printdmpkot(42)
+        Assert.Contains("1-Data not available", Harness.Messages)
+    End Sub
 End Class
