@@ -93,7 +93,8 @@ Public Class MyDGV
                         'For numeric
                         keyData = CType(Nothing, Keys)
                     End If
-                    If InStr(GiveNullLIB(IIf(IsNothing(Me.CurrentCell.EditedFormattedValue), "", Me.CurrentCell.EditedFormattedValue), "").ToString, ".") <> 0 Then
+                    ' With no current cell, as in an empty grid, there is no typed text to check.
+                    If Not IsNothing(Me.CurrentCell) AndAlso InStr(GiveNullLIB(IIf(IsNothing(Me.CurrentCell.EditedFormattedValue), "", Me.CurrentCell.EditedFormattedValue), "").ToString, ".") <> 0 Then
                         If KeyChar = "." Then
                             'Input period after a period has been input.
                             keyData = CType(Nothing, Keys)

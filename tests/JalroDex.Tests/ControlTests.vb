@@ -190,6 +190,17 @@ Public Class ControlTests
         End Using
     End Sub
 
+    ' With no current cell (the rows cleared), the filter still refuses a letter and passes a digit.
+    <Fact>
+    Public Sub MyDGV_NumOnly_NoCurrentCell_KeyIsStillFiltered()
+        Using F As New Form
+            Dim G As MyDGV = NumericGrid(F, "1")
+            G.Rows.Clear()
+            Assert.False(Passes(G, Keys.A))
+            Assert.True(Passes(G, Keys.D1))
+        End Using
+    End Sub
+
     ' Frm_EditKOT sets CRName from the stored bill and then calls ReSetValues; in room mode it is the free-food flag.
     <Fact>
     Public Sub KITPayment_ReSetValues_RestoresStoredFreeFoodFlag()
