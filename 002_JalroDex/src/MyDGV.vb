@@ -136,9 +136,10 @@ Public Class MyDGV
 
         ' Just key pressed is Enter.
         If keyData = Keys.Enter Then
-            If Me.EditMode <> DataGridViewEditMode.EditOnEnter Then
-                ' Needs a current cell. Enter anywhere but the last cell of the last row becomes
-                ' Tab so focus moves on; there Enter passes unchanged.
+            If Me.EditMode <> DataGridViewEditMode.EditOnEnter AndAlso Not IsNothing(Me.CurrentCell) Then
+                ' With no current cell, as in an empty grid, Enter passes unchanged and no cell is
+                ' left. Enter anywhere but the last cell of the last row becomes Tab so focus moves
+                ' on; there Enter passes unchanged.
                 If Me.CurrentCell.ColumnIndex = Me.ColumnCount - 1 And Me.CurrentRow.Index = Me.Rows.Count - 1 Then
                     keyData = keyData
                 Else
