@@ -314,7 +314,7 @@ Public Class Frm_AgeAnalysis
     ''' balance1 sums the glprimld balances of all linked accounts for each company's latest FY.
     ''' </summary>
     Sub CollectiveduesNEW()
-        PrintSQL = "select  sno=0,[Title of the Account]=upper(cgp_desc),asset [S/O],[O/s Balance]=convert(varchar(20),cast(case when balance1 >=0 then balance1 else -balance1 end as numeric(18,2)))  + case when balance1 >=0 then ' Cr' else ' Dr' end, " & _
+        PrintSQL1 = "select  sno=0,[Title of the Account]=upper(cgp_desc),asset [S/O],[O/s Balance]=convert(varchar(20),cast(case when balance1 >=0 then balance1 else -balance1 end as numeric(18,2)))  + case when balance1 >=0 then ' Cr' else ' Dr' end, " & _
                " [Balance on Account]=cast(cr as numeric(18,2) ), " & _
                "[Less than 30 Days]=cast(d30 as numeric(18,2)),[Between 31 to 60 days]=cast(d60 as numeric(18,2)) ,[Between 61 to 90 days]=cast(d90 as numeric(18,2)) ,[above 91 days]=cast(a90 as numeric(18,2))  ,[Total Bill Amount]=cast(tb as numeric(18,2)), " & _
                "[Balance o/s after adjusting On Ac Bal] = case when (tb-cr) >=0 then convert(varchar(20),tb-cr) + ' Cr' else convert(varchar(20),abs(tb-cr)) + ' Dr' end ,linkid,balance1 " & _
@@ -328,8 +328,8 @@ Public Class Frm_AgeAnalysis
         ' DoEvents lets the wait cursor show before the long query blocks the UI thread.
         Cursor = Cursors.WaitCursor
         Application.DoEvents()
-        CRYSQL = PrintSQL
-        ExecuteSQLDs(DS, PrintSQL, "dgv2", 10000000, 0, "org")
+        CRYSQL = PrintSQL1
+        ExecuteSQLDs(DS, PrintSQL1, "dgv2", 10000000, 0, "org")
         Cursor = Cursors.Default
         Application.DoEvents()
 
@@ -398,7 +398,7 @@ Public Class Frm_AgeAnalysis
 
         SQL = SQL & " FROM (" & SQL1 & ") a where balance1 <> 0 or total<>0 order by cgp_desc"
         CRYSQL = SQL
-        PrintSQL = SQL
+        PrintSQL1 = SQL
 
         ExecuteSQLDs(DS, SQL, "dgv2", 10000000, 0, "org")
         If DS.Tables("DGV2").Rows.Count > 0 Then

@@ -188,6 +188,12 @@ Public Class AccountsReportsTests
         F.ButtonRefresh.PerformClick()
         Dim R As DataGridViewRow = F.DGV1.Rows.Cast(Of DataGridViewRow).Single(Function(X) "" & X.Cells("TITLE OF THE ACCOUNT").Value = "CITY TOURS")
         Assert.Equal({5000D, 3000D, 0D, 2000D}, {"LESS THAN 30 DAYS", "Between 31 to 60 days", "Between 61 to 90 days", "above 91 days"}.Select(Function(C) CDec(R.Cells(C).Value)).ToArray)
+        ' The consolidated view, opened and closed, leaves the main grid's Print its own query.
+        Dim PrintSQL As Reflection.FieldInfo = GetType(Frm_AgeAnalysis).GetField("PrintSQL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim Before As String = PrintSQL.GetValue(F)
+        F.ButtonCollective.PerformClick()
+        F.ButtonClose.PerformClick()
+        Assert.Equal(Before, PrintSQL.GetValue(F))
     End Sub
 
     ' A right-click on a bill-to-bill debtor clears its travel desk's on-account balance (no screen writes tdmaster or an
