@@ -3,6 +3,7 @@ Imports JalroDex.Class1
 Public Class Frm_TA_RentSetting
     Dim DS As New DataSet
     Dim Starting As Boolean
+    Dim EditCtrlNo As Object
     Private Sub ButtonClose_Click(sender As System.Object, e As System.EventArgs) Handles ButtonClose.Click
         Me.Close()
     End Sub
@@ -159,6 +160,7 @@ Public Class Frm_TA_RentSetting
         Me.ButtonRefresh.Enabled = False
         Me.CB_RoomType.Enabled = True
         Me.CB_RoomType.SelectedValue = Me.DGV2.CurrentRow.Cells("roomtype").Value
+        EditCtrlNo = Me.DGV2.CurrentRow.Cells("ctrlno").Value
         Me.TBrateSingle.Text = Me.DGV2.CurrentRow.Cells("ratesingle").Value
         Me.TBRateDouble.Text = Me.DGV2.CurrentRow.Cells("ratedouble").Value
         Me.TBExBed.Text = Me.DGV2.CurrentRow.Cells("extrabed").Value
@@ -172,8 +174,8 @@ Public Class Frm_TA_RentSetting
         Me.TBRateSingle1.Enabled = True
         Me.TBRateDouble1.Enabled = True
         Me.TBExBed1.Enabled = True
-        ' DGV2 stays disabled while editing, so its current row remains the one BUpdate writes
-        ' back by ctrlno.
+        ' DGV2 stays disabled while editing, but a food plan, hotel, city or outlet change
+        ' reloads it, so BUpdate writes back by the ctrlno kept above, not its current row.
         Me.DGV2.Enabled = False
         Me.CB_RoomType.Focus()
 
@@ -181,7 +183,7 @@ Public Class Frm_TA_RentSetting
     Public Sub BUpdate()
         ' Only the six rates are written. The row keeps its stored room type, food plan and
         ' period.
-        ExecuteSQL("update ta_rentperiod set ratesingle=" & Val(Me.TBrateSingle.Text) & ",ratedouble=" & Val(Me.TBRateDouble.Text) & ",extrabed=" & Val(Me.TBExBed.Text) & ",ratesingle1=" & Val(Me.TBrateSingle1.Text) & ",ratedouble1=" & Val(Me.TBRateDouble1.Text) & ",extrabed1=" & Val(Me.TBExBed1.Text) & " where ctrlno=" & Me.DGV2.CurrentRow.Cells("ctrlno").Value, 0, 999999999, "org")
+        ExecuteSQL("update ta_rentperiod set ratesingle=" & Val(Me.TBrateSingle.Text) & ",ratedouble=" & Val(Me.TBRateDouble.Text) & ",extrabed=" & Val(Me.TBExBed.Text) & ",ratesingle1=" & Val(Me.TBrateSingle1.Text) & ",ratedouble1=" & Val(Me.TBRateDouble1.Text) & ",extrabed1=" & Val(Me.TBExBed1.Text) & " where ctrlno=" & EditCtrlNo, 0, 999999999, "org")
 
         BRefresh()
         BCancel()

@@ -106,4 +106,21 @@ Public Class TravelHotelsMastersTests
         R.ButtonSave.PerformClick()
         Assert.Equal(0, CInt(Harness.Scalar("select count(*) from ta_rentperiod")))
     End Sub
+
+    ' A food plan chosen while a rent is open for editing: Update writes the rent that was opened, not one of the other plan.
+    <Fact>
+    Public Sub UpdateWritesTheRentOpenedAfterTheFoodPlanIsChanged()
+        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0) " &
+            "insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP') " &
+            "insert into gfoodplan (plantype,name) values (2,'MAP') insert into ta_roomtype (hotelno,roomtype) select ctrlno,'DELUXE' from ta_hotel " &
+            "insert into ta_rentperiod (tableno,roomtype,foodplan,ratesingle) select p.ctrlno,r.ctrlno,f.plantype,1000*f.plantype from ta_rateperiod p,ta_roomtype r,gfoodplan f")
+        Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
+        LoadForm(R)
+        R.GetHotels()
+        R.ButtonEdit.PerformClick()
+        R.CB_Foodplan.SelectedIndex = R.CB_Foodplan.FindStringExact("MAP")
+        R.TBRateSingle.Text = "1500"
+        R.ButtonUpdate.PerformClick()
+        Assert.Equal({1500D, 2000D}, {1, 2}.Select(Function(P) CDec(Harness.Scalar("select ratesingle from ta_rentperiod where foodplan=" & P))).ToArray)
+    End Sub
 End Class
