@@ -8,7 +8,7 @@ Public Class FrmGuestSet1
     Dim EditMode As String
     Dim RentEdit As Boolean
     Sub FillDGV()
-        On Error Resume Next
+        On Error GoTo ErrFillDGV
         ' Binding the food plan combo during Load fires SelectedIndexChanged, so this guard stops
         ' any query until Edit Rent Setting is clicked.
         If Not (RentEdit) Then Exit Sub
@@ -30,7 +30,7 @@ Public Class FrmGuestSet1
             DGV1.Rows.Clear()
             ' The left join gives one row per wing, so YES or NO reflects only whether the first
             ' wing by description has a stored rate.
-            Me.Label4.Text = IIf(IsDBNull(rs("roomtype")), "NO", "YES")
+            If YesNo Then Me.Label4.Text = IIf(IsDBNull(rs("roomtype")), "NO", "YES")
             If YesNo Then
                 ComboBox1.SelectedIndex = GiveNull(rs("renttype"), 0, 0)
                 Do Until YesNo = False
@@ -77,8 +77,11 @@ Public Class FrmGuestSet1
 
         ' This widens column 0 from the 100 set at Load.
         DGV1.Columns(0).Width = 200
-
-
+        Exit Sub
+ErrFillDGV:
+        ' A failed query leaves the grid unread, so the edit is closed before a save can write it.
+        MsgBox(Err.Description)
+        ButtonCancelEdit_Click(ButtonCancelEdit, EventArgs.Empty)
     End Sub
 
 
@@ -153,6 +156,8 @@ Public Class FrmGuestSet1
         ' This must be set before FillDGV, which exits while RentEdit is False.
         RentEdit = True
         FillDGV()
+        ' FillDGV clears it again, through Cancel, when its query fails.
+        If Not (RentEdit) Then Exit Sub
         PbList1.Enabled = False
         ButtonEditRentSetting.Enabled = False
         GroupBox3.Text = "Rent Setting : " & PbList1.LSTWords.Text.Trim
