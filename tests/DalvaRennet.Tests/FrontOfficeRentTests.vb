@@ -28,12 +28,8 @@ Public Class FrontOfficeRentTests
         C.datetimepicker12Noon.Value = Now.Date.AddHours(Now.AddHours(If(Now.Hour < 12, 12, -11)).Hour)
         C.ButtonUpdate.PerformClick()
         C.Close()
-        QuickCheckIn("101", "RAVI KUMAR")
         Dim CI As Date = Now.Date.AddDays(-3).AddHours(14)
-        OccupancyTests.AnswerInputBox(Format(CI, "dd MMM yyyy HH:mm"))
-        ChartAt("101").ChangeTheCheckInDateToolStripMenuItem.PerformClick()
-        OccupancyTests.AnswerInputBox("2500")
-        ChartAt("101").ChangeInRentDuringTheStayToolStripMenuItem.PerformClick()
+        StayFromWithRentChangedToday(CI)
         Main.MISReportsToolStripMenuItem.PerformClick()
         Dim F = Application.OpenForms.OfType(Of Frm_MIS).Single
         F.DateTimePicker1.Value = CI.Date
@@ -48,17 +44,23 @@ Public Class FrontOfficeRentTests
         Assert.Equal(Days.Sum(Function(D) CDec(D(1))), CDec(Harness.Scalar("select total1 from billhist1")))
     End Sub
 
+    ' RAVI KUMAR checked in to 101 at the time given (Quick Check-In, then the chart's "Change the check-in date"), his rent
+    ' changed to 2500 today ("Change in rent during the stay").
+    Private Sub StayFromWithRentChangedToday(ByVal CI As Date)
+        QuickCheckIn("101", "RAVI KUMAR")
+        OccupancyTests.AnswerInputBox(Format(CI, "dd MMM yyyy HH:mm"))
+        ChartAt("101").ChangeTheCheckInDateToolStripMenuItem.PerformClick()
+        OccupancyTests.AnswerInputBox("2500")
+        ChartAt("101").ChangeInRentDuringTheStayToolStripMenuItem.PerformClick()
+    End Sub
+
     ' With the first-half rule on, a guest who came at 06:00 two days ago and whose rent changed today (so has GRENT rows)
     ' gets the half rent on the early arrival's night, the day before check-in, and full rent on the check-in day.
     <Fact>
     Public Sub FirstHalfRentIsKeptOnTheEarlyArrivalsNightWithRentSegments()
         EnterRooms()
-        QuickCheckIn("101", "RAVI KUMAR")
         Dim CI As Date = Now.Date.AddDays(-2).AddHours(6)
-        OccupancyTests.AnswerInputBox(Format(CI, "dd MMM yyyy HH:mm"))
-        ChartAt("101").ChangeTheCheckInDateToolStripMenuItem.PerformClick()
-        OccupancyTests.AnswerInputBox("2500")
-        ChartAt("101").ChangeInRentDuringTheStayToolStripMenuItem.PerformClick()
+        StayFromWithRentChangedToday(CI)
         G_FirstHalf = "Y" : G_HalfRent = 700
         Try
             Dim Rows As Object() = ChkOut1by1ORG(Harness.Scalar("select gno from guest where rno=101"), 2, 0)
