@@ -281,7 +281,7 @@ Public Class Frm_TouchFinal
                 Dim drtmp As DataRow
                 Dim m_PCode As Integer
                 m_PCode = G_TouchTNO
-                Dim m_ptype As Integer = 1
+                Dim m_ptype As Integer = mPendType
                 ' The coupon screen is given this outlet's pre-tax sum of qty*rate.
                 drtmp = GetDR("select sum(qty*rate) amt from currentkot " _
                & "where outlet=" & Grid3.CurrentRow.Cells("code").Value.ToString _

@@ -6,12 +6,17 @@ Imports Xunit
 Public Class TouchScreenTests
     Inherits RestaurantTest
 
-    ' Table 5 orders two soups and a soda on the touch screen and sends them to the kitchen.
-    Friend Shared Function OrderAtTable5() As Frm_TSN_Starter
+    ' Table 5 (or the room given, on Room Service) orders two soups and a soda on the touch screen and sends them to the kitchen.
+    Friend Shared Function OrderAtTable5(Optional ByVal Room As String = Nothing) As Frm_TSN_Starter
         RunningOrderTests.SetUpRestaurant()
         DalvaRen.net.My.MyProject.Forms.HMSMain.TSBTouchScreen.PerformClick()
         Dim T As Frm_TSN_Starter = DalvaRen.net.My.MyProject.Forms.Frm_TSN_Starter
-        T.LVTables.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "5").Selected = True
+        If Room Is Nothing Then
+            T.LVTables.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "5").Selected = True
+        Else
+            T.BService2.PerformClick()
+            T.LVRooms.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = Room).Selected = True
+        End If
         T.Button7.PerformClick()
         For Each Item In {Tuple.Create("TOMATO SOUP", "2"), Tuple.Create("LIME SODA", "1")}
             T.LVItems.Items.Cast(Of ListViewItem).First(Function(I) I.Text = Item.Item1).Selected = True
@@ -60,6 +65,29 @@ Public Class TouchScreenTests
         ' 211 + 60 with GST at 5 % (10.55 + 3.00) is 284.55, rounded to 285.00.
         Assert.Equal(285D, CDec(Harness.Scalar("select finalamt from kithist1")))
         Assert.Equal(13.55D, CDec(Harness.Scalar("select sum(st) from kithist")))
+    End Sub
+
+    ' A room's order on Room Service: "Add Coupon" on its bill shows the coupon screen the outlet's 211 + 60 before tax.
+    <Fact>
+    Public Sub ARoomServiceBillShowsTheCouponScreenItsAmount()
+        Harness.Scalar("insert into room (rno,rnoa,gno) values (101,'101',7)")
+        Dim T = OrderAtTable5(Room:="101")
+        Dim Shown As String = Nothing
+        T.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
+                                            F.BeginInvoke(New MethodInvoker(Sub()
+                                                                                Shown = DalvaRen.net.My.MyProject.Forms.Frm_Coupon.LabelBill.Text
+                                                                                DalvaRen.net.My.MyProject.Forms.Frm_Coupon.Close()
+                                                                            End Sub))
+                                            Try
+                                                GetType(Frm_TouchFinal).GetMethod("Grid3_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Grid3, New DataGridViewCellEventArgs(F.Grid3.Columns("addcoupon").Index, 0)})
+                                            Finally
+                                                F.Close()
+                                            End Try
+                                        End Sub))
+        T.ButtonBill.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("Bill Amount 271.00", Shown)
     End Sub
 
     ' Table 5's order is of one outlet, so one bill: printed to the bill printer set in "A-Set DMP Printers" (the printer on), it shows
