@@ -215,7 +215,7 @@ Public Class Frm_TouchFinal
                 & "where code in (select outlet from currentkot where pend_type=1 and pend_code=" & G_TouchTNO & ")"
             Else
                 SQL = "select Code,Name from outlet " _
-                & "where code in (select outlet from currentkot where pend_type=2 and pend_code=" & G_TouchTNO & ")"
+                & "where code in (select outlet from currentkot where pend_type=" & mPendType & " and pend_code=" & G_TouchTNO & ")"
             End If
             cmd.Connection = cn
             cmd.CommandText = SQL

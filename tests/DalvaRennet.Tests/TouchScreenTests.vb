@@ -90,6 +90,26 @@ Public Class TouchScreenTests
         Assert.Equal("Bill Amount 271.00", Shown)
     End Sub
 
+    ' A door delivery's bill window lists the outlets of the customer's order, for their discounts and coupons.
+    <Fact>
+    Public Sub ADoorDeliveryBillListsItsOutlets()
+        Harness.Scalar("insert into doorcust (name,phone) values ('ANIL','5550100001')")
+        Dim T = OrderAtTable5()
+        ' The order is the customer's, as Door Delivery writes it.
+        Harness.Scalar("update currentkot set pend_type=3,pend_code='" & CStr(Harness.Scalar("select max(ctrlno) from doorcust")) & "'")
+        T.BService3.PerformClick()
+        T.LVDDLY.Items(0).Selected = True
+        Dim Outlets As New List(Of String)
+        T.BeginInvoke(New MethodInvoker(Sub()
+                                            Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
+                                            Outlets.AddRange(F.Grid3.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("outletname").Value).Trim))
+                                            F.Close()
+                                        End Sub))
+        T.ButtonBill.PerformClick()
+        Application.DoEvents()
+        Assert.Equal({"RESTAURANT"}, Outlets.ToArray)
+    End Sub
+
     ' Table 5's order is of one outlet, so one bill: printed to the bill printer set in "A-Set DMP Printers" (the printer on), it shows
     ' no "Total of All Bills", which adds the bills printed before it.
     <Fact>
