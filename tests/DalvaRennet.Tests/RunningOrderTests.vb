@@ -86,10 +86,19 @@ Public Class RunningOrderTests
 
     ' An order of the table's items, picked in the item list of the grid's rows, with their quantities typed in.
     Friend Shared Function Order(ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer)) As Frm_Kitchen_KOT
+        Return Order(0, Table, Kot, Items)
+    End Function
+
+    ' As Order, of Service 0 (Table Service) or 2 (Door Delivery: Table is the customer's phone).
+    Friend Shared Function Order(ByVal Service As Integer, ByVal Table As String, ByVal Kot As String, ByVal ParamArray Items() As Tuple(Of String, Integer)) As Frm_Kitchen_KOT
         Main.ToolStripMenuItem7.PerformClick()
         Dim K As Frm_Kitchen_KOT = DalvaRen.net.My.MyProject.Forms.Frm_Kitchen_KOT
-        K.ComboServiceType.SelectedIndex = 0
-        K.TBTABLENO.txtSelection.Text = Table
+        K.ComboServiceType.SelectedIndex = Service
+        If Service = 2 Then
+            K.TXTSelection.Text = Table
+        Else
+            K.TBTABLENO.txtSelection.Text = Table
+        End If
         For I As Integer = 0 To Items.Length - 1
             If I > 0 Then K.Grid1.Rows.Add(1)
             K.Grid1.CurrentCell = K.Grid1(0, I)
@@ -351,7 +360,7 @@ Public Class RunningOrderTests
     End Sub
 
     ' A guest checked in to room 101, and the restaurant set up.
-    Private Shared Sub GuestAt101()
+    Friend Shared Sub GuestAt101()
         FrontOfficeSteps.EnterRooms()
         FrontOfficeSteps.QuickCheckIn("101", "RAVI KUMAR")
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList

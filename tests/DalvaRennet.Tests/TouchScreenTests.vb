@@ -6,16 +6,17 @@ Imports Xunit
 Public Class TouchScreenTests
     Inherits RestaurantTest
 
-    ' Table 5 (or the room given, on Room Service) orders two soups and a soda on the touch screen and sends them to the kitchen.
-    Friend Shared Function OrderAtTable5(Optional ByVal Room As String = Nothing) As Frm_TSN_Starter
-        RunningOrderTests.SetUpRestaurant()
+    ' Table 5 (or, Room101, the guest checked in to room 101, on Room Service) orders two soups and a soda on the touch screen and
+    ' sends them to the kitchen.
+    Friend Shared Function OrderAtTable5(Optional ByVal Room101 As Boolean = False) As Frm_TSN_Starter
+        If Room101 Then RunningOrderTests.GuestAt101() Else RunningOrderTests.SetUpRestaurant()
         DalvaRen.net.My.MyProject.Forms.HMSMain.TSBTouchScreen.PerformClick()
         Dim T As Frm_TSN_Starter = DalvaRen.net.My.MyProject.Forms.Frm_TSN_Starter
-        If Room Is Nothing Then
-            T.LVTables.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "5").Selected = True
-        Else
+        If Room101 Then
             T.BService2.PerformClick()
-            T.LVRooms.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = Room).Selected = True
+            T.LVRooms.Items.Cast(Of ListViewItem).First(Function(I) I.Text.Trim = "101").Selected = True
+        Else
+            T.LVTables.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "5").Selected = True
         End If
         T.Button7.PerformClick()
         For Each Item In {Tuple.Create("TOMATO SOUP", "2"), Tuple.Create("LIME SODA", "1")}
@@ -70,8 +71,7 @@ Public Class TouchScreenTests
     ' A room's order on Room Service: "Add Coupon" on its bill shows the coupon screen the outlet's 211 + 60 before tax.
     <Fact>
     Public Sub ARoomServiceBillShowsTheCouponScreenItsAmount()
-        Harness.Scalar("insert into room (rno,rnoa,gno) values (101,'101',7)")
-        Dim T = OrderAtTable5(Room:="101")
+        Dim T = OrderAtTable5(Room101:=True)
         Dim Shown As String = Nothing
         T.BeginInvoke(New MethodInvoker(Sub()
                                             Dim F As Frm_TouchFinal = DalvaRen.net.My.MyProject.Forms.Frm_TouchFinal
@@ -90,13 +90,16 @@ Public Class TouchScreenTests
         Assert.Equal("Bill Amount 271.00", Shown)
     End Sub
 
-    ' A door delivery's bill window lists the outlets of the customer's order, for their discounts and coupons.
+    ' The customer whom the restaurant window's start enters orders a soup for door delivery in "3-Running Orders": his bill
+    ' window on the touch screen lists the outlets of his order, for their discounts and coupons.
     <Fact>
     Public Sub ADoorDeliveryBillListsItsOutlets()
-        Harness.Scalar("insert into doorcust (name,phone) values ('ANIL','5550100001')")
-        Dim T = OrderAtTable5()
-        ' The order is the customer's, as Door Delivery writes it.
-        Harness.Scalar("update currentkot set pend_type=3,pend_code='" & CStr(Harness.Scalar("select max(ctrlno) from doorcust")) & "'")
+        RunningOrderTests.SetUpRestaurant()
+        Dim Main As RMSMain = DalvaRen.net.My.MyProject.Forms.RMSMain
+        GetType(RMSMain).GetMethod("RMSmaIN_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {Main, EventArgs.Empty})
+        RunningOrderTests.Order(2, "5550100100", "1", Tuple.Create("TOMATO SOUP", 2)).Close()
+        DalvaRen.net.My.MyProject.Forms.HMSMain.TSBTouchScreen.PerformClick()
+        Dim T As Frm_TSN_Starter = DalvaRen.net.My.MyProject.Forms.Frm_TSN_Starter
         T.BService3.PerformClick()
         T.LVDDLY.Items(0).Selected = True
         Dim Outlets As New List(Of String)
