@@ -15,6 +15,10 @@ Public Class TravelHotelsMastersTests
         C.Close()
     End Sub
 
+    ' SEA VIEW, a hotel of the travel desk in the first city; and its rate period, with the food plan CP.
+    Private Const SeaView As String = "insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)"
+    Private Const PeriodAndCP As String = "insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP')"
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             If TypeOf F Is Frm_TA_Hotels Or TypeOf F Is Frm_TA_RoomTypes Or TypeOf F Is Frm_TA_RatePeriod Or TypeOf F Is Frm_TA_RentSetting Then F.Close()
@@ -42,7 +46,7 @@ Public Class TravelHotelsMastersTests
     ' Edit on a hotel with no rate periods yet does not begin an edit; New then offers the first period.
     <Fact>
     Public Sub EditOnAHotelWithNoPeriodsLeavesNewToStart()
-        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)")
+        Harness.Scalar(SeaView)
         Dim R As Frm_TA_RatePeriod = DalvaRen.net.My.MyProject.Forms.Frm_TA_RatePeriod
         LoadForm(R)
         R.GetHotels()
@@ -54,7 +58,7 @@ Public Class TravelHotelsMastersTests
 
     <Fact>
     Public Sub ARoomTypeIsAddedOnceAndTheRentSettingsOfferIt()
-        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0)")
+        Harness.Scalar(SeaView)
         Dim F As Frm_TA_RoomTypes = DalvaRen.net.My.MyProject.Forms.Frm_TA_RoomTypes
         LoadForm(F)
         Assert.Equal("SEA VIEW", F.CB_Hotel.Text)
@@ -65,7 +69,7 @@ Public Class TravelHotelsMastersTests
         Assert.Equal({"This Room Type is already there for the Hotel"}, Harness.Messages.ToArray)
         Assert.Equal("Deluxe", CStr(Harness.Scalar("select roomtype from ta_roomtype where hotelno=(select ctrlno from ta_hotel)")))
         Assert.Equal(1, CInt(Harness.Scalar("select count(*) from ta_roomtype")))
-        Harness.Scalar("insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP')")
+        Harness.Scalar(PeriodAndCP)
         Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
         LoadForm(R)
         R.GetHotels()
@@ -76,8 +80,7 @@ Public Class TravelHotelsMastersTests
     ' A city with no hotels, chosen after a hotel's: neither form keeps the hotel's periods, and a rent typed is saved nowhere.
     <Fact>
     Public Sub ACityWithNoHotelsShowsNoPeriodsOfAnother()
-        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0) " &
-            "insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP')")
+        Harness.Scalar(SeaView & " " & PeriodAndCP)
         Dim T As Frm_TA_RoomTypes = DalvaRen.net.My.MyProject.Forms.Frm_TA_RoomTypes
         LoadForm(T)
         T.TBRoomType.Text = "DELUXE"
@@ -110,8 +113,7 @@ Public Class TravelHotelsMastersTests
     ' A food plan chosen while a rent is open for editing: Update writes the rent that was opened, not one of the other plan.
     <Fact>
     Public Sub UpdateWritesTheRentOpenedAfterTheFoodPlanIsChanged()
-        Harness.Scalar("insert into ta_hotel (hotelname,toutlet,citycode,notravelagent,travelagent) values ('SEA VIEW',1,1,0,0) " &
-            "insert into ta_rateperiod (hotelno,sdt,edt) select ctrlno,'01 Jan 2000','31 Mar 2027' from ta_hotel insert into gfoodplan (plantype,name) values (1,'CP') " &
+        Harness.Scalar(SeaView & " " & PeriodAndCP & " " &
             "insert into gfoodplan (plantype,name) values (2,'MAP') insert into ta_roomtype (hotelno,roomtype) select ctrlno,'DELUXE' from ta_hotel " &
             "insert into ta_rentperiod (tableno,roomtype,foodplan,ratesingle) select p.ctrlno,r.ctrlno,f.plantype,1000*f.plantype from ta_rateperiod p,ta_roomtype r,gfoodplan f")
         Dim R As Frm_TA_RentSetting = DalvaRen.net.My.MyProject.Forms.Frm_TA_RentSetting
